@@ -1,0 +1,1150 @@
+Partial Class frm_BatchReportcaller
+    Inherits System.Windows.Forms.Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_BatchReportcaller))
+        Me.pnl_Header = New System.Windows.Forms.Panel
+        Me.Lbl_Header = New System.Windows.Forms.Label
+        Me.btn_Exit = New System.Windows.Forms.Button
+        Me.btn_Generate = New System.Windows.Forms.Button
+        Me.ddl_Session = New CustomComboBox
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.TC_Filteration = New System.Windows.Forms.TabControl
+        Me.tp_Main = New System.Windows.Forms.TabPage
+        Me.rbtn_StudentWiseBatch = New System.Windows.Forms.RadioButton
+        Me.rbtn_batchwiseStu = New System.Windows.Forms.RadioButton
+        Me.rbtn_classWisebatch = New System.Windows.Forms.RadioButton
+        Me.rbtn_BatchWiseClass = New System.Windows.Forms.RadioButton
+        Me.rbtn_Subjectwisebatch = New System.Windows.Forms.RadioButton
+        Me.rbtn_batchWisesubject = New System.Windows.Forms.RadioButton
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.ddl_FilterBy = New System.Windows.Forms.ComboBox
+        Me.Lbl_FilterBy = New System.Windows.Forms.Label
+        Me.dtp_From = New System.Windows.Forms.DateTimePicker
+        Me.Lbl_DateTill = New System.Windows.Forms.Label
+        Me.dtp_Till = New System.Windows.Forms.DateTimePicker
+        Me.Lbl_FromDate = New System.Windows.Forms.Label
+        Me.ShapeContainer1 = New Microsoft.VisualBasic.PowerPacks.ShapeContainer
+        Me.LineShape2 = New Microsoft.VisualBasic.PowerPacks.LineShape
+        Me.RectangleShape2 = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.tp_school = New System.Windows.Forms.TabPage
+        Me.Lbl_SearchSchool = New System.Windows.Forms.Label
+        Me.btn_ClearSchool = New System.Windows.Forms.Button
+        Me.txt_SearchSchool = New CustomTextBox.CustomTextBox(Me.components)
+        Me.chk_AllSchool = New System.Windows.Forms.CheckBox
+        Me.dgv_school = New CustomGridView.CustomGridView.CustomGridView(Me.components)
+        Me.Pnl_Company = New System.Windows.Forms.Panel
+        Me.Chk_PrintOptionComp = New System.Windows.Forms.CheckBox
+        Me.ddl_CompAlign = New System.Windows.Forms.ComboBox
+        Me.chk_CompNew_Page = New System.Windows.Forms.CheckBox
+        Me.Lbl_CompAlign = New System.Windows.Forms.Label
+        Me.chk_CompAddress = New System.Windows.Forms.CheckBox
+        Me.tp_Branch = New System.Windows.Forms.TabPage
+        Me.Lbl_SearchBranch = New System.Windows.Forms.Label
+        Me.btn_ClearBranch = New System.Windows.Forms.Button
+        Me.txt_SearchBranch = New CustomTextBox.CustomTextBox(Me.components)
+        Me.chk_AllBranch = New System.Windows.Forms.CheckBox
+        Me.dgv_Branch = New CustomGridView.CustomGridView.CustomGridView(Me.components)
+        Me.tp_Class = New System.Windows.Forms.TabPage
+        Me.Lbl_Searchclass = New System.Windows.Forms.Label
+        Me.btn_ClearClass = New System.Windows.Forms.Button
+        Me.txt_Searchclass = New CustomTextBox.CustomTextBox(Me.components)
+        Me.chk_Allclass = New System.Windows.Forms.CheckBox
+        Me.dgv_Class = New CustomGridView.CustomGridView.CustomGridView(Me.components)
+        Me.tb_batch = New System.Windows.Forms.TabPage
+        Me.lbl_searchbatch = New System.Windows.Forms.Label
+        Me.chk_AllBatch = New System.Windows.Forms.CheckBox
+        Me.btn_ClearBatch = New System.Windows.Forms.Button
+        Me.txt_SearchBatch = New CustomTextBox.CustomTextBox(Me.components)
+        Me.dgv_Batch = New CustomGridView.CustomGridView.CustomGridView(Me.components)
+        Me.tp_subject = New System.Windows.Forms.TabPage
+        Me.lbl_Searchsubject = New System.Windows.Forms.Label
+        Me.chk_AllSubject = New System.Windows.Forms.CheckBox
+        Me.btn_ClearSubject = New System.Windows.Forms.Button
+        Me.txt_SerachSubject = New CustomTextBox.CustomTextBox(Me.components)
+        Me.dgv_Subject = New CustomGridView.CustomGridView.CustomGridView(Me.components)
+        Me.tp_Student = New System.Windows.Forms.TabPage
+        Me.chk_AllStudent = New System.Windows.Forms.CheckBox
+        Me.lblNoOfStudent = New System.Windows.Forms.Label
+        Me.Lbl_SearchStudent = New System.Windows.Forms.Label
+        Me.btn_ClearStudent = New System.Windows.Forms.Button
+        Me.txt_SearchStudent = New CustomTextBox.CustomTextBox(Me.components)
+        Me.dgv_Student = New CustomGridView.CustomGridView.CustomGridView(Me.components)
+        Me.pnl_Header.SuspendLayout()
+        Me.TC_Filteration.SuspendLayout()
+        Me.tp_Main.SuspendLayout()
+        Me.tp_school.SuspendLayout()
+        CType(Me.dgv_school, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Pnl_Company.SuspendLayout()
+        Me.tp_Branch.SuspendLayout()
+        CType(Me.dgv_Branch, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.tp_Class.SuspendLayout()
+        CType(Me.dgv_Class, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.tb_batch.SuspendLayout()
+        CType(Me.dgv_Batch, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.tp_subject.SuspendLayout()
+        CType(Me.dgv_Subject, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.tp_Student.SuspendLayout()
+        CType(Me.dgv_Student, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'pnl_Header
+        '
+        Me.pnl_Header.BackColor = System.Drawing.SystemColors.InactiveCaptionText
+        Me.pnl_Header.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.pnl_Header.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.pnl_Header.Controls.Add(Me.Lbl_Header)
+        Me.pnl_Header.Controls.Add(Me.btn_Exit)
+        Me.pnl_Header.Controls.Add(Me.btn_Generate)
+        Me.pnl_Header.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnl_Header.Location = New System.Drawing.Point(0, 0)
+        Me.pnl_Header.Name = "pnl_Header"
+        Me.pnl_Header.Size = New System.Drawing.Size(689, 36)
+        Me.pnl_Header.TabIndex = 4
+        '
+        'Lbl_Header
+        '
+        Me.Lbl_Header.AutoSize = True
+        Me.Lbl_Header.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_Header.ForeColor = System.Drawing.Color.White
+        Me.Lbl_Header.Location = New System.Drawing.Point(5, 9)
+        Me.Lbl_Header.Name = "Lbl_Header"
+        Me.Lbl_Header.Size = New System.Drawing.Size(56, 19)
+        Me.Lbl_Header.TabIndex = 12
+        Me.Lbl_Header.Text = "Report"
+        '
+        'btn_Exit
+        '
+        Me.btn_Exit.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btn_Exit.BackColor = System.Drawing.SystemColors.InactiveCaptionText
+        Me.btn_Exit.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DodgerBlue
+        Me.btn_Exit.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DodgerBlue
+        Me.btn_Exit.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btn_Exit.ForeColor = System.Drawing.Color.White
+        Me.btn_Exit.Image = My.Resources.Resources.close
+        Me.btn_Exit.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_Exit.Location = New System.Drawing.Point(594, 3)
+        Me.btn_Exit.Name = "btn_Exit"
+        Me.btn_Exit.Size = New System.Drawing.Size(90, 30)
+        Me.btn_Exit.TabIndex = 1
+        Me.btn_Exit.Text = "E&xit"
+        Me.btn_Exit.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_Exit.UseVisualStyleBackColor = False
+        '
+        'btn_Generate
+        '
+        Me.btn_Generate.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btn_Generate.BackColor = System.Drawing.SystemColors.InactiveCaptionText
+        Me.btn_Generate.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DodgerBlue
+        Me.btn_Generate.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DodgerBlue
+        Me.btn_Generate.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btn_Generate.ForeColor = System.Drawing.Color.White
+        Me.btn_Generate.Image = My.Resources.Resources.Save_icon
+        Me.btn_Generate.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_Generate.Location = New System.Drawing.Point(503, 2)
+        Me.btn_Generate.Name = "btn_Generate"
+        Me.btn_Generate.Size = New System.Drawing.Size(90, 30)
+        Me.btn_Generate.TabIndex = 0
+        Me.btn_Generate.Text = "&Generate"
+        Me.btn_Generate.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_Generate.UseVisualStyleBackColor = False
+        '
+        'ddl_Session
+        '
+        Me.ddl_Session.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ddl_Session.ArrowBoxColor = System.Drawing.SystemColors.Control
+        Me.ddl_Session.ArrowColor = System.Drawing.Color.Black
+        Me.ddl_Session.BindedControl = CType(resources.GetObject("ddl_Session.BindedControl"), CustomComboBox.ControlloAssociato)
+        Me.ddl_Session.BorderStyle = CustomComboBox.TipiBordi.FixedSingle
+        Me.ddl_Session.CharacterCasing = System.Windows.Forms.CharacterCasing.Normal
+        Me.ddl_Session.ColumnNum = 2
+        Me.ddl_Session.ColumnWidth = "121;0"
+        Me.ddl_Session.DisabledArrowBoxColor = System.Drawing.SystemColors.Control
+        Me.ddl_Session.DisabledArrowColor = System.Drawing.Color.LightGray
+        Me.ddl_Session.DisabledBackColor = System.Drawing.Color.White
+        Me.ddl_Session.DisabledBorderColor = System.Drawing.SystemColors.InactiveBorder
+        Me.ddl_Session.DisabledForeColor = System.Drawing.Color.Black
+        Me.ddl_Session.DisplayMember = "Text"
+        Me.ddl_Session.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
+        Me.ddl_Session.DropDownArrowBackColor = System.Drawing.Color.FromArgb(CType(CType(136, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.ddl_Session.DropDownBackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(210, Byte), Integer), CType(CType(238, Byte), Integer))
+        Me.ddl_Session.DropDownForeColor = System.Drawing.Color.Black
+        Me.ddl_Session.DropDownStyle = CustomComboBox.CustomDropDownStyle.DropDownListExtended
+        Me.ddl_Session.DropDownWidth = 141
+        Me.ddl_Session.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ddl_Session.GridLineColor = System.Drawing.Color.LightGray
+        Me.ddl_Session.GridLineHorizontal = False
+        Me.ddl_Session.GridLineVertical = False
+        Me.ddl_Session.HighlightBorderColor = System.Drawing.Color.Blue
+        Me.ddl_Session.HighlightBorderOnMouseEvents = True
+        Me.ddl_Session.LoadingType = CustomComboBox.CaricamentoCombo.Manuale
+        Me.ddl_Session.Location = New System.Drawing.Point(198, 46)
+        Me.ddl_Session.ManagingFastMouseMoving = True
+        Me.ddl_Session.ManagingFastMouseMovingInterval = 30
+        Me.ddl_Session.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.ddl_Session.Name = "ddl_Session"
+        Me.ddl_Session.NormalBorderColor = System.Drawing.Color.Black
+        Me.ddl_Session.SelectedItem = Nothing
+        Me.ddl_Session.SelectedValue = Nothing
+        Me.ddl_Session.Size = New System.Drawing.Size(314, 23)
+        Me.ddl_Session.TabIndex = 45
+        '
+        'Label1
+        '
+        Me.Label1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label1.AutoSize = True
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.White
+        Me.Label1.Location = New System.Drawing.Point(112, 50)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(85, 14)
+        Me.Label1.TabIndex = 44
+        Me.Label1.Text = "Select Session"
+        '
+        'TC_Filteration
+        '
+        Me.TC_Filteration.Controls.Add(Me.tp_Main)
+        Me.TC_Filteration.Controls.Add(Me.tp_school)
+        Me.TC_Filteration.Controls.Add(Me.tp_Branch)
+        Me.TC_Filteration.Controls.Add(Me.tp_Class)
+        Me.TC_Filteration.Controls.Add(Me.tb_batch)
+        Me.TC_Filteration.Controls.Add(Me.tp_subject)
+        Me.TC_Filteration.Controls.Add(Me.tp_Student)
+        Me.TC_Filteration.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TC_Filteration.Location = New System.Drawing.Point(1, 72)
+        Me.TC_Filteration.Name = "TC_Filteration"
+        Me.TC_Filteration.SelectedIndex = 0
+        Me.TC_Filteration.Size = New System.Drawing.Size(687, 394)
+        Me.TC_Filteration.TabIndex = 46
+        '
+        'tp_Main
+        '
+        Me.tp_Main.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tp_Main.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.tp_Main.Controls.Add(Me.rbtn_StudentWiseBatch)
+        Me.tp_Main.Controls.Add(Me.rbtn_batchwiseStu)
+        Me.tp_Main.Controls.Add(Me.rbtn_classWisebatch)
+        Me.tp_Main.Controls.Add(Me.rbtn_BatchWiseClass)
+        Me.tp_Main.Controls.Add(Me.rbtn_Subjectwisebatch)
+        Me.tp_Main.Controls.Add(Me.rbtn_batchWisesubject)
+        Me.tp_Main.Controls.Add(Me.Label2)
+        Me.tp_Main.Controls.Add(Me.ddl_FilterBy)
+        Me.tp_Main.Controls.Add(Me.Lbl_FilterBy)
+        Me.tp_Main.Controls.Add(Me.dtp_From)
+        Me.tp_Main.Controls.Add(Me.Lbl_DateTill)
+        Me.tp_Main.Controls.Add(Me.dtp_Till)
+        Me.tp_Main.Controls.Add(Me.Lbl_FromDate)
+        Me.tp_Main.Controls.Add(Me.ShapeContainer1)
+        Me.tp_Main.Location = New System.Drawing.Point(4, 23)
+        Me.tp_Main.Name = "tp_Main"
+        Me.tp_Main.Padding = New System.Windows.Forms.Padding(3)
+        Me.tp_Main.Size = New System.Drawing.Size(679, 367)
+        Me.tp_Main.TabIndex = 0
+        Me.tp_Main.Text = " Report Selection"
+        '
+        'rbtn_StudentWiseBatch
+        '
+        Me.rbtn_StudentWiseBatch.AutoSize = True
+        Me.rbtn_StudentWiseBatch.BackColor = System.Drawing.Color.Black
+        Me.rbtn_StudentWiseBatch.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DodgerBlue
+        Me.rbtn_StudentWiseBatch.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DodgerBlue
+        Me.rbtn_StudentWiseBatch.ForeColor = System.Drawing.Color.White
+        Me.rbtn_StudentWiseBatch.Location = New System.Drawing.Point(29, 260)
+        Me.rbtn_StudentWiseBatch.Name = "rbtn_StudentWiseBatch"
+        Me.rbtn_StudentWiseBatch.Size = New System.Drawing.Size(135, 18)
+        Me.rbtn_StudentWiseBatch.TabIndex = 51
+        Me.rbtn_StudentWiseBatch.Text = "Student Wise Batch"
+        Me.rbtn_StudentWiseBatch.UseVisualStyleBackColor = False
+        '
+        'rbtn_batchwiseStu
+        '
+        Me.rbtn_batchwiseStu.AutoSize = True
+        Me.rbtn_batchwiseStu.BackColor = System.Drawing.Color.Black
+        Me.rbtn_batchwiseStu.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DodgerBlue
+        Me.rbtn_batchwiseStu.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DodgerBlue
+        Me.rbtn_batchwiseStu.ForeColor = System.Drawing.Color.White
+        Me.rbtn_batchwiseStu.Location = New System.Drawing.Point(29, 236)
+        Me.rbtn_batchwiseStu.Name = "rbtn_batchwiseStu"
+        Me.rbtn_batchwiseStu.Size = New System.Drawing.Size(135, 18)
+        Me.rbtn_batchwiseStu.TabIndex = 50
+        Me.rbtn_batchwiseStu.Text = "Batch Wise Student"
+        Me.rbtn_batchwiseStu.UseVisualStyleBackColor = False
+        '
+        'rbtn_classWisebatch
+        '
+        Me.rbtn_classWisebatch.AutoSize = True
+        Me.rbtn_classWisebatch.BackColor = System.Drawing.Color.Black
+        Me.rbtn_classWisebatch.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DodgerBlue
+        Me.rbtn_classWisebatch.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DodgerBlue
+        Me.rbtn_classWisebatch.ForeColor = System.Drawing.Color.White
+        Me.rbtn_classWisebatch.Location = New System.Drawing.Point(27, 212)
+        Me.rbtn_classWisebatch.Name = "rbtn_classWisebatch"
+        Me.rbtn_classWisebatch.Size = New System.Drawing.Size(115, 18)
+        Me.rbtn_classWisebatch.TabIndex = 49
+        Me.rbtn_classWisebatch.Text = "Class Wise Batch"
+        Me.rbtn_classWisebatch.UseVisualStyleBackColor = False
+        '
+        'rbtn_BatchWiseClass
+        '
+        Me.rbtn_BatchWiseClass.AutoSize = True
+        Me.rbtn_BatchWiseClass.BackColor = System.Drawing.Color.Black
+        Me.rbtn_BatchWiseClass.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DodgerBlue
+        Me.rbtn_BatchWiseClass.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DodgerBlue
+        Me.rbtn_BatchWiseClass.ForeColor = System.Drawing.Color.White
+        Me.rbtn_BatchWiseClass.Location = New System.Drawing.Point(27, 190)
+        Me.rbtn_BatchWiseClass.Name = "rbtn_BatchWiseClass"
+        Me.rbtn_BatchWiseClass.Size = New System.Drawing.Size(115, 18)
+        Me.rbtn_BatchWiseClass.TabIndex = 48
+        Me.rbtn_BatchWiseClass.Text = "Batch Wise Class"
+        Me.rbtn_BatchWiseClass.UseVisualStyleBackColor = False
+        '
+        'rbtn_Subjectwisebatch
+        '
+        Me.rbtn_Subjectwisebatch.AutoSize = True
+        Me.rbtn_Subjectwisebatch.BackColor = System.Drawing.Color.Black
+        Me.rbtn_Subjectwisebatch.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DodgerBlue
+        Me.rbtn_Subjectwisebatch.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DodgerBlue
+        Me.rbtn_Subjectwisebatch.ForeColor = System.Drawing.Color.White
+        Me.rbtn_Subjectwisebatch.Location = New System.Drawing.Point(27, 167)
+        Me.rbtn_Subjectwisebatch.Name = "rbtn_Subjectwisebatch"
+        Me.rbtn_Subjectwisebatch.Size = New System.Drawing.Size(132, 18)
+        Me.rbtn_Subjectwisebatch.TabIndex = 47
+        Me.rbtn_Subjectwisebatch.Text = "Subject Wise Batch"
+        Me.rbtn_Subjectwisebatch.UseVisualStyleBackColor = False
+        '
+        'rbtn_batchWisesubject
+        '
+        Me.rbtn_batchWisesubject.AutoSize = True
+        Me.rbtn_batchWisesubject.BackColor = System.Drawing.Color.Black
+        Me.rbtn_batchWisesubject.Checked = True
+        Me.rbtn_batchWisesubject.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DodgerBlue
+        Me.rbtn_batchWisesubject.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DodgerBlue
+        Me.rbtn_batchWisesubject.ForeColor = System.Drawing.Color.White
+        Me.rbtn_batchWisesubject.Location = New System.Drawing.Point(29, 144)
+        Me.rbtn_batchWisesubject.Name = "rbtn_batchWisesubject"
+        Me.rbtn_batchWisesubject.Size = New System.Drawing.Size(136, 18)
+        Me.rbtn_batchWisesubject.TabIndex = 42
+        Me.rbtn_batchWisesubject.TabStop = True
+        Me.rbtn_batchWisesubject.Text = "Batch Wise Subject "
+        Me.rbtn_batchWisesubject.UseVisualStyleBackColor = False
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.BackColor = System.Drawing.Color.Black
+        Me.Label2.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.Label2.ForeColor = System.Drawing.SystemColors.Highlight
+        Me.Label2.Location = New System.Drawing.Point(25, 101)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(128, 16)
+        Me.Label2.TabIndex = 5
+        Me.Label2.Text = "General Reports "
+        '
+        'ddl_FilterBy
+        '
+        Me.ddl_FilterBy.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ddl_FilterBy.BackColor = System.Drawing.Color.White
+        Me.ddl_FilterBy.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ddl_FilterBy.FormattingEnabled = True
+        Me.ddl_FilterBy.Location = New System.Drawing.Point(87, 5)
+        Me.ddl_FilterBy.Name = "ddl_FilterBy"
+        Me.ddl_FilterBy.Size = New System.Drawing.Size(180, 22)
+        Me.ddl_FilterBy.TabIndex = 11
+        '
+        'Lbl_FilterBy
+        '
+        Me.Lbl_FilterBy.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Lbl_FilterBy.AutoSize = True
+        Me.Lbl_FilterBy.BackColor = System.Drawing.Color.Transparent
+        Me.Lbl_FilterBy.ForeColor = System.Drawing.Color.White
+        Me.Lbl_FilterBy.Location = New System.Drawing.Point(11, 8)
+        Me.Lbl_FilterBy.Name = "Lbl_FilterBy"
+        Me.Lbl_FilterBy.Size = New System.Drawing.Size(50, 14)
+        Me.Lbl_FilterBy.TabIndex = 10
+        Me.Lbl_FilterBy.Text = "Filter By"
+        '
+        'dtp_From
+        '
+        Me.dtp_From.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.dtp_From.CustomFormat = "dd/MM/yyyy"
+        Me.dtp_From.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtp_From.Location = New System.Drawing.Point(386, 6)
+        Me.dtp_From.MinDate = New Date(1900, 1, 1, 0, 0, 0, 0)
+        Me.dtp_From.Name = "dtp_From"
+        Me.dtp_From.Size = New System.Drawing.Size(104, 22)
+        Me.dtp_From.TabIndex = 4
+        Me.dtp_From.Value = New Date(2015, 8, 22, 14, 44, 31, 0)
+        '
+        'Lbl_DateTill
+        '
+        Me.Lbl_DateTill.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Lbl_DateTill.AutoSize = True
+        Me.Lbl_DateTill.BackColor = System.Drawing.Color.Transparent
+        Me.Lbl_DateTill.ForeColor = System.Drawing.Color.White
+        Me.Lbl_DateTill.Location = New System.Drawing.Point(506, 9)
+        Me.Lbl_DateTill.Name = "Lbl_DateTill"
+        Me.Lbl_DateTill.Size = New System.Drawing.Size(51, 14)
+        Me.Lbl_DateTill.TabIndex = 7
+        Me.Lbl_DateTill.Text = "Till Date"
+        '
+        'dtp_Till
+        '
+        Me.dtp_Till.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.dtp_Till.CustomFormat = "dd/MM/yyyy"
+        Me.dtp_Till.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtp_Till.Location = New System.Drawing.Point(563, 6)
+        Me.dtp_Till.MinDate = New Date(1900, 1, 1, 0, 0, 0, 0)
+        Me.dtp_Till.Name = "dtp_Till"
+        Me.dtp_Till.Size = New System.Drawing.Size(109, 22)
+        Me.dtp_Till.TabIndex = 5
+        '
+        'Lbl_FromDate
+        '
+        Me.Lbl_FromDate.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Lbl_FromDate.AutoSize = True
+        Me.Lbl_FromDate.BackColor = System.Drawing.Color.Transparent
+        Me.Lbl_FromDate.ForeColor = System.Drawing.Color.White
+        Me.Lbl_FromDate.Location = New System.Drawing.Point(309, 9)
+        Me.Lbl_FromDate.Name = "Lbl_FromDate"
+        Me.Lbl_FromDate.Size = New System.Drawing.Size(64, 14)
+        Me.Lbl_FromDate.TabIndex = 6
+        Me.Lbl_FromDate.Text = "Date From"
+        '
+        'ShapeContainer1
+        '
+        Me.ShapeContainer1.Location = New System.Drawing.Point(3, 3)
+        Me.ShapeContainer1.Margin = New System.Windows.Forms.Padding(0)
+        Me.ShapeContainer1.Name = "ShapeContainer1"
+        Me.ShapeContainer1.Shapes.AddRange(New Microsoft.VisualBasic.PowerPacks.Shape() {Me.LineShape2, Me.RectangleShape2})
+        Me.ShapeContainer1.Size = New System.Drawing.Size(671, 359)
+        Me.ShapeContainer1.TabIndex = 28
+        Me.ShapeContainer1.TabStop = False
+        '
+        'LineShape2
+        '
+        Me.LineShape2.BorderColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.LineShape2.Name = "LineShape2"
+        Me.LineShape2.X1 = 9
+        Me.LineShape2.X2 = 655
+        Me.LineShape2.Y1 = 123
+        Me.LineShape2.Y2 = 123
+        '
+        'RectangleShape2
+        '
+        Me.RectangleShape2.BackColor = System.Drawing.Color.Black
+        Me.RectangleShape2.BackStyle = Microsoft.VisualBasic.PowerPacks.BackStyle.Opaque
+        Me.RectangleShape2.BorderColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.RectangleShape2.CornerRadius = 20
+        Me.RectangleShape2.Location = New System.Drawing.Point(0, 84)
+        Me.RectangleShape2.Name = "RectangleShape2"
+        Me.RectangleShape2.Size = New System.Drawing.Size(667, 272)
+        '
+        'tp_school
+        '
+        Me.tp_school.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tp_school.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.tp_school.Controls.Add(Me.Lbl_SearchSchool)
+        Me.tp_school.Controls.Add(Me.btn_ClearSchool)
+        Me.tp_school.Controls.Add(Me.txt_SearchSchool)
+        Me.tp_school.Controls.Add(Me.chk_AllSchool)
+        Me.tp_school.Controls.Add(Me.dgv_school)
+        Me.tp_school.Controls.Add(Me.Pnl_Company)
+        Me.tp_school.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tp_school.Location = New System.Drawing.Point(4, 23)
+        Me.tp_school.Name = "tp_school"
+        Me.tp_school.Padding = New System.Windows.Forms.Padding(3)
+        Me.tp_school.Size = New System.Drawing.Size(679, 367)
+        Me.tp_school.TabIndex = 1
+        Me.tp_school.Text = "   School    "
+        Me.tp_school.ToolTipText = "Select Company"
+        '
+        'Lbl_SearchSchool
+        '
+        Me.Lbl_SearchSchool.AutoSize = True
+        Me.Lbl_SearchSchool.BackColor = System.Drawing.Color.Transparent
+        Me.Lbl_SearchSchool.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_SearchSchool.ForeColor = System.Drawing.Color.White
+        Me.Lbl_SearchSchool.Location = New System.Drawing.Point(190, 9)
+        Me.Lbl_SearchSchool.Name = "Lbl_SearchSchool"
+        Me.Lbl_SearchSchool.Size = New System.Drawing.Size(44, 14)
+        Me.Lbl_SearchSchool.TabIndex = 30
+        Me.Lbl_SearchSchool.Text = "Search"
+        Me.Lbl_SearchSchool.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'btn_ClearSchool
+        '
+        Me.btn_ClearSchool.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.btn_ClearSchool.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.btn_ClearSchool.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_ClearSchool.ForeColor = System.Drawing.Color.White
+        Me.btn_ClearSchool.Image = My.Resources.Resources.cross_script
+        Me.btn_ClearSchool.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_ClearSchool.Location = New System.Drawing.Point(2, 7)
+        Me.btn_ClearSchool.Name = "btn_ClearSchool"
+        Me.btn_ClearSchool.Size = New System.Drawing.Size(26, 20)
+        Me.btn_ClearSchool.TabIndex = 29
+        Me.btn_ClearSchool.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_ClearSchool.UseVisualStyleBackColor = False
+        '
+        'txt_SearchSchool
+        '
+        Me.txt_SearchSchool.AutoFormat = CustomTextBox.CustomTextBox.KTB_AUTOFORMAT_SETTINGS.None
+        Me.txt_SearchSchool.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_SearchSchool.CustomInputTypeString = Nothing
+        Me.txt_SearchSchool.DisabledBackColor = System.Drawing.SystemColors.Control
+        Me.txt_SearchSchool.DisabledForeColor = System.Drawing.SystemColors.GrayText
+        Me.txt_SearchSchool.EnterFocusColor = System.Drawing.Color.Empty
+        Me.txt_SearchSchool.ForeColor = System.Drawing.Color.Black
+        Me.txt_SearchSchool.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.Alphabet_Numeric_Value_Special_character_space
+        Me.txt_SearchSchool.IsValidated = False
+        Me.txt_SearchSchool.LeaveFocusColor = System.Drawing.Color.Empty
+        Me.txt_SearchSchool.Location = New System.Drawing.Point(29, 6)
+        Me.txt_SearchSchool.MandatoryColor = System.Drawing.Color.Empty
+        Me.txt_SearchSchool.MandatoryField = False
+        Me.txt_SearchSchool.MaxLength = 20
+        Me.txt_SearchSchool.Name = "txt_SearchSchool"
+        Me.txt_SearchSchool.Precision = CustomTextBox.CustomTextBox.KTB_PRECISION_SETTINGS.None
+        Me.txt_SearchSchool.RegularExpression = Nothing
+        Me.txt_SearchSchool.RegularExpressionErrorMessage = Nothing
+        Me.txt_SearchSchool.ShowMessage = True
+        Me.txt_SearchSchool.Size = New System.Drawing.Size(155, 22)
+        Me.txt_SearchSchool.TabIndex = 28
+        '
+        'chk_AllSchool
+        '
+        Me.chk_AllSchool.BackColor = System.Drawing.SystemColors.Control
+        Me.chk_AllSchool.Checked = True
+        Me.chk_AllSchool.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chk_AllSchool.ForeColor = System.Drawing.Color.Black
+        Me.chk_AllSchool.Location = New System.Drawing.Point(9, 35)
+        Me.chk_AllSchool.Name = "chk_AllSchool"
+        Me.chk_AllSchool.Size = New System.Drawing.Size(15, 18)
+        Me.chk_AllSchool.TabIndex = 18
+        Me.chk_AllSchool.UseVisualStyleBackColor = False
+        '
+        'dgv_school
+        '
+        Me.dgv_school.AllowUserToAddRows = False
+        Me.dgv_school.BackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_school.CellBackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_school.CellEditColorAfter = System.Drawing.Color.SeaShell
+        Me.dgv_school.CellEditColorBegin = System.Drawing.Color.SeaShell
+        Me.dgv_school.CellForeColor = System.Drawing.Color.Black
+        Me.dgv_school.GridDateFormat = Nothing
+        Me.dgv_school.Location = New System.Drawing.Point(-1, 31)
+        Me.dgv_school.Name = "dgv_school"
+        Me.dgv_school.RowHeadersVisible = False
+        Me.dgv_school.Size = New System.Drawing.Size(680, 337)
+        Me.dgv_school.TabIndex = 17
+        '
+        'Pnl_Company
+        '
+        Me.Pnl_Company.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Pnl_Company.Controls.Add(Me.Chk_PrintOptionComp)
+        Me.Pnl_Company.Controls.Add(Me.ddl_CompAlign)
+        Me.Pnl_Company.Controls.Add(Me.chk_CompNew_Page)
+        Me.Pnl_Company.Controls.Add(Me.Lbl_CompAlign)
+        Me.Pnl_Company.Controls.Add(Me.chk_CompAddress)
+        Me.Pnl_Company.Location = New System.Drawing.Point(5, 319)
+        Me.Pnl_Company.Name = "Pnl_Company"
+        Me.Pnl_Company.Size = New System.Drawing.Size(119, 35)
+        Me.Pnl_Company.TabIndex = 31
+        Me.Pnl_Company.Visible = False
+        '
+        'Chk_PrintOptionComp
+        '
+        Me.Chk_PrintOptionComp.Appearance = System.Windows.Forms.Appearance.Button
+        Me.Chk_PrintOptionComp.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Chk_PrintOptionComp.FlatAppearance.MouseDownBackColor = System.Drawing.SystemColors.Highlight
+        Me.Chk_PrintOptionComp.FlatAppearance.MouseOverBackColor = System.Drawing.SystemColors.Highlight
+        Me.Chk_PrintOptionComp.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Chk_PrintOptionComp.ForeColor = System.Drawing.Color.White
+        Me.Chk_PrintOptionComp.Location = New System.Drawing.Point(0, 0)
+        Me.Chk_PrintOptionComp.Name = "Chk_PrintOptionComp"
+        Me.Chk_PrintOptionComp.Size = New System.Drawing.Size(116, 33)
+        Me.Chk_PrintOptionComp.TabIndex = 34
+        Me.Chk_PrintOptionComp.Text = "Print Option (>>)"
+        Me.Chk_PrintOptionComp.UseVisualStyleBackColor = False
+        '
+        'ddl_CompAlign
+        '
+        Me.ddl_CompAlign.FormattingEnabled = True
+        Me.ddl_CompAlign.Items.AddRange(New Object() {"Left", "Right", "Center"})
+        Me.ddl_CompAlign.Location = New System.Drawing.Point(510, 19)
+        Me.ddl_CompAlign.Name = "ddl_CompAlign"
+        Me.ddl_CompAlign.Size = New System.Drawing.Size(83, 22)
+        Me.ddl_CompAlign.TabIndex = 32
+        '
+        'chk_CompNew_Page
+        '
+        Me.chk_CompNew_Page.AutoSize = True
+        Me.chk_CompNew_Page.Location = New System.Drawing.Point(289, 1)
+        Me.chk_CompNew_Page.Name = "chk_CompNew_Page"
+        Me.chk_CompNew_Page.Size = New System.Drawing.Size(184, 18)
+        Me.chk_CompNew_Page.TabIndex = 0
+        Me.chk_CompNew_Page.Text = "Each Company on New Page"
+        Me.chk_CompNew_Page.UseVisualStyleBackColor = True
+        '
+        'Lbl_CompAlign
+        '
+        Me.Lbl_CompAlign.AutoSize = True
+        Me.Lbl_CompAlign.BackColor = System.Drawing.SystemColors.Control
+        Me.Lbl_CompAlign.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_CompAlign.ForeColor = System.Drawing.Color.Black
+        Me.Lbl_CompAlign.Location = New System.Drawing.Point(507, 3)
+        Me.Lbl_CompAlign.Name = "Lbl_CompAlign"
+        Me.Lbl_CompAlign.Size = New System.Drawing.Size(119, 14)
+        Me.Lbl_CompAlign.TabIndex = 31
+        Me.Lbl_CompAlign.Text = "Horizontal Alignment"
+        Me.Lbl_CompAlign.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'chk_CompAddress
+        '
+        Me.chk_CompAddress.AutoSize = True
+        Me.chk_CompAddress.Location = New System.Drawing.Point(289, 21)
+        Me.chk_CompAddress.Name = "chk_CompAddress"
+        Me.chk_CompAddress.Size = New System.Drawing.Size(172, 18)
+        Me.chk_CompAddress.TabIndex = 1
+        Me.chk_CompAddress.Text = "Print Communication Detail"
+        Me.chk_CompAddress.UseVisualStyleBackColor = True
+        '
+        'tp_Branch
+        '
+        Me.tp_Branch.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tp_Branch.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.tp_Branch.Controls.Add(Me.Lbl_SearchBranch)
+        Me.tp_Branch.Controls.Add(Me.btn_ClearBranch)
+        Me.tp_Branch.Controls.Add(Me.txt_SearchBranch)
+        Me.tp_Branch.Controls.Add(Me.chk_AllBranch)
+        Me.tp_Branch.Controls.Add(Me.dgv_Branch)
+        Me.tp_Branch.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tp_Branch.Location = New System.Drawing.Point(4, 23)
+        Me.tp_Branch.Name = "tp_Branch"
+        Me.tp_Branch.Size = New System.Drawing.Size(679, 367)
+        Me.tp_Branch.TabIndex = 2
+        Me.tp_Branch.Text = "    Branch    "
+        Me.tp_Branch.ToolTipText = "Select Location/Branch"
+        '
+        'Lbl_SearchBranch
+        '
+        Me.Lbl_SearchBranch.AutoSize = True
+        Me.Lbl_SearchBranch.BackColor = System.Drawing.Color.Transparent
+        Me.Lbl_SearchBranch.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_SearchBranch.ForeColor = System.Drawing.Color.White
+        Me.Lbl_SearchBranch.Location = New System.Drawing.Point(190, 9)
+        Me.Lbl_SearchBranch.Name = "Lbl_SearchBranch"
+        Me.Lbl_SearchBranch.Size = New System.Drawing.Size(44, 14)
+        Me.Lbl_SearchBranch.TabIndex = 33
+        Me.Lbl_SearchBranch.Text = "Search"
+        Me.Lbl_SearchBranch.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'btn_ClearBranch
+        '
+        Me.btn_ClearBranch.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.btn_ClearBranch.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.btn_ClearBranch.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_ClearBranch.ForeColor = System.Drawing.Color.White
+        Me.btn_ClearBranch.Image = My.Resources.Resources.cross_script
+        Me.btn_ClearBranch.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_ClearBranch.Location = New System.Drawing.Point(2, 7)
+        Me.btn_ClearBranch.Name = "btn_ClearBranch"
+        Me.btn_ClearBranch.Size = New System.Drawing.Size(26, 20)
+        Me.btn_ClearBranch.TabIndex = 32
+        Me.btn_ClearBranch.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_ClearBranch.UseVisualStyleBackColor = False
+        '
+        'txt_SearchBranch
+        '
+        Me.txt_SearchBranch.AutoFormat = CustomTextBox.CustomTextBox.KTB_AUTOFORMAT_SETTINGS.None
+        Me.txt_SearchBranch.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_SearchBranch.CustomInputTypeString = Nothing
+        Me.txt_SearchBranch.DisabledBackColor = System.Drawing.SystemColors.Control
+        Me.txt_SearchBranch.DisabledForeColor = System.Drawing.SystemColors.GrayText
+        Me.txt_SearchBranch.EnterFocusColor = System.Drawing.Color.Empty
+        Me.txt_SearchBranch.ForeColor = System.Drawing.Color.Black
+        Me.txt_SearchBranch.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.Alphabet_Numeric_Value_Special_character_space
+        Me.txt_SearchBranch.IsValidated = False
+        Me.txt_SearchBranch.LeaveFocusColor = System.Drawing.Color.Empty
+        Me.txt_SearchBranch.Location = New System.Drawing.Point(29, 6)
+        Me.txt_SearchBranch.MandatoryColor = System.Drawing.Color.Empty
+        Me.txt_SearchBranch.MandatoryField = False
+        Me.txt_SearchBranch.MaxLength = 20
+        Me.txt_SearchBranch.Name = "txt_SearchBranch"
+        Me.txt_SearchBranch.Precision = CustomTextBox.CustomTextBox.KTB_PRECISION_SETTINGS.None
+        Me.txt_SearchBranch.RegularExpression = Nothing
+        Me.txt_SearchBranch.RegularExpressionErrorMessage = Nothing
+        Me.txt_SearchBranch.ShowMessage = True
+        Me.txt_SearchBranch.Size = New System.Drawing.Size(155, 22)
+        Me.txt_SearchBranch.TabIndex = 31
+        '
+        'chk_AllBranch
+        '
+        Me.chk_AllBranch.BackColor = System.Drawing.SystemColors.Control
+        Me.chk_AllBranch.Checked = True
+        Me.chk_AllBranch.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chk_AllBranch.ForeColor = System.Drawing.Color.Black
+        Me.chk_AllBranch.Location = New System.Drawing.Point(9, 35)
+        Me.chk_AllBranch.Name = "chk_AllBranch"
+        Me.chk_AllBranch.Size = New System.Drawing.Size(15, 18)
+        Me.chk_AllBranch.TabIndex = 16
+        Me.chk_AllBranch.UseVisualStyleBackColor = False
+        '
+        'dgv_Branch
+        '
+        Me.dgv_Branch.AllowUserToAddRows = False
+        Me.dgv_Branch.BackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_Branch.CellBackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_Branch.CellEditColorAfter = System.Drawing.Color.SeaShell
+        Me.dgv_Branch.CellEditColorBegin = System.Drawing.Color.SeaShell
+        Me.dgv_Branch.CellForeColor = System.Drawing.Color.Black
+        Me.dgv_Branch.GridDateFormat = Nothing
+        Me.dgv_Branch.Location = New System.Drawing.Point(-1, 32)
+        Me.dgv_Branch.Name = "dgv_Branch"
+        Me.dgv_Branch.RowHeadersVisible = False
+        Me.dgv_Branch.Size = New System.Drawing.Size(680, 339)
+        Me.dgv_Branch.TabIndex = 15
+        '
+        'tp_Class
+        '
+        Me.tp_Class.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tp_Class.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.tp_Class.Controls.Add(Me.Lbl_Searchclass)
+        Me.tp_Class.Controls.Add(Me.btn_ClearClass)
+        Me.tp_Class.Controls.Add(Me.txt_Searchclass)
+        Me.tp_Class.Controls.Add(Me.chk_Allclass)
+        Me.tp_Class.Controls.Add(Me.dgv_Class)
+        Me.tp_Class.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tp_Class.Location = New System.Drawing.Point(4, 23)
+        Me.tp_Class.Name = "tp_Class"
+        Me.tp_Class.Size = New System.Drawing.Size(679, 367)
+        Me.tp_Class.TabIndex = 3
+        Me.tp_Class.Text = "    Class    "
+        Me.tp_Class.ToolTipText = "Select Department"
+        '
+        'Lbl_Searchclass
+        '
+        Me.Lbl_Searchclass.AutoSize = True
+        Me.Lbl_Searchclass.BackColor = System.Drawing.Color.Transparent
+        Me.Lbl_Searchclass.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_Searchclass.ForeColor = System.Drawing.Color.White
+        Me.Lbl_Searchclass.Location = New System.Drawing.Point(190, 9)
+        Me.Lbl_Searchclass.Name = "Lbl_Searchclass"
+        Me.Lbl_Searchclass.Size = New System.Drawing.Size(44, 14)
+        Me.Lbl_Searchclass.TabIndex = 33
+        Me.Lbl_Searchclass.Text = "Search"
+        Me.Lbl_Searchclass.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'btn_ClearClass
+        '
+        Me.btn_ClearClass.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.btn_ClearClass.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.btn_ClearClass.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_ClearClass.ForeColor = System.Drawing.Color.White
+        Me.btn_ClearClass.Image = My.Resources.Resources.cross_script
+        Me.btn_ClearClass.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_ClearClass.Location = New System.Drawing.Point(2, 7)
+        Me.btn_ClearClass.Name = "btn_ClearClass"
+        Me.btn_ClearClass.Size = New System.Drawing.Size(26, 20)
+        Me.btn_ClearClass.TabIndex = 32
+        Me.btn_ClearClass.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_ClearClass.UseVisualStyleBackColor = False
+        '
+        'txt_Searchclass
+        '
+        Me.txt_Searchclass.AutoFormat = CustomTextBox.CustomTextBox.KTB_AUTOFORMAT_SETTINGS.None
+        Me.txt_Searchclass.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_Searchclass.CustomInputTypeString = Nothing
+        Me.txt_Searchclass.DisabledBackColor = System.Drawing.SystemColors.Control
+        Me.txt_Searchclass.DisabledForeColor = System.Drawing.SystemColors.GrayText
+        Me.txt_Searchclass.EnterFocusColor = System.Drawing.Color.Empty
+        Me.txt_Searchclass.ForeColor = System.Drawing.Color.Black
+        Me.txt_Searchclass.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.Alphabet_Numeric_Value_Special_character_space
+        Me.txt_Searchclass.IsValidated = False
+        Me.txt_Searchclass.LeaveFocusColor = System.Drawing.Color.Empty
+        Me.txt_Searchclass.Location = New System.Drawing.Point(29, 6)
+        Me.txt_Searchclass.MandatoryColor = System.Drawing.Color.Empty
+        Me.txt_Searchclass.MandatoryField = False
+        Me.txt_Searchclass.MaxLength = 20
+        Me.txt_Searchclass.Name = "txt_Searchclass"
+        Me.txt_Searchclass.Precision = CustomTextBox.CustomTextBox.KTB_PRECISION_SETTINGS.None
+        Me.txt_Searchclass.RegularExpression = Nothing
+        Me.txt_Searchclass.RegularExpressionErrorMessage = Nothing
+        Me.txt_Searchclass.ShowMessage = True
+        Me.txt_Searchclass.Size = New System.Drawing.Size(155, 22)
+        Me.txt_Searchclass.TabIndex = 31
+        '
+        'chk_Allclass
+        '
+        Me.chk_Allclass.BackColor = System.Drawing.SystemColors.Control
+        Me.chk_Allclass.Checked = True
+        Me.chk_Allclass.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chk_Allclass.ForeColor = System.Drawing.Color.Black
+        Me.chk_Allclass.Location = New System.Drawing.Point(9, 35)
+        Me.chk_Allclass.Name = "chk_Allclass"
+        Me.chk_Allclass.Size = New System.Drawing.Size(15, 18)
+        Me.chk_Allclass.TabIndex = 17
+        Me.chk_Allclass.UseVisualStyleBackColor = False
+        '
+        'dgv_Class
+        '
+        Me.dgv_Class.AllowUserToAddRows = False
+        Me.dgv_Class.BackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_Class.CellBackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_Class.CellEditColorAfter = System.Drawing.Color.SeaShell
+        Me.dgv_Class.CellEditColorBegin = System.Drawing.Color.SeaShell
+        Me.dgv_Class.CellForeColor = System.Drawing.Color.Black
+        Me.dgv_Class.GridDateFormat = Nothing
+        Me.dgv_Class.Location = New System.Drawing.Point(-1, 31)
+        Me.dgv_Class.Name = "dgv_Class"
+        Me.dgv_Class.RowHeadersVisible = False
+        Me.dgv_Class.Size = New System.Drawing.Size(679, 339)
+        Me.dgv_Class.TabIndex = 16
+        '
+        'tb_batch
+        '
+        Me.tb_batch.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tb_batch.Controls.Add(Me.lbl_searchbatch)
+        Me.tb_batch.Controls.Add(Me.chk_AllBatch)
+        Me.tb_batch.Controls.Add(Me.btn_ClearBatch)
+        Me.tb_batch.Controls.Add(Me.txt_SearchBatch)
+        Me.tb_batch.Controls.Add(Me.dgv_Batch)
+        Me.tb_batch.Location = New System.Drawing.Point(4, 23)
+        Me.tb_batch.Name = "tb_batch"
+        Me.tb_batch.Size = New System.Drawing.Size(679, 367)
+        Me.tb_batch.TabIndex = 5
+        Me.tb_batch.Text = "  Batch       "
+        '
+        'lbl_searchbatch
+        '
+        Me.lbl_searchbatch.AutoSize = True
+        Me.lbl_searchbatch.BackColor = System.Drawing.Color.Transparent
+        Me.lbl_searchbatch.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_searchbatch.ForeColor = System.Drawing.Color.White
+        Me.lbl_searchbatch.Location = New System.Drawing.Point(195, 7)
+        Me.lbl_searchbatch.Name = "lbl_searchbatch"
+        Me.lbl_searchbatch.Size = New System.Drawing.Size(44, 14)
+        Me.lbl_searchbatch.TabIndex = 37
+        Me.lbl_searchbatch.Text = "Search"
+        Me.lbl_searchbatch.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'chk_AllBatch
+        '
+        Me.chk_AllBatch.BackColor = System.Drawing.SystemColors.Control
+        Me.chk_AllBatch.Checked = True
+        Me.chk_AllBatch.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chk_AllBatch.ForeColor = System.Drawing.Color.Black
+        Me.chk_AllBatch.Location = New System.Drawing.Point(6, 32)
+        Me.chk_AllBatch.Name = "chk_AllBatch"
+        Me.chk_AllBatch.Size = New System.Drawing.Size(15, 18)
+        Me.chk_AllBatch.TabIndex = 36
+        Me.chk_AllBatch.UseVisualStyleBackColor = False
+        '
+        'btn_ClearBatch
+        '
+        Me.btn_ClearBatch.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.btn_ClearBatch.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.btn_ClearBatch.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_ClearBatch.ForeColor = System.Drawing.Color.White
+        Me.btn_ClearBatch.Image = My.Resources.Resources.cross_script
+        Me.btn_ClearBatch.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_ClearBatch.Location = New System.Drawing.Point(2, 2)
+        Me.btn_ClearBatch.Name = "btn_ClearBatch"
+        Me.btn_ClearBatch.Size = New System.Drawing.Size(26, 20)
+        Me.btn_ClearBatch.TabIndex = 35
+        Me.btn_ClearBatch.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_ClearBatch.UseVisualStyleBackColor = False
+        '
+        'txt_SearchBatch
+        '
+        Me.txt_SearchBatch.AutoFormat = CustomTextBox.CustomTextBox.KTB_AUTOFORMAT_SETTINGS.None
+        Me.txt_SearchBatch.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_SearchBatch.CustomInputTypeString = Nothing
+        Me.txt_SearchBatch.DisabledBackColor = System.Drawing.SystemColors.Control
+        Me.txt_SearchBatch.DisabledForeColor = System.Drawing.SystemColors.GrayText
+        Me.txt_SearchBatch.EnterFocusColor = System.Drawing.Color.Empty
+        Me.txt_SearchBatch.ForeColor = System.Drawing.Color.Black
+        Me.txt_SearchBatch.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.Alphabet_Numeric_Value_Special_character_space
+        Me.txt_SearchBatch.IsValidated = False
+        Me.txt_SearchBatch.LeaveFocusColor = System.Drawing.Color.Empty
+        Me.txt_SearchBatch.Location = New System.Drawing.Point(29, 1)
+        Me.txt_SearchBatch.MandatoryColor = System.Drawing.Color.Empty
+        Me.txt_SearchBatch.MandatoryField = False
+        Me.txt_SearchBatch.MaxLength = 20
+        Me.txt_SearchBatch.Name = "txt_SearchBatch"
+        Me.txt_SearchBatch.Precision = CustomTextBox.CustomTextBox.KTB_PRECISION_SETTINGS.None
+        Me.txt_SearchBatch.RegularExpression = Nothing
+        Me.txt_SearchBatch.RegularExpressionErrorMessage = Nothing
+        Me.txt_SearchBatch.ShowMessage = True
+        Me.txt_SearchBatch.Size = New System.Drawing.Size(155, 22)
+        Me.txt_SearchBatch.TabIndex = 34
+        '
+        'dgv_Batch
+        '
+        Me.dgv_Batch.AllowUserToAddRows = False
+        Me.dgv_Batch.BackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_Batch.CellBackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_Batch.CellEditColorAfter = System.Drawing.Color.SeaShell
+        Me.dgv_Batch.CellEditColorBegin = System.Drawing.Color.SeaShell
+        Me.dgv_Batch.CellForeColor = System.Drawing.Color.Black
+        Me.dgv_Batch.GridDateFormat = Nothing
+        Me.dgv_Batch.Location = New System.Drawing.Point(-1, 27)
+        Me.dgv_Batch.Name = "dgv_Batch"
+        Me.dgv_Batch.RowHeadersVisible = False
+        Me.dgv_Batch.Size = New System.Drawing.Size(680, 339)
+        Me.dgv_Batch.TabIndex = 33
+        '
+        'tp_subject
+        '
+        Me.tp_subject.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tp_subject.Controls.Add(Me.lbl_Searchsubject)
+        Me.tp_subject.Controls.Add(Me.chk_AllSubject)
+        Me.tp_subject.Controls.Add(Me.btn_ClearSubject)
+        Me.tp_subject.Controls.Add(Me.txt_SerachSubject)
+        Me.tp_subject.Controls.Add(Me.dgv_Subject)
+        Me.tp_subject.Location = New System.Drawing.Point(4, 23)
+        Me.tp_subject.Name = "tp_subject"
+        Me.tp_subject.Size = New System.Drawing.Size(679, 367)
+        Me.tp_subject.TabIndex = 6
+        Me.tp_subject.Text = "  Subject  "
+        '
+        'lbl_Searchsubject
+        '
+        Me.lbl_Searchsubject.AutoSize = True
+        Me.lbl_Searchsubject.BackColor = System.Drawing.Color.Transparent
+        Me.lbl_Searchsubject.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_Searchsubject.ForeColor = System.Drawing.Color.White
+        Me.lbl_Searchsubject.Location = New System.Drawing.Point(198, 8)
+        Me.lbl_Searchsubject.Name = "lbl_Searchsubject"
+        Me.lbl_Searchsubject.Size = New System.Drawing.Size(44, 14)
+        Me.lbl_Searchsubject.TabIndex = 40
+        Me.lbl_Searchsubject.Text = "Search"
+        Me.lbl_Searchsubject.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'chk_AllSubject
+        '
+        Me.chk_AllSubject.BackColor = System.Drawing.SystemColors.Control
+        Me.chk_AllSubject.Checked = True
+        Me.chk_AllSubject.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chk_AllSubject.ForeColor = System.Drawing.Color.Black
+        Me.chk_AllSubject.Location = New System.Drawing.Point(8, 30)
+        Me.chk_AllSubject.Name = "chk_AllSubject"
+        Me.chk_AllSubject.Size = New System.Drawing.Size(15, 18)
+        Me.chk_AllSubject.TabIndex = 39
+        Me.chk_AllSubject.UseVisualStyleBackColor = False
+        '
+        'btn_ClearSubject
+        '
+        Me.btn_ClearSubject.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.btn_ClearSubject.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.btn_ClearSubject.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_ClearSubject.ForeColor = System.Drawing.Color.White
+        Me.btn_ClearSubject.Image = My.Resources.Resources.cross_script
+        Me.btn_ClearSubject.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_ClearSubject.Location = New System.Drawing.Point(2, 2)
+        Me.btn_ClearSubject.Name = "btn_ClearSubject"
+        Me.btn_ClearSubject.Size = New System.Drawing.Size(26, 20)
+        Me.btn_ClearSubject.TabIndex = 38
+        Me.btn_ClearSubject.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_ClearSubject.UseVisualStyleBackColor = False
+        '
+        'txt_SerachSubject
+        '
+        Me.txt_SerachSubject.AutoFormat = CustomTextBox.CustomTextBox.KTB_AUTOFORMAT_SETTINGS.None
+        Me.txt_SerachSubject.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_SerachSubject.CustomInputTypeString = Nothing
+        Me.txt_SerachSubject.DisabledBackColor = System.Drawing.SystemColors.Control
+        Me.txt_SerachSubject.DisabledForeColor = System.Drawing.SystemColors.GrayText
+        Me.txt_SerachSubject.EnterFocusColor = System.Drawing.Color.Empty
+        Me.txt_SerachSubject.ForeColor = System.Drawing.Color.Black
+        Me.txt_SerachSubject.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.Alphabet_Numeric_Value_Special_character_space
+        Me.txt_SerachSubject.IsValidated = False
+        Me.txt_SerachSubject.LeaveFocusColor = System.Drawing.Color.Empty
+        Me.txt_SerachSubject.Location = New System.Drawing.Point(29, 1)
+        Me.txt_SerachSubject.MandatoryColor = System.Drawing.Color.Empty
+        Me.txt_SerachSubject.MandatoryField = False
+        Me.txt_SerachSubject.MaxLength = 20
+        Me.txt_SerachSubject.Name = "txt_SerachSubject"
+        Me.txt_SerachSubject.Precision = CustomTextBox.CustomTextBox.KTB_PRECISION_SETTINGS.None
+        Me.txt_SerachSubject.RegularExpression = Nothing
+        Me.txt_SerachSubject.RegularExpressionErrorMessage = Nothing
+        Me.txt_SerachSubject.ShowMessage = True
+        Me.txt_SerachSubject.Size = New System.Drawing.Size(155, 22)
+        Me.txt_SerachSubject.TabIndex = 37
+        '
+        'dgv_Subject
+        '
+        Me.dgv_Subject.AllowUserToAddRows = False
+        Me.dgv_Subject.BackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_Subject.CellBackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_Subject.CellEditColorAfter = System.Drawing.Color.SeaShell
+        Me.dgv_Subject.CellEditColorBegin = System.Drawing.Color.SeaShell
+        Me.dgv_Subject.CellForeColor = System.Drawing.Color.Black
+        Me.dgv_Subject.GridDateFormat = Nothing
+        Me.dgv_Subject.Location = New System.Drawing.Point(-1, 27)
+        Me.dgv_Subject.Name = "dgv_Subject"
+        Me.dgv_Subject.RowHeadersVisible = False
+        Me.dgv_Subject.Size = New System.Drawing.Size(680, 339)
+        Me.dgv_Subject.TabIndex = 36
+        '
+        'tp_Student
+        '
+        Me.tp_Student.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tp_Student.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.tp_Student.Controls.Add(Me.chk_AllStudent)
+        Me.tp_Student.Controls.Add(Me.lblNoOfStudent)
+        Me.tp_Student.Controls.Add(Me.Lbl_SearchStudent)
+        Me.tp_Student.Controls.Add(Me.btn_ClearStudent)
+        Me.tp_Student.Controls.Add(Me.txt_SearchStudent)
+        Me.tp_Student.Controls.Add(Me.dgv_Student)
+        Me.tp_Student.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tp_Student.Location = New System.Drawing.Point(4, 23)
+        Me.tp_Student.Name = "tp_Student"
+        Me.tp_Student.Size = New System.Drawing.Size(679, 367)
+        Me.tp_Student.TabIndex = 4
+        Me.tp_Student.Text = "   Student   "
+        Me.tp_Student.ToolTipText = "Select Designation"
+        '
+        'chk_AllStudent
+        '
+        Me.chk_AllStudent.BackColor = System.Drawing.SystemColors.Control
+        Me.chk_AllStudent.Checked = True
+        Me.chk_AllStudent.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chk_AllStudent.ForeColor = System.Drawing.Color.Black
+        Me.chk_AllStudent.Location = New System.Drawing.Point(331, 9)
+        Me.chk_AllStudent.Name = "chk_AllStudent"
+        Me.chk_AllStudent.Size = New System.Drawing.Size(16, 19)
+        Me.chk_AllStudent.TabIndex = 41
+        Me.chk_AllStudent.UseVisualStyleBackColor = False
+        '
+        'lblNoOfStudent
+        '
+        Me.lblNoOfStudent.AutoSize = True
+        Me.lblNoOfStudent.BackColor = System.Drawing.Color.Transparent
+        Me.lblNoOfStudent.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblNoOfStudent.ForeColor = System.Drawing.Color.White
+        Me.lblNoOfStudent.Location = New System.Drawing.Point(502, 8)
+        Me.lblNoOfStudent.Name = "lblNoOfStudent"
+        Me.lblNoOfStudent.Size = New System.Drawing.Size(79, 14)
+        Me.lblNoOfStudent.TabIndex = 40
+        Me.lblNoOfStudent.Text = "Tot_Student"
+        Me.lblNoOfStudent.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Lbl_SearchStudent
+        '
+        Me.Lbl_SearchStudent.AutoSize = True
+        Me.Lbl_SearchStudent.BackColor = System.Drawing.Color.Transparent
+        Me.Lbl_SearchStudent.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_SearchStudent.ForeColor = System.Drawing.Color.White
+        Me.Lbl_SearchStudent.Location = New System.Drawing.Point(190, 9)
+        Me.Lbl_SearchStudent.Name = "Lbl_SearchStudent"
+        Me.Lbl_SearchStudent.Size = New System.Drawing.Size(44, 14)
+        Me.Lbl_SearchStudent.TabIndex = 38
+        Me.Lbl_SearchStudent.Text = "Search"
+        Me.Lbl_SearchStudent.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'btn_ClearStudent
+        '
+        Me.btn_ClearStudent.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.btn_ClearStudent.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.btn_ClearStudent.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_ClearStudent.ForeColor = System.Drawing.Color.White
+        Me.btn_ClearStudent.Image = My.Resources.Resources.cross_script
+        Me.btn_ClearStudent.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_ClearStudent.Location = New System.Drawing.Point(2, 7)
+        Me.btn_ClearStudent.Name = "btn_ClearStudent"
+        Me.btn_ClearStudent.Size = New System.Drawing.Size(26, 20)
+        Me.btn_ClearStudent.TabIndex = 37
+        Me.btn_ClearStudent.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_ClearStudent.UseVisualStyleBackColor = False
+        '
+        'txt_SearchStudent
+        '
+        Me.txt_SearchStudent.AutoFormat = CustomTextBox.CustomTextBox.KTB_AUTOFORMAT_SETTINGS.None
+        Me.txt_SearchStudent.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txt_SearchStudent.CustomInputTypeString = Nothing
+        Me.txt_SearchStudent.DisabledBackColor = System.Drawing.SystemColors.Control
+        Me.txt_SearchStudent.DisabledForeColor = System.Drawing.SystemColors.GrayText
+        Me.txt_SearchStudent.EnterFocusColor = System.Drawing.Color.Empty
+        Me.txt_SearchStudent.ForeColor = System.Drawing.Color.Black
+        Me.txt_SearchStudent.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.Alphabet_Numeric_Value_Special_character_space
+        Me.txt_SearchStudent.IsValidated = False
+        Me.txt_SearchStudent.LeaveFocusColor = System.Drawing.Color.Empty
+        Me.txt_SearchStudent.Location = New System.Drawing.Point(29, 6)
+        Me.txt_SearchStudent.MandatoryColor = System.Drawing.Color.Empty
+        Me.txt_SearchStudent.MandatoryField = False
+        Me.txt_SearchStudent.MaxLength = 20
+        Me.txt_SearchStudent.Name = "txt_SearchStudent"
+        Me.txt_SearchStudent.Precision = CustomTextBox.CustomTextBox.KTB_PRECISION_SETTINGS.None
+        Me.txt_SearchStudent.RegularExpression = Nothing
+        Me.txt_SearchStudent.RegularExpressionErrorMessage = Nothing
+        Me.txt_SearchStudent.ShowMessage = True
+        Me.txt_SearchStudent.Size = New System.Drawing.Size(155, 22)
+        Me.txt_SearchStudent.TabIndex = 36
+        '
+        'dgv_Student
+        '
+        Me.dgv_Student.AllowUserToAddRows = False
+        Me.dgv_Student.BackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_Student.CellBackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_Student.CellEditColorAfter = System.Drawing.Color.SeaShell
+        Me.dgv_Student.CellEditColorBegin = System.Drawing.Color.SeaShell
+        Me.dgv_Student.CellForeColor = System.Drawing.Color.Black
+        Me.dgv_Student.GridDateFormat = Nothing
+        Me.dgv_Student.Location = New System.Drawing.Point(-1, 31)
+        Me.dgv_Student.Name = "dgv_Student"
+        Me.dgv_Student.RowHeadersVisible = False
+        Me.dgv_Student.Size = New System.Drawing.Size(680, 339)
+        Me.dgv_Student.TabIndex = 34
+        '
+        'frm_BatchReportcaller
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 14.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(689, 466)
+        Me.Controls.Add(Me.TC_Filteration)
+        Me.Controls.Add(Me.ddl_Session)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.pnl_Header)
+        Me.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "frm_BatchReportcaller"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "frm_BatchReportcaller"
+        Me.pnl_Header.ResumeLayout(False)
+        Me.pnl_Header.PerformLayout()
+        Me.TC_Filteration.ResumeLayout(False)
+        Me.tp_Main.ResumeLayout(False)
+        Me.tp_Main.PerformLayout()
+        Me.tp_school.ResumeLayout(False)
+        Me.tp_school.PerformLayout()
+        CType(Me.dgv_school, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Pnl_Company.ResumeLayout(False)
+        Me.Pnl_Company.PerformLayout()
+        Me.tp_Branch.ResumeLayout(False)
+        Me.tp_Branch.PerformLayout()
+        CType(Me.dgv_Branch, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.tp_Class.ResumeLayout(False)
+        Me.tp_Class.PerformLayout()
+        CType(Me.dgv_Class, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.tb_batch.ResumeLayout(False)
+        Me.tb_batch.PerformLayout()
+        CType(Me.dgv_Batch, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.tp_subject.ResumeLayout(False)
+        Me.tp_subject.PerformLayout()
+        CType(Me.dgv_Subject, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.tp_Student.ResumeLayout(False)
+        Me.tp_Student.PerformLayout()
+        CType(Me.dgv_Student, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+End Class
