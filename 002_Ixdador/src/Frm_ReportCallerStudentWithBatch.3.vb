@@ -226,10 +226,10 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
         If m_Variable.blnWizardOn Then
             Exit Sub
         End If
-        ' Releasing capture and sending WM_NCLBUTTONDOWN with HTCAPTION makes Windows treat the
+        ' Releasing capture and sending WM_NCLBUTTONDOWN with HT_CAPTION makes Windows treat the
         ' press as a title-bar drag, so the form moves with the header panel.
         ReleaseCapture()
-        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HTCAPTION, 0)
+        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
     End Sub
 #End Region
 

@@ -235,10 +235,6 @@ Partial Module ModMain
             MsgBox(ex.Message)
         End Try
     End Sub
-    ''' <summary>
-    ''' Its signature matches an Application.ThreadException handler.
-    ''' </summary>
-    Private Delegate Sub SafeApplicationThreadException(ByVal sender As Object, ByVal e As System.Threading.ThreadExceptionEventArgs)
     
 End Module
 

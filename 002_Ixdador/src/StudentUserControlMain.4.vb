@@ -262,7 +262,7 @@ Partial Public Class StudentUserControlMain
                 objfrmEmployeeMaster.ShowDialog()
 
             ElseIf strFrmTag.ToUpper = "STUDENTMST" Then
-                Fill_SelectedStudent(intMaster_Id)
+                Fill_SelectedEmployee(intMaster_Id)
                 Dim objfrmEmployeeMaster As New frmStudentMaster("MODIFY", Dt_Filter_Record, 0, strEmpName, strDbtype)
                 objfrmEmployeeMaster.ShowInTaskbar = False
                 objfrmEmployeeMaster.ShowDialog()
@@ -296,7 +296,7 @@ Partial Public Class StudentUserControlMain
 
             ElseIf strFrmTag.ToUpper = "STUDENTMST" Then
 
-                Fill_SelectedStudent(intMaster_Id)
+                Fill_SelectedEmployee(intMaster_Id)
                 Dim objfrmEmployeeMaster As New frmStudentMaster("VIEW", Dt_Filter_Record, 0, strEmpName, strDbtype)
                 objfrmEmployeeMaster.ShowInTaskbar = False
                 objfrmEmployeeMaster.ShowDialog()

@@ -10,6 +10,8 @@ Partial Public Class UserControlMain
     ''' </summary>
     Private WithEvents pnlFrmHeader As System.Windows.Forms.Panel
 
+    Public Delegate Sub MyClosingEventHandler()
+
     ''' <summary>
     ''' RaiseEvent on this event does nothing when no handler is attached.
     ''' </summary>

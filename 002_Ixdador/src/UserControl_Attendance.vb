@@ -493,6 +493,59 @@ Public Class UserControl_Attendance
         ' Load is wired here rather than with Handles.
         AddHandler Me.Load, AddressOf Main_Load
     End Sub
+
+    ''' <summary>
+    ''' Fills the filter combos, adds the header check box of the daily modes and sets a first date
+    ''' range while blnLoad holds the handlers back: PUNCH this month up to today, PUNCH_DAILY today,
+    ''' CALCULATE_DAYS the month from the chosen group's start day. The date handlers then load the
+    ''' grid.
+    ''' </summary>
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            If blnSqlServer = True Then
+                strDbtype = "SQL"
+            ElseIf blnAccess = True Then
+                strDbtype = "ACCESS"
+            Else
+                strDbtype = "ORACLE"
+            End If
+            Me.Dock = DockStyle.Fill
+            Fill_Master_Filter_Combo()
+
+            AddHeaderCheckBox()
+            AddHandler HeaderCheckBox.MouseClick, AddressOf HeaderCheckBox_MouseClick
+            AddHandler HeaderCheckBox.KeyUp, AddressOf HeaderCheckBox_KeyUp
+            HeaderCheckBox.Visible = (strFrmTag <> "PUNCH")
+            btn_Delete.Visible = (strFrmTag = "PUNCH_DAILY")
+            lbl_Month.Visible = (strFrmTag = "CALCULATE_DAYS")
+            dtp_Month.Visible = (strFrmTag = "CALCULATE_DAYS")
+
+            ddl_punchType.SelectedIndex = 0
+            intReportType = 0
+            dtp_Month.Value = Date.Today
+            If strFrmTag = "PUNCH" Then
+                dtp_From.Value = New Date(Date.Today.Year, Date.Today.Month, 1)
+                dtp_To.Value = Date.Today
+            ElseIf strFrmTag = "PUNCH_DAILY" Then
+                dtp_From.Value = Date.Today
+                dtp_To.Value = Date.Today
+            Else
+                ' A year back, so the range worked out from the month always differs and the From
+                ' and To handlers run.
+                dtp_From.Value = Date.Today.AddYears(-1)
+                dtp_To.Value = Date.Today.AddYears(-1)
+            End If
+            blnLoad = False
+
+            If strFrmTag = "CALCULATE_DAYS" Then
+                dtp_Month_ValueChanged(sender, e)
+            Else
+                dtp_To_ValueChanged(sender, e)
+            End If
+        Catch ex As Exception
+            ModGeneral.ShowErrorMessage(ex)
+        End Try
+    End Sub
 #End Region
 
 #Region "Get Master ID From Combo Text"

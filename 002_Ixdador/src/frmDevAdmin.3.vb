@@ -1,6 +1,6 @@
 Imports Oracle.DataAccess.Client
 Imports excel = Microsoft.Office.Interop.Excel
-Imports Interop.SBXPCLib
+Imports SBXPCLib
 
 Partial Public Class frmDevAdmin
     Inherits System.Windows.Forms.Form

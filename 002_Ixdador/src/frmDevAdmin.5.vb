@@ -8,12 +8,6 @@ Partial Public Class frmDevAdmin
 
     Private gTemplngEnrollData(354) As Integer
     Private gbytEnrollData(1770) As Byte
-#Region "Move Form Without Border"
-    ''' <summary>
-    ''' Sent by the header MouseDown handler to drag the form.
-    ''' </summary>
-    Public Const WM_NCLBUTTONDOWN As Integer = &HA1
-#End Region
     Private Sub btnClearPunch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearPunch.Click
         Dim bln_success As Boolean
         Dim err As Integer

@@ -538,7 +538,7 @@ Public Class frmGraphViewer
         Else
             ' BAR Chart is the only chart type offered, so this is the only case.
             Select Case ddl_ChartType.Text.Trim.ToUpper
-                Case "BAR CHART" : LoadChartAtt(Chartshow, G_ConString, strSqlQeryString, False, strDbtype, VtChChartType.VtChChartType3dBar)
+                Case "BAR CHART" : filter_chart(Chartshow, G_ConString, strSqlQeryString, False, strDbtype, VtChChartType.VtChChartType3dBar)
             End Select
         End If
     End Sub

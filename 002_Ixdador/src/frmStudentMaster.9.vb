@@ -1,10 +1,6 @@
 Partial Public Class frmStudentMaster
     Inherits System.Windows.Forms.Form
 
-#Region " PInvoke for moving frmStudentMaster form "
-    Public Const WM_NCLBUTTONDOWN As Integer = 161
-#End Region
-
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim c As Control
         c = CType(sender, Control)

@@ -252,13 +252,6 @@ Partial Public Class frm_BackupRestorePunch
 
 #End Region
 
-    <System.Runtime.InteropServices.DllImport("user32.dll")> _
-      Public Shared Function SendMessage(ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
-    End Function
-    <System.Runtime.InteropServices.DllImport("user32.dll")> _
-      Public Shared Function ReleaseCapture() As Boolean
-    End Function
-
     Private Sub lbl_Header_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_Header.MouseDown
         ' Dragging is disabled while m_Variable.blnWizardOn is set.
         If Not m_Variable.blnWizardOn Then

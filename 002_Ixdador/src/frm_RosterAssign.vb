@@ -705,7 +705,7 @@ Public Class frm_RosterAssign
             ' handler runs the search.
             Dim len As Integer = txtSearch.Text.Length
             ' Tab, Esc and Enter keep their grid behaviour and are not added to the search.
-            If e.KeyChar = vbTab Or e.KeyChar = vbEsc Then
+            If e.KeyChar = vbTab Or e.KeyChar = Chr(27) Then
                 Exit Sub
             End If
             If e.KeyChar = vbCr Then

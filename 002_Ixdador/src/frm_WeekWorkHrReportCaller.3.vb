@@ -6,14 +6,6 @@ Imports System.Text
 Partial Public Class frm_WeekWorkHrReportCaller
     Inherits System.Windows.Forms.Form
 
-    Public Const WM_NCLBUTTONDOWN As Integer = 161
-
-    <DllImport("user32.dll", EntryPoint:="SendMessage")> _
-    Public Shared Function SendMessage(ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
-    End Function
-    <DllImport("user32.dll", EntryPoint:="ReleaseCapture")> _
-    Public Shared Function ReleaseCapture() As Boolean
-    End Function
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim Control As Control = CType(sender, Control)
         ' Paint can be raised for other controls, so the border is drawn only when the sender is

@@ -79,8 +79,6 @@ Partial Public Class frm_WeekWorkHrReportCaller
     Private Dt_EmailSetting As DataTable
     Private Dt_UserInfo As DataTable
     Private Dt_EmpWrkData As DataTable
-    Private strEmailSender As Object
-    Private strEmailTo As String
     Private df As MyProgress
 
     ''' <summary>

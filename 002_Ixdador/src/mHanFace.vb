@@ -229,10 +229,10 @@ Module mHanFace
         myCallBack = New CallBack(AddressOf BeCalled)
         Dim ret As Integer = HwDev_Execute(devInfo, devInfo.Length, strCmd, strCmd.Length, retStr, retlen, Nothing)
 
-        If isCmdExecSuccess(retStr) = True Then
-            writeAllEmployeeInfo(retStr)
+        If CommonFun.isCmdExecSuccess(retStr) = True Then
+            FileAces.writeAllEmployeeInfo(retStr)
 
-            Dim employeeIDList As List(Of String) = getAllEmployeeID(retStr)
+            Dim employeeIDList As List(Of String) = CommonFun.getAllEmployeeID(retStr)
             For Each empID As String In employeeIDList
                 strCmd = "GetEmployee(id="""
                 strCmd = strCmd & empID & """)"
@@ -241,7 +241,7 @@ Module mHanFace
 
                 Dim ret1 As Integer = HwDev_Execute(devInfo, devInfo.Length, strCmd, strCmd.Length, retStr, retlen, Nothing)
 
-                If (isCmdExecSuccess(retStr) = True) Then
+                If (CommonFun.isCmdExecSuccess(retStr) = True) Then
                     Dim strFaceAtt As String
                     ' Drops the first 23 characters and the last one: a 100-character reply keeps
                     ' characters 23 to 98, 76 in all. A reply shorter than 24 characters throws.
@@ -298,7 +298,7 @@ Module mHanFace
 
                 Dim ret1 As Integer = HwDev_Execute(devInfo, devInfo.Length, strCmd, strCmd.Length, retStr, retlen, Nothing)
 
-                If isCmdExecSuccess(retStr) = False Then
+                If CommonFun.isCmdExecSuccess(retStr) = False Then
 
                     Dim values = row.ItemArray
 
@@ -332,7 +332,7 @@ Module mHanFace
     
         Dim ret As Integer = HwDev_Execute(devInfo, devInfo.Length, cmdStr, cmdStr.Length, retStr, retlen, Nothing)
 
-        If (isCmdExecSuccess(retStr)) Then
+        If (CommonFun.isCmdExecSuccess(retStr)) Then
             Return True
         Else
             Return False
@@ -376,7 +376,7 @@ Module mHanFace
 
                 Dim ret1 As Integer = HwDev_Execute(devInfo, devInfo.Length, strCmd, strCmd.Length, retStr, retlen, Nothing)
 
-                If isCmdExecSuccess(retStr) = False Then
+                If CommonFun.isCmdExecSuccess(retStr) = False Then
 
                     Dim values = row.ItemArray
 
