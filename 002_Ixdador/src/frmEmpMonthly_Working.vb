@@ -1,0 +1,59 @@
+''' <summary>
+''' Processes and shows the monthly attendance (working days, leave, overtime) and salary of the
+''' selected employees over a period.
+''' </summary>
+Public Class frmEmpMonthly_Working
+#Region "Variable Declaration"
+    Private strCallType As String
+    Private date_From As Date
+    Private date_To As Date
+    Private strEmpId As System.Text.StringBuilder
+    Private intReportType As Integer
+    Private strFormType As String
+    Private strDatabaseType As String
+    ''' <summary>
+    ''' WM_NCLBUTTONDOWN with HT_CAPTION makes a press on the header drag the borderless form.
+    ''' </summary>
+    Public Const WM_NCLBUTTONDOWN As Int32 = &HA1
+    Public Const HT_CAPTION As Int32 = &H2
+    Declare Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal Msg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Int32
+    Declare Function ReleaseCapture Lib "user32.dll" Alias "ReleaseCapture" () As Boolean
+#End Region
+
+    Public Sub New(ByVal strCallMode As String, ByVal dt_From As Date, ByVal dt_To As Date, ByVal strBuild_Emp_id As System.Text.StringBuilder, Optional ByVal intRep_Type As Integer = 0, Optional ByVal strFrmType As String = "ATTENDANCE_PROCESS", Optional ByVal strDbtype As String = "SQL")
+        strCallType = strCallMode
+        date_From = dt_From
+        date_To = dt_To
+        strEmpId = strBuild_Emp_id
+        intReportType = intRep_Type
+        strFormType = strFrmType
+        strDatabaseType = strDbtype
+        InitializeComponent()
+    End Sub
+
+    Private Sub frmEmpMonthly_Working_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            dtp_From.Value = date_From
+            dtp_To.Value = date_To
+            AddHandler Me.Paint, AddressOf BorderPaint
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
+        Me.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' The form has no border of its own, so a one-pixel blue frame is drawn inside its edges.
+    ''' </summary>
+    Private Sub BorderPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+        e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+    End Sub
+
+    Private Sub pnl_Header_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_Header.MouseDown, lbl_Header.MouseDown
+        ReleaseCapture()
+        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
+    End Sub
+End Class

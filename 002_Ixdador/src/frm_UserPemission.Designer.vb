@@ -1,0 +1,197 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_UserPemission
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.pnl_Header = New System.Windows.Forms.Panel()
+        Me.btn_Exit = New System.Windows.Forms.Button()
+        Me.btn_Save = New System.Windows.Forms.Button()
+        Me.lbl_Header = New System.Windows.Forms.Label()
+        Me.lbl_User = New System.Windows.Forms.Label()
+        Me.ddl_User = New CustomComboBox()
+        Me.lbl_MasterType = New System.Windows.Forms.Label()
+        Me.ddl_MasterType = New CustomComboBox()
+        Me.lbl_Permission = New System.Windows.Forms.Label()
+        Me.dgv_Permission = New CustomGridView.CustomGridView.CustomGridView(Me.components)
+        Me.pnl_Header.SuspendLayout()
+        CType(Me.dgv_Permission, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'pnl_Header
+        '
+        Me.pnl_Header.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.pnl_Header.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.pnl_Header.Controls.Add(Me.btn_Exit)
+        Me.pnl_Header.Controls.Add(Me.btn_Save)
+        Me.pnl_Header.Controls.Add(Me.lbl_Header)
+        Me.pnl_Header.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnl_Header.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.pnl_Header.Location = New System.Drawing.Point(0, 0)
+        Me.pnl_Header.Name = "pnl_Header"
+        Me.pnl_Header.Size = New System.Drawing.Size(520, 34)
+        Me.pnl_Header.TabIndex = 0
+        '
+        'btn_Exit
+        '
+        Me.btn_Exit.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btn_Exit.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.btn_Exit.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DodgerBlue
+        Me.btn_Exit.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DodgerBlue
+        Me.btn_Exit.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btn_Exit.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_Exit.ForeColor = System.Drawing.Color.White
+        Me.btn_Exit.Image = My.Resources.Resources.close
+        Me.btn_Exit.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_Exit.Location = New System.Drawing.Point(437, 1)
+        Me.btn_Exit.Name = "btn_Exit"
+        Me.btn_Exit.Size = New System.Drawing.Size(80, 30)
+        Me.btn_Exit.TabIndex = 1
+        Me.btn_Exit.Text = "E&xit"
+        Me.btn_Exit.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_Exit.UseVisualStyleBackColor = False
+        '
+        'btn_Save
+        '
+        Me.btn_Save.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btn_Save.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.btn_Save.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DodgerBlue
+        Me.btn_Save.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DodgerBlue
+        Me.btn_Save.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btn_Save.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_Save.ForeColor = System.Drawing.Color.White
+        Me.btn_Save.Image = My.Resources.Resources.Save_icon
+        Me.btn_Save.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_Save.Location = New System.Drawing.Point(356, 1)
+        Me.btn_Save.Name = "btn_Save"
+        Me.btn_Save.Size = New System.Drawing.Size(80, 30)
+        Me.btn_Save.TabIndex = 2
+        Me.btn_Save.Text = "&Save"
+        Me.btn_Save.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btn_Save.UseVisualStyleBackColor = False
+        '
+        'lbl_Header
+        '
+        Me.lbl_Header.AutoSize = True
+        Me.lbl_Header.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_Header.ForeColor = System.Drawing.Color.White
+        Me.lbl_Header.Location = New System.Drawing.Point(1, 5)
+        Me.lbl_Header.Name = "lbl_Header"
+        Me.lbl_Header.Size = New System.Drawing.Size(130, 19)
+        Me.lbl_Header.TabIndex = 3
+        Me.lbl_Header.Text = "Allowed Master"
+        '
+        'lbl_User
+        '
+        Me.lbl_User.AutoSize = True
+        Me.lbl_User.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_User.Location = New System.Drawing.Point(15, 53)
+        Me.lbl_User.Name = "lbl_User"
+        Me.lbl_User.Size = New System.Drawing.Size(32, 14)
+        Me.lbl_User.TabIndex = 4
+        Me.lbl_User.Text = "User"
+        '
+        'ddl_User
+        '
+        Me.ddl_User.ColumnNum = 1
+        Me.ddl_User.ColumnWidth = "240"
+        Me.ddl_User.DropDownStyle = CustomComboBox.CustomDropDownStyle.DropDownList
+        Me.ddl_User.Location = New System.Drawing.Point(150, 50)
+        Me.ddl_User.Name = "ddl_User"
+        Me.ddl_User.Size = New System.Drawing.Size(260, 22)
+        Me.ddl_User.TabIndex = 5
+        '
+        'lbl_MasterType
+        '
+        Me.lbl_MasterType.AutoSize = True
+        Me.lbl_MasterType.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_MasterType.Location = New System.Drawing.Point(15, 81)
+        Me.lbl_MasterType.Name = "lbl_MasterType"
+        Me.lbl_MasterType.Size = New System.Drawing.Size(46, 14)
+        Me.lbl_MasterType.TabIndex = 6
+        Me.lbl_MasterType.Text = "Master"
+        '
+        'ddl_MasterType
+        '
+        Me.ddl_MasterType.ColumnNum = 1
+        Me.ddl_MasterType.ColumnWidth = "240"
+        Me.ddl_MasterType.DropDownStyle = CustomComboBox.CustomDropDownStyle.DropDownList
+        Me.ddl_MasterType.Location = New System.Drawing.Point(150, 78)
+        Me.ddl_MasterType.Name = "ddl_MasterType"
+        Me.ddl_MasterType.Size = New System.Drawing.Size(260, 22)
+        Me.ddl_MasterType.TabIndex = 7
+        '
+        'lbl_Permission
+        '
+        Me.lbl_Permission.AutoSize = True
+        Me.lbl_Permission.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_Permission.Location = New System.Drawing.Point(15, 108)
+        Me.lbl_Permission.Name = "lbl_Permission"
+        Me.lbl_Permission.Size = New System.Drawing.Size(53, 14)
+        Me.lbl_Permission.TabIndex = 8
+        Me.lbl_Permission.Text = "Allowed"
+        '
+        'dgv_Permission
+        '
+        Me.dgv_Permission.AllowUserToAddRows = False
+        Me.dgv_Permission.AllowUserToDeleteRows = False
+        Me.dgv_Permission.AllowUserToResizeRows = False
+        Me.dgv_Permission.BackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_Permission.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgv_Permission.Location = New System.Drawing.Point(15, 126)
+        Me.dgv_Permission.Name = "dgv_Permission"
+        Me.dgv_Permission.RowHeadersVisible = False
+        Me.dgv_Permission.Size = New System.Drawing.Size(490, 220)
+        Me.dgv_Permission.TabIndex = 9
+        '
+        'frm_UserPemission
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(520, 368)
+        Me.Controls.Add(Me.dgv_Permission)
+        Me.Controls.Add(Me.lbl_Permission)
+        Me.Controls.Add(Me.ddl_MasterType)
+        Me.Controls.Add(Me.lbl_MasterType)
+        Me.Controls.Add(Me.ddl_User)
+        Me.Controls.Add(Me.lbl_User)
+        Me.Controls.Add(Me.pnl_Header)
+        Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "frm_UserPemission"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Allowed Master"
+        Me.pnl_Header.ResumeLayout(False)
+        Me.pnl_Header.PerformLayout()
+        CType(Me.dgv_Permission, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents pnl_Header As System.Windows.Forms.Panel
+    Friend WithEvents btn_Exit As System.Windows.Forms.Button
+    Friend WithEvents btn_Save As System.Windows.Forms.Button
+    Friend WithEvents lbl_Header As System.Windows.Forms.Label
+    Friend WithEvents lbl_User As System.Windows.Forms.Label
+    Friend WithEvents ddl_User As CustomComboBox
+    Friend WithEvents lbl_MasterType As System.Windows.Forms.Label
+    Friend WithEvents ddl_MasterType As CustomComboBox
+    Friend WithEvents lbl_Permission As System.Windows.Forms.Label
+    Friend WithEvents dgv_Permission As CustomGridView.CustomGridView.CustomGridView
+End Class
