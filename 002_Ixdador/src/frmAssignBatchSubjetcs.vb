@@ -677,6 +677,106 @@ Public Class frmAssignBatchSubjetcs
 
         End Try
     End Sub
+#Region "Calendar Context Menu"
+    ''' <summary>
+    ''' Dates of the calendar cells selected in dgv_daySub. A dated cell starts with its day of the month
+    ''' shown (dtStartDate's month); blank cells and days outside the batch period are skipped.
+    ''' </summary>
+    Private Function Selected_Dates() As List(Of Date)
+        Dim lstDates As New List(Of Date)
+        rowsel = dgv_daySub.SelectedCells
+        For Each oCell As DataGridViewCell In rowsel
+            Dim strDay As String = System.Text.RegularExpressions.Regex.Match(Convert.ToString(oCell.Value).Trim, "^\d+").Value
+            If strDay = "" OrElse CInt(strDay) < 1 OrElse CInt(strDay) > Date.DaysInMonth(dtStartDate.Year, dtStartDate.Month) Then Continue For
+            Dim dtDay As New Date(dtStartDate.Year, dtStartDate.Month, CInt(strDay))
+            If dtDay >= dtp_Start.Value.Date AndAlso dtDay <= dtp_End.Value.Date AndAlso Not lstDates.Contains(dtDay) Then lstDates.Add(dtDay)
+        Next
+        If lstDates.Count = 0 Then
+            MessageBox.Show("Please select date of the batch period...", "Require", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End If
+        Return lstDates
+    End Function
+
+    ''' <summary>
+    ''' Asks for the subject in frm_AssignSub, which leaves it in G_SubIdint, or sets blnGlobalIsCancel.
+    ''' </summary>
+    Private Function Pick_Subject() As Boolean
+        blnGlobalIsCancel = False
+        G_SubIdint = 0
+        Dim objSub As New frm_AssignSub(strDatabaseType)
+        objSub.ShowInTaskbar = False
+        objSub.ShowDialog()
+        Return blnGlobalIsCancel = False AndAlso G_SubIdint > 0
+    End Function
+
+    ''' <summary>
+    ''' One row per selected date for the chosen subject; strStamp names the date and user columns,
+    ''' "c" for a new assignment and "m" for a change.
+    ''' </summary>
+    Private Sub Fill_SelectedDates(ByVal lstDates As List(Of Date), ByVal strStamp As String)
+        dtdataAdd = New DataTable
+        With dtdataAdd
+            .Columns.Add("batch_id", GetType(System.Int32))
+            .Columns.Add("sub_id", GetType(System.Int32))
+            .Columns.Add("batch_date", GetType(System.DateTime))
+            .Columns.Add(strStamp & "date", GetType(System.DateTime))
+            .Columns.Add(strStamp & "user", GetType(System.Int32))
+        End With
+        For Each dtDay As Date In lstDates
+            dtdataAdd.Rows.Add(intBatchId, G_SubIdint, dtDay, Date.Now, intGlobalUserID)
+        Next
+    End Sub
+
+    Private Sub AssignSubToolStripMenuItem_click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Dim lstDates As List(Of Date) = Selected_Dates()
+            If lstDates.Count = 0 OrElse Pick_Subject() = False Then Exit Sub
+            Fill_SelectedDates(lstDates, "c")
+            isno = LoadMaxSno()
+            If InsertNew_Subjects() Then
+                MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+            Fill_SubCalender()
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    Private Sub ModifyAssignToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Dim lstDates As List(Of Date) = Selected_Dates()
+            If lstDates.Count = 0 OrElse Pick_Subject() = False Then Exit Sub
+            Fill_SelectedDates(lstDates, "m")
+            If Update_Subjects() Then
+                MessageBox.Show(ResultMessage(MessageBoxMessage.Update), GetCaption(Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+            Fill_SubCalender()
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Removes the batch's subject from each selected date ("BATCHSUB" deletes by batch and date).
+    ''' </summary>
+    Private Sub DeleteSubToolStripMenuItem_click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Dim lstDates As List(Of Date) = Selected_Dates()
+            If lstDates.Count = 0 Then Exit Sub
+            If MessageBox.Show(ConfirmationMessage(MessageBoxMessage.Delete), GetCaption(Caption.Delete), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
+            Using objTORMENEX As New TORMENEXCommonMaster(G_ConString, "BATCHSUB", strDatabaseType, 1)
+                For Each dtDay As Date In lstDates
+                    objTORMENEX.DeleteMaster(intBatchId, dtDay, 0, strDatabaseType)
+                Next
+            End Using
+            MessageBox.Show(ResultMessage(MessageBoxMessage.Delete), GetCaption(Caption.Delete), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Fill_SubCalender()
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+#End Region
+
     ''' <summary>
     ''' Same per-row flow as Update_Subjects, but under "BATCHINSERTSUB" with cdate and cuser. The
     ''' first failure stops the loop after earlier rows have been written.

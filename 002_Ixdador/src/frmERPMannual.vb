@@ -285,6 +285,39 @@ Public Class frmERPMannual
 
 
 
+    ''' <summary>
+    ''' Pushes the punches fetched by Get Data into the ERP table named in Oraclestart_up.ini. Wired in
+    ''' the constructor, so it has no Handles clause.
+    ''' </summary>
+    Private Sub btn_Save_Click(sender As Object, e As EventArgs)
+        Try
+            If myactionStatus = False OrElse tblDataSQL.Rows.Count = 0 Then Exit Sub
+            If MessageBox.Show("Transfer " & tblDataSQL.Rows.Count & " punch record(s) to the ERP ?", "Please Confirm", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
+
+            df = New MyProgress
+            df.show_data("Please Wait ...Transferring")
+            Using oTransfer As New BCLEFM.TORMENEXCommonMaster(G_ConString, "", "SQL", 1)
+                If oTransfer.BulkInsert_ERP_ORACLE(tblDataSQL, ORA_TableName, "", ORA_ConString) = False Then
+                    df.Dispose()
+                    MessageBox.Show("Punch transfer to ERP failed", "Try again", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
+            End Using
+            df.Dispose()
+            MessageBox.Show("Punch transferred to ERP successfully", "Transfer", MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+            ' Back to the state before Get Data, so the same punches are not sent twice.
+            dgv_Data.DataSource = Nothing
+            btn_Save.Enabled = False
+            btn_Apply.Enabled = True
+            btn_Exit.Text = "Exit"
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        Finally
+            df.Dispose()
+        End Try
+    End Sub
+
     Private Sub btn_Exit_Click(sender As Object, e As EventArgs) Handles btn_Exit.Click
         Try
 
