@@ -19,22 +19,4 @@ Public Class Stu_DailyAttendance
             'Do nothing
         End Set
     End Property
-
-    Public Overrides Property NewGenerator() As Boolean
-        Get
-            Return True
-        End Get
-        Set(ByVal value As Boolean)
-            'Do nothing
-        End Set
-    End Property
-
-    Public Overrides Property FullResourceName() As String
-        Get
-            Return "Ixdador.Stu_DailyAttendance.rpt"
-        End Get
-        Set(ByVal value As String)
-            'Do nothing
-        End Set
-    End Property
 End Class

@@ -9,33 +9,16 @@ Public Class rptPaySlip
 
     Public Sub New()
         MyBase.New()
-        ' The subreports of the layout, which frmReportsViewer fills by name.
-        Me.OpenSubreport("Attendance_Detail")
-        Me.OpenSubreport("Earning_Detail")
-        Me.OpenSubreport("Deduction_Detail")
+        ' Naming each subreport of the layout once makes the report hold it (Subreports.Count), and
+        ' frmReportsViewer then fills each by name.
+        For Each strSubreport As String In New String() {"Attendance_Detail", "Earning_Detail", "Deduction_Detail"}
+            Dim objSubreport As ReportDocument = Me.Subreports(strSubreport)
+        Next
     End Sub
 
     Public Overrides Property ResourceName() As String
         Get
             Return "rptPaySlip.rpt"
-        End Get
-        Set(ByVal value As String)
-            'Do nothing
-        End Set
-    End Property
-
-    Public Overrides Property NewGenerator() As Boolean
-        Get
-            Return True
-        End Get
-        Set(ByVal value As Boolean)
-            'Do nothing
-        End Set
-    End Property
-
-    Public Overrides Property FullResourceName() As String
-        Get
-            Return "Ixdador.rptPaySlip.rpt"
         End Get
         Set(ByVal value As String)
             'Do nothing

@@ -19,22 +19,4 @@ Public Class rpt_Form_Summary12
             'Do nothing
         End Set
     End Property
-
-    Public Overrides Property NewGenerator() As Boolean
-        Get
-            Return True
-        End Get
-        Set(ByVal value As Boolean)
-            'Do nothing
-        End Set
-    End Property
-
-    Public Overrides Property FullResourceName() As String
-        Get
-            Return "Ixdador.rpt_Form_Summary12.rpt"
-        End Get
-        Set(ByVal value As String)
-            'Do nothing
-        End Set
-    End Property
 End Class

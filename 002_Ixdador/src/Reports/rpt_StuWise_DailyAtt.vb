@@ -19,22 +19,4 @@ Public Class rpt_StuWise_DailyAtt
             'Do nothing
         End Set
     End Property
-
-    Public Overrides Property NewGenerator() As Boolean
-        Get
-            Return True
-        End Get
-        Set(ByVal value As Boolean)
-            'Do nothing
-        End Set
-    End Property
-
-    Public Overrides Property FullResourceName() As String
-        Get
-            Return "Ixdador.rpt_StuWise_DailyAtt.rpt"
-        End Get
-        Set(ByVal value As String)
-            'Do nothing
-        End Set
-    End Property
 End Class
