@@ -5,7 +5,7 @@
 Public Class frm_SmsApi
 #Region "Variable Declaration"
     Private strCallType As String
-    Private strName As String
+    Private strFrmName As String
     Private strFormName As String
     Private strNewText As String
     Private intMasterId As Integer
@@ -22,7 +22,7 @@ Public Class frm_SmsApi
 
     Public Sub New(ByVal CallType As String, ByVal strname As String, ByVal frmHeaderName As String, Optional ByVal intMst_Id As Integer = 0, Optional ByVal Dt_Selected_Record As DataTable = Nothing, Optional ByVal strAddText As String = "", Optional ByVal strDbtype As String = "SQL")
         strCallType = CallType
-        strName = strname
+        strFrmName = strname
         strFormName = frmHeaderName
         intMasterId = intMst_Id
         Dt_SelectedMaster = Dt_Selected_Record
