@@ -93,6 +93,35 @@ Public Class ListAndRangeTests
         Assert.Equal({"All", "February", "October"}, Dt_MonthCombo.AsEnumerable().Select(Function(r) r.Field(Of String)("MName")).ToArray())
     End Sub
 
+    ' The report callers filter Dt_EmpList by the ticked branches and search it with the same
+    ' table; the report takes the ticked rows the view shows.
+    <Fact>
+    Public Sub SearchNarrowsTheBranchFilterAndClearingGivesItBack()
+        Dim Dt_EmpList As New DataTable
+        Dt_EmpList.Columns.Add("chk", GetType(Integer))
+        Dt_EmpList.Columns.Add("branch_id", GetType(Integer))
+        Dt_EmpList.Columns.Add("Employee Name", GetType(String))
+        Dt_EmpList.Rows.Add(1, 1, "Ravi")
+        Dt_EmpList.Rows.Add(1, 1, "Asha")
+        Dt_EmpList.Rows.Add(1, 2, "Rani")
+        Dt_EmpList.DefaultView.RowFilter = "branch_id in (1) "
+        Dim Names = Function() Dt_EmpList.DefaultView.ToTable().AsEnumerable().Select(Function(r) r.Field(Of String)("Employee Name")).ToArray()
+
+        Using dgv_EmpList As New DataGridView, txt_Search As New TextBox
+            txt_Search.Text = "Ra"
+            ModGeneral.Search_Master_TextChanged(Dt_EmpList, dgv_EmpList, "Employee Name", txt_Search, Dt_EmpList)
+            Assert.Equal({"Ravi"}, Names())
+
+            txt_Search.Text = "R"
+            ModGeneral.Search_Master_TextChanged(Dt_EmpList, dgv_EmpList, "Employee Name", txt_Search, Dt_EmpList)
+            Assert.Equal({"Ravi"}, Names())
+
+            txt_Search.Text = ""
+            ModGeneral.Search_Master_TextChanged(Dt_EmpList, dgv_EmpList, "Employee Name", txt_Search, Dt_EmpList)
+            Assert.Equal({"Ravi", "Asha"}, Names())
+        End Using
+    End Sub
+
     ' A month-wise report runs from the 1st to what Custom_Date gives for it.
     <Fact>
     Public Sub MonthWiseRangeEndsOnTheMonthsLastDay()

@@ -164,21 +164,30 @@ Module ModGeneral
 #Region "Grid search"
 
     ''' <summary>
-    ''' Shows in the grid only the rows of dtMaster (the table the grid shows) whose strFieldNm
-    ''' column starts with the search text, as the forms' own search boxes do; an empty text shows
-    ''' every row again. The rows stay in dtMaster, so ticks made in the grid survive a search.
-    ''' dtSearch is the copy the form keeps of the loaded rows. Nothing is filtered until a cell
-    ''' has named the column.
+    ''' Narrows the rows of dtMaster (the table the grid shows) to those whose strFieldNm column
+    ''' starts with the search text, as the forms' own search boxes do, within the filter the
+    ''' screen has set on the table (branch, class...); an empty text gives the screen's filter
+    ''' back. The rows stay in dtMaster, so ticks made in the grid survive a search. dtSearch is
+    ''' the copy the form keeps of the loaded rows. Nothing is filtered until a cell has named the
+    ''' column.
     ''' </summary>
     Public Sub Search_Master_TextChanged(ByVal dtMaster As DataTable, ByVal dgvMaster As DataGridView, ByVal strFieldNm As String, ByVal txtSearch As Control, ByVal dtSearch As DataTable)
         If dtMaster Is Nothing OrElse String.IsNullOrEmpty(strFieldNm) OrElse Not dtMaster.Columns.Contains(strFieldNm) Then
             Exit Sub
         End If
-        If txtSearch.Text.Trim.Length > 0 Then
-            dtMaster.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txtSearch.Text.Trim, "'", " ") & "%'"
-        Else
-            dtMaster.DefaultView.RowFilter = ""
+        ' The screen's own filter is what the view holds unless it is still the last search.
+        Dim strBase As String = dtMaster.DefaultView.RowFilter
+        If strBase = CStr(dtMaster.ExtendedProperties("SearchFilter")) Then
+            strBase = CStr(dtMaster.ExtendedProperties("SearchBase"))
         End If
+        Dim strFilter As String = strBase
+        If txtSearch.Text.Trim.Length > 0 Then
+            strFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txtSearch.Text.Trim, "'", " ") & "%'"
+            If Not String.IsNullOrEmpty(strBase) Then strFilter = "(" & strBase & ") and " & strFilter
+        End If
+        dtMaster.ExtendedProperties("SearchBase") = strBase
+        dtMaster.ExtendedProperties("SearchFilter") = strFilter
+        dtMaster.DefaultView.RowFilter = strFilter
     End Sub
 
     ''' <summary>
