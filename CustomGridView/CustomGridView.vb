@@ -1,0 +1,256 @@
+Imports System.ComponentModel
+Imports System.Data.OleDb
+Imports System.Data.SqlClient
+Imports System.Globalization
+
+Namespace CustomGridView
+
+    ''' <summary>
+    ''' A DataGridView whose columns the forms build one by one, in the order of the Create… calls
+    ''' (text, check box, date picker, combo, link), each bound to the field of its name in the
+    ''' DataSource; a column created again under the same name takes the place of the old one at
+    ''' the end. Dates are shown in GridDateFormat and edited cells take the edit colours.
+    ''' </summary>
+    Public Class CustomGridView
+        Inherits DataGridView
+
+        ''' <summary>The format of dates in columns that have no format of their own.</summary>
+        Public Property GridDateFormat As String
+        ''' <summary>The back colour of a cell while it is being edited.</summary>
+        Public Property CellEditColorBegin As Color
+        ''' <summary>The back colour of a cell once it has been edited.</summary>
+        Public Property CellEditColorAfter As Color
+
+        Public Sub New(ByVal container As IContainer)
+            container.Add(Me)
+            AutoGenerateColumns = False
+        End Sub
+
+        Public Property CellBackgroundColor As Color
+            Get
+                Return DefaultCellStyle.BackColor
+            End Get
+            Set(ByVal value As Color)
+                DefaultCellStyle.BackColor = value
+            End Set
+        End Property
+
+        Public Property CellForeColor As Color
+            Get
+                Return DefaultCellStyle.ForeColor
+            End Get
+            Set(ByVal value As Color)
+                DefaultCellStyle.ForeColor = value
+            End Set
+        End Property
+
+        Public Sub CreateTextBox(ByVal strName As String, ByVal strHeader As String, ByVal intWidth As Integer, ByVal blnReadOnly As Boolean, ByVal blnVisible As Boolean)
+            AddColumn(New DataGridViewTextBoxColumn, strName, strHeader, intWidth, blnReadOnly, blnVisible)
+        End Sub
+
+        Public Sub CreateCheckBox(ByVal strName As String, ByVal strHeader As String, ByVal intWidth As Integer, ByVal blnReadOnly As Boolean, ByVal blnVisible As Boolean,
+                                  Optional ByVal blnThreeState As Boolean = False, Optional ByVal blnFrozen As Boolean = False)
+            AddColumn(New DataGridViewCheckBoxColumn With {.ThreeState = blnThreeState, .Frozen = blnFrozen}, strName, strHeader, intWidth, blnReadOnly, blnVisible)
+        End Sub
+
+        ''' <summary>A date column shown in strFormat and edited with a DateTimePicker.</summary>
+        Public Sub CreateDatePicker(ByVal strName As String, ByVal strHeader As String, ByVal intWidth As Integer, ByVal blnReadOnly As Boolean, ByVal blnVisible As Boolean, ByVal strFormat As String)
+            Dim col As New DataGridViewColumn(New DatePickerCell)
+            col.DefaultCellStyle.Format = strFormat
+            AddColumn(col, strName, strHeader, intWidth, blnReadOnly, blnVisible)
+        End Sub
+
+        ''' <summary>A combo column offering the values of arrItems.</summary>
+        Public Sub CreateCombo(ByVal strName As String, ByVal strHeader As String, ByVal arrItems As ArrayList, ByVal intWidth As Integer, ByVal blnReadOnly As Boolean, ByVal blnVisible As Boolean)
+            Dim col As New DataGridViewComboBoxColumn
+            col.Items.AddRange(arrItems.ToArray)
+            AddColumn(col, strName, strHeader, intWidth, blnReadOnly, blnVisible)
+        End Sub
+
+        ''' <summary>
+        ''' A combo column offering the rows of strTable (filtered by strWhere, e.g. " where …
+        ''' order by …"): it shows strDisplayField and stores strValueField. strDbType is the
+        ''' first letter of the database type: "A" reads an Access database, others SQL Server.
+        ''' </summary>
+        Public Sub CreateCombo(ByVal strName As String, ByVal strHeader As String, ByVal strTable As String, ByVal strDisplayField As String, ByVal strValueField As String,
+                               ByVal strConnection As String, ByVal strWhere As String, ByVal intWidth As Integer, ByVal blnReadOnly As Boolean, ByVal blnVisible As Boolean, ByVal strDbType As String)
+            Dim strSql As String = "select " & strValueField & " as value_field, " & strDisplayField & " as display_field from " & strTable & " " & strWhere
+            Dim dtItems As New DataTable
+            If strDbType.ToUpper = "A" Then
+                Using da As New OleDbDataAdapter(strSql, strConnection)
+                    da.Fill(dtItems)
+                End Using
+            Else
+                Using da As New SqlDataAdapter(strSql, strConnection)
+                    da.Fill(dtItems)
+                End Using
+            End If
+            Dim col As New DataGridViewComboBoxColumn With {.DataSource = dtItems, .DisplayMember = "display_field", .ValueMember = "value_field"}
+            AddColumn(col, strName, strHeader, intWidth, blnReadOnly, blnVisible)
+        End Sub
+
+        ''' <summary>A column of links reading strText; intLinkBehavior is a LinkBehavior value.</summary>
+        Public Sub CreateLinkButton(ByVal strName As String, ByVal strText As String, ByVal strHeader As String, ByVal intWidth As Integer, ByVal blnReadOnly As Boolean, ByVal blnVisible As Boolean, ByVal intLinkBehavior As Integer)
+            Dim col As New DataGridViewLinkColumn
+            ' Mono's column setters need the grid, so these go to the template the rows are copied from
+            CType(col.CellTemplate, DataGridViewLinkCell).LinkBehavior = CType(intLinkBehavior, LinkBehavior)
+            AddColumn(col, strName, strHeader, intWidth, blnReadOnly, blnVisible)
+            col.Text = strText
+        End Sub
+
+        Private Sub AddColumn(ByVal col As DataGridViewColumn, ByVal strName As String, ByVal strHeader As String, ByVal intWidth As Integer, ByVal blnReadOnly As Boolean, ByVal blnVisible As Boolean)
+            If Columns.Contains(strName) Then Columns.Remove(strName)
+            col.Name = strName
+            If Not TypeOf col Is DataGridViewLinkColumn Then col.DataPropertyName = strName
+            col.HeaderText = strHeader
+            If intWidth > 0 Then col.Width = intWidth
+            col.ReadOnly = blnReadOnly
+            col.Visible = blnVisible
+            Columns.Add(col)
+        End Sub
+
+        Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
+            MyBase.OnCellFormatting(e)
+            Dim colLink As DataGridViewLinkColumn = TryCast(Columns(e.ColumnIndex), DataGridViewLinkColumn)
+            If colLink IsNot Nothing Then
+                ' the link text of a CreateLinkButton column (UseColumnTextForLinkValue is not copied
+                ' into Mono's rows)
+                e.Value = colLink.Text
+                e.FormattingApplied = True
+            ElseIf Not e.FormattingApplied AndAlso Not String.IsNullOrEmpty(GridDateFormat) AndAlso TypeOf e.Value Is Date AndAlso String.IsNullOrEmpty(e.CellStyle.Format) Then
+                e.Value = CDate(e.Value).ToString(GridDateFormat)
+                e.FormattingApplied = True
+            End If
+        End Sub
+
+        Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
+            If Not CellEditColorBegin.IsEmpty Then Me(e.ColumnIndex, e.RowIndex).Style.BackColor = CellEditColorBegin
+            MyBase.OnCellBeginEdit(e)
+        End Sub
+
+        Protected Overrides Sub OnCellEndEdit(ByVal e As DataGridViewCellEventArgs)
+            If Not CellEditColorAfter.IsEmpty Then Me(e.ColumnIndex, e.RowIndex).Style.BackColor = CellEditColorAfter
+            MyBase.OnCellEndEdit(e)
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' A cell of a date-picker column: shown in the column's format, edited with a DateTimePicker
+    ''' that keeps the parts of the date the format does not show.
+    ''' </summary>
+    Friend Class DatePickerCell
+        Inherits DataGridViewCell
+
+        Public Overrides ReadOnly Property EditType As Type
+            Get
+                Return GetType(DatePickerEditor)
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property FormattedValueType As Type
+            Get
+                Return GetType(String)
+            End Get
+        End Property
+
+        Protected Overrides Sub Paint(ByVal graphics As Graphics, ByVal clipBounds As Rectangle, ByVal cellBounds As Rectangle, ByVal rowIndex As Integer, ByVal cellState As DataGridViewElementStates,
+                                      ByVal value As Object, ByVal formattedValue As Object, ByVal errorText As String, ByVal cellStyle As DataGridViewCellStyle,
+                                      ByVal advancedBorderStyle As DataGridViewAdvancedBorderStyle, ByVal paintParts As DataGridViewPaintParts)
+            Dim blnSelected As Boolean = (cellState And DataGridViewElementStates.Selected) <> 0
+            Using brBack As New SolidBrush(If(blnSelected, cellStyle.SelectionBackColor, cellStyle.BackColor))
+                graphics.FillRectangle(brBack, cellBounds)
+            End Using
+            If Not IsInEditMode Then
+                TextRenderer.DrawText(graphics, CStr(formattedValue), cellStyle.Font, cellBounds, If(blnSelected, cellStyle.SelectionForeColor, cellStyle.ForeColor),
+                                      TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or TextFormatFlags.NoPrefix)
+            End If
+            PaintBorder(graphics, clipBounds, cellBounds, cellStyle, advancedBorderStyle)
+        End Sub
+
+        Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal style As DataGridViewCellStyle)
+            MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, style)
+            Dim picker As DatePickerEditor = CType(DataGridView.EditingControl, DatePickerEditor)
+            picker.Format = DateTimePickerFormat.Custom
+            picker.CustomFormat = style.Format
+            ' a format without day, month or year edits a time
+            picker.ShowUpDown = style.Format IsNot Nothing AndAlso style.Format.IndexOfAny("dMy".ToCharArray) < 0
+            Dim value As Object = GetValue(rowIndex)
+            Dim dtValue As Date
+            If TypeOf value Is Date Then
+                picker.Value = CDate(value)
+            ElseIf value IsNot Nothing AndAlso Date.TryParse(value.ToString, dtValue) Then
+                picker.Value = dtValue
+            Else
+                picker.Value = Date.Now
+            End If
+            picker.EditingControlValueChanged = False
+        End Sub
+
+        ''' <summary>The editor hands over its whole value (ISO form); text fields get it in the column's format.</summary>
+        Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal style As DataGridViewCellStyle, ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
+            Dim dtValue As Date
+            If Date.TryParseExact(CStr(formattedValue), "s", CultureInfo.InvariantCulture, DateTimeStyles.None, dtValue) Then
+                If ValueType Is GetType(String) Then Return dtValue.ToString(style.Format)
+                Return dtValue
+            End If
+            Return MyBase.ParseFormattedValue(formattedValue, style, formattedValueTypeConverter, valueTypeConverter)
+        End Function
+    End Class
+
+    ''' <summary>The DateTimePicker that edits a DatePickerCell.</summary>
+    Friend Class DatePickerEditor
+        Inherits DateTimePicker
+        Implements IDataGridViewEditingControl
+
+        Public Property EditingControlDataGridView As DataGridView Implements IDataGridViewEditingControl.EditingControlDataGridView
+        Public Property EditingControlRowIndex As Integer Implements IDataGridViewEditingControl.EditingControlRowIndex
+        Public Property EditingControlValueChanged As Boolean Implements IDataGridViewEditingControl.EditingControlValueChanged
+
+        Public Property EditingControlFormattedValue As Object Implements IDataGridViewEditingControl.EditingControlFormattedValue
+            Get
+                Return Value.ToString("s", CultureInfo.InvariantCulture)
+            End Get
+            Set(ByVal value As Object)
+                Dim dtValue As Date
+                If Date.TryParseExact(CStr(value), "s", CultureInfo.InvariantCulture, DateTimeStyles.None, dtValue) Then Me.Value = dtValue
+            End Set
+        End Property
+
+        Public ReadOnly Property EditingPanelCursor As Cursor Implements IDataGridViewEditingControl.EditingPanelCursor
+            Get
+                Return Cursor
+            End Get
+        End Property
+
+        Public ReadOnly Property RepositionEditingControlOnValueChange As Boolean Implements IDataGridViewEditingControl.RepositionEditingControlOnValueChange
+            Get
+                Return False
+            End Get
+        End Property
+
+        Public Function GetEditingControlFormattedValue(ByVal context As DataGridViewDataErrorContexts) As Object Implements IDataGridViewEditingControl.GetEditingControlFormattedValue
+            Return EditingControlFormattedValue
+        End Function
+
+        Public Sub ApplyCellStyleToEditingControl(ByVal style As DataGridViewCellStyle) Implements IDataGridViewEditingControl.ApplyCellStyleToEditingControl
+            Font = style.Font
+        End Sub
+
+        Public Function EditingControlWantsInputKey(ByVal keyData As Keys, ByVal dataGridViewWantsInputKey As Boolean) As Boolean Implements IDataGridViewEditingControl.EditingControlWantsInputKey
+            Select Case keyData And Keys.KeyCode
+                Case Keys.Left, Keys.Up, Keys.Down, Keys.Right, Keys.Home, Keys.End, Keys.PageDown, Keys.PageUp
+                    Return True
+            End Select
+            Return Not dataGridViewWantsInputKey
+        End Function
+
+        Public Sub PrepareEditingControlForEdit(ByVal selectAll As Boolean) Implements IDataGridViewEditingControl.PrepareEditingControlForEdit
+        End Sub
+
+        Protected Overrides Sub OnValueChanged(ByVal e As EventArgs)
+            EditingControlValueChanged = True
+            If EditingControlDataGridView IsNot Nothing Then EditingControlDataGridView.NotifyCurrentCellDirty(True)
+            MyBase.OnValueChanged(e)
+        End Sub
+    End Class
+End Namespace
