@@ -44,7 +44,7 @@ Partial Class frmController
         Me.Label6 = New System.Windows.Forms.Label
         Me.txtPortNum = New CustomTextBox.CustomTextBox(Me.components)
         Me.txtIp = New CustomTextBox.CustomTextBox(Me.components)
-        Me.ddl_branch = New CustomCombobox.CustomComboBox
+        Me.ddl_branch = New CustomComboBox
         Me.Label20 = New System.Windows.Forms.Label
         Me.Label19 = New System.Windows.Forms.Label
         Me.Label18 = New System.Windows.Forms.Label
@@ -479,7 +479,7 @@ Partial Class frmController
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents Label20 As System.Windows.Forms.Label
     Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents ddl_branch As CustomCombobox.CustomComboBox
+    Friend WithEvents ddl_branch As CustomComboBox
     Friend WithEvents txtIp As CustomTextBox.CustomTextBox
     Friend WithEvents txtPortNum As CustomTextBox.CustomTextBox
     Friend WithEvents Label7 As System.Windows.Forms.Label
