@@ -1,0 +1,85 @@
+Imports System.ComponentModel
+Imports System.Windows.Forms
+Imports Grid = CustomGridView.CustomGridView.CustomGridView
+
+''' <summary>
+''' The maker's grid shows a bound table through the columns the forms create, in the order of
+''' the Create… calls.
+''' </summary>
+Public Class CustomGridViewTests
+
+    Private Shared Function ShiftTable() As DataTable
+        Dim dt As New DataTable
+        dt.Columns.Add("id", GetType(Integer))
+        dt.Columns.Add("shift_name")
+        dt.Columns.Add("shift_start", GetType(Date))
+        dt.Rows.Add(1, "Morning", #1/1/1900 9:00:00 AM#)
+        dt.Rows.Add(2, "Night", #1/1/1900 9:30:00 PM#)
+        Return dt
+    End Function
+
+    <Fact>
+    Public Sub CreateTextBoxColumnsShowTheBoundTableRows()
+        Using frm As New Form
+            Dim dgv As New Grid(New Container) With {.AllowUserToAddRows = False}
+            frm.Controls.Add(dgv)
+
+            dgv.DataSource = ShiftTable()
+            dgv.CreateTextBox("id", "id", 0, True, False)
+            dgv.CreateTextBox("shift_name", "Shift Name", 100, True, True)
+
+            Assert.Equal(2, dgv.Columns.Count)
+            Assert.Equal(2, dgv.Rows.Count)
+            Assert.Equal("Night", dgv("shift_name", 1).Value)
+            Assert.Equal(2, dgv("id", 1).Value)
+            Assert.False(dgv.Columns("id").Visible)
+        End Using
+    End Sub
+
+    ' Forms refill a grid by binding again and creating the same columns again; handlers find the
+    ' columns by the index of their Create… call.
+    <Fact>
+    Public Sub ColumnsCreatedAgainAfterRebindingKeepTheirPlaces()
+        Using frm As New Form
+            Dim dgv As New Grid(New Container) With {.AllowUserToAddRows = False}
+            frm.Controls.Add(dgv)
+            For intFill As Integer = 1 To 2
+                dgv.DataSource = Nothing
+                dgv.DataSource = ShiftTable()
+                dgv.CreateTextBox("id", "id", 0, True, False)
+                dgv.CreateCheckBox("chk", "", 30, False, True, False, False)
+                dgv.CreateTextBox("shift_name", "Shift Name", 100, True, True)
+            Next
+
+            Assert.Equal(3, dgv.Columns.Count)
+            Assert.Equal(2, dgv.Columns("shift_name").Index)
+            Assert.Equal("Morning", dgv(2, 0).Value)
+        End Using
+    End Sub
+
+    ' A time column (format "HH:mm") edited with its DateTimePicker keeps the date part it does
+    ' not show.
+    <Fact>
+    Public Sub DatePickerEditChangesOnlyWhatTheFormatShows()
+        Using frm As New Form
+            Dim dgv As New Grid(New Container) With {.AllowUserToAddRows = False}
+            frm.Controls.Add(dgv)
+            Dim dt As DataTable = ShiftTable()
+            dgv.DataSource = dt
+            dgv.CreateTextBox("shift_name", "Shift Name", 100, True, True)
+            dgv.CreateDatePicker("shift_start", "Start Time", 100, False, True, "HH:mm")
+            frm.Show()
+            Dim picker As DateTimePicker = Nothing
+            AddHandler dgv.EditingControlShowing, Sub(sender, e) picker = CType(e.Control, DateTimePicker)
+
+            dgv.CurrentCell = dgv("shift_start", 0)
+            Assert.True(dgv.BeginEdit(True))
+            Assert.Equal("HH:mm", picker.CustomFormat)
+            picker.Value = #1/1/1900 10:15:00 AM#
+            dgv.EndEdit()
+
+            Assert.Equal(#1/1/1900 10:15:00 AM#, dt.Rows(0)("shift_start"))
+            Assert.Equal("10:15", dgv("shift_start", 0).FormattedValue)
+        End Using
+    End Sub
+End Class
