@@ -153,6 +153,11 @@ Namespace CustomGridView
             End Get
         End Property
 
+        ''' <summary>Typing a digit starts editing, as in a text cell.</summary>
+        Public Overrides Function KeyEntersEditMode(ByVal e As KeyEventArgs) As Boolean
+            Return (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse (e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9)
+        End Function
+
         Protected Overrides Sub Paint(ByVal graphics As Graphics, ByVal clipBounds As Rectangle, ByVal cellBounds As Rectangle, ByVal rowIndex As Integer, ByVal cellState As DataGridViewElementStates,
                                       ByVal value As Object, ByVal formattedValue As Object, ByVal errorText As String, ByVal cellStyle As DataGridViewCellStyle,
                                       ByVal advancedBorderStyle As DataGridViewAdvancedBorderStyle, ByVal paintParts As DataGridViewPaintParts)

@@ -211,8 +211,8 @@ Public Class CustomTextBox
     End Sub
 
     ''' <summary>
-    ''' Text the user changed is checked as a whole (pasted text, e-mail form, regular expression,
-    ''' mandatory field), then formatted.
+    ''' Text the user changed is checked as a whole (pasted text, e-mail form, regular expression)
+    ''' and formatted; an empty mandatory field is reported.
     ''' </summary>
     Protected Overrides Sub OnLeave(ByVal e As EventArgs)
         Dim strError As String = Nothing
@@ -225,19 +225,20 @@ Public Class CustomTextBox
                     strError = If(String.IsNullOrEmpty(RegularExpressionErrorMessage), "The text is not in the expected form.", RegularExpressionErrorMessage)
                 End If
             End If
+            Dim strFormatted As String = Text
+            Select Case AutoFormat
+                Case KTB_AUTOFORMAT_SETTINGS.UPPERCASE
+                    strFormatted = Text.ToUpper
+                Case KTB_AUTOFORMAT_SETTINGS.AllWordFirstCapital
+                    strFormatted = StrConv(Text, VbStrConv.ProperCase)
+                Case KTB_AUTOFORMAT_SETTINGS.KTB_AUTOFORMAT_NO_LEADING_OR_TRAILING_SPACE
+                    strFormatted = Text.Trim
+            End Select
+            If strFormatted <> Text Then Text = strFormatted
         End If
         If strError Is Nothing AndAlso MandatoryField AndAlso Text.Trim = "" Then strError = "This field is mandatory."
         IsValidated = strError Is Nothing
         If strError IsNot Nothing Then ReportError(strError)
-
-        Select Case AutoFormat
-            Case KTB_AUTOFORMAT_SETTINGS.UPPERCASE
-                Text = Text.ToUpper
-            Case KTB_AUTOFORMAT_SETTINGS.AllWordFirstCapital
-                Text = StrConv(Text, VbStrConv.ProperCase)
-            Case KTB_AUTOFORMAT_SETTINGS.KTB_AUTOFORMAT_NO_LEADING_OR_TRAILING_SPACE
-                Text = Text.Trim
-        End Select
 
         If MandatoryField AndAlso Text.Trim = "" AndAlso Not MandatoryColor.IsEmpty Then
             BackColor = MandatoryColor
