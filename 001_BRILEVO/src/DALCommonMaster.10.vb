@@ -1,7 +1,7 @@
 Imports Oracle.DataAccess.Client
 
 Partial Public Class DalCommonMaster
-    Inherits DALManager.DALBase
+    Inherits DALBase
 
     ''' <summary>
     ''' Runs the operation named by strMasterTag for one id and date range. strDbType "SQL" builds

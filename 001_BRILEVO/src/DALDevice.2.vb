@@ -298,6 +298,20 @@ Partial Public Class DALDevice
     End Function
 
     ''' <summary>
+    ''' An empty "Device" table shaped like Device_info, for a new device's row.
+    ''' </summary>
+    Public Function GetNewDeviceDS(Optional ByVal strDbType As String = "SQL") As DataSet
+        Try
+            Dim Device As New DataSet
+            SQL = "select * from Device_info where 1=2"
+            FillDataSet(Device, "Device", strDbType)
+            Return Device
+        Catch ex As Exception
+            Throw New Exception(ex.Message, ex.InnerException)
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Checks whether another device already uses DevName.
     ''' </summary>
     Public Function GetDeviceByDeviceName(ByVal DevName As String, ByVal dev_id As Integer, Optional ByVal strDbType As String = "SQL") As DataSet
