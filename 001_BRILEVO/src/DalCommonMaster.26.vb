@@ -35,9 +35,9 @@ Partial Public Class DalCommonMaster
     ''' <summary>
     ''' Table User_info for strTag: ROLE the roles (id, name); USER the logins with their role
     ''' (id, login_name, role_name); CHECK the role held by user intUserId; INSERT gives user intUserId
-    ''' role intId in place of any other; ACCESS the rights of user intUserId's role on form intId
-    ''' (formID, controlID, value 1 allowed / 0 denied, with the control's ctrName and the form's
-    ''' childctrname).
+    ''' role intId in place of any other; ACCESS the rights of user intUserId's role (formID,
+    ''' controlID, value 1 allowed / 0 denied, with the control's ctrName and the childctrname of the
+    ''' form's menu button).
     ''' </summary>
     Public Function Execute_SP_User(ByVal strTag As String, ByVal strDbType As String, ByVal intId As Integer, ByVal intUserId As Integer) As DataSet
         Try
@@ -59,10 +59,10 @@ Partial Public Class DalCommonMaster
                     ExecText(strDbType, "@roleid", intId, "@userid", intUserId)
                 Case "ACCESS"
                     ' user_access_master keeps the role's id in userid; Access names its flag value_data.
-                    SQL = "select a.formID, a.controlID, " & If(strDbType.Trim.ToUpper = "ACCESS", "cint(a.value_data)", "a.value") & " as [value], c.ctrName, f.childctrname " &
+                    SQL = "select a.formID, a.controlID, " & If(strDbType.Trim.ToUpper = "ACCESS", "cint(a.value_data)", "a.[value]") & " as [value], c.ctrName, f.childctrname " &
                           "from ((user_access_master a inner join role_user_relation r on a.userid=r.roleid) left join form_control_master c on (c.formID=a.formID and c.controlID=a.controlID)) left join form_master f on f.id=a.formID " &
-                          "where r.userid=@userid and a.formID=@formID"
-                    FillText(ds, "User_info", strDbType, "@userid", intUserId, "@formID", intId)
+                          "where r.userid=@userid"
+                    FillText(ds, "User_info", strDbType, "@userid", intUserId)
             End Select
             Return ds
         Catch ex As Exception

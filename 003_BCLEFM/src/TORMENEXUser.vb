@@ -50,7 +50,7 @@ Public Class TORMENEXUser : Implements IDisposable
 
     ''' <summary>
     ''' Table User_info: ROLE the roles, USER the logins with their role, CHECK the role of user
-    ''' intUserId, INSERT gives that user role intId, ACCESS the user's rights on form intId.
+    ''' intUserId, INSERT gives that user role intId, ACCESS the rights of the user's role.
     ''' strOption is not read.
     ''' </summary>
     Public Function Execute_SP_User(ByVal strTag As String, ByVal strDbType As String, ByVal intId As Integer, ByVal intUserId As Integer, ByVal strOption As String) As DataSet
