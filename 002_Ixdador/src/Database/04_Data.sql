@@ -4,10 +4,10 @@
 -- Release ids below 4 would make Time apply old upgrades, so the first row of a new database is 4.
 INSERT INTO release_info (rel_id, rel_version, rel_date, remarks) VALUES (4, '1.0.0', '2024-01-01', 'Version 1.0.0')
 GO
--- The administrator. User id 1 passes every rights check; frmLogin compares user_password with
--- EncryptData of the typed password.
+-- The administrator, user admin with password admin. User id 1 passes every rights check;
+-- frmLogin compares user_password with EncryptData of the typed password (EncDec.vb).
 INSERT INTO login_info (id, login_name, user_password, login_type, permission_id, mobile_no, user_emailid, emp_id, address, remarks, is_active, tag_type)
-VALUES (1, 'admin', '', 'Admin', 0, '', '', 0, '', 'Administrator', 1, 'USER')
+VALUES (1, 'admin', 'pkpnpwpspx', 'Admin', 0, '', '', 0, '', 'Administrator', 1, 'USER')
 GO
 -- Screens and menu entries (Form_Master) that user rights refer to by id.
 insert into form_master (sno,ID,DISPLAYNAME,FRMNAME,MODULE_ID,MODULETYPE,MODULECTRNAME,TYPE,CHILDCTRNAME,REMARKS) values  (0,0,'Module Name','',0,'Module Name','','','','')
