@@ -19,7 +19,7 @@ Public Class TORMENEXDevice : Implements IDisposable
     Private ReadOnly strDbType As String
     Private disposedValue As Boolean = False        ' To detect redundant calls
 
-    Public Sub New(ByVal Constring As String, ByVal DeviceOption As enumDeviceOptions, Optional ByVal strDbType As String = "SQL")
+    Public Sub New(ByVal Constring As String, ByVal DeviceOption As Integer, Optional ByVal strDbType As String = "SQL")
         Me.strDbType = strDbType
         objDALDevice = New DALDevice(Constring, strDbType)
     End Sub
