@@ -217,7 +217,7 @@ Namespace Protocol
                 While Not r.AtEnd AndAlso r.Peek() <> &H80 AndAlso r.Peek() <> &HFF
                     Dim p As New Parameter With {.Name = r.ReadBVarChar(), .IsOutput = (r.ReadByte() And 1) <> 0}
                     Dim t = TdsType.ReadInfo(r)
-                    p.TypeName = t.Name
+                    p.TypeName = t.Declaration
                     p.Value = t.ReadValue(r)
                     ps.Add(p)
                     types.Add(t)

@@ -45,6 +45,15 @@ Namespace Protocol
             End Get
         End Property
 
+        ' The T-SQL type with its length, precision and scale, as a parameter is declared.
+        Public ReadOnly Property Declaration As String
+            Get
+                If Code = &H6A OrElse Code = &H6C Then Return Name & "(" & Precision & "," & Scale & ")"
+                If HasUShortLength Then Return Name & "(" & If(Size < 0, "max", CStr(Length)) & ")"
+                Return Name
+            End Get
+        End Property
+
         ' The type a result column (or an output parameter) is sent as.
         Public Shared Function ForColumn(c As ColumnInfo, values As IEnumerable(Of Object)) As TdsType
             Dim t As New TdsType With {.Name = LCase(c.TypeName), .Precision = c.Precision, .Scale = c.Scale}
