@@ -72,7 +72,6 @@ Public Class frmBackUpFingre
 
     Dim DtBackupFailedDevice As New DataTable
     Dim objShow As MyProgress
-    Public axCZKEM1 As CZKEM
     Dim dbFaceEnrollTble As DataTable
     Dim blnDevSr As Boolean
     Dim vRet As Boolean

@@ -132,10 +132,6 @@ Partial Public Class frm_BackupRestorePunch
     Private strFieldNm As String
     Private vCurCelId As Integer
     Private m_intErrorCode As Integer
-    ''' <summary>
-    ''' This field is Public and holds Nothing until a CZKEM instance is assigned to it.
-    ''' </summary>
-    Public axCZKEM1 As CZKEM
     Private Ds_Permission As DataSet
 #End Region
 
