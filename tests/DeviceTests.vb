@@ -1,0 +1,180 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Windows.Forms
+Imports Ixdador
+
+Friend Module MessageBoxes
+    ''' <summary>Runs the action, closing every message box it shows; returns their captions.</summary>
+    Function ClosingMessageBoxes(ByVal act As Action) As List(Of String)
+        Dim captions As New List(Of String)
+        Using tmr As New Timer()
+            tmr.Interval = 50
+            AddHandler tmr.Tick, Sub()
+                                     For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                         If box.GetType().Name = "MessageBoxForm" Then
+                                             captions.Add(box.Text)
+                                             box.DialogResult = DialogResult.OK
+                                         End If
+                                     Next
+                                 End Sub
+            tmr.Start()
+            act()
+            tmr.Stop()
+        End Using
+        Return captions
+    End Function
+End Module
+
+''' <summary>Terminals kept as folders under a fresh DEVICE_ROOT, on a database made from the program's scripts.</summary>
+Public MustInherit Class TerminalTestBase
+    Implements IDisposable
+    Protected ReadOnly strCon As String
+    Protected ReadOnly strRoot As String = Path.Combine(Path.GetTempPath(), "devices-" & Guid.NewGuid().ToString("N"))
+
+    Protected Sub New(ByVal fixture As SqlServerFixture)
+        Environment.SetEnvironmentVariable("DEVICE_ROOT", strRoot)
+        strCon = fixture.NewDatabase()
+        m_Variable.G_ConString = strCon
+        m_Variable.blnSqlServer = True
+        Exec("insert into branch_master (id,name) values (1,'Delhi')",
+             "insert into employees (employee_id,employee_code,employee_fname,employee_lname,comp_id,branch_id,card_no) values (7,'E7','Asha','Rao',1,1,'1007')")
+    End Sub
+
+    Protected Sub Exec(ByVal ParamArray arrSql() As String)
+        Using con As New SqlConnection(strCon)
+            con.Open()
+            For Each strSql As String In arrSql
+                Using cmd As New SqlCommand(strSql, con)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+
+    Protected Function Rows(ByVal strSql As String) As DataTable
+        Dim dt As New DataTable
+        Using da As New SqlDataAdapter(strSql, strCon)
+            da.Fill(dt)
+        End Using
+        Return dt
+    End Function
+
+    ''' <summary>The device row at 127.0.0.1:intPort, code 1, branch 1.</summary>
+    Protected Sub AddDevice(ByVal intPort As Integer, ByVal strType As String, ByVal strProduct As String)
+        Exec("insert into Device_info (Dev_Id,Dev_Code,Dev_Name,Dev_Location,Dev_Direction,Dev_ConType,Dev_Type,Dev_Ip,Dev_PortNum,Dev_BaudRate,Dev_Pwd,Dev_ComPort,Dev_WorkingStat,Product,tag_type) " &
+             "values (1,'1','Gate',1,'IN','NETWORK','" & strType & "','127.0.0.1'," & intPort & ",0,0,0,'Online','" & strProduct & "','BIOMETRIC')")
+    End Sub
+
+    ''' <summary>Writes the terminal 127.0.0.1_intPort's files (name, lines).</summary>
+    Protected Sub AddTerminal(ByVal intPort As Integer, ByVal ParamArray arrFiles()() As String)
+        Dim strFolder As String = Path.Combine(strRoot, "127.0.0.1_" & intPort)
+        Directory.CreateDirectory(strFolder)
+        For Each arrFile In arrFiles
+            File.WriteAllLines(Path.Combine(strFolder, arrFile(0)), arrFile.Skip(1).ToArray())
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable("DEVICE_ROOT", Nothing)
+        If Directory.Exists(strRoot) Then Directory.Delete(strRoot, True)
+    End Sub
+End Class
+
+''' <summary>frmAutoDown downloads the punch log of each biometric device into Tran_DeviceAttRec.</summary>
+<Collection("SqlServer")>
+Public Class PunchDownloadTests
+    Inherits TerminalTestBase
+
+    Public Sub New(ByVal fixture As SqlServerFixture)
+        MyBase.New(fixture)
+    End Sub
+
+    Private Shared Sub Download()
+        Dim frm As New frmAutoDown("SQL")
+        Assert.Empty(ClosingMessageBoxes(AddressOf frm.Show))
+        Assert.True(frm.IsDisposed)
+    End Sub
+
+    ' A punch of an unknown card is kept with employee id 0.
+    <Fact>
+    Public Sub Punches_of_the_terminal_log_land_in_Tran_DeviceAttRec()
+        AddDevice(5005, "Standard", "S-B5C")
+        AddTerminal(5005, {"log.txt", "1007" & vbTab & "2024-03-04 09:02:05" & vbTab & "1", "1007" & vbTab & "2024-03-04 17:31:00" & vbTab & "3", "9999" & vbTab & "2024-03-04 10:00:00"})
+
+        Download()
+
+        Dim dt As DataTable = Rows("select Emp_id,Card_Number,Punch_RawDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Dev_Verify,Punch_Tag,comp_id from Tran_DeviceAttRec order by Punch_RawDate")
+        Assert.Equal(3, dt.Rows.Count)
+        Assert.Equal({7, "1007", #3/4/2024 9:02:05 AM#, #3/4/2024 9:02:05 AM#, "1", "1", "IN", "Fp", "Device", 1}, dt.Rows(0).ItemArray)
+        Assert.Equal({0, "9999", "Fp", 0}, {dt.Rows(1)("Emp_id"), dt.Rows(1)("Card_Number"), dt.Rows(1)("Dev_Verify"), dt.Rows(1)("comp_id")})
+        Assert.Equal({7, #3/4/2024 5:31:00 PM#, "Card"}, {dt.Rows(2)("Emp_id"), dt.Rows(2)("Punch_RawDate"), dt.Rows(2)("Dev_Verify")})
+    End Sub
+
+    <Fact>
+    Public Sub A_terminal_without_folder_inserts_nothing()
+        AddDevice(5006, "Standard", "S-B5C")
+
+        Download()
+
+        Assert.Equal(0, Rows("select * from Tran_DeviceAttRec").Rows.Count)
+    End Sub
+End Class
+
+''' <summary>frmBackUpFingre backs up the users, card, finger and face templates of a zkemkeeper terminal.</summary>
+<Collection("SqlServer")>
+Public Class ZkemkeeperBackupTests
+    Inherits TerminalTestBase
+
+    Public Sub New(ByVal fixture As SqlServerFixture)
+        MyBase.New(fixture)
+    End Sub
+
+    <Fact>
+    Public Sub Users_and_templates_of_the_terminal_land_in_Mst_DevBackup()
+        AddDevice(4370, "Face", "S-FB5K")
+        AddTerminal(4370, {"users.txt", "1007" & vbTab & "Asha" & vbTab & "0" & vbTab & "" & vbTab & "1007"},
+                    {"templates.txt", "1007" & vbTab & "0" & vbTab & "1" & vbTab & "FINGER0", "1007" & vbTab & "50" & vbTab & "0" & vbTab & "FACE50"})
+        Dim frm As New frmBackUpFingre("SQL")
+        frm.Show()
+        Application.DoEvents()
+        CType(frm.dgvDev.DataSource, DataTable).Rows(0)("chk") = 1
+
+        Assert.Empty(ClosingMessageBoxes(AddressOf frm.cmdBackUp.PerformClick))
+
+        Assert.Equal("Backup Successfully taken", frm.lblStatus.Text)
+        Dim dt As DataTable = Rows("select Device_Id,Enroll_No,Finger_No,Face_Data,User_Flag from Mst_DevBackup order by Finger_No")
+        Assert.Equal({"1", "1007", 0, "FINGER0", 1}, dt.Rows(0).ItemArray)
+        Assert.Equal({"1", "1007", 50, "FACE50", 6}, dt.Rows(1).ItemArray)
+        Assert.Equal({"1", "1007", 51, "1007", 99}, dt.Rows(2).ItemArray)
+        Assert.Equal({"1", "1007", 52, "", 99}, dt.Rows(3).ItemArray)
+        Assert.Equal(4, dt.Rows.Count)
+        frm.Dispose()
+    End Sub
+End Class
+
+''' <summary>The licence's hardware fields, read by DeviceInformation and checked by CompareSystemInformation.</summary>
+Public Class LicenceHardwareTests
+
+    <Fact>
+    Public Sub Hardware_fields_read_by_DeviceInformation_are_accepted()
+        LicRegConfig.DeviceInformation()
+
+        For Each strValue In {m_Variable.strSysName, m_Variable.strOSName, m_Variable.strProcessorSerial, m_Variable.strMBSerial, m_Variable.strHDSerial, m_Variable.strTotMemory}
+            Assert.False(String.IsNullOrEmpty(strValue))
+        Next
+        Dim blnAccepted As Boolean = False
+        Assert.Empty(ClosingMessageBoxes(Sub() blnAccepted = LicRegConfig.CompareSystemInformation(m_Variable.strSysName, m_Variable.strOSName, m_Variable.strProcessorSerial, m_Variable.strMBSerial, m_Variable.strHDSerial, m_Variable.strTotMemory)))
+        Assert.True(blnAccepted)
+    End Sub
+
+    <Fact>
+    Public Sub A_changed_hardware_field_is_refused_with_a_message()
+        LicRegConfig.DeviceInformation()
+        Dim blnAccepted As Boolean = True
+
+        Dim captions As List(Of String) = ClosingMessageBoxes(Sub() blnAccepted = LicRegConfig.CompareSystemInformation(m_Variable.strSysName, m_Variable.strOSName, m_Variable.strProcessorSerial, m_Variable.strMBSerial, "OTHER-DISK", m_Variable.strTotMemory))
+
+        Assert.False(blnAccepted)
+        Assert.Equal({"Contact with your system administrator"}, captions.ToArray())
+    End Sub
+End Class
