@@ -213,10 +213,10 @@ Partial Public Class StudentUserControlMain
     End Sub
 
     ''' <summary>
-    ''' A session change only refilters the rows already loaded. It does not reload them from the
+    ''' A session, school, group or status change only refilters the rows already loaded. It does not reload them from the
     ''' database.
     ''' </summary>
-    Private Sub ddl_Master_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ddl_Session.SelectedIndexChanged
+    Private Sub ddl_Master_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ddl_Session.SelectedIndexChanged, ddl_School.SelectedIndexChanged, ddl_StudentGroup.SelectedIndexChanged, ddl_StuStatus.SelectedIndexChanged
         Filter_MasterGrid()
         Filter_Record()
     End Sub

@@ -241,10 +241,10 @@ Partial Public Class UserControlMain
 #Region " Master Selection Index Changed "
 
     ''' <summary>
-    ''' Changing the location reloads the grid from the newly selected master and then applies both
-    ''' filters. A progress window is shown during the reload.
+    ''' Changing the location or the leave group reloads the grid from the newly selected master and
+    ''' then applies both filters. A progress window is shown during the reload.
     ''' </summary>
-    Private Sub ddl_Master_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ddl_Location.SelectedIndexChanged
+    Private Sub ddl_Master_1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ddl_Location.SelectedIndexChanged, ddl_LeaveGroup.SelectedIndexChanged
 
         Try
 
@@ -281,10 +281,10 @@ Partial Public Class UserControlMain
     End Sub
 
     ''' <summary>
-    ''' A department change only reapplies the filters. It does not call Get_Master_Id or
+    ''' A department, company, group, status or Show change only reapplies the filters. It does not call Get_Master_Id or
     ''' Fill_MasterGrid.
     ''' </summary>
-    Private Sub ddl_Master_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ddl_Department.SelectedIndexChanged
+    Private Sub ddl_Master_2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ddl_Department.SelectedIndexChanged, ddl_Company.SelectedIndexChanged, ddl_EmpGroup.SelectedIndexChanged, ddl_EmpStatus.SelectedIndexChanged, ddl_Show.SelectedIndexChanged
         Filter_MasterGrid()
         Filter_Record()
     End Sub

@@ -1,0 +1,59 @@
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+Imports Ixdador
+
+''' <summary>
+''' The list panel that the master menu items open, on a database made from the program's scripts.
+''' </summary>
+<Collection("SqlServer")>
+Public Class UserControlMainTests
+    Private ReadOnly fixture As SqlServerFixture
+
+    Public Sub New(ByVal fixture As SqlServerFixture)
+        Me.fixture = fixture
+    End Sub
+
+    ' m_Variable is a Friend module of the program: its settings are set as the start-up sets them.
+    Private Shared Sub SetVariable(ByVal strName As String, ByVal value As Object)
+        Type.GetType("Ixdador.m_Variable, Ixdador").GetField(strName).SetValue(Nothing, value)
+    End Sub
+
+    <Fact>
+    Public Sub Department_list_fills_from_GetMaster_and_the_search_box_narrows_it()
+        Dim strCon As String = fixture.NewDatabase()
+        Using con As New SqlConnection(strCon)
+            con.Open()
+            For Each strSql As String In {
+                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (1,'Accounts','DEPARTMENT','Acc','')",
+                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (2,'Admin','DEPARTMENT','Adm','')",
+                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (3,'Sales','DEPARTMENT','Sal','')",
+                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (4,'Clerk','DESIGNATION','Clk','')"}
+                Using cmd As New SqlCommand(strSql, con)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+        SetVariable("G_ConString", strCon)
+        SetVariable("blnSqlServer", True)
+        SetVariable("intGlobalUserID", 1)
+
+        Using frm As New Form()
+            Dim uc As New UserControlMain("DEPARTMENT", "Department")
+            frm.Controls.Add(uc)
+            frm.Show()
+            Application.DoEvents()
+            Dim dgv As DataGridView = CType(uc.Controls.Find("DgvMain", True)(0), DataGridView)
+            Dim txt As TextBox = CType(uc.Controls.Find("txt_Search", True)(0), TextBox)
+            Assert.Equal(3, dgv.RowCount)
+
+            ' The search runs on the column whose cell was entered last.
+            dgv.CurrentCell = dgv("name", 2)
+            txt.Text = "Ac"
+            Assert.Equal(1, dgv.RowCount)
+            Assert.Equal("Accounts", dgv("name", 0).Value)
+
+            txt.Text = ""
+            Assert.Equal(3, dgv.RowCount)
+        End Using
+    End Sub
+End Class
