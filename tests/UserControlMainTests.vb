@@ -13,11 +13,6 @@ Public Class UserControlMainTests
         Me.fixture = fixture
     End Sub
 
-    ' m_Variable is a Friend module of the program: its settings are set as the start-up sets them.
-    Private Shared Sub SetVariable(ByVal strName As String, ByVal value As Object)
-        Type.GetType("Ixdador.m_Variable, Ixdador").GetField(strName).SetValue(Nothing, value)
-    End Sub
-
     <Fact>
     Public Sub Department_list_fills_from_GetMaster_and_the_search_box_narrows_it()
         Dim strCon As String = fixture.NewDatabase()
@@ -33,17 +28,17 @@ Public Class UserControlMainTests
                 End Using
             Next
         End Using
-        SetVariable("G_ConString", strCon)
-        SetVariable("blnSqlServer", True)
-        SetVariable("intGlobalUserID", 1)
+        m_Variable.G_ConString = strCon
+        m_Variable.blnSqlServer = True
+        m_Variable.intGlobalUserID = 1
 
         Using frm As New Form()
             Dim uc As New UserControlMain("DEPARTMENT", "Department")
             frm.Controls.Add(uc)
             frm.Show()
             Application.DoEvents()
-            Dim dgv As DataGridView = CType(uc.Controls.Find("DgvMain", True)(0), DataGridView)
-            Dim txt As TextBox = CType(uc.Controls.Find("txt_Search", True)(0), TextBox)
+            Dim dgv As DataGridView = uc.DgvMain
+            Dim txt As TextBox = uc.txt_Search
             Assert.Equal(3, dgv.RowCount)
 
             ' The search runs on the column whose cell was entered last.
