@@ -19,9 +19,9 @@ Public Class UserControlMainTests
         Using con As New SqlConnection(strCon)
             con.Open()
             For Each strSql As String In {
-                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (1,'Accounts','DEPARTMENT','Acc','')",
-                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (2,'Admin','DEPARTMENT','Adm','')",
-                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (3,'Sales','DEPARTMENT','Sal','')",
+                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (1,'Accounts','DEPARTMENT','Acc','main office')",
+                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (2,'Admin','DEPARTMENT','Adm','branch')",
+                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (3,'Sales','DEPARTMENT','Sal','market')",
                     "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (4,'Clerk','DESIGNATION','Clk','')"}
                 Using cmd As New SqlCommand(strSql, con)
                     cmd.ExecuteNonQuery()
@@ -41,11 +41,14 @@ Public Class UserControlMainTests
             Dim txt As TextBox = uc.txt_Search
             Assert.Equal(3, dgv.RowCount)
 
-            ' The search runs on the column whose cell was entered last.
-            dgv.CurrentCell = dgv("name", 2)
-            txt.Text = "Ac"
-            Assert.Equal(1, dgv.RowCount)
+            ' The search runs on the column whose cell was entered last, keystroke after keystroke.
+            dgv.CurrentCell = dgv("remarks", 1)
+            txt.Text = "m"
+            Assert.Equal(2, dgv.RowCount)
+            txt.Text = "ma"
+            Assert.Equal(2, dgv.RowCount)
             Assert.Equal("Accounts", dgv("name", 0).Value)
+            Assert.Equal("Sales", dgv("name", 1).Value)
 
             txt.Text = ""
             Assert.Equal(3, dgv.RowCount)

@@ -9,7 +9,11 @@ Partial Public Class StudentUserControlMain
     ''' </summary>
     Private Sub txt_Search_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Search.TextChanged
         Try
+            ' Refiltering can move the current cell to the first column; it is put back on the
+            ' searched column of the first row, which also selects that row's record.
+            If DgvMain.CurrentCell IsNot Nothing Then vCurCelId = DgvMain.CurrentCell.ColumnIndex
             Search_Master_TextChanged(DgvMain.DataSource, DgvMain, strFieldNm, txt_Search, Dt_Record)
+            If DgvMain.RowCount > 0 Then DgvMain.CurrentCell = DgvMain(vCurCelId, 0)
             lbl_TotalRecord.Text = CStr(DgvMain.RowCount)
             lbl_TotalRecord.Refresh()
         Catch ex As Exception
