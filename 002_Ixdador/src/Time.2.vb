@@ -99,6 +99,11 @@ Partial Public Class Time
 
                 Dim frmDd As New frmDdConfig(False)
                 frmDd.ShowDialog()
+                ' Cancelled, the dialog leaves no settings to connect with.
+                If Not blnDbAppled Then
+                    Application.Exit()
+                    Exit Sub
+                End If
 
             Else
                 ' The settings file is decrypted and split on "^". It must hold at least seven
@@ -194,6 +199,10 @@ Partial Public Class Time
                         strDialogText = "Unable to register as trial..."
                         strDialogTitle = "Contact System Administrator"
                         MessageBox.Show(strDialogText, strDialogTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Else
+                        ' Read back as a later start reads it, so the serial ("Trial"), validity
+                        ' and counts of the new trial are set.
+                        ValidateActivatedLic()
                     End If
 
                 Case "REGDEL"

@@ -74,7 +74,7 @@ Module m_Variable
     Public strProdSerial As String
     Public strVersion As String
     Public strLicType As String
-    Public strLicConString As String = "Server=203.0.113.10,1433;Database=EFM_License;User Id=lic;Password=<password>;Integrated Security=false;"
+    Public strLicConString As String = "Server=" & My.Settings.LicServer & ";Database=EFM_License;User Id=lic;Password=<password>;Integrated Security=false;"
 
     'Variable used for Allowing Master Hiding ..
     Public blnDeviceDisable As Boolean
