@@ -23,8 +23,8 @@ Public Class frmDdConfig
         blnDbAppled = False
         ' The settings in use (read from start_up.ini) are shown; a first run starts with none.
         ddl_ServerType.SelectedIndex = 0
-        ddl_AuthMode.SelectedIndex = Math.Max(0, ddl_AuthMode.Items.IndexOf(G_strAuthMode))
-        ddl_AppMode.SelectedIndex = Math.Max(0, ddl_AppMode.Items.IndexOf(G_strAppMode))
+        ddl_AuthMode.SelectedIndex = Math.Max(0, ddl_AuthMode.Items.IndexOf(G_strAuthMode & ""))
+        ddl_AppMode.SelectedIndex = Math.Max(0, ddl_AppMode.Items.IndexOf(G_strAppMode & ""))
         txt_Instance.Text = IIf(String.IsNullOrEmpty(G_strInstanceNm), "NO", G_strInstanceNm)
         txt_ServerName.Text = G_strServerNm
         txt_UserName.Text = G_strDbUserNm
@@ -119,17 +119,17 @@ Public Class frmDdConfig
     End Sub
 
     ''' <summary>
-    ''' A server without the database refuses the connection with error 4060.
+    ''' Asked on master: a failed open of the database's own connection would be kept by the
+    ''' connection pool and refuse the next opens for a while.
     ''' </summary>
     Private Function DatabaseExists() As Boolean
-        Try
-            Using cnn As New SqlConnection(G_ConString)
-                cnn.Open()
+        Using cnn As New SqlConnection(ConString("master"))
+            cnn.Open()
+            Using cmd As New SqlCommand("select db_id(@name)", cnn)
+                cmd.Parameters.AddWithValue("@name", G_strDatabaseNm)
+                Return Not IsDBNull(cmd.ExecuteScalar())
             End Using
-            Return True
-        Catch ex As SqlException When ex.Number = 4060
-            Return False
-        End Try
+        End Using
     End Function
 
     ''' <summary>
