@@ -26,6 +26,27 @@ Namespace CustomGridView
             AutoGenerateColumns = False
         End Sub
 
+        ''' <summary>The columns, found by name without regard to case as the forms look them up.</summary>
+        Public Shadows ReadOnly Property Columns As ColumnCollection
+            Get
+                Return CType(MyBase.Columns, ColumnCollection)
+            End Get
+        End Property
+
+        Protected Overrides Function CreateColumnsInstance() As DataGridViewColumnCollection
+            Return New ColumnCollection(Me)
+        End Function
+
+        ''' <summary>The cell of the named column (any case) in the given row.</summary>
+        Default Public Overloads Property Item(ByVal columnName As String, ByVal rowIndex As Integer) As DataGridViewCell
+            Get
+                Return MyBase.Item(Columns(columnName).Index, rowIndex)
+            End Get
+            Set(ByVal value As DataGridViewCell)
+                MyBase.Item(Columns(columnName).Index, rowIndex) = value
+            End Set
+        End Property
+
         Public Property CellBackgroundColor As Color
             Get
                 Return DefaultCellStyle.BackColor
@@ -138,6 +159,24 @@ Namespace CustomGridView
     ''' A cell of a date-picker column: shown in the column's format, edited with a DateTimePicker
     ''' that keeps the parts of the date the format does not show.
     ''' </summary>
+    ''' <summary>The grid's columns; a name finds its column without regard to case.</summary>
+    Public Class ColumnCollection
+        Inherits DataGridViewColumnCollection
+
+        Friend Sub New(ByVal grid As DataGridView)
+            MyBase.New(grid)
+        End Sub
+
+        Default Public Overloads ReadOnly Property Item(ByVal columnName As String) As DataGridViewColumn
+            Get
+                For Each col As DataGridViewColumn In Me
+                    If String.Equals(col.Name, columnName, StringComparison.OrdinalIgnoreCase) Then Return col
+                Next
+                Return Nothing
+            End Get
+        End Property
+    End Class
+
     Friend Class DatePickerCell
         Inherits DataGridViewCell
 
