@@ -27,10 +27,10 @@ Public Class frmLogin
             ' are ignored. The password is encrypted first, so the stored value it is compared
             ' with must use the same EncryptData form.
             If objUser.CanLogIn(txtUserName.Text.Trim(), EncryptData(Me.txtPassword.Text.Trim()), intGlobalUserID, strDbtype) = True Then
-                ' The user name is copied before Me.Dispose, because the text boxes cannot be read
-                ' once the form is disposed.
+                ' The user name is copied before the dialog closes. Close, not Dispose: under Mono a
+                ' modal form disposed from its own handler leaves every other window refusing input.
                 strLoginUser_Name = txtUserName.Text.Trim()
-                Me.Dispose()
+                Me.Close()
                 Dim obj As New UserControl_Home1()
                 obj.Dock = DockStyle.Fill
                 myStartupForm.pnlMain.Controls.Clear()

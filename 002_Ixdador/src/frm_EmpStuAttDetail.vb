@@ -161,6 +161,6 @@ Public Class frm_EmpStuAttDetail
     End Sub
 
     Private Sub btn_Exit_Click(sender As Object, e As EventArgs) Handles btn_Exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class
