@@ -96,12 +96,14 @@ Public Class StartTests
             ' The login is typed once the dialog is up: first a wrong password, then admin/admin.
             Dim intLogins As Integer = 0
             Dim blnTyping As Boolean = False
+            Dim objSeen As frmLogin = Nothing
             Using objTime As New Time()
                 ModMain.myStartupForm = objTime
                 Using watch As New FormWatch(objTime)
                     watch.OnForm = Function(frm)
                                        Dim objLogin As frmLogin = TryCast(frm, frmLogin)
                                        If objLogin Is Nothing Then Return False
+                                       objSeen = objLogin
                                        If Not blnTyping Then
                                            blnTyping = True
                                            intLogins += 1
@@ -117,6 +119,8 @@ Public Class StartTests
                     objTime.Show()
                     Assert.Equal({"Login Fail"}, watch.Captions.ToArray())
                 End Using
+                ' Time leaves the closed dialog to the collector, which would find its owner gone.
+                objSeen.Dispose()
                 Assert.Equal(2, intLogins)
                 Assert.Equal(1, m_Variable.intGlobalUserID)
                 Assert.IsType(Of UserControl_Home1)(objTime.pnlMain.Controls(0))
