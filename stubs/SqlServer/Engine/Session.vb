@@ -1747,7 +1747,7 @@ Namespace Engine
             InSavepoint(Sub()
                             If existing IsNot Nothing Then Exec("DROP VIEW " & Translator.Q(existing.Name))
                             Exec("CREATE VIEW " & Translator.Q(n) & " AS " & qo.Sql)
-                            Exec("INSERT OR REPLACE INTO main.__tsql_objects VALUES (@n, 'V', @d)", New Dictionary(Of String, Object) From {{"@n", n}, {"@d", "CREATE" & s.Text.Substring(5)}})
+                            Exec("INSERT OR REPLACE INTO main.__tsql_objects VALUES (@n, 'V', @d)", New Dictionary(Of String, Object) From {{"@n", n}, {"@d", If(s.IsAlter, "CREATE" & s.Text.Substring(5), s.Text)}})
                         End Sub)
             SchemaChanged(False)
         End Sub

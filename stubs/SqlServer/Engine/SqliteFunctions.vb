@@ -220,9 +220,9 @@ Namespace Engine
         End Function
 
         Public Shared Function ObjectId(name As String) As Long
-            Dim h As Integer = 17
+            Dim h As Long = 17
             For Each c In name.ToLowerInvariant()
-                h = (h * 31 + AscW(c)) And &H3FFFFFFF
+                h = (h * 31 + AscW(c)) And &H3FFFFFFFL
             Next
             Return h + 1000
         End Function

@@ -144,7 +144,7 @@ Namespace Engine
         Public Function Decl() As String
             Select Case Name
                 Case "nvarchar", "varchar", "nchar", "char", "varbinary", "binary"
-                    Return Name & "(" & If(Length < 0, "max", CStr(Length)) & ")"
+                    Return Name & "(" & If(Length < 0, "-1", CStr(Length)) & ")"
                 Case "decimal", "numeric"
                     Return Name & "(" & Precision & "," & Scale & ")"
                 Case "" : Return "nvarchar(max)"
