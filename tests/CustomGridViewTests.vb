@@ -1,5 +1,4 @@
 Imports System.ComponentModel
-Imports System.Windows.Forms
 Imports Grid = CustomGridView.CustomGridView.CustomGridView
 
 ''' <summary>

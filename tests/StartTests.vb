@@ -1,6 +1,5 @@
 Imports System.Data.SqlClient
 Imports System.IO
-Imports System.Windows.Forms
 Imports Microsoft.Win32
 Imports Ixdador
 

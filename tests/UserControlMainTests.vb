@@ -1,5 +1,4 @@
 Imports System.Data.SqlClient
-Imports System.Windows.Forms
 Imports Ixdador
 
 ''' <summary>
