@@ -133,6 +133,7 @@ Public Class StartTests
             Assert.Equal("", LicRegConfig.ValidateActivatedLic())
         Finally
             File.Delete(strIni)
+            File.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "start_up.ini"))
             objSaved.Restore()
         End Try
     End Sub
