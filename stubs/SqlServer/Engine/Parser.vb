@@ -996,7 +996,9 @@ Namespace Engine
         Private Function ParseTablePrimary() As TableSource
             Dim ts As TableSource
             If Cur.IsOp("(") Then
-                If Peek().Is_("select") OrElse Peek().IsOp("(") Then
+                Dim k = 1
+                While Peek(k).IsOp("(") : k += 1 : End While
+                If Peek(k).Is_("select") Then
                     Advance()
                     Dim q = ParseSelect()
                     ExpectOp(")")

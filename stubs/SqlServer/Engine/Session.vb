@@ -1389,6 +1389,7 @@ Namespace Engine
             tranCount = 0
             savepoints.Clear()
             tables.Clear()
+            systemCreated.Clear()
         End Sub
 
         Private Sub SaveTran(name As String)
@@ -1567,7 +1568,16 @@ Namespace Engine
                 End If
                 f.Vars(pd.Name) = v
             Next
-            Dim rv = RunScope(f, cp.Body)
+            ' SET options made inside a procedure end with it
+            Dim savedNoCount = noCount, savedDateFormat = dateFormat
+            Dim rv As Integer
+            Try
+                rv = RunScope(f, cp.Body)
+            Finally
+                noCount = savedNoCount
+                dateFormat = savedDateFormat
+                Conv.DateFormatSetting = dateFormat
+            End Try
             For Each b In bound
                 If b.Item1.IsOutput AndAlso args(b.Item2).Item4 Then
                     Dim v = f.Vars(b.Item1.Name)

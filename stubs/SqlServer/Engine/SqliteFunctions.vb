@@ -198,7 +198,7 @@ Namespace Engine
                     Return text.PadLeft(ln)
                 Case "div"          ' int / int with SQL Server's divide-by-zero error
                     Dim x = Num(a(1)), y = Num(a(2))
-                    If Convert.ToDouble(y) = 0 Then Throw New TsqlError(8134, "Divide by zero error encountered.")
+                    If Convert.ToDouble(y) = 0 Then Throw New TsqlError(8134, "Divide by zero error encountered.", False)
                     If TypeOf x Is Long AndAlso TypeOf y Is Long Then Return CLng(x) \ CLng(y)
                     Return Convert.ToDouble(x) / Convert.ToDouble(y)
                 Case "like"         ' like(text, pattern): T-SQL patterns with [...] classes

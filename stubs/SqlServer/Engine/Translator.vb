@@ -226,8 +226,7 @@ Namespace Engine
                         Dim col = src.Columns(ci)
                         If String.Equals(col.Name, name, StringComparison.OrdinalIgnoreCase) Then
                             If src.IsRowScope Then Return New TExpr(Param(src.RowValues(ci)), col.Type)
-                            If qual IsNot Nothing Then Return New TExpr(Q(src.Alias_) & "." & Q(col.Name), col.Type)
-                            Return New TExpr(Q(col.Name), col.Type)
+                            Return New TExpr(Q(src.Alias_) & "." & Q(col.Name), col.Type)
                         End If
                     Next
                 Next
@@ -523,11 +522,11 @@ Namespace Engine
                         Case Else : cond = "1"
                     End Select
                     SystemTables.Add("sysobjects")
-                    Return New TExpr("(SELECT CASE WHEN " & cond & " THEN 1 ELSE 0 END FROM temp.sysobjects WHERE id=" & idSql & ")", TType.Int)
+                    Return New TExpr("(SELECT CASE WHEN __op." & cond & " THEN 1 ELSE 0 END FROM temp.sysobjects AS __op WHERE __op.id=" & idSql & ")", TType.Int)
                 Case "db_name"
                     If argc = 0 Then Return New TExpr(Lit(ses.Database), TType.SysName)
                     SystemTables.Add("sysdatabases")
-                    Return New TExpr("(SELECT name FROM temp.sysdatabases WHERE dbid=" & a(0).Sql & ")", TType.SysName)
+                    Return New TExpr("(SELECT __db.name FROM temp.sysdatabases AS __db WHERE __db.dbid=" & a(0).Sql & ")", TType.SysName)
                 Case "db_id"
                     If argc = 0 Then Return New TExpr(CStr(ses.Srv.DatabaseId(ses.Database)), TType.Int)
                     Dim nm = ConstArg(f.Args(0))
