@@ -80,7 +80,7 @@ Namespace Engine
         ' value of expression x converted to type t (SQL and type)
         Public Function ConvertTo(x As TExpr, t As TType, Optional style As String = Nothing) As TExpr
             If t Is Nothing OrElse t.IsUnknown Then Return x
-            If style Is Nothing AndAlso Not NeedsConv(x.Type, t) Then Return New TExpr(x.Sql, If(x.Type.IsUnknown, t, x.Type))
+            If style Is Nothing AndAlso Not NeedsConv(x.Type, t) Then Return New TExpr(x.Sql, t)
             If x.Sql = "NULL" Then Return New TExpr("NULL", t)
             Return New TExpr("tsql('conv'," & Lit(t.Decl()) & "," & x.Sql & "," & Lit(x.Type.Decl()) & "," & If(style, "NULL") & ")", t)
         End Function

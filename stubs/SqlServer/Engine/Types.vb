@@ -543,10 +543,8 @@ Namespace Engine
                 Case "real"
                     If TypeOf v Is String Then Return Single.Parse(CStr(v), NumberStyles.Float, Inv)
                     Return Convert.ToSingle(v)
-                Case "datetime", "smalldatetime", "datetime2", "date"
+                Case "datetime", "smalldatetime", "datetime2", "date", "time"
                     Return ToDate(v)
-                Case "time"
-                    Return ToDate(v).TimeOfDay
                 Case "varbinary", "binary", "image"
                     If TypeOf v Is Byte() Then Return v
                     Return ToType(v, t, TType.Unknown)
