@@ -1617,6 +1617,7 @@ Namespace Engine
             Dim bound As New List(Of Tuple(Of ParamDef, Integer))
             For i = 0 To args.Count - 1
                 Dim a = args(i)
+                If a.Item1 IsNot Nothing AndAlso Not a.Item1.StartsWith("@") Then a = Tuple.Create("@" & a.Item1, a.Item2, a.Item3, a.Item4)
                 Dim pd As ParamDef
                 If a.Item1 Is Nothing Then
                     If positional >= cp.Params.Count Then Throw New TsqlError(8144, "Procedure or function " & cp.Name.Name & " has too many arguments specified.")
