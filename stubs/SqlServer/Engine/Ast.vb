@@ -146,14 +146,7 @@ Namespace Engine
     End Class
 
     ' A query: one core or a UNION chain, with ORDER BY.
-    Friend Class CteDef
-        Public Name As String
-        Public Columns As List(Of String)
-        Public Query As SelectStmt
-    End Class
-
     Friend Class SelectStmt : Inherits Stmt
-        Public Ctes As New List(Of CteDef)      ' WITH name AS (...)
         Public Cores As New List(Of SelectCore)
         Public SetOps As New List(Of String)   ' between cores: "UNION", "UNION ALL", "EXCEPT", "INTERSECT"
         Public OrderBy As New List(Of OrderItem)
@@ -381,22 +374,6 @@ Namespace Engine
         Public Kind As String           ' CREATE DROP BACKUP BACKUPLOG RESTORE ALTER
         Public Database As String
         Public Disk As Expr
-    End Class
-
-    Friend Class TryStmt : Inherits Stmt
-        Public TryBody As New List(Of Stmt)
-        Public CatchBody As New List(Of Stmt)
-    End Class
-
-    Friend Class ThrowStmt : Inherits Stmt
-        Public Args As New List(Of Expr)        ' empty: rethrow in CATCH
-    End Class
-
-    Friend Class CursorStmt : Inherits Stmt
-        Public Kind As String                   ' DECLARE OPEN FETCH CLOSE DEALLOCATE
-        Public Name As String
-        Public Query As SelectStmt
-        Public Into As New List(Of String)
     End Class
 
     Friend Class KillStmt : Inherits Stmt

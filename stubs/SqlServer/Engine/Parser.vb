@@ -20,8 +20,7 @@ Namespace Engine
         Private Shared ReadOnly StatementStart As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
             "select", "insert", "update", "delete", "set", "begin", "commit", "rollback", "declare", "if", "while",
             "return", "exec", "execute", "print", "raiserror", "create", "drop", "alter", "truncate", "use", "save",
-            "kill", "dbcc", "backup", "restore", "break", "continue", "end", "else", "go", "with", "grant", "throw",
-            "open", "fetch", "close", "deallocate"}
+            "kill", "dbcc", "backup", "restore", "break", "continue", "end", "else", "go", "with", "grant"}
 
         Public Sub New(sql As String)
             src = sql
@@ -156,15 +155,6 @@ Namespace Engine
                         Advance() : Advance()
                         Return New TranStmt With {.Kind = "BEGIN", .Name = ParseTranName()}
                     End If
-                    If Peek().Is_("try") Then
-                        Advance() : Advance()
-                        Dim ts As New TryStmt
-                        ts.TryBody = ParseUntilEnd("try")
-                        SkipSemis()
-                        ExpectKw("begin") : ExpectKw("catch")
-                        ts.CatchBody = ParseUntilEnd("catch")
-                        Return ts
-                    End If
                     Advance()
                     Dim b As New BlockStmt
                     While True
@@ -187,35 +177,6 @@ Namespace Engine
                     Dim r As New ReturnStmt
                     If StartsExpression() Then r.Value = ParseExpr()
                     Return r
-                Case "throw"
-                    Advance()
-                    Dim th As New ThrowStmt
-                    If StartsExpression() Then
-                        Do : th.Args.Add(ParseExpr()) : Loop While AcceptOp(",")
-                    End If
-                    Return th
-                Case "open", "close", "deallocate"
-                    Advance()
-                    AcceptKw("global")
-                    Return New CursorStmt With {.Kind = t.Text.ToUpperInvariant(), .Name = ParseName()}
-                Case "fetch"
-                    Advance()
-                    If IsKw("next") OrElse IsKw("first") OrElse IsKw("prior") OrElse IsKw("last") Then Advance()
-                    AcceptKw("from")
-                    Dim cs As New CursorStmt With {.Kind = "FETCH", .Name = ParseName()}
-                    If AcceptKw("into") Then
-                        Do : cs.Into.Add(Advance().Text) : Loop While AcceptOp(",")
-                    End If
-                    Return cs
-                Case "with"
-                    Dim ctes = ParseCtes()
-                    Dim st = ParseStatement()
-                    Dim q As SelectStmt = Nothing
-                    If TypeOf st Is SelectStmt Then q = DirectCast(st, SelectStmt)
-                    If TypeOf st Is InsertStmt Then q = DirectCast(st, InsertStmt).Query
-                    If q Is Nothing Then Throw New TsqlError(102, "WITH is supported before SELECT and INSERT ... SELECT only.")
-                    q.Ctes.InsertRange(0, ctes)
-                    Return st
                 Case "break" : Advance() : Return New SimpleStmt With {.Kind = "BREAK"}
                 Case "continue" : Advance() : Return New SimpleStmt With {.Kind = "CONTINUE"}
                 Case "print" : Advance() : Return New PrintStmt With {.Value = ParseExpr()}
@@ -270,36 +231,6 @@ Namespace Engine
             Throw SyntaxError()
         End Function
 
-        Private Function ParseUntilEnd(word As String) As List(Of Stmt)
-            Dim list As New List(Of Stmt)
-            While True
-                SkipSemis()
-                If IsKw("end") AndAlso Peek().Is_(word) Then Advance() : Advance() : Exit While
-                If Cur.Kind = TokKind.EOF Then Throw SyntaxError()
-                list.Add(ParseStatement())
-            End While
-            Return list
-        End Function
-
-        Private Function ParseCtes() As List(Of CteDef)
-            ExpectKw("with")
-            Dim list As New List(Of CteDef)
-            Do
-                Dim c As New CteDef With {.Name = ParseName()}
-                If AcceptOp("(") Then
-                    c.Columns = New List(Of String)
-                    Do : c.Columns.Add(ParseName()) : Loop While AcceptOp(",")
-                    ExpectOp(")")
-                End If
-                ExpectKw("as")
-                ExpectOp("(")
-                c.Query = ParseSelect()
-                ExpectOp(")")
-                list.Add(c)
-            Loop While AcceptOp(",")
-            Return list
-        End Function
-
         Private Function ParseTranName() As String
             If Cur.Kind = TokKind.Variable Then Return Advance().Text
             If (Cur.Kind = TokKind.Ident AndAlso Not StatementStart.Contains(Cur.Text) AndAlso Not Reserved.Contains(Cur.Text)) OrElse Cur.Kind = TokKind.Quoted Then
@@ -333,23 +264,6 @@ Namespace Engine
 
         Private Function ParseDeclare() As Stmt
             Advance()
-            If Cur.Kind <> TokKind.Variable Then
-                Dim cs As New CursorStmt With {.Kind = "DECLARE", .Name = ParseName()}
-                AcceptKw("insensitive") : AcceptKw("scroll")
-                ExpectKw("cursor")
-                While Not IsKw("for") AndAlso Cur.Kind = TokKind.Ident : Advance() : End While
-                ExpectKw("for")
-                cs.Query = ParseSelect()
-                If IsKw("for") AndAlso (Peek().Is_("read") OrElse Peek().Is_("update")) Then
-                    Advance() : Advance()
-                    If toks(p - 1).Is_("read") Then
-                        ExpectKw("only")
-                    ElseIf AcceptKw("of") Then
-                        Do : ParseName() : Loop While AcceptOp(",")
-                    End If
-                End If
-                Return cs
-            End If
             Dim d As New DeclareStmt
             Do
                 If Cur.Kind <> TokKind.Variable Then Throw SyntaxError()
@@ -361,7 +275,7 @@ Namespace Engine
                     ParseTableBody(ct)
                     v.Table = ct
                 ElseIf IsKw("cursor") Then
-                    Throw SyntaxError()
+                    Throw New TsqlError(102, "Cursors are not supported by this server.")
                 Else
                     v.Type = ParseType(True)
                     If AcceptOp("=") Then v.Init = ParseExpr()

@@ -74,24 +74,6 @@ Namespace Engine
         Private ReadOnly tables As New Dictionary(Of String, TableInfo)(StringComparer.OrdinalIgnoreCase)
         Private ReadOnly systemCreated As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
         Private tvCounter As Integer
-        Private tryDepth As Integer
-        Private ReadOnly caught As New List(Of TsqlError)
-        Private fetchStatus As Integer = -1
-        Private ReadOnly cursors As New Dictionary(Of String, Cursor)(StringComparer.OrdinalIgnoreCase)
-
-        Private Class Cursor
-            Public Query As SelectStmt
-            Public Rows As List(Of Object())
-            Public Types As List(Of TType)
-            Public Pos As Integer
-        End Class
-
-        ' the error a CATCH block handles (ERROR_MESSAGE() ...)
-        Friend ReadOnly Property CaughtError As TsqlError
-            Get
-                Return If(caught.Count > 0, caught(caught.Count - 1), Nothing)
-            End Get
-        End Property
         Private nestLevel As Integer
         Private Shared ReadOnly procCache As New Dictionary(Of String, CreateProcStmt)
 
@@ -431,10 +413,6 @@ Namespace Engine
 
         Friend Function ResolveSource(name As ObjName, tr As Translator) As SourceResolution
             Dim n = name.Name
-            Dim cte As List(Of ColInfo) = Nothing
-            If name.Parts.Count = 1 AndAlso tr.Ctes.TryGetValue(n, cte) Then
-                Return New SourceResolution With {.Sql = Translator.Q(n), .Alias_ = n, .Columns = cte}
-            End If
             If n.StartsWith("@") Then
                 Dim v = FindVar(n)
                 If v Is Nothing OrElse v.TableName Is Nothing Then Throw New TsqlError(1087, "Must declare the table variable """ & n & """.")
@@ -503,7 +481,6 @@ Namespace Engine
                 Case "@@language" : Return Tuple.Create(Of Object, TType)(CObj("us_english"), TType.SysName)
                 Case "@@datefirst" : Return Tuple.Create(Of Object, TType)(7L, New TType With {.Name = "tinyint"})
                 Case "@@nestlevel" : Return Tuple.Create(Of Object, TType)(CLng(nestLevel), TType.Int)
-                Case "@@fetch_status" : Return Tuple.Create(Of Object, TType)(CLng(fetchStatus), TType.Int)
                 Case "@@max_connections" : Return Tuple.Create(Of Object, TType)(32767L, TType.Int)
                 Case "@@procid" : Return Tuple.Create(Of Object, TType)(0L, TType.Int)
             End Select
@@ -737,7 +714,7 @@ Namespace Engine
             Catch ex As TsqlError
                 If ex.LineNumber = 0 Then ex.LineNumber = s.Line
                 If ex.Procedure Is Nothing AndAlso Top.ProcName IsNot Nothing Then ex.Procedure = Top.ProcName
-                If ex.AbortsBatch OrElse (tryDepth > 0 AndAlso ex.Severity >= 11) Then Throw
+                If ex.AbortsBatch Then Throw
                 AddError(ex)
                 Return Flow.Normal
             End Try
@@ -751,35 +728,6 @@ Namespace Engine
                 Case TypeOf s Is DeleteStmt : ExecDelete(DirectCast(s, DeleteStmt)) : lastError = 0
                 Case TypeOf s Is BlockStmt
                     Return RunList(DirectCast(s, BlockStmt).Body)
-                Case TypeOf s Is TryStmt
-                    Dim st = DirectCast(s, TryStmt)
-                    Dim err As TsqlError = Nothing
-                    Dim f As Flow
-                    tryDepth += 1
-                    Try
-                        f = RunList(st.TryBody)
-                    Catch ex As TsqlError
-                        err = ex
-                    Finally
-                        tryDepth -= 1
-                    End Try
-                    If err Is Nothing Then Return f
-                    lastError = err.Number
-                    caught.Add(err)
-                    Try
-                        Return RunList(st.CatchBody)
-                    Finally
-                        caught.RemoveAt(caught.Count - 1)
-                    End Try
-                Case TypeOf s Is ThrowStmt
-                    Dim st = DirectCast(s, ThrowStmt)
-                    If st.Args.Count = 0 Then
-                        If CaughtError Is Nothing Then Throw New TsqlError(10704, "To rethrow an error, a THROW statement must be used inside a CATCH block.")
-                        Throw CaughtError
-                    End If
-                    Dim vals = st.Args.Select(Function(a) Eval(a)).ToList()
-                    Throw New TsqlError(CInt(Conv.ToType(vals(0).Item1, TType.Int, vals(0).Item2)), CStr(Conv.ToType(vals(1).Item1, TType.Str(-1), vals(1).Item2))) With {.State = CByte(Conv.ToType(vals(2).Item1, TType.Int, vals(2).Item2))}
-                Case TypeOf s Is CursorStmt : ExecCursor(DirectCast(s, CursorStmt)) : lastError = 0
                 Case TypeOf s Is IfStmt
                     Dim st = DirectCast(s, IfStmt)
                     Dim c = Condition(st.Cond)
@@ -1337,43 +1285,6 @@ Namespace Engine
             AddRowCount(n)
         End Sub
 
-        ' ---------- cursors: the query's rows are read at OPEN ----------
-        Private Sub ExecCursor(s As CursorStmt)
-            Dim c As Cursor = Nothing
-            If s.Kind = "DECLARE" Then
-                cursors(s.Name) = New Cursor With {.Query = s.Query}
-                Return
-            End If
-            If Not cursors.TryGetValue(s.Name, c) Then Throw New TsqlError(16916, "A cursor with the name '" & s.Name & "' does not exist.")
-            Select Case s.Kind
-                Case "OPEN"
-                    If c.Rows IsNot Nothing Then Throw New TsqlError(16905, "The cursor is already open.", False)
-                    Dim tr As New Translator(Me)
-                    Dim qo = tr.Query(c.Query, Nothing, True)
-                    If tr.SystemTables.Count > 0 Then RefreshSystemTables(tr.SystemTables)
-                    c.Rows = Query(qo.Sql, tr.Params)
-                    c.Types = qo.Columns.Select(Function(x) x.Type).ToList()
-                    c.Pos = 0
-                    lastRowCount = c.Rows.Count
-                Case "FETCH"
-                    If c.Rows Is Nothing Then Throw New TsqlError(16917, "Cursor is not open.")
-                    If c.Pos >= c.Rows.Count Then
-                        fetchStatus = -1
-                    Else
-                        Dim row = c.Rows(c.Pos)
-                        c.Pos += 1
-                        For i = 0 To Math.Min(s.Into.Count, row.Length) - 1
-                            Assign(s.Into(i), row(i), c.Types(i))
-                        Next
-                        fetchStatus = 0
-                    End If
-                Case "CLOSE"
-                    c.Rows = Nothing
-                Case "DEALLOCATE"
-                    cursors.Remove(s.Name)
-            End Select
-        End Sub
-
         ' ---------- SET, RAISERROR ----------
         Private Sub ExecSetOption(s As SetOptionStmt)
             Select Case s.Options(0)
@@ -1410,7 +1321,6 @@ Namespace Engine
             Else
                 msg = FormatMessage(CStr(Conv.ToType(vals(0).Item1, TType.Str(-1), vals(0).Item2)), vals.Skip(3).ToList())
             End If
-            If tryDepth > 0 AndAlso sev >= 11 Then Throw New TsqlError(number, msg, False) With {.Severity = CByte(Math.Min(25, sev)), .State = CByte(Math.Max(0, Math.Min(255, state))), .LineNumber = s.Line}
             Dim item As New ErrorItem With {.Number = number, .Severity = CByte(Math.Max(0, Math.Min(25, sev))), .State = CByte(Math.Max(0, Math.Min(255, state))), .Message = msg, .Procedure = If(Top.ProcName, ""), .LineNumber = s.Line}
             results.Add(item)
             lastError = If(sev >= 11, number, 0)

@@ -47,7 +47,6 @@ Namespace Engine
         Private ReadOnly ses As Session
         Public Params As New Dictionary(Of String, Object)
         Public SystemTables As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
-        Public Ctes As New Dictionary(Of String, List(Of ColInfo))(StringComparer.OrdinalIgnoreCase)
         Private Shared ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
 
         Public Sub New(s As Session)
@@ -552,16 +551,6 @@ Namespace Engine
                     Return New TExpr("''", TType.SysName)
                 Case "scope_identity", "ident_current"
                     Return New TExpr(Param(ses.LastIdentity), TType.Dec(38, 0))
-                Case "error_message", "error_procedure"
-                    Dim er = ses.CaughtError
-                    Return New TExpr(If(er Is Nothing, "NULL", Lit(If(n = "error_message", er.Message, If(er.Procedure, "")))), TType.Str(4000))
-                Case "error_number", "error_severity", "error_state", "error_line"
-                    Dim er = ses.CaughtError
-                    If er Is Nothing Then Return New TExpr("NULL", TType.Int)
-                    Dim v = If(n = "error_number", er.Number, If(n = "error_severity", CInt(er.Severity), If(n = "error_state", CInt(er.State), er.LineNumber)))
-                    Return New TExpr(CStr(v), TType.Int)
-                Case "xact_state"
-                    Return New TExpr(If(ses.TransactionDepth > 0, "1", "0"), New TType With {.Name = "smallint"})
                 Case "__quant"
                     Throw New TsqlError(102, "ALL/ANY/SOME comparisons are not supported by this server.")
             End Select
@@ -638,23 +627,6 @@ Namespace Engine
         ' ---------------- queries ----------------
         ' top = the outermost SELECT whose rows go to the client (values read raw: see Session.RunQuery)
         Public Function Query(s As SelectStmt, parent As Scope, Optional top As Boolean = False) As QueryOut
-            Dim withSql As String = ""
-            If s.Ctes.Count > 0 Then
-                Dim parts As New List(Of String)
-                For Each c In s.Ctes
-                    Dim qo = Query(c.Query, Nothing)
-                    Dim cols = qo.Columns.Select(Function(x, i) New ColInfo With {.Name = If(c.Columns IsNot Nothing AndAlso i < c.Columns.Count, c.Columns(i), x.Name), .Type = x.Type}).ToList()
-                    Ctes(c.Name) = cols
-                    parts.Add(Q(c.Name) & "(" & String.Join(",", cols.Select(Function(x) Q(x.Name))) & ") AS (" & qo.Sql & ")")
-                Next
-                withSql = "WITH " & String.Join(", ", parts) & " "
-            End If
-            Dim res = QueryBody(s, parent, top)
-            res.Sql = withSql & res.Sql
-            Return res
-        End Function
-
-        Private Function QueryBody(s As SelectStmt, parent As Scope, top As Boolean) As QueryOut
             Dim outs As New List(Of QueryOut)
             Dim limits As New List(Of String)
             For Each c In s.Cores
