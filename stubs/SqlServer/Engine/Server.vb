@@ -19,6 +19,7 @@ Namespace Engine
         Public Precision As Byte
         Public Scale As Byte
         Public Nullable As Boolean = True
+        Public IsIdentity As Boolean
     End Class
 
     Public MustInherit Class ResultItem

@@ -588,12 +588,13 @@ Namespace Engine
             Guarded(Sub() SaveTran(savepoint))
         End Sub
 
+        ' SqlClient sends identity columns (flagged in the table's metadata) with KeepIdentity only: their values are kept
         Public Function BulkInsert(table As String, columns As IList(Of String), rows As IList(Of Object())) As Integer
             Dim n = 0
             Guarded(Sub()
                         Dim ti = TargetTable(Translator.ObjNameOf(table))
                         Dim names = columns.Select(Function(c) c.Trim().TrimStart("["c).TrimEnd("]"c)).ToList()
-                        n = InsertRows(ti, names, rows, String.Equals(identityInsert, ti.Name, StringComparison.OrdinalIgnoreCase))
+                        n = InsertRows(ti, names, rows, True)
                     End Sub)
             Return n
         End Function
@@ -918,6 +919,7 @@ Namespace Engine
                     rows(r)(i) = vals(r)
                 Next
                 rs.Columns.Add(ToColumnInfo(cols(i).Name, t, rows, i, cols(i).NotNull))
+                rs.Columns(i).IsIdentity = cols(i).IsIdentity
             Next
             rs.Rows = rows
             Return rs

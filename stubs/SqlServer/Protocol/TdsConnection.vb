@@ -265,7 +265,7 @@ Namespace Protocol
                     w.Write(CUShort(types.Count))
                     For i = 0 To types.Count - 1
                         w.Write(0)
-                        w.Write(CUShort(If(rs.Columns(i).Nullable, 9, 8)))
+                        w.Write(CUShort(If(rs.Columns(i).Nullable, 9, 8) Or If(rs.Columns(i).IsIdentity, &H10, 0)))
                         types(i).WriteInfo(w)
                         w.BVarChar(rs.Columns(i).Name)
                     Next
