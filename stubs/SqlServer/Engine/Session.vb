@@ -481,7 +481,6 @@ Namespace Engine
                 Case "@@language" : Return Tuple.Create(Of Object, TType)(CObj("us_english"), TType.SysName)
                 Case "@@datefirst" : Return Tuple.Create(Of Object, TType)(7L, New TType With {.Name = "tinyint"})
                 Case "@@nestlevel" : Return Tuple.Create(Of Object, TType)(CLng(nestLevel), TType.Int)
-                Case "@@fetch_status" : Return Tuple.Create(Of Object, TType)(-1L, TType.Int)
                 Case "@@max_connections" : Return Tuple.Create(Of Object, TType)(32767L, TType.Int)
                 Case "@@procid" : Return Tuple.Create(Of Object, TType)(0L, TType.Int)
             End Select
@@ -589,12 +588,13 @@ Namespace Engine
             Guarded(Sub() SaveTran(savepoint))
         End Sub
 
+        ' SqlClient sends identity columns (flagged in the table's metadata) with KeepIdentity only: their values are kept
         Public Function BulkInsert(table As String, columns As IList(Of String), rows As IList(Of Object())) As Integer
             Dim n = 0
             Guarded(Sub()
                         Dim ti = TargetTable(Translator.ObjNameOf(table))
                         Dim names = columns.Select(Function(c) c.Trim().TrimStart("["c).TrimEnd("]"c)).ToList()
-                        n = InsertRows(ti, names, rows, String.Equals(identityInsert, ti.Name, StringComparison.OrdinalIgnoreCase))
+                        n = InsertRows(ti, names, rows, True)
                     End Sub)
             Return n
         End Function
@@ -919,6 +919,7 @@ Namespace Engine
                     rows(r)(i) = vals(r)
                 Next
                 rs.Columns.Add(ToColumnInfo(cols(i).Name, t, rows, i, cols(i).NotNull))
+                rs.Columns(i).IsIdentity = cols(i).IsIdentity
             Next
             rs.Rows = rows
             Return rs
@@ -1389,6 +1390,7 @@ Namespace Engine
             tranCount = 0
             savepoints.Clear()
             tables.Clear()
+            systemCreated.Clear()
         End Sub
 
         Private Sub SaveTran(name As String)
@@ -1527,6 +1529,7 @@ Namespace Engine
             Dim bound As New List(Of Tuple(Of ParamDef, Integer))
             For i = 0 To args.Count - 1
                 Dim a = args(i)
+                If a.Item1 IsNot Nothing AndAlso Not a.Item1.StartsWith("@") Then a = Tuple.Create("@" & a.Item1, a.Item2, a.Item3, a.Item4)
                 Dim pd As ParamDef
                 If a.Item1 Is Nothing Then
                     If positional >= cp.Params.Count Then Throw New TsqlError(8144, "Procedure or function " & cp.Name.Name & " has too many arguments specified.")
@@ -1567,7 +1570,16 @@ Namespace Engine
                 End If
                 f.Vars(pd.Name) = v
             Next
-            Dim rv = RunScope(f, cp.Body)
+            ' SET options made inside a procedure end with it
+            Dim savedNoCount = noCount, savedDateFormat = dateFormat
+            Dim rv As Integer
+            Try
+                rv = RunScope(f, cp.Body)
+            Finally
+                noCount = savedNoCount
+                dateFormat = savedDateFormat
+                Conv.DateFormatSetting = dateFormat
+            End Try
             For Each b In bound
                 If b.Item1.IsOutput AndAlso args(b.Item2).Item4 Then
                     Dim v = f.Vars(b.Item1.Name)

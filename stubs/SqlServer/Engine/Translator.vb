@@ -80,7 +80,7 @@ Namespace Engine
         ' value of expression x converted to type t (SQL and type)
         Public Function ConvertTo(x As TExpr, t As TType, Optional style As String = Nothing) As TExpr
             If t Is Nothing OrElse t.IsUnknown Then Return x
-            If style Is Nothing AndAlso Not NeedsConv(x.Type, t) Then Return New TExpr(x.Sql, If(x.Type.IsUnknown, t, x.Type))
+            If style Is Nothing AndAlso Not NeedsConv(x.Type, t) Then Return New TExpr(x.Sql, t)
             If x.Sql = "NULL" Then Return New TExpr("NULL", t)
             Return New TExpr("tsql('conv'," & Lit(t.Decl()) & "," & x.Sql & "," & Lit(x.Type.Decl()) & "," & If(style, "NULL") & ")", t)
         End Function
@@ -226,8 +226,7 @@ Namespace Engine
                         Dim col = src.Columns(ci)
                         If String.Equals(col.Name, name, StringComparison.OrdinalIgnoreCase) Then
                             If src.IsRowScope Then Return New TExpr(Param(src.RowValues(ci)), col.Type)
-                            If qual IsNot Nothing Then Return New TExpr(Q(src.Alias_) & "." & Q(col.Name), col.Type)
-                            Return New TExpr(Q(col.Name), col.Type)
+                            Return New TExpr(Q(src.Alias_) & "." & Q(col.Name), col.Type)
                         End If
                     Next
                 Next
@@ -523,11 +522,11 @@ Namespace Engine
                         Case Else : cond = "1"
                     End Select
                     SystemTables.Add("sysobjects")
-                    Return New TExpr("(SELECT CASE WHEN " & cond & " THEN 1 ELSE 0 END FROM temp.sysobjects WHERE id=" & idSql & ")", TType.Int)
+                    Return New TExpr("(SELECT CASE WHEN __op." & cond & " THEN 1 ELSE 0 END FROM temp.sysobjects AS __op WHERE __op.id=" & idSql & ")", TType.Int)
                 Case "db_name"
                     If argc = 0 Then Return New TExpr(Lit(ses.Database), TType.SysName)
                     SystemTables.Add("sysdatabases")
-                    Return New TExpr("(SELECT name FROM temp.sysdatabases WHERE dbid=" & a(0).Sql & ")", TType.SysName)
+                    Return New TExpr("(SELECT __db.name FROM temp.sysdatabases AS __db WHERE __db.dbid=" & a(0).Sql & ")", TType.SysName)
                 Case "db_id"
                     If argc = 0 Then Return New TExpr(CStr(ses.Srv.DatabaseId(ses.Database)), TType.Int)
                     Dim nm = ConstArg(f.Args(0))
@@ -552,8 +551,6 @@ Namespace Engine
                     Return New TExpr("''", TType.SysName)
                 Case "scope_identity", "ident_current"
                     Return New TExpr(Param(ses.LastIdentity), TType.Dec(38, 0))
-                Case "error_message", "error_number"
-                    Return New TExpr("NULL", TType.NVarChar)
                 Case "__quant"
                     Throw New TsqlError(102, "ALL/ANY/SOME comparisons are not supported by this server.")
             End Select
