@@ -42,7 +42,7 @@ Public Class frmEmpMonthly_Working
     End Sub
 
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>
