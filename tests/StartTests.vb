@@ -1,6 +1,5 @@
 Imports System.Data.SqlClient
 Imports System.IO
-Imports System.Windows.Forms
 Imports Microsoft.Win32
 Imports Ixdador
 
@@ -96,12 +95,14 @@ Public Class StartTests
             ' The login is typed once the dialog is up: first a wrong password, then admin/admin.
             Dim intLogins As Integer = 0
             Dim blnTyping As Boolean = False
+            Dim objSeen As frmLogin = Nothing
             Using objTime As New Time()
                 ModMain.myStartupForm = objTime
                 Using watch As New FormWatch(objTime)
                     watch.OnForm = Function(frm)
                                        Dim objLogin As frmLogin = TryCast(frm, frmLogin)
                                        If objLogin Is Nothing Then Return False
+                                       objSeen = objLogin
                                        If Not blnTyping Then
                                            blnTyping = True
                                            intLogins += 1
@@ -117,6 +118,8 @@ Public Class StartTests
                     objTime.Show()
                     Assert.Equal({"Login Fail"}, watch.Captions.ToArray())
                 End Using
+                ' Time leaves the closed dialog to the collector, which would find its owner gone.
+                objSeen.Dispose()
                 Assert.Equal(2, intLogins)
                 Assert.Equal(1, m_Variable.intGlobalUserID)
                 Assert.IsType(Of UserControl_Home1)(objTime.pnlMain.Controls(0))
@@ -130,6 +133,7 @@ Public Class StartTests
             Assert.Equal("", LicRegConfig.ValidateActivatedLic())
         Finally
             File.Delete(strIni)
+            File.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "start_up.ini"))
             objSaved.Restore()
         End Try
     End Sub

@@ -1,6 +1,5 @@
 Imports System.Data.SqlClient
 Imports System.IO
-Imports System.Windows.Forms
 Imports Ixdador
 
 ''' <summary>Terminals kept as folders under a fresh DEVICE_ROOT, on a database made from the program's scripts.</summary>

@@ -155,7 +155,6 @@ Namespace Engine
                         Advance() : Advance()
                         Return New TranStmt With {.Kind = "BEGIN", .Name = ParseTranName()}
                     End If
-                    If Peek().Is_("try") OrElse Peek().Is_("catch") Then Throw SyntaxError()
                     Advance()
                     Dim b As New BlockStmt
                     While True
@@ -996,7 +995,9 @@ Namespace Engine
         Private Function ParseTablePrimary() As TableSource
             Dim ts As TableSource
             If Cur.IsOp("(") Then
-                If Peek().Is_("select") OrElse Peek().IsOp("(") Then
+                Dim k = 1
+                While Peek(k).IsOp("(") : k += 1 : End While
+                If Peek(k).Is_("select") Then
                     Advance()
                     Dim q = ParseSelect()
                     ExpectOp(")")

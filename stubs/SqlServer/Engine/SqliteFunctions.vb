@@ -198,7 +198,7 @@ Namespace Engine
                     Return text.PadLeft(ln)
                 Case "div"          ' int / int with SQL Server's divide-by-zero error
                     Dim x = Num(a(1)), y = Num(a(2))
-                    If Convert.ToDouble(y) = 0 Then Throw New TsqlError(8134, "Divide by zero error encountered.")
+                    If Convert.ToDouble(y) = 0 Then Throw New TsqlError(8134, "Divide by zero error encountered.", False)
                     If TypeOf x Is Long AndAlso TypeOf y Is Long Then Return CLng(x) \ CLng(y)
                     Return Convert.ToDouble(x) / Convert.ToDouble(y)
                 Case "like"         ' like(text, pattern): T-SQL patterns with [...] classes
@@ -220,9 +220,9 @@ Namespace Engine
         End Function
 
         Public Shared Function ObjectId(name As String) As Long
-            Dim h As Integer = 17
+            Dim h As Long = 17
             For Each c In name.ToLowerInvariant()
-                h = (h * 31 + AscW(c)) And &H3FFFFFFF
+                h = (h * 31 + AscW(c)) And &H3FFFFFFFL
             Next
             Return h + 1000
         End Function
