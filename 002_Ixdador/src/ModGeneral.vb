@@ -297,7 +297,8 @@ Module ModGeneral
         Dim strTableName As String = Create_RandomTableName()
         Using objCon As New SqlConnection(G_ConString)
             objCon.Open()
-            Using objCmd As New SqlCommand("if exists (select * from sysobjects where name='" & strTableName & "') begin drop table " & strTableName & " end create table " & strTableName & " (emp_id int)", objCon)
+            Using objCmd As New SqlCommand("if exists (select * from sysobjects where name=@name) begin drop table " & strTableName & " end create table " & strTableName & " (emp_id int)", objCon)
+                objCmd.Parameters.AddWithValue("@name", strTableName)
                 objCmd.ExecuteNonQuery()
             End Using
             Using objBulk As New SqlBulkCopy(objCon)
