@@ -315,3 +315,10 @@ CREATE TABLE subject_master (id int NOT NULL PRIMARY KEY, sub_name nvarchar(50),
 GO
 CREATE TABLE assign_batch_subject (sno int NOT NULL, sub_id int, batch_id int, batch_date datetime, cdate datetime, cuser int, mdate datetime, muser int)
 GO
+-- The SMS and e-mail log that the home screen counts and lists and the log screen (UserControl_EmailSms) shows,
+-- with its grid's columns. userId is the employee_id or
+-- student_id of user_type EMPLOYEE or STUDENT; a row is an SMS when SMS is set, an e-mail when Email is set.
+CREATE TABLE tbl_SMSEmail_Log (sno int IDENTITY(1,1) NOT NULL PRIMARY KEY, userId int NOT NULL, user_type nvarchar(20),
+    TranactionTime datetime, logtype nvarchar(50), mobileNo nvarchar(100), SMS nvarchar(max), SMSResponse nvarchar(max),
+    emailId nvarchar(150), Email nvarchar(max), EmailResponse nvarchar(max), DeviceCode nvarchar(50), SMSStatus nvarchar(50))
+GO

@@ -4,14 +4,6 @@
 -- from approved emp_leave_entry rows that cover today; only people who have not left (left_date 01/01/1900) and
 -- are not deleted count.
 
--- The SMS and e-mail log that the home screen counts and lists and the log screen (UserControl_EmailSms) shows,
--- with its grid's columns; the sending service outside the program writes it. userId is the employee_id or
--- student_id of user_type EMPLOYEE or STUDENT; a row is an SMS when SMS is set, an e-mail when Email is set.
-CREATE TABLE tbl_SMSEmail_Log (sno int IDENTITY(1,1) NOT NULL PRIMARY KEY, userId int NOT NULL, user_type nvarchar(20),
-    TranactionTime datetime, logtype nvarchar(50), mobileNo nvarchar(100), SMS nvarchar(max), SMSResponse nvarchar(max),
-    emailId nvarchar(150), Email nvarchar(max), EmailResponse nvarchar(max), DeviceCode nvarchar(50), SMSStatus nvarchar(50))
-GO
-
 -- Drops the selected-employee tables ModGeneral.CraeteStaticBulk_EmpTable makes (Emp_Selected_Random<n>).
 CREATE PROCEDURE sp_Drop_Emp_Selected_Random
 AS
