@@ -101,7 +101,7 @@ CREATE TABLE Device_info (Dev_Id int NOT NULL PRIMARY KEY, Dev_Code nvarchar(50)
     Dev_Location int, Dev_Direction nvarchar(100), Dev_ConType nvarchar(30), Dev_Type nvarchar(30), Dev_Ip nvarchar(30), Dev_PortNum int,
     Dev_BaudRate int, Dev_Pwd int, Dev_ComPort int, Dev_LastLogDown datetime, Dev_WorkingStat nvarchar(30) NOT NULL, Comp_id int,
     Product nvarchar(50) NOT NULL, server_ip nvarchar(30), UniqueId nvarchar(50), dev_sno nvarchar(50), dev_for nvarchar(50),
-    device_installed nvarchar(30), tag_type nvarchar(30))
+    device_installed nvarchar(30), tag_type nvarchar(30) DEFAULT 'BIOMETRIC')
 GO
 CREATE TABLE Device_Log (sno int NOT NULL PRIMARY KEY, Dev_Id int NOT NULL, Att_BeginDownRecDate datetime, Dev_LogDate datetime, Dev_LogDirection nvarchar(30),
     User_Operation nvarchar(50), Apl_userid int NOT NULL, Dev_serial nvarchar(100) NOT NULL, comp_id int)
@@ -134,6 +134,9 @@ CREATE TABLE Tran_DeviceAttRec (Punch_month datetime NOT NULL, Emp_id int NOT NU
     Att_PunchRecDate datetime NOT NULL, Dev_Id nvarchar(50) NOT NULL, Dev_Location nvarchar(50), Dev_Direction nvarchar(30), Punch_RawDate datetime,
     Dev_Verify nvarchar(30), Punch_Tag nvarchar(30), Aprved_Tag nvarchar(1), Apl_userid int, comp_id int NOT NULL, punch_img varbinary(max),
     remarks nvarchar(100), tran_id int, shift_id int, dev_sno nvarchar(50), att_status nvarchar(50), antipass nvarchar(50), tag_type nvarchar(30), in_time datetime)
+GO
+CREATE TABLE tmpTxtImport (line_no int, mchn nvarchar(50), card_no nvarchar(50), verify_mode nvarchar(10), punch_text nvarchar(50),
+    punch_line nvarchar(400), punch_time datetime)
 GO
 CREATE TABLE Tran_DeviceAttRec_Denied (Punch_month datetime NOT NULL, Emp_id int NOT NULL, Card_Number nvarchar(50), Att_PunchDownDate datetime,
     Att_PunchRecDate datetime NOT NULL, Dev_Id nvarchar(50) NOT NULL, Dev_Location int NOT NULL, Dev_Direction nvarchar(30), Punch_RawDate datetime,
