@@ -23,7 +23,6 @@ Partial Public Class StudentUserControlMain
     Private Dt_HolidayYear As New DataTable
     Private dt_AllowedMaster As New DataTable
 
-    Public axCZKEM1 As zkemkeeper.CZKEM = New zkemkeeper.CZKEMClass
 #End Region
 
     ''' <summary>

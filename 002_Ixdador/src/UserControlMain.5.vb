@@ -24,10 +24,6 @@ Partial Public Class UserControlMain
     ''for access rule in masters--
     Dim dt_AllowedMaster As New DataTable
     ''to create scheculer report
-    ''' <summary>
-    ''' Each instance of this control creates its own SDK object with the field.
-    ''' </summary>
-    Public axCZKEM1 As New zkemkeeper.CZKEM   ' Create Standalone SDK class dynamicly.
 
     Private Sub Filter_MasterGrid()
         Try

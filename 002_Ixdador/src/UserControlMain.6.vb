@@ -62,6 +62,7 @@ Partial Public Class UserControlMain
                 Dim ObjAddDevice As New frmDevice("NEW", intMaster_Id, Dt_Filter_Record, strDbtype)
                 ObjAddDevice.ShowInTaskbar = False
                 ObjAddDevice.ShowDialog()
+                ObjAddDevice.Dispose()
 
             ElseIf strFrmTag.ToUpper = "DEPARTMENT" Or strFrmTag.ToUpper = "DESIGNATION" Or strFrmTag.ToUpper = "GRADE" Or strFrmTag.ToUpper = "QUALIFICATION" _
                    Or strFrmTag.ToUpper = "BLOODGROUP" Or strFrmTag.ToUpper = "RELIGION" Or strFrmTag.ToUpper = "NATIONALITY" Or strFrmTag.ToUpper = "SOCIALSTATUS" _
@@ -396,6 +397,7 @@ Partial Public Class UserControlMain
                 Dim Objfrm_Controller As New frmController("NEW", intMaster_Id, Dt_Filter_Record, strDbtype)
                 Objfrm_Controller.ShowInTaskbar = False
                 Objfrm_Controller.ShowDialog()
+                Objfrm_Controller.Dispose()
 
             ElseIf strFrmTag.ToUpper = "SUBJECTMST" Then
 

@@ -155,9 +155,8 @@ Partial Public Class UserControlMain
                             End If
                         ElseIf (strBrand = "Face" And strCommunication = "NETWORK") Then
                             If strProduct = "S-FB5K" Then
-                                ' axCZKEM1 is a public field that is not created here. It must be
-                                ' assigned before a run that reaches this branch.
-                                If axCZKEM1.Connect_Net(strIpAddress, intPortNum) Then
+                                ' Connect_Zkeeper links ModDev's axCZKEM1, which is disconnected below.
+                                If Connect_Zkeeper(strCommunication, strIpAddress, intPortNum) Then
                                     DgvMain.Rows(i).DefaultCellStyle.BackColor = Color.Green
                                     DgvMain.Rows(i).DefaultCellStyle.ForeColor = Color.Black
                                     DgvMain.Refresh()

@@ -60,6 +60,7 @@ Partial Public Class UserControlMain
                 Dim DeviceMst As New frmDevice("MODIFY", intMaster_Id, Dt_Filter_Record, strDbtype)
                 DeviceMst.ShowInTaskbar = False
                 DeviceMst.ShowDialog()
+                DeviceMst.Dispose()
             ElseIf strFrmTag.ToUpper = "DEPARTMENT" Or strFrmTag.ToUpper = "DESIGNATION" Or strFrmTag.ToUpper = "GRADE" _
             Or strFrmTag.ToUpper = "QUALIFICATION" Or strFrmTag.ToUpper = "BLOODGROUP" Or strFrmTag.ToUpper = "RELIGION" _
             Or strFrmTag.ToUpper = "NATIONALITY" Or strFrmTag.ToUpper = "SOCIALSTATUS" Or strFrmTag.ToUpper = "LEAVETYPE" Or _
@@ -333,6 +334,7 @@ Partial Public Class UserControlMain
                 Dim ControllerMst As New frmController("MODIFY", intMaster_Id, Dt_Filter_Record, strDbtype)
                 ControllerMst.ShowInTaskbar = False
                 ControllerMst.ShowDialog()
+                ControllerMst.Dispose()
             ElseIf strFrmTag.ToUpper = "SUBJECTMST" Then
                 Dim SbjMst As New frm_SubjectMaster("MODIFY", strFrmTag, intMaster_Id, Dt_Filter_Record, "", strDbtype)
                 SbjMst.ShowInTaskbar = False

@@ -24,6 +24,7 @@ Partial Public Class UserControlMain
                 Dim form_id As New frmDevice("VIEW", intMaster_Id, Dt_Filter_Record, strDbtype)
                 form_id.ShowInTaskbar = False
                 form_id.ShowDialog()
+                form_id.Dispose()
             ElseIf strFrmTag.ToUpper = "DEPARTMENT" Or strFrmTag.ToUpper = "DESIGNATION" Or strFrmTag.ToUpper = "GRADE" Or strFrmTag.ToUpper = "QUALIFICATION" Or strFrmTag.ToUpper = "BLOODGROUP" Or strFrmTag.ToUpper = "RELIGION" Or strFrmTag.ToUpper = "NATIONALITY" Or strFrmTag.ToUpper = "SOCIALSTATUS" Or strFrmTag.ToUpper = "LEAVETYPE" Or strFrmTag.ToUpper = "LEAVE_APPROVAL" Or strFrmTag.ToUpper = "ROLE" Or strFrmTag.ToUpper = "REPORTGROUPMASTER" Or strFrmTag.ToUpper = "OCCUPATION" Then
                 If strFrmTag.ToUpper = "DEPARTMENT" Then
                     strFormName = "Department Master "
@@ -249,6 +250,7 @@ Partial Public Class UserControlMain
                 Dim Form_AddEdit As New frmController("VIEW", intMaster_Id, Dt_Filter_Record, strDbtype) 'Call Edit/View Information Form 
                 Form_AddEdit.ShowInTaskbar = False
                 Form_AddEdit.ShowDialog()
+                Form_AddEdit.Dispose()
             ElseIf strFrmTag.ToUpper = "SUBJECTMST" Then
                 Dim form_id As New frm_SubjectMaster("VIEW", strFrmTag, intMaster_Id, Dt_Filter_Record, "", strDbtype) 'Call Edit/View Information Form 
                 form_id.ShowInTaskbar = False

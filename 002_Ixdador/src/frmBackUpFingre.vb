@@ -948,7 +948,7 @@ Public Class frmBackUpFingre
                     If succes = False Then
                         lblStatus.Text = "Device ID :" & strDevCode & ", Location : " & strDevLocation & " ,with IP Address :" & strIpAddress & " is not connected"
                         lblStatus.Refresh()
-                        dgvDev.Rows(intLoop).DefaultCellStyle.BackColor = Color.Red
+                        DeviceRow(strDevCode).DefaultCellStyle.BackColor = Color.Red
                         dgvDev.Refresh()
 
 
@@ -1066,7 +1066,7 @@ Public Class frmBackUpFingre
                         If succes = False Then
                             lblStatus.Text = "Device ID :" & strDevCode & ", Location : " & strLocalLocation & " ,with IP Address :" & strIpAddress & " is not connected"
                             lblStatus.Refresh()
-                            dgvDev.Rows(intLoop).DefaultCellStyle.BackColor = Color.Red
+                            DeviceRow(strDevCode).DefaultCellStyle.BackColor = Color.Red
                             dgvDev.Refresh()
 
 
@@ -1096,7 +1096,7 @@ Public Class frmBackUpFingre
                         If succes = False Then
                             lblStatus.Text = "Device ID :" & strDevCode & ", Location : " & strLocalLocation & " ,with IP Address :" & strIpAddress & " is not connected"
                             lblStatus.Refresh()
-                            dgvDev.Rows(intLoop).DefaultCellStyle.BackColor = Color.Red
+                            DeviceRow(strDevCode).DefaultCellStyle.BackColor = Color.Red
                             dgvDev.Refresh()
 
 
@@ -1293,7 +1293,7 @@ Public Class frmBackUpFingre
                         If succes = False Then
                             lblStatus.Text = "Device ID :" & strDevCode & ", Location : " & strDevLocation & " ,with IP Address :" & strIpAddress & " is not connected"
                             lblStatus.Refresh()
-                            dgvDev.Rows(intLoop).DefaultCellStyle.BackColor = Color.Red
+                            DeviceRow(strDevCode).DefaultCellStyle.BackColor = Color.Red
                             dgvDev.Refresh()
 
 
@@ -1323,7 +1323,7 @@ Public Class frmBackUpFingre
                         If succes = False Then
                             lblStatus.Text = "Device ID :" & strDevCode & ", Location : " & strDevLocation & " ,with IP Address :" & strIpAddress & " is not connected"
                             lblStatus.Refresh()
-                            dgvDev.Rows(intLoop).DefaultCellStyle.BackColor = Color.Red
+                            DeviceRow(strDevCode).DefaultCellStyle.BackColor = Color.Red
                             dgvDev.Refresh()
 
 
@@ -1458,6 +1458,17 @@ Public Class frmBackUpFingre
 
 
     End Sub
+
+    ''' <summary>
+    ''' The grid row of the device with this code: the utility loops walk the ticked devices only,
+    ''' so their index is not the grid's.
+    ''' </summary>
+    Private Function DeviceRow(ByVal strCode As String) As DataGridViewRow
+        For Each dgvRow As DataGridViewRow In dgvDev.Rows
+            If dgvRow.Cells("Dev_Code").Value.ToString = strCode Then Return dgvRow
+        Next
+        Return Nothing
+    End Function
 
     ''' <summary>
     ''' btnDeleteAdminPassword is not toggled here because it is hidden in the designer.

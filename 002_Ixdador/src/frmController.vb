@@ -134,8 +134,7 @@ Public Class frmController
             If MessageBox.Show(ConfirmationMessage(m_Variable.MessageBoxMessage.Save), GetCaption(m_Variable.Caption.Save), MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
                 If AddDevice() = True Then
                     MessageBox.Show(ResultMessage(m_Variable.MessageBoxMessage.Save), GetCaption(m_Variable.Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    ' Dispose closes the form once the save has succeeded.
-                    Me.Dispose()
+                    Me.Close()
                 Else
                     MessageBox.Show("Error Saving !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -152,7 +151,7 @@ Public Class frmController
             End If
             If UpdateDevice() Then
                 MessageBox.Show(ResultMessage(m_Variable.MessageBoxMessage.Update), GetCaption(m_Variable.Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Me.Dispose()
+                Me.Close()
             Else
                 MessageBox.Show("Error Updating !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
@@ -357,7 +356,7 @@ Public Class frmController
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As PaintEventArgs)

@@ -592,6 +592,7 @@ Partial Public Class frmDevAdmin
         ' in each case.
         Dim frmEmpTrasfer As New frmEmpUpDown(strDevCode, strCommunication, strIpAddress, intPortNum, intPassword, intCommPort, intbaudRate, strDevStatus, strBrand, strProduct, "BACKUP", strUniqueId, strDatatbaseType)
         frmEmpTrasfer.ShowDialog()
+        frmEmpTrasfer.Dispose()
     End Sub
     Private Sub btnUploadEmp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUploadEmp.Click
         ' Errors raised while building or showing the restore dialog are shown through MsgBox with
@@ -599,6 +600,7 @@ Partial Public Class frmDevAdmin
         Try
             Dim frmEmpTrasfer As New frmEmpUpDown(strDevCode, strCommunication, strIpAddress, intPortNum, intPassword, intCommPort, intbaudRate, strDevStatus, strBrand, strProduct, "RESTORE", strUniqueId, strDatatbaseType)
             frmEmpTrasfer.ShowDialog()
+            frmEmpTrasfer.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -609,6 +611,7 @@ Partial Public Class frmDevAdmin
     Private Sub btnDelEmp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelEmp.Click
         Dim frmEmpTrasfer As New frmEmpUpDown(strDevCode, strCommunication, strIpAddress, intPortNum, intPassword, intCommPort, intbaudRate, strDevStatus, strBrand, strProduct, "DELETE", strUniqueId, strDatatbaseType)
         frmEmpTrasfer.ShowDialog()
+        frmEmpTrasfer.Dispose()
     End Sub
 
 End Class

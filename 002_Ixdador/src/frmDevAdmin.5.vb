@@ -214,14 +214,15 @@ Partial Public Class frmDevAdmin
     Private Sub btnUploadName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUploadName.Click
         Dim frm As New frmEmpUpDown(strDevCode, strCommunication, strIpAddress, intPortNum, intPassword, intCommPort, intbaudRate, strDevStatus, strBrand, strProduct, "UPLOAD", strUniqueId, strDatatbaseType)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
     Private Sub btnPermission_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPermission.Click
         Dim frm As New frmEmpUpDown(strDevCode, strCommunication, strIpAddress, intPortNum, intPassword, intCommPort, intbaudRate, strDevStatus, strBrand, strProduct, "ADMIN", strUniqueId, strDatatbaseType)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        ' Disposing the form also closes it.
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As PaintEventArgs)
         Dim pnlDev As Control = sender

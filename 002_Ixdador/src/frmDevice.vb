@@ -90,7 +90,7 @@ Public Class frmDevice
             If MessageBox.Show(ConfirmationMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
                 If AddDevice() Then
                     MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    Me.Dispose()
+                    Me.Close()
                 Else
                     MessageBox.Show("Error Saving !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -105,7 +105,7 @@ Public Class frmDevice
 
             If UpdateDevice() Then
                 MessageBox.Show(ResultMessage(MessageBoxMessage.Update), GetCaption(Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Me.Dispose()
+                Me.Close()
             Else
                 MessageBox.Show("Error Updating !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
@@ -346,10 +346,6 @@ Public Class frmDevice
             If Dt_Selected_Record.Rows.Count > 0 Then
 
                 intMaxDevId = Dt_Selected_Record.Rows(0)("Dev_Id")
-                ' The connection type is set before the IP, port, password, COM port and baud
-                ' fields. If its change handler runs, it clears and disables those fields, so they
-                ' must be filled after it.
-                cboConnectionType.Text = Trim(Dt_Selected_Record.Rows(0)("Dev_ConType"))
                 txtPortNum.Text = Trim(Dt_Selected_Record.Rows(0)("Dev_PortNum"))
                 cboBaud.Text = Trim(Dt_Selected_Record.Rows(0)("Dev_BaudRate"))
                 cboDevStat.Text = Trim(Dt_Selected_Record.Rows(0)("Dev_WorkingStat"))
@@ -368,6 +364,10 @@ Public Class frmDevice
                 txtPass.Text = Trim(Dt_Selected_Record.Rows(0)("Dev_Pwd"))
                 ' A null Product is shown as S-B100.
                 cbo_product.Text = IIf(IsDBNull(Dt_Selected_Record.Rows(0)("Product")), "S-B100", Trim(Dt_Selected_Record.Rows(0)("Product")))
+                ' Choosing the model refills the connection types with none chosen, so the
+                ' connection type is set after it. Its change handler only clears the fields the
+                ' type does not use and fills empty ones with defaults.
+                cboConnectionType.Text = Trim(Dt_Selected_Record.Rows(0)("Dev_ConType"))
                 cboDevStat.Text = Trim(Dt_Selected_Record.Rows(0)("Dev_WorkingStat"))
                 txt_ServerIP.Text = Trim(Dt_Selected_Record.Rows(0)("server_ip").ToString)
                 txtUniqueNo.Text = Trim(Dt_Selected_Record.Rows(0)("UniqueId").ToString)
@@ -456,8 +456,7 @@ Public Class frmDevice
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        ' Closing disposes the form directly, and a successful save does the same.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub cboDirection_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)

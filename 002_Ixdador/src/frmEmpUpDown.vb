@@ -619,7 +619,7 @@ Public Class frmEmpUpDown
 
                 ' BACKUP and RESTORE close the form only when the user answers Yes. Answering No
                 ' leaves it open for another selection.
-                Me.Dispose()
+                Me.Close()
             End If
 
         ElseIf strOpTag = "RESTORE" Then
@@ -684,7 +684,7 @@ Public Class frmEmpUpDown
 
                 End If
                 MessageBox.Show("Selected Fingerprint Restore Successfully...!", "Record Save", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Me.Dispose()
+                Me.Close()
             End If
         ElseIf strOpTag = "DELETE" Then
 
@@ -742,8 +742,8 @@ Public Class frmEmpUpDown
                 End If
 
             End If
-            ' In DELETE mode the form is disposed whether or not the user confirmed.
-            Me.Dispose()
+            ' In DELETE mode the form is closed whether or not the user confirmed.
+            Me.Close()
         ElseIf strOpTag = "UPLOAD" Then
 
             dsEnrolls.Tables(0).AcceptChanges()
@@ -789,8 +789,8 @@ Public Class frmEmpUpDown
                 End If
                 
             End If
-            ' In UPLOAD mode the form is disposed whether or not the user confirmed.
-            Me.Dispose()
+            ' In UPLOAD mode the form is closed whether or not the user confirmed.
+            Me.Close()
 
         ElseIf strOpTag = "ADMIN" Then
             ' ADMIN mode has no selection check. With nothing ticked, Set_Permission still
@@ -819,7 +819,7 @@ Public Class frmEmpUpDown
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>
