@@ -466,6 +466,7 @@ Partial Public Class Time
     Private Sub Device_Admin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Device_Admin.Click
         Dim ObjDevice As New frmDevAdmin(strDbtype)
         ObjDevice.ShowDialog()
+        ObjDevice.Dispose()
     End Sub
 
     Private Sub BackupAndUtility_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupAndUtility.Click
@@ -482,13 +483,15 @@ Partial Public Class Time
     ''' Both PunchDown and PunchDownload open the same modal download form.
     ''' </summary>
     Private Sub PunchDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PunchDown.Click, PunchDownload.Click
-        Dim frm_PunchDownload = New frmPunchDownload(strDbtype)
+        Dim frm_PunchDownload = New frmAutoDown(strDbtype)
         frm_PunchDownload.ShowDialog()
+        frm_PunchDownload.Dispose()
     End Sub
 
     Private Sub ImportAGLLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportAGLLog.Click
         Dim frm_PunchDownload = New frmImportTxtNew(strDbtype)
         frm_PunchDownload.ShowDialog()
+        frm_PunchDownload.Dispose()
         Exit Sub
 
     End Sub

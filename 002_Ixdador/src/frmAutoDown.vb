@@ -586,6 +586,10 @@ Public Class frmAutoDown
                     ' matched no employee.
                     Dim intResult As Integer = objDevice.BulkRecordInsert(Ds_GridRec.Tables("Tbl_Punch"), "Tran_DeviceAttRec", strDatabaseType)
                     If intResult > 0 Then
+                        ' A terminal keeps its log until it is cleared, so the next download reads
+                        ' the same punches again: the copies just stored of a punch already there
+                        ' (same card, device and time) are removed, and each punch is kept once.
+                        objDevice.DeleteBackup("delete from Tran_DeviceAttRec where Punch_Tag = 'Device' and exists (select 1 from Tran_DeviceAttRec b where b.Card_Number = Tran_DeviceAttRec.Card_Number and b.Dev_Id = Tran_DeviceAttRec.Dev_Id and b.Punch_RawDate = Tran_DeviceAttRec.Punch_RawDate and b.Att_PunchDownDate < Tran_DeviceAttRec.Att_PunchDownDate)", strDatabaseType)
                     Else
                     End If
                 End Using
@@ -595,7 +599,7 @@ Public Class frmAutoDown
             Me.Cursor = Cursors.Default
             ' The form closes itself once the save is done, so each opening performs a single
             ' download.
-            Me.Dispose()
+            Me.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString())
         End Try
