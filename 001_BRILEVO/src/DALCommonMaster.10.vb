@@ -50,6 +50,11 @@ Partial Public Class DalCommonMaster
                     ' OverflowException.
                     SQL = "exec Attendance_Process_All_Stu_Adv '" & dt_Start.ToString("MM/dd/yyyy HH:mm") & "','" & dt_End.ToString("MM/dd/yyyy HH:mm") & "'," & Convert.ToInt32(strEmpId).ToString & ""
                     Me.InitializeCommand("SQL")
+                ElseIf Me.strMasterTag.ToUpper = "PUNCH_FROM_TEXT" Then
+                    SQL = "sp_ImportPunchFromText"
+                    Me.InitializeCommand("SQL")
+                    Me.AddParameter("@dt_Start", SqlDbType.DateTime, 16, dt_Start)
+                    Me.AddParameter("@dt_End", SqlDbType.DateTime, 16, dt_End)
                 ElseIf Me.strMasterTag.ToUpper = "DELETE_DUPLICATE_PUNCH_STU" Then
                     SQL = "exec SP_Delete_Duplicate_Punch_stu 0, '" & dt_Start.ToString("MM/dd/yyyy HH:mm") & "','" & dt_End.ToString("MM/dd/yyyy HH:mm") & "','" & strEmpId.Replace("'", "''") & "'"
                     Me.InitializeCommand("SQL")

@@ -49,3 +49,105 @@ BEGIN
     DELETE FROM Temp_Mst_DevBackup
 END
 GO
+-- Restore and Utility (frm_BackupRestorePunch): sp_GetToDevice lists the biometric terminals a
+-- backup can be copied to, every one but the backup terminal (@Dev_Code; '-1' gives them all), in
+-- the columns FillGrid_ToDevice shows and btn_Save_Click reads (Branch_id is the location's id).
+CREATE PROCEDURE sp_GetToDevice @Dev_Code nvarchar(50)
+AS
+BEGIN
+    SELECT 0 AS chk, a.Dev_Id, a.Dev_Code, a.Dev_Name, a.Dev_SortName, b.name AS Dev_Location, a.Dev_Type, a.Product, a.Dev_Direction,
+        a.Dev_ConType, a.Dev_Ip, a.Dev_PortNum, a.Dev_BaudRate, a.Dev_Pwd, a.Dev_ComPort, a.Dev_LastLogDown, a.Dev_WorkingStat,
+        a.Dev_Location AS Branch_id, a.server_ip, a.UniqueId
+    FROM Device_info a INNER JOIN branch_master b ON a.Dev_Location = b.id
+    WHERE a.tag_type = 'BIOMETRIC' AND a.Dev_Code <> @Dev_Code
+    ORDER BY a.Dev_Id
+END
+GO
+-- sp_GetEmployeeForRestoreByDevIDandDate lists, for frm_BackupRestorePunch's employee grid (chk,
+-- card_no, name, location, dev_admin, tag_type, row_num):
+--   'restore' (or '')  the enrolments Mst_DevBackup holds for terminal @Dev_Id, with what
+--                      Restore_Employee and Restore_FaceBackup write back;
+--   'restoreface'      the faces tbl_FaceBackup holds for it;
+--   'na'               the employees and students whose names go to the terminals;
+--   'SA'               the employees who may be made terminal administrators.
+CREATE PROCEDURE sp_GetEmployeeForRestoreByDevIDandDate @Dev_Id nvarchar(50), @strTag nvarchar(20)
+AS
+BEGIN
+    IF @strTag = 'restoreface'
+        SELECT 0 AS chk, f.Dev_Code AS Device_Id, f.Card_No AS Enroll_No, f.Card_No AS card_no,
+            ISNULL(e.employee_fname, '') + ' ' + ISNULL(e.employee_lname, '') AS name, ISNULL(b.name, '') AS location,
+            ISNULL(e.dev_admin, 'USER') AS dev_admin, 'EMPLOYEE' AS tag_type, f.Face_Data, f.Backup_Date, f.id AS row_num
+        FROM tbl_FaceBackup f LEFT JOIN employees e ON e.card_no = f.Card_No LEFT JOIN branch_master b ON b.id = e.branch_id
+        WHERE f.Dev_Code = @Dev_Id
+        ORDER BY f.Card_No
+    ELSE IF @strTag = 'na'
+        SELECT 0 AS chk, e.card_no, ISNULL(e.employee_fname, '') + ' ' + ISNULL(e.employee_lname, '') AS name, b.name AS location,
+            ISNULL(e.dev_admin, 'USER') AS dev_admin, 'EMPLOYEE' AS tag_type, e.employee_id AS row_num
+        FROM employees e INNER JOIN branch_master b ON b.id = e.branch_id
+        WHERE ISNULL(e.card_no, '') <> ''
+        UNION ALL
+        SELECT 0, s.Card_no, ISNULL(s.stu_Fname, '') + ' ' + ISNULL(s.stu_Lname, ''), b.name, 'USER', 'STUDENT', s.student_id
+        FROM student_master s INNER JOIN branch_master b ON b.id = s.branch_id
+        WHERE ISNULL(s.Card_no, '') <> ''
+        ORDER BY card_no
+    ELSE IF @strTag = 'SA'
+        SELECT 0 AS chk, e.card_no, ISNULL(e.employee_fname, '') + ' ' + ISNULL(e.employee_lname, '') AS name, b.name AS location,
+            ISNULL(e.dev_admin, 'USER') AS dev_admin, 'EMPLOYEE' AS tag_type, e.employee_id AS row_num
+        FROM employees e INNER JOIN branch_master b ON b.id = e.branch_id
+        WHERE ISNULL(e.card_no, '') <> ''
+        ORDER BY e.card_no
+    ELSE
+        SELECT 0 AS chk, a.Device_Id, a.Enroll_No, a.Enroll_No AS card_no,
+            ISNULL(e.employee_fname + ' ' + ISNULL(e.employee_lname, ''), ISNULL(s.stu_Fname + ' ' + ISNULL(s.stu_Lname, ''), 'NA')) AS name,
+            ISNULL(b.name, '') AS location, ISNULL(e.dev_admin, 'USER') AS dev_admin,
+            CASE WHEN e.employee_id IS NOT NULL THEN 'EMPLOYEE' WHEN s.student_id IS NOT NULL THEN 'STUDENT' ELSE '' END AS tag_type,
+            a.Finger_No, ISNULL(a.Privilige, 0) AS Privilige, ISNULL(a.Password, 0) AS Password, a.FP_Data, a.Backup_Date,
+            ISNULL(a.comp_id, 0) AS comp_id, ISNULL(a.Face_Data, '') AS Face_Data, ISNULL(a.User_EnbStat, 1) AS User_EnbStat,
+            ISNULL(a.User_Flag, 0) AS User_Flag, 0 AS row_num
+        FROM Mst_DevBackup a LEFT JOIN employees e ON e.card_no = a.Enroll_No LEFT JOIN student_master s ON s.Card_no = a.Enroll_No
+            LEFT JOIN branch_master b ON b.id = ISNULL(e.branch_id, s.branch_id)
+        WHERE a.Device_Id = @Dev_Id
+        ORDER BY a.Enroll_No, a.Finger_No
+END
+GO
+-- Import AGL Log (frmImportTxtNew) loads the log's lines into tmpTxtImport. SP_TmpTxtImport reads
+-- their dates in the order @strTag names ('dmy', 'mdy', else 'ymd') and answers, as Caption, the
+-- first line that is not a punch (terminal number, enrol number and date), or '' when all are.
+CREATE PROCEDURE SP_TmpTxtImport @strTag nvarchar(10)
+AS
+BEGIN
+    IF @strTag = 'dmy'
+        SET DATEFORMAT dmy
+    ELSE IF @strTag = 'mdy'
+        SET DATEFORMAT mdy
+    ELSE
+        SET DATEFORMAT ymd
+    UPDATE tmpTxtImport SET punch_time = CONVERT(datetime, punch_text)
+    WHERE ISNUMERIC(mchn) = 1 AND ISNUMERIC(card_no) = 1 AND ISDATE(punch_text) = 1
+    DECLARE @strCaption nvarchar(500)
+    SET @strCaption = ''
+    SELECT TOP 1 @strCaption = 'Line ' + CONVERT(nvarchar(10), line_no) + ' is not a punch: ' + ISNULL(punch_line, '')
+    FROM tmpTxtImport WHERE punch_time IS NULL ORDER BY line_no
+    SELECT @strCaption AS Caption
+END
+GO
+-- sp_ImportPunchFromText (PUNCH_FROM_TEXT) adds the loaded punches between @dt_Start and @dt_End to
+-- Tran_DeviceAttRec as frmAutoDown stores a downloaded one: the employee by card (0 when none),
+-- the terminal's location and direction by its code, the verify mode's name. A punch already stored
+-- (same card, terminal and time) is not stored again.
+CREATE PROCEDURE sp_ImportPunchFromText @dt_Start datetime, @dt_End datetime
+AS
+BEGIN
+    INSERT INTO Tran_DeviceAttRec (Punch_month, Emp_id, Card_Number, Att_PunchDownDate, Att_PunchRecDate, Dev_Id, Dev_Location,
+        Dev_Direction, Punch_RawDate, Dev_Verify, Punch_Tag, Aprved_Tag, Apl_userid, comp_id)
+    SELECT DISTINCT CONVERT(datetime, CONVERT(varchar(10), GETDATE(), 102)), ISNULL(e.employee_id, 0), t.card_no, GETDATE(), t.punch_time,
+        t.mchn, ISNULL(d.Dev_Location, 0), ISNULL(d.Dev_Direction, ''), t.punch_time,
+        CASE t.verify_mode WHEN '1' THEN 'Fp' WHEN '2' THEN 'Password' WHEN '3' THEN 'Card' ELSE '--' END, 'Device', 'D', 0,
+        ISNULL(e.comp_id, 0)
+    FROM tmpTxtImport t LEFT JOIN employees e ON e.card_no = t.card_no
+        LEFT JOIN Device_info d ON d.Dev_Code = t.mchn AND d.tag_type = 'BIOMETRIC'
+    WHERE t.punch_time BETWEEN @dt_Start AND @dt_End
+        AND NOT EXISTS (SELECT 1 FROM Tran_DeviceAttRec a WHERE a.Card_Number = t.card_no AND a.Dev_Id = t.mchn AND a.Punch_RawDate = t.punch_time)
+    DELETE FROM tmpTxtImport
+END
+GO
