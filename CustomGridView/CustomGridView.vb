@@ -71,7 +71,9 @@ Namespace CustomGridView
 
         Public Sub CreateCheckBox(ByVal strName As String, ByVal strHeader As String, ByVal intWidth As Integer, ByVal blnReadOnly As Boolean, ByVal blnVisible As Boolean,
                                   Optional ByVal blnThreeState As Boolean = False, Optional ByVal blnFrozen As Boolean = False)
-            AddColumn(New DataGridViewCheckBoxColumn With {.ThreeState = blnThreeState, .Frozen = blnFrozen}, strName, strHeader, intWidth, blnReadOnly, blnVisible)
+            Dim col As New DataGridViewCheckBoxColumn With {.CellTemplate = New NumberCheckBoxCell, .Frozen = blnFrozen}
+            col.ThreeState = blnThreeState
+            AddColumn(col, strName, strHeader, intWidth, blnReadOnly, blnVisible)
         End Sub
 
         ''' <summary>A date column shown in strFormat and edited with a DateTimePicker.</summary>
@@ -175,6 +177,38 @@ Namespace CustomGridView
                 Return Nothing
             End Get
         End Property
+    End Class
+
+    ''' <summary>
+    ''' A check box cell that also shows and toggles the 0/1 numbers the forms' tables hold (chk,
+    ''' applied), as on Windows: Mono's cell reads only Boolean and CheckState values.
+    ''' </summary>
+    Friend Class NumberCheckBoxCell
+        Inherits DataGridViewCheckBoxCell
+
+        Private Shared Function IsNumber(ByVal value As Object) As Boolean
+            Return value IsNot Nothing AndAlso Not TypeOf value Is Boolean AndAlso Not TypeOf value Is CheckState AndAlso Not TypeOf value Is DBNull AndAlso IsNumeric(value)
+        End Function
+
+        Protected Overrides Sub Paint(ByVal graphics As Graphics, ByVal clipBounds As Rectangle, ByVal cellBounds As Rectangle, ByVal rowIndex As Integer, ByVal cellState As DataGridViewElementStates,
+                                      ByVal value As Object, ByVal formattedValue As Object, ByVal errorText As String, ByVal cellStyle As DataGridViewCellStyle,
+                                      ByVal advancedBorderStyle As DataGridViewAdvancedBorderStyle, ByVal paintParts As DataGridViewPaintParts)
+            If EditingCellValueChanged OrElse Not IsNumber(value) Then
+                MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts)
+                Return
+            End If
+            MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts And Not DataGridViewPaintParts.ContentForeground)
+            If (paintParts And DataGridViewPaintParts.ContentForeground) <> 0 Then
+                CheckBoxRenderer.DrawCheckBox(graphics, New Point(cellBounds.X + (cellBounds.Width - 13) \ 2, cellBounds.Y + (cellBounds.Height - 13) \ 2),
+                                              If(CDbl(value) <> 0, VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
+            End If
+        End Sub
+
+        ''' <summary>Mono's click checks a number it reads as neither state; a checked one is clicked once more.</summary>
+        Protected Overrides Sub OnContentClick(ByVal e As DataGridViewCellEventArgs)
+            If Not Me.ReadOnly AndAlso Not EditingCellValueChanged AndAlso IsNumber(Value) AndAlso CDbl(Value) <> 0 Then MyBase.OnContentClick(e)
+            MyBase.OnContentClick(e)
+        End Sub
     End Class
 
     Friend Class DatePickerCell
