@@ -173,7 +173,7 @@ Public Class FrmSection
     End Sub
 
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>
@@ -413,8 +413,8 @@ Public Class FrmSection
 
         If AddClassSection() = True Then
             MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ' On success the form is disposed, so no further edits happen on this instance.
-            Dispose()
+            ' On success the form closes, so no further edits happen on this instance.
+            Me.Close()
             Return
         Else
             MessageBox.Show("Error during Section Insert !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

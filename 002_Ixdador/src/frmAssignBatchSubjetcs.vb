@@ -475,7 +475,7 @@ Public Class frmAssignBatchSubjetcs
                         ' without inserting anything.
                         If dtdataAdd.Rows.Count = 0 Then
                             MessageBox.Show("Please check, no data found for selected period ", "Data not found", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            Me.Dispose()
+                            Me.Close()
                             Exit Sub
                         End If
                         Dim intSubAdd = objTORMENEXSubAdd.BulkRecordInsert(dtdataAdd, "assign_batch_subject", strDatabaseType)
@@ -490,7 +490,7 @@ Public Class frmAssignBatchSubjetcs
 
                     End Using
                     MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    Me.Dispose()
+                    Me.Close()
 
                 Else
                     Exit Sub
@@ -640,7 +640,7 @@ Public Class frmAssignBatchSubjetcs
         SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
     End Sub
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>

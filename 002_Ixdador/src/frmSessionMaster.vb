@@ -123,8 +123,8 @@ Public Class frmSessionMaster
                     ' fails, that save stays in place.
                     If ApplyClass() = True Then
                         MessageBox.Show(ResultMessage(Ixdador.m_Variable.MessageBoxMessage.Save), Ixdador.GetCaption(m_Variable.Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        ' Dispose closes the form once the save succeeds.
-                        Me.Dispose()
+                        ' The form closes once the save succeeds.
+                        Me.Close()
                         Exit Sub
                     Else
                         MessageBox.Show("Error during Assign Class !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -132,7 +132,7 @@ Public Class frmSessionMaster
                     End If
                 Else
                     MessageBox.Show(ResultMessage(Ixdador.m_Variable.MessageBoxMessage.Save), GetCaption(m_Variable.Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    Me.Dispose()
+                    Me.Close()
                     Exit Sub
                 End If
             Else
@@ -254,7 +254,7 @@ Public Class frmSessionMaster
 
     Private Sub btn_Exit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 #End Region
@@ -402,7 +402,7 @@ Public Class frmSessionMaster
     ''' Runs on every user change to either date. It snaps the end date to the last day of its
     ''' month, then rebuilds the name and duration from both dates.
     ''' </summary>
-    Private Sub dtp_SessionEnd_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtp_SessionEnd.TextChanged
+    Private Sub dtp_SessionEnd_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtp_SessionEnd.TextChanged, dtp_SessionEnd.ValueChanged
 
         Try
             If blnLoad = True Then Exit Sub
@@ -485,7 +485,7 @@ Public Class frmSessionMaster
         End Try
     End Function
 
-    Private Sub dtp_SessionStart_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtp_SessionStart.TextChanged
+    Private Sub dtp_SessionStart_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtp_SessionStart.TextChanged, dtp_SessionStart.ValueChanged
         Try
             If blnLoad = True Then Exit Sub
 

@@ -150,7 +150,7 @@ Partial Public Class frmStudentMaster
                     If AddStudent() Then
                         MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-                        Dispose()
+                        Me.Close()
                     End If
                     Exit Sub
                 Else
@@ -198,7 +198,7 @@ Partial Public Class frmStudentMaster
                             End If
 
                             MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            Dispose()
+                            Me.Close()
 
                         Else
                             MessageBox.Show("Error Updating !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

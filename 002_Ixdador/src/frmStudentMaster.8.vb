@@ -267,8 +267,8 @@ Partial Public Class frmStudentMaster
         End Using
     End Function
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        ' Disposing the form closes it without any save.
-        Me.Dispose()
+        ' The form closes without any save.
+        Me.Close()
     End Sub
     Private Sub LinkLbl_EMPImage_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLbl_EMPImage.LinkClicked
         Try

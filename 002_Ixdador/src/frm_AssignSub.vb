@@ -96,7 +96,7 @@ Public Class frm_AssignSub
             Call GetMasterId()
             G_SubIdint = intsub_Id
 
-            Me.Dispose()
+            Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -108,7 +108,7 @@ Public Class frm_AssignSub
         Try
             ' G_SubIdint is left unchanged on cancel.
             blnGlobalIsCancel = True
-            Me.Dispose()
+            Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -114,8 +114,8 @@ Public Shared Function ReleaseCapture() As Boolean
     End Sub
 
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        ' Disposing the form closes it without saving.
-        Me.Dispose()
+        ' The form closes without saving.
+        Me.Close()
     End Sub
 
     Function IsAlreadyExistBatchName(ByVal batchname As String, _
@@ -246,7 +246,7 @@ EXIT_PATH:
                 If MessageBox.Show(ConfirmationMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     If AddBatchMaster() Then
                         MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        Me.Dispose()
+                        Me.Close()
                     End If
                 End If
             ElseIf blnEdit Then
@@ -260,7 +260,7 @@ EXIT_PATH:
                     If Not blnWizardOn Then
                         MessageBox.Show(ResultMessage(MessageBoxMessage.Update), GetCaption(Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
-                    Me.Dispose()
+                    Me.Close()
                 Else
                     ' UpdateBatchMaster has already shown its own error by this point, so a failed
                     ' update shows two messages.

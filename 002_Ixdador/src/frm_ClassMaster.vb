@@ -300,19 +300,19 @@ Public Class frm_ClassMaster
                     If AddClassMaster() Then
                         If AddYearSem() Then
                             MessageBox.Show(ResultMessage(MessageBoxMessage.Update), GetCaption(Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            ' The form is disposed after both success and failure, so the same
+                            ' The form closes after both success and failure, so the same
                             ' instance cannot retry a failed save.
-                            Dispose()
+                            Me.Close()
 
                         Else
                             MessageBox.Show("Error during Update Process !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                            Dispose()
+                            Me.Close()
                             Exit Sub
 
                         End If
                     Else
                         MessageBox.Show("Error during Update Process !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                        Dispose()
+                        Me.Close()
                         Exit Sub
                     End If
                 End If
@@ -322,17 +322,17 @@ Public Class frm_ClassMaster
                     If AddClassMaster() Then
                         If AddYearSem() Then
                             MessageBox.Show(ResultMessage(MessageBoxMessage.Update), GetCaption(Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            Dispose()
+                            Me.Close()
 
                         Else
                             MessageBox.Show("Error during Update Process !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                            Dispose()
+                            Me.Close()
                             Exit Sub
 
                         End If
                     Else
                         MessageBox.Show("Error during Update Process !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                        Dispose()
+                        Me.Close()
                         Exit Sub
                     End If
                 End If
@@ -529,7 +529,7 @@ Public Class frm_ClassMaster
             blnEdit = False
             btn_Exit.Text = "E&xit"
         ElseIf btn_Exit.Text = "E&xit" Then
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
 

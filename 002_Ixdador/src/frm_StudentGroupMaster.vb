@@ -416,7 +416,7 @@ Public Class frm_StudentGroupMaster
                         AddCategoryMaster_Tra()
                         Add_WeeklyOff_II()
                         MessageBox.Show(ResultMessage(m_Variable.MessageBoxMessage.Save), GetCaption(m_Variable.Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        Me.Dispose()
+                        Me.Close()
                     End If
                 Else
                     Disable_DataGrid()
@@ -430,13 +430,13 @@ Public Class frm_StudentGroupMaster
                         If Not m_Variable.blnWizardOn Then
                             MessageBox.Show(ResultMessage(m_Variable.MessageBoxMessage.Update), GetCaption(m_Variable.Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
-                        Me.Dispose()
+                        Me.Close()
                     Else
                         Disable_DataGrid()
                     End If
                 Else
                     UpdateCategoryMaster()
-                    Me.Dispose()
+                    Me.Close()
                 End If
 
             End If
@@ -701,7 +701,7 @@ Public Class frm_StudentGroupMaster
         intRes = MessageBox.Show(ConfirmationMessage(m_Variable.MessageBoxMessage.Close), GetCaption(m_Variable.Caption.Close), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
         If intRes = Windows.Forms.DialogResult.Yes Then
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
     ''' <summary>

@@ -158,7 +158,7 @@ Public Class frm_SubjectMaster
     End Function
 
     ''' <summary>
-    ''' If the user answers No, or the save fails, the form stays open. It is disposed only after a
+    ''' If the user answers No, or the save fails, the form stays open. It closes only after a
     ''' successful save.
     ''' </summary>
     Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
@@ -168,7 +168,7 @@ Public Class frm_SubjectMaster
                 If MessageBox.Show(ModGeneral.ConfirmationMessage(MessageBoxMessage.Save), ModGeneral.GetCaption(Caption.Save), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                     If Add_subject() = True Then
                         MessageBox.Show(ModGeneral.ResultMessage(MessageBoxMessage.Save), ModGeneral.GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        Me.Dispose()
+                        Me.Close()
                     End If
                 Else
                     Exit Sub
@@ -185,7 +185,7 @@ Public Class frm_SubjectMaster
                     If m_Variable.blnWizardOn = False Then
                         MessageBox.Show(ModGeneral.ResultMessage(MessageBoxMessage.Update), ModGeneral.GetCaption(Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
-                    Me.Dispose()
+                    Me.Close()
                 Else
                     Exit Sub
                 End If
@@ -271,7 +271,7 @@ Public Class frm_SubjectMaster
 #End Region
 
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
     ''' <summary>
     ''' Fields are set before InitializeComponent so Load can read them. New records pass the
