@@ -397,8 +397,33 @@ Partial Public Class DalCommonMaster
                             "left outer join parent_detail f on a.student_id=f.student_id " & _
                             "left outer join Student_Attendance t on t.stu_id=a.student_id and convert(varchar(10),t.Att_month,103)=convert(varchar(10),getdate(),103) " & _
                             "where isnull(a.Is_delete,'N')<>'Y' and (@intEmpId=0 or a.session_id=@intEmpId) order by a.admin_no"
+                    Case "STUDENTMST_SELECTED"
+                        ' One student's record as frmStudentMaster shows it: names for the ids its combos list,
+                        ' dates as its pickers' dd/MM/yyyy text.
+                        SQL = "select a.student_id, isnull(a.admin_no,'') as admin_no, isnull(a.Card_no,'') as card_no, isnull(a.enroll_no,'') as enroll_no, " & _
+                            "isnull(b.name,'') as Branch, isnull(se.session_name,'') as session_name, isnull(p.class_name,isnull(c.class_name,'')) as class_name, " & _
+                            "isnull(a.stu_Fname,'') as stu_Fname, isnull(a.stu_Lname,'') as stu_Lname, isnull(a.father_name,'') as Father_Name, " & _
+                            "isnull(a.mother_name,'') as Mother_Name, isnull(a.guardian_name,'') as Guardian_name, r.name as Religion, ss.name as Socialstatus, " & _
+                            "n.name as nationality, bg.name as BloodGroup, isnull(a.gender,'') as gender, convert(varchar(10),isnull(a.birth_date,'01/01/1900'),103) as birth_date, " & _
+                            "isnull(s.school_nm,'') as school, convert(varchar(10),isnull(a.admin_date,'01/01/1900'),103) as Admin_date, " & _
+                            "convert(varchar(10),isnull(a.left_date,'01/01/1900'),103) as Left_date, a.physical_status as Physical_status, isnull(a.stu_aadhar_no,'') as Stu_aadhar_no, " & _
+                            "a.emergency_contact_name, a.emergency_ph, a.emergency_mobile, g.group_name as studentGroup, sh.name as shift, h.group_name as holidays, " & _
+                            "sg.name as shiftgroup, a.live_with, a.birth_place as Birth_place, a.family_name as Family_name, a.nickname, isnull(a.Sms_alert,'N') as sms_alert, " & _
+                            "isnull(a.Email_Alert,'N') as email_alert, a.struck_remarks, a.struck_off, a.Registration_no, a.class_id, a.session_id, a.branch_id, a.school_id " & _
+                            "from student_master a left outer join branch_master b on a.branch_id=b.id left outer join session_master se on a.session_id=se.id " & _
+                            "left outer join class_master c on a.class_id=c.id left outer join class_master p on c.parent_id=p.id and c.parent_id>0 " & _
+                            "left outer join school_master s on a.school_id=s.id " & _
+                            "left outer join emp_common_master r on a.religion=r.id and r.tag_type='RELIGION' " & _
+                            "left outer join emp_common_master ss on a.social_status=ss.id and ss.tag_type='SOCIALSTATUS' " & _
+                            "left outer join emp_common_master n on a.nationality=n.id and n.tag_type='NATIONALITY' " & _
+                            "left outer join emp_common_master bg on a.blood_group=cast(bg.id as nvarchar(20)) and bg.tag_type='BLOODGROUP' " & _
+                            "left outer join (select distinct id, group_name from studentgroup_master_tra) g on a.stu_group_id=g.id " & _
+                            "left outer join shift_master sh on a.shift_id=sh.id left outer join emp_common_master sg on a.shift_groupid=sg.id and sg.tag_type='SHIFTGROUP' " & _
+                            "left outer join (select distinct id, group_name from holidaygroup_master) h on a.holiday_groupid=h.id where a.student_id=@intEmpId"
                     Case "PARENT_DETAIL"
-                        SQL = "select * from parent_detail where student_id=@intEmpId"
+                        ' The student's parents as frmStudentMaster shows them: names for the ids its combos list.
+                        SQL = "select a.student_id, " & ParentColumns("f") & ", " & ParentColumns("m") & ", " & ParentColumns("g") & " from parent_detail a " & _
+                            ParentJoins("f") & ParentJoins("m") & ParentJoins("g") & "where a.student_id=@intEmpId"
                     Case "EMP_STU_ATT_COUNT"
                         SQL = "exec SP_EMP_STU_ATT_COUNT"
                     Case "EMP_STU_SMS_EMAIL_COUNT"
@@ -446,6 +471,29 @@ Partial Public Class DalCommonMaster
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
+    End Function
+
+    ''' <summary>The PARENT_DETAIL columns of one parent (prefix f, m or g), texts never null.</summary>
+    Private Shared Function ParentColumns(ByVal p As String) As String
+        Dim strCols As String = ""
+        For Each strName As String In {"qualification", "occupation", "department", "desigination", "country", "state", "city"}
+            strCols = strCols & "isnull(" & p & strName & ".name,'') as " & p & "_" & strName & ", "
+        Next
+        For Each strName As String In {"address", "pincode", "phone", "mobile", "email", "marital_status"}
+            strCols = strCols & "isnull(a." & p & "_" & strName & ",'') as " & p & "_" & strName & ", "
+        Next
+        Return strCols & "isnull(a." & p & "_income,0) as " & p & "_income"
+    End Function
+
+    Private Shared Function ParentJoins(ByVal p As String) As String
+        Dim strJoins As String = ""
+        For Each strTag As String() In {New String() {"qualification", "QUALIFICATION"}, New String() {"occupation", "OCCUPATION"}, New String() {"department", "DEPARTMENT"}, New String() {"desigination", "DESIGNATION"}}
+            strJoins = strJoins & "left outer join emp_common_master " & p & strTag(0) & " on a." & p & "_" & strTag(0) & "=" & p & strTag(0) & ".id and " & p & strTag(0) & ".tag_type='" & strTag(1) & "' "
+        Next
+        For Each strName As String In {"country", "state", "city"}
+            strJoins = strJoins & "left outer join country_state_city " & p & strName & " on a." & p & "_" & strName & "=" & p & strName & ".id "
+        Next
+        Return strJoins
     End Function
 
     ''' <summary>

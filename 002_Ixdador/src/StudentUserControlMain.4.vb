@@ -193,6 +193,19 @@ Partial Public Class StudentUserControlMain
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The selected student's record, with the columns frmStudentMaster fills its fields from.
+    ''' </summary>
+    Private Sub Fill_SelectedStudent(ByVal intStuId As Integer)
+        Try
+            Using objMaster As New BCLEFM.TORMENEXCommonMaster(m_Variable.G_ConString, "STUDENTMST_SELECTED", strDbtype, 1)
+                Dt_Filter_Record = objMaster.GetMaster(intStuId, strDbtype).Tables(0)
+            End Using
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
     Private Sub btn_New_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_New.Click
         Try
             ' Clearing blnLoad lets Filter_Record and DgvMain_CellEnter respond again.
@@ -223,6 +236,16 @@ Partial Public Class StudentUserControlMain
                 objfrmEmployeeMaster.ShowDialog()
 
             ElseIf strFrmTag.ToUpper = "STUDENTMST" Then
+                ' As for employees: every session's students count against the licence, and a
+                ' limit of zero means no limit.
+                If m_Variable.intValid_Stu <> 0 Then
+                    Using objMaster As New BCLEFM.TORMENEXCommonMaster(m_Variable.G_ConString, strFrmTag, strDbtype, 1)
+                        If objMaster.GetMaster(0, strDbtype).Tables("Master_info").Rows.Count >= m_Variable.intValid_Stu Then
+                            MessageBox.Show("Please upgrade license to add more Students.", "Upgrade License", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            Exit Sub
+                        End If
+                    End Using
+                End If
                 ' New students get no preloaded table, only Nothing.
                 Dim objfrmEmployeeMaster As New frmStudentMaster("NEW", Nothing, 0, "", strDbtype)
                 objfrmEmployeeMaster.ShowInTaskbar = False
@@ -262,7 +285,7 @@ Partial Public Class StudentUserControlMain
                 objfrmEmployeeMaster.ShowDialog()
 
             ElseIf strFrmTag.ToUpper = "STUDENTMST" Then
-                Fill_SelectedEmployee(intMaster_Id)
+                Fill_SelectedStudent(intMaster_Id)
                 Dim objfrmEmployeeMaster As New frmStudentMaster("MODIFY", Dt_Filter_Record, 0, strEmpName, strDbtype)
                 objfrmEmployeeMaster.ShowInTaskbar = False
                 objfrmEmployeeMaster.ShowDialog()
@@ -296,7 +319,7 @@ Partial Public Class StudentUserControlMain
 
             ElseIf strFrmTag.ToUpper = "STUDENTMST" Then
 
-                Fill_SelectedEmployee(intMaster_Id)
+                Fill_SelectedStudent(intMaster_Id)
                 Dim objfrmEmployeeMaster As New frmStudentMaster("VIEW", Dt_Filter_Record, 0, strEmpName, strDbtype)
                 objfrmEmployeeMaster.ShowInTaskbar = False
                 objfrmEmployeeMaster.ShowDialog()
