@@ -570,6 +570,17 @@ Partial Public Class DalCommonMaster
                         AddParameter("@sms_body", SqlDbType.VarChar, 160, .Item("sms_body"))
                         AddParameter("@remarks", SqlDbType.VarChar, 200, .Item("remarks"))
                     End With
+                ElseIf strMasterTag.ToUpper = "SMSEMAIL_LOG" Then
+                    ' One SMS or e-mail that went out, stamped with the server's time.
+                    SQL = "insert into tbl_SMSEmail_Log (userId,user_type,TranactionTime,logtype,mobileNo,SMS,SMSResponse,emailId,Email,EmailResponse) " & _
+                        "values (@userId,@user_type,getdate(),@logtype,@mobileNo,@SMS,@SMSResponse,@emailId,@Email,@EmailResponse)"
+                    InitializeCommand(strDbType)
+                    With Master.Tables("Master_info").Rows(0)
+                        AddParameter("@userId", SqlDbType.Int, 32, .Item("userId"))
+                        For Each strCol As String In {"user_type", "logtype", "mobileNo", "SMS", "SMSResponse", "emailId", "Email", "EmailResponse"}
+                            AddParameter("@" & strCol, SqlDbType.NVarChar, -1, .Item(strCol))
+                        Next
+                    End With
                 ElseIf strMasterTag.ToUpper = "SMSAPI" Then
                     ' api and message are each sent up to 500 characters wide.
                     SQL = "insert into tbl_sms_api (id,name,short_name,api,message,remarks) values(@id,@name,@short_name,@api,@message,@remarks)"

@@ -387,6 +387,27 @@ Module ModGeneral
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Logs one SMS or e-mail that went out (tbl_SMSEmail_Log, which the Email/SMS log and the home
+    ''' counts read): the employee or student id and its user type (EMPLOYEE or STUDENT), the number
+    ''' and text with the gateway's answer, or the address and text with the server's.
+    ''' </summary>
+    Public Sub SMSEmail_Log(ByVal intUserId As Integer, ByVal strUserType As String, ByVal strLogType As String, ByVal strMobile As String, ByVal strSMS As String, ByVal strSMSResponse As String, ByVal strEmailId As String, ByVal strEmail As String, ByVal strEmailResponse As String)
+        Try
+            Dim dsLog As New DataSet
+            Dim dtLog As DataTable = dsLog.Tables.Add("Master_info")
+            For Each strCol As String In {"userId", "user_type", "logtype", "mobileNo", "SMS", "SMSResponse", "emailId", "Email", "EmailResponse"}
+                dtLog.Columns.Add(strCol)
+            Next
+            dtLog.Rows.Add(intUserId, strUserType, strLogType, strMobile, strSMS, strSMSResponse, strEmailId, strEmail, strEmailResponse)
+            Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "SMSEMAIL_LOG", "SQL", intGlobalUserID)
+                objMaster.AddMaster(dsLog, "SQL")
+            End Using
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
 #End Region
 
 #Region "Machine"

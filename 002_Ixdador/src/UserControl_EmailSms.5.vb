@@ -424,6 +424,7 @@ Partial Public Class UserControl_EmailSms
                 ' Only '<' characters are stripped from the finished URL. A '>' stays, so an
                 ' unfilled "<<X>>" is sent as "X>>".
                 s_SmsReturnMsg = SendMessage(strdata.Replace("<", ""))
+                If s_SmsReturnMsg IsNot Nothing Then SMSEmail_Log(dt.Rows(i)("userid"), IIf(intuser_Id = 0, "STUDENT", "EMPLOYEE"), ddl_template.Text, strMobile, strSMSTemplate, s_SmsReturnMsg, "", "", "")
             Next
             Return True
         Catch ex As Exception
@@ -468,11 +469,12 @@ Partial Public Class UserControl_EmailSms
                     str_template = str_template.Replace("<<" & dt.Columns(j).ColumnName & ">>", " " & dt.Rows(i)(j).ToString & " ")
                 Next
                 Call get_email_setup()
-                ' myMailMessage is shared across recipients. Clearing To ensures each message goes
-                ' only to the current row's address.
+                ' myMailMessage is shared across recipients. Clearing To and the views ensures each
+                ' message goes only to the current row's address, with only its own body.
                 myMailMessage.To.Clear()
+                myMailMessage.AlternateViews.Clear()
                 myMailMessage.To.Add(dt.Rows(i)("Email").ToString)
-                Call get_emailsend_data()
+                If get_emailsend_data() Then SMSEmail_Log(dt.Rows(i)("userid"), IIf(intuser_Id = 0, "STUDENT", "EMPLOYEE"), ddl_template.Text, "", "", "", dt.Rows(i)("Email").ToString, str_template, "Sent")
             Next
             Return True
         Catch ex As Exception
@@ -527,7 +529,7 @@ Partial Public Class UserControl_EmailSms
             Call ShowErrorMessage(ex)
         End Try
     End Sub
-    Private Sub get_emailsend_data()
+    Private Function get_emailsend_data() As Boolean
         Try
             Dim aview As AlternateView
             aview = AlternateView.CreateAlternateViewFromString(myMailMessage.Body, Nothing, System.Net.Mime.MediaTypeNames.Text.Html)
@@ -541,16 +543,14 @@ Partial Public Class UserControl_EmailSms
             Client.Port = strEmailPort
             Client.UseDefaultCredentials = False
             Client.Credentials = basicAuthenticationInfo
-            ' MaxIdleTime is in milliseconds. With a value of 1, the SMTP connection is dropped
-            ' almost as soon as it goes idle instead of being kept for reuse.
-            Client.ServicePoint.MaxIdleTime = 1
             ' The SMTP server must accept an SSL/TLS connection on the configured port.
             Client.EnableSsl = True
             df = New MyProgress
             df.show_data("Please Wait ...Sending")
             ' Failures are reported here and not rethrown, so the loop in send_email goes on to
-            ' the next recipient.
+            ' the next recipient; only a message sent gives True.
             Client.Send(myMailMessage)
+            Return True
         Catch ex As Exception
             Call ShowErrorMessage(ex)
         Finally
@@ -559,7 +559,7 @@ Partial Public Class UserControl_EmailSms
             df.Dispose()
         End Try
 
-    End Sub
+    End Function
 
 
 #End Region

@@ -37,7 +37,7 @@ Public Class frmEmailSMSInterval
                                     MessageBoxIcon.Exclamation)
                     ' With no groups to choose from, the form closes here and the rest of the
                     ' setup is skipped.
-                    Dispose()
+                    Me.Close()
                     Exit Sub
                 Else
                     ddl_StuGroup.Enabled = True
@@ -108,7 +108,7 @@ Public Class frmEmailSMSInterval
         InitializeComponent()
     End Sub
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>
@@ -183,7 +183,7 @@ Public Class frmEmailSMSInterval
                     End If
                     ' The form closes only after a successful save. On failure it stays open with
                     ' the entered values.
-                    Me.Dispose()
+                    Me.Close()
                 Else
                     MessageBox.Show("Error during save Process !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
@@ -201,7 +201,7 @@ Public Class frmEmailSMSInterval
                         MessageBox.Show(ResultMessage(MessageBoxMessage.Update), GetCaption(Caption.Update),
                                     MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
-                    Me.Dispose()
+                    Me.Close()
                 Else
                     MessageBox.Show("Error during Update Process !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If

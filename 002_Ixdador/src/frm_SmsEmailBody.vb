@@ -121,7 +121,7 @@ Public Class frm_SmsEmailBody
                     ' A malformed address throws here. The outer Catch shows the message, the
                     ' remaining rows are skipped, and the function returns the default False.
                     myMailMessage.To.Add(Dt_Record.Rows(count).Item("Email").ToString)
-                    Call get_emailsend_data()
+                    If get_emailsend_data() Then SMSEmail_Log(Dt_Record.Rows(count).Item("userid"), IIf(Dt_Record.Columns.Contains("Student Name"), "STUDENT", "EMPLOYEE"), strsubject, "", "", "", Dt_Record.Rows(count).Item("Email").ToString, str_template, "Sent")
                 Else
 
                     strMobile = Dt_Record.Rows(count).Item("Mobile No")
@@ -153,6 +153,7 @@ Public Class frm_SmsEmailBody
                     ' message. With one string argument this resolves to the HTTP overload of
                     ' SendMessage, not the user32 one.
                     s_SmsReturnMsg = SendMessage(strdata.Replace("<", ""))
+                    If s_SmsReturnMsg <> "" Then SMSEmail_Log(Dt_Record.Rows(count).Item("userid"), IIf(Dt_Record.Columns.Contains("Student Name"), "STUDENT", "EMPLOYEE"), strsubject, strMobile, str_template, s_SmsReturnMsg, "", "", "")
                 End If
             Next
             Return True
@@ -193,7 +194,7 @@ Public Class frm_SmsEmailBody
         End If
     End Sub
 
-    Private Sub get_emailsend_data()
+    Private Function get_emailsend_data() As Boolean
         Try
 
 
@@ -209,20 +210,18 @@ Public Class frm_SmsEmailBody
             smtpClient.Port = CInt(strEmailPort)
             smtpClient.UseDefaultCredentials = False
             smtpClient.Credentials = basicAuthenticationInfo
-            ' MaxIdleTime is in milliseconds, so the pooled SMTP connection is dropped almost at
-            ' once after each send.
-            smtpClient.ServicePoint.MaxIdleTime = 1
             smtpClient.EnableSsl = True
             df = New MyProgress
             df.show_data("Please Wait ...Sending")
             smtpClient.Send(myMailMessage)
+            Return True
         Catch ex As Exception
             ShowErrorMessage(ex)
         Finally
             df.Close()
             df.Dispose()
         End Try
-    End Sub
+    End Function
 
     ''' <summary>
     ''' A first column named "id" marks student rows, and any other name marks employee rows. Mobile
@@ -337,17 +336,17 @@ Public Class frm_SmsEmailBody
                 End If
             End If
         End If
-        ' The form is disposed after a Send click whether the user confirmed, declined or the send
+        ' The form is closed after a Send click whether the user confirmed, declined or the send
         ' failed.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btn_Exit_Click(sender As Object, e As EventArgs) Handles btn_Exit.Click
         Try
 
-            ' This flag is set only on Cancel. The Send path disposes the form without setting it.
+            ' This flag is set only on Cancel. The Send path closes the form without setting it.
             m_Variable.blnGlobalIsCancel = True
-            Me.Dispose()
+            Me.Close()
 
         Catch ex As Exception
 

@@ -149,7 +149,7 @@ Partial Class frm_TemplateConfiq
         Me.lbl_Process.Name = "lbl_Process"
         Me.lbl_Process.Size = New System.Drawing.Size(53, 14)
         Me.lbl_Process.TabIndex = 8
-        Me.lbl_Process.Text = "Process"
+        Me.lbl_Process.Text = "Process For"
         '
         'ddl_Process
         '
@@ -189,7 +189,7 @@ Partial Class frm_TemplateConfiq
         Me.lbl_MailHeader.Name = "lbl_MailHeader"
         Me.lbl_MailHeader.Size = New System.Drawing.Size(81, 14)
         Me.lbl_MailHeader.TabIndex = 12
-        Me.lbl_MailHeader.Text = "Mail Header"
+        Me.lbl_MailHeader.Text = "Process Name"
         '
         'txt_MailHeader
         '

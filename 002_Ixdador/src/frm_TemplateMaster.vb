@@ -36,11 +36,92 @@ Public Class frm_TemplateMaster
                 Me.Text = strFormName
                 lbl_Header.Text = strFormName
             End If
+            If strCallType.ToUpper = "NEW" Then
+                intMasterId = LoadMaxID()
+                txt_Name.Text = strNewText
+            Else
+                Fill_Data()
+            End If
             If strCallType.ToUpper = "VIEW" Then
                 ModGeneral.Enable_False(Me)
                 btn_Save.Enabled = False
             End If
             AddHandler Me.Paint, AddressOf BorderPaint
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows the template picked in the list (its dates come as dd/MM/yyyy text).
+    ''' </summary>
+    Private Sub Fill_Data()
+        If Dt_SelectedMaster Is Nothing OrElse Dt_SelectedMaster.Rows.Count = 0 Then Exit Sub
+        With Dt_SelectedMaster.Rows(0)
+            txt_Name.Text = .Item("name").ToString.Trim
+            If .Item("from_date").ToString <> "" Then dtp_FromDate.Value = stringToDate(.Item("from_date").ToString, "dd/MM/yyyy")
+            If .Item("to_date").ToString <> "" Then dtp_ToDate.Value = stringToDate(.Item("to_date").ToString, "dd/MM/yyyy")
+            txt_TemplateDetails.Text = .Item("template_details").ToString
+            txt_Remarks.Text = .Item("remarks").ToString
+        End With
+    End Sub
+
+    Private Function LoadMaxID() As Integer
+        Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "TEMPLATE_MST", strDatabaseType, 1)
+            Return objMaster.GetMaxMasterID(strDatabaseType)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' A template needs a name no other template has, and a period that does not end before it starts.
+    ''' </summary>
+    Private Function CheckControl() As Boolean
+        If txt_Name.Text.Trim = "" Then
+            MessageBox.Show("Please Enter Template Name !", "Template Name is Required", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            txt_Name.Focus()
+            Return False
+        End If
+        If dtp_ToDate.Value.Date < dtp_FromDate.Value.Date Then
+            MessageBox.Show("To Date should not be less than From Date !", "Invalid To Date", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            dtp_ToDate.Focus()
+            Return False
+        End If
+        Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "TEMPLATE_MST", strDatabaseType, 1)
+            If objMaster.IsAlreadyMasterName(txt_Name.Text.Trim, intMasterId, 0, strDatabaseType) Then
+                MessageBox.Show("Please Check Template Name !", "Name Already Exist   ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                txt_Name.Focus()
+                Return False
+            End If
+        End Using
+        Return True
+    End Function
+
+    Private Function SaveTemplate() As Boolean
+        Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "TEMPLATE_MST", strDatabaseType, 1)
+            Dim objDataSet As DataSet = objMaster.GetNewMasterDS()
+            Dim dr As DataRow = objDataSet.Tables("Master_info").NewRow()
+            dr("id") = intMasterId
+            dr("name") = txt_Name.Text.Trim
+            dr("from_date") = dtp_FromDate.Value.Date
+            dr("to_date") = dtp_ToDate.Value.Date
+            dr("template_details") = txt_TemplateDetails.Text
+            dr("remarks") = txt_Remarks.Text.Trim
+            objDataSet.Tables("Master_info").Rows.Add(dr)
+            If strCallType.ToUpper = "NEW" Then Return objMaster.AddMaster(objDataSet, strDatabaseType)
+            Return objMaster.UpdateMaster(objDataSet, strDatabaseType)
+        End Using
+    End Function
+
+    Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
+        Try
+            If Not CheckControl() Then Exit Sub
+            Dim enmMessage As MessageBoxMessage = If(strCallType.ToUpper = "NEW", MessageBoxMessage.Save, MessageBoxMessage.Update)
+            Dim enmCaption As Caption = If(strCallType.ToUpper = "NEW", Caption.Save, Caption.Update)
+            If MessageBox.Show(ConfirmationMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+            If SaveTemplate() Then
+                MessageBox.Show(ResultMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Me.Close()
+            End If
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
