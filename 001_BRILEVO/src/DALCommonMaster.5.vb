@@ -646,6 +646,16 @@ Partial Public Class DalCommonMaster
                     AddParameter("@sub_type", SqlDbType.NVarChar, 50, Master.Tables("Master_info").Rows(0)("sub_type"))
                     AddParameter("@remarks", SqlDbType.NVarChar, 50, Master.Tables("Master_info").Rows(0)("remarks"))
                     AddParameter("@chkdes", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0)("chkdes"))
+                ElseIf strMasterTag.ToUpper = "REPORTGROUPCONFIG" Or strMasterTag.ToUpper = "SCHEDULER" Then
+                    ' A report group or the scheduler, found by its id; every other column is set.
+                    Dim strTable As String = If(strMasterTag.ToUpper = "SCHEDULER", "scheduler_master", "ReportGroupMain")
+                    Dim lstCols As List(Of String) = Master.Tables("Master_info").Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName).Where(Function(c) c <> "id").ToList()
+                    SQL = "update " & strTable & " set " & String.Join(",", lstCols.Select(Function(c) c & "=@" & c)) & " where id=@id"
+                    InitializeCommand(strDbType)
+                    For Each strCol As String In lstCols.Concat({"id"})
+                        Dim tyCol As Type = Master.Tables("Master_info").Columns(strCol).DataType
+                        AddParameter("@" & strCol, If(tyCol Is GetType(Integer), SqlDbType.Int, If(tyCol Is GetType(Date), SqlDbType.DateTime, SqlDbType.NVarChar)), 0, Master.Tables("Master_info").Rows(0)(strCol))
+                    Next
                 ElseIf strMasterTag = "EMAILSMS" Then
                     ' This tag is compared as written, without ToUpper. Only the exact upper-case
                     ' string "EMAILSMS" reaches this branch, unlike every other tag.

@@ -328,6 +328,8 @@ Partial Public Class DalCommonMaster
                     Case "REPORTCONFIGTRA"
                         SQL = "select distinct report_groupid, name, shortname, weekdayno, tag_type, filterby, leavetype, groupby, attdevice, punchstatus, punchfrom " & _
                             "from Report_Group_Tra order by name"
+                    Case "REPORTGROUPEMP_ID"
+                        SQL = "select emp_id from ReportGroupEmpRelation where id=@intEmpId"
                     Case "REPORTGROUPEMP"
                         SQL = "select id, name, shortname from ReportGroupEmpRelation group by id, name, shortname order by name"
                     Case "SCHEDULER"

@@ -791,6 +791,18 @@ Partial Public Class DalCommonMaster
                     AddParameter("@sub_type", SqlDbType.NVarChar, 50, Master.Tables("Master_info").Rows(0).Item("sub_type"))
                     AddParameter("@remarks", SqlDbType.NVarChar, 50, Master.Tables("Master_info").Rows(0).Item("remarks"))
                     AddParameter("@chkdes", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0).Item("chkdes"))
+                ElseIf strMasterTag.ToUpper = "REPORTGROUPCONFIG" Or strMasterTag.ToUpper = "REPORTCONFIGTRA" Or strMasterTag.ToUpper = "REPORTGROUPEMP" Or strMasterTag.ToUpper = "SCHEDULER" Then
+                    ' The report scheduler's rows, one per call: a report group, a report of a group, an
+                    ' employee of a group, the scheduler. Every column of the row is a parameter.
+                    Dim strTable As String = New Dictionary(Of String, String) From {{"REPORTGROUPCONFIG", "ReportGroupMain"}, {"REPORTCONFIGTRA", "Report_Group_Tra"},
+                                                                                    {"REPORTGROUPEMP", "ReportGroupEmpRelation"}, {"SCHEDULER", "scheduler_master"}}(strMasterTag.ToUpper)
+                    Dim lstCols As List(Of String) = Master.Tables("Master_info").Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName).ToList()
+                    SQL = "insert into " & strTable & " (" & String.Join(",", lstCols) & ") values (@" & String.Join(",@", lstCols) & ")"
+                    InitializeCommand(strDbType)
+                    For Each strCol As String In lstCols
+                        Dim tyCol As Type = Master.Tables("Master_info").Columns(strCol).DataType
+                        AddParameter("@" & strCol, If(tyCol Is GetType(Integer), SqlDbType.Int, If(tyCol Is GetType(Date), SqlDbType.DateTime, SqlDbType.NVarChar)), 0, Master.Tables("Master_info").Rows(0)(strCol))
+                    Next
                 ElseIf strMasterTag.ToUpper = "EMAILSMS" Then
                     ' Positional exec: six values in the order written, which must match
                     ' sp_InsertEmailSmsInterval. The four times go as full DateTime values.

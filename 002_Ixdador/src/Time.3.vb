@@ -438,6 +438,15 @@ Partial Public Class Time
         AddHandler objAppSetting.MyEvent, AddressOf Me.MyFunction
         objAppSetting.ShowDialog()
     End Sub
+    ''' <summary>
+    ''' The scheduled report mailer runs once a minute while the program is open.
+    ''' </summary>
+    Private WithEvents tmrReportScheduler As New System.Windows.Forms.Timer With {.Interval = 60000, .Enabled = True}
+
+    Private Sub tmrReportScheduler_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrReportScheduler.Tick
+        AutoReport_Mailer(Date.Now)
+    End Sub
+
     'do not delete this function 
     Private Sub MyFunction(ByVal strValue As Object)
         If strValue.ToString.ToUpper = "YES" Then

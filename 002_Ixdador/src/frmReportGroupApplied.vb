@@ -26,11 +26,114 @@ Public Class frmReportGroupApplied
 
     Private Sub frmReportGroupApplied_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
+            Fill_Groups()
+            Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "EMPLOYEE", strDatabaseType, 1)
+                Dt_Employee = objMaster.GetMaster(0, strDatabaseType).Tables("Master_info")
+            End Using
+            If strCallType.ToUpper <> "NEW" Then
+                Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "REPORTGROUPEMP_ID", strDatabaseType, 1)
+                    For Each drSet As DataRow In objMaster.GetMaster(intMasterId, strDatabaseType).Tables("Master_info").Rows
+                        For Each dr As DataRow In Dt_Employee.Select("employee_id=" & drSet("emp_id").ToString)
+                            dr("chk") = 1
+                        Next
+                    Next
+                End Using
+            End If
+            dgv_Employee.CreateCheckBox("chk", "", 40, False, True, False, False)
+            dgv_Employee.CreateTextBox("Employee Code", "Employee Code", 110, True, True)
+            dgv_Employee.CreateTextBox("Employee Name", "Employee Name", 180, True, True)
+            dgv_Employee.CreateTextBox("Email", "Email", 180, True, True)
+            dgv_Employee.DataSource = Dt_Employee
             If strCallType.ToUpper = "VIEW" Then
                 ModGeneral.Enable_False(Me)
                 btn_Save.Enabled = False
             End If
             AddHandler Me.Paint, AddressOf BorderPaint
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    Private Dt_Group As DataTable
+    Private Dt_Employee As DataTable
+
+    ''' <summary>
+    ''' The report groups to choose from; in Modify and View the one of the list's row, fixed.
+    ''' </summary>
+    Private Sub Fill_Groups()
+        Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "REPORTGROUPCONFIG", strDatabaseType, 1)
+            Dt_Group = objMaster.GetMaster(0, strDatabaseType).Tables("Master_info")
+        End Using
+        ddl_ReportGroup.Items.Clear()
+        ddl_ReportGroup.LoadingType = CustomComboBox.CaricamentoCombo.DaDatasource
+        ddl_ReportGroup.SourceDataString = New String(1) {"name", "id"}
+        ddl_ReportGroup.SourceDataTable = Dt_Group
+        If strCallType.ToUpper <> "NEW" Then
+            Dim dr() As DataRow = Dt_Group.Select("id=" & intMasterId)
+            If dr.Length > 0 Then ddl_ReportGroup.SelectedIndex = Array.IndexOf(Dt_Group.Rows.Cast(Of DataRow)().ToArray(), dr(0))
+            ddl_ReportGroup.Enabled = False
+        ElseIf ddl_ReportGroup.Items.Count > 0 Then
+            ddl_ReportGroup.SelectedIndex = 0
+        End If
+    End Sub
+
+    Private Function GroupRow() As DataRow
+        Dim dr() As DataRow = Dt_Group.Select("name='" & ddl_ReportGroup.Text.Replace("'", "''") & "'")
+        If dr.Length = 0 Then Return Nothing
+        Return dr(0)
+    End Function
+
+    ''' <summary>
+    ''' Saves the ticked employees as those who get the group's reports by e-mail, so each needs an address;
+    ''' a group's employees are configured once, then modified.
+    ''' </summary>
+    Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
+        Try
+            dgv_Employee.EndEdit()
+            Me.BindingContext(Dt_Employee).EndCurrentEdit()
+            Dim drGroup As DataRow = GroupRow()
+            Dim drEmps() As DataRow = Dt_Employee.Select("chk=1")
+            If drGroup Is Nothing Or drEmps.Length = 0 Then
+                MessageBox.Show("Please select a Report Group and its Employees !", "Employee is Required", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End If
+            For Each dr As DataRow In drEmps
+                If dr("Email").ToString.Trim = "" Then
+                    MessageBox.Show("Please provide Email address for employee " & dr("Employee Name").ToString, "Require", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
+            Next
+            Dim intGroupId As Integer = CInt(drGroup("id"))
+            Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "REPORTGROUPEMP_ID", strDatabaseType, 1)
+                If strCallType.ToUpper = "NEW" AndAlso objMaster.GetMaster(intGroupId, strDatabaseType).Tables("Master_info").Rows.Count > 0 Then
+                    MessageBox.Show("The Employees of this Report Group are configured already, please modify them !", "Report Group Already Exist", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
+            End Using
+            Dim enmMessage As MessageBoxMessage = If(strCallType.ToUpper = "NEW", MessageBoxMessage.Save, MessageBoxMessage.Update)
+            Dim enmCaption As Caption = If(strCallType.ToUpper = "NEW", Caption.Save, Caption.Update)
+            If MessageBox.Show(ConfirmationMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+            Dim intSno As Integer
+            Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "REPGROUP_SNO", strDatabaseType, 1)
+                intSno = objMaster.GetMaxMasterID(strDatabaseType)
+            End Using
+            Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "REPORTGROUPEMP", strDatabaseType, 1)
+                objMaster.DeleteMaster(intGroupId, Nothing, 0, strDatabaseType)
+                For Each drEmp As DataRow In drEmps
+                    Dim objDataSet As New DataSet
+                    Dim dt As DataTable = objDataSet.Tables.Add("Master_info")
+                    dt.Columns.Add("sno", GetType(Integer))
+                    dt.Columns.Add("id", GetType(Integer))
+                    dt.Columns.Add("name")
+                    dt.Columns.Add("shortname")
+                    dt.Columns.Add("emp_id", GetType(Integer))
+                    dt.Rows.Add(intSno, intGroupId, drGroup("name"), drGroup("shortname"), drEmp("employee_id"))
+                    intSno += 1
+                    objMaster.AddMaster(objDataSet, strDatabaseType)
+                Next
+            End Using
+            MessageBox.Show(ResultMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.Close()
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try

@@ -26,11 +26,64 @@ Public Class frmReportGroupSetTransaction
 
     Private Sub frmReportGroupSetTransaction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
+            lbl_Report.Visible = False
+            dgv_Report.Visible = False
+            If strCallType.ToUpper = "NEW" Then
+                Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "REPORTGROUPMAIN", strDatabaseType, 1)
+                    intMasterId = objMaster.GetMaxMasterID(strDatabaseType)
+                End Using
+            ElseIf Dt_SelectedMaster IsNot Nothing AndAlso Dt_SelectedMaster.Rows.Count > 0 Then
+                txt_Name.Text = Dt_SelectedMaster.Rows(0)("name").ToString
+            End If
             If strCallType.ToUpper = "VIEW" Then
                 ModGeneral.Enable_False(Me)
                 btn_Save.Enabled = False
             End If
             AddHandler Me.Paint, AddressOf BorderPaint
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Saves the report group; its reports (Report Sch. Config.) and employees (Emp. Sch. Config.) are kept
+    ''' under its own id.
+    ''' </summary>
+    Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
+        Try
+            If txt_Name.Text.Trim = "" Then
+                MessageBox.Show("Please Enter Group Name !", "Group Name is Required", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                txt_Name.Focus()
+                Exit Sub
+            End If
+            Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "REPORTGROUPMAIN", strDatabaseType, 1)
+                If objMaster.IsAlreadyMasterName(txt_Name.Text.Trim, intMasterId, 0, strDatabaseType) Then
+                    MessageBox.Show("Please Check Group Name !", "Name Already Exist   ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    txt_Name.Focus()
+                    Exit Sub
+                End If
+            End Using
+            Dim enmMessage As MessageBoxMessage = If(strCallType.ToUpper = "NEW", MessageBoxMessage.Save, MessageBoxMessage.Update)
+            Dim enmCaption As Caption = If(strCallType.ToUpper = "NEW", Caption.Save, Caption.Update)
+            If MessageBox.Show(ConfirmationMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+            Dim objDataSet As New DataSet
+            Dim dt As DataTable = objDataSet.Tables.Add("Master_info")
+            dt.Columns.Add("id", GetType(Integer))
+            dt.Columns.Add("name")
+            dt.Columns.Add("shortname")
+            dt.Columns.Add("reportconfig_id", GetType(Integer))
+            dt.Columns.Add("empconfig_id", GetType(Integer))
+            dt.Columns.Add("withdate", GetType(Date))
+            dt.Columns.Add("tag_type")
+            dt.Rows.Add(intMasterId, txt_Name.Text.Trim, txt_Name.Text.Trim, intMasterId, intMasterId, Date.Today, "REPORT")
+            Dim blnSaved As Boolean
+            Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "REPORTGROUPCONFIG", strDatabaseType, 1)
+                blnSaved = If(strCallType.ToUpper = "NEW", objMaster.AddMaster(objDataSet, strDatabaseType), objMaster.UpdateMaster(objDataSet, strDatabaseType))
+            End Using
+            If blnSaved Then
+                MessageBox.Show(ResultMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Me.Close()
+            End If
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try

@@ -34,11 +34,85 @@ Public Class frmSchdeuler
                 Me.Text = strFormName
                 lbl_Header.Text = strFormName
             End If
+            ddl_Type.Items.AddRange(New Object() {"Report", "SMS & Email"})
+            dtp_Time.Format = DateTimePickerFormat.Custom
+            dtp_Time.CustomFormat = "HH:mm"
+            dtp_Time.ShowUpDown = True
+            If strCallType.ToUpper = "NEW" Then
+                Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "SCHEDULER", strDatabaseType, 1)
+                    intMasterId = objMaster.GetMaxMasterID(strDatabaseType)
+                End Using
+                ddl_Type.SelectedIndex = 0
+            ElseIf Dt_SelectedMaster IsNot Nothing AndAlso Dt_SelectedMaster.Rows.Count > 0 Then
+                Dim strType As String = If(Dt_SelectedMaster.Rows(0)("type").ToString = "SMS & Email", "SMSEMAIL", Dt_SelectedMaster.Rows(0)("type").ToString)
+                Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "SCHEDULER", strDatabaseType, 1)
+                    With objMaster.GetMasterByName(strType, intMasterId, 0, strDatabaseType).Tables("Master_info").Rows(0)
+                        txt_Name.Text = .Item("name").ToString
+                        txt_ShortName.Text = .Item("short_name").ToString
+                        ddl_Type.Text = If(strType = "SMSEMAIL", "SMS & Email", strType)
+                        dtp_Time.Value = CDate(.Item("time_"))
+                    End With
+                End Using
+            End If
             If strCallType.ToUpper = "VIEW" Then
                 ModGeneral.Enable_False(Me)
                 btn_Save.Enabled = False
             End If
             AddHandler Me.Paint, AddressOf BorderPaint
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A scheduler needs a name and a short name that no other scheduler has.
+    ''' </summary>
+    Private Function CheckControl() As Boolean
+        If txt_Name.Text.Trim = "" Or txt_ShortName.Text.Trim = "" Then
+            MessageBox.Show("Please Enter Scheduler Name and Short Name !", "Name is Required", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            txt_Name.Focus()
+            Return False
+        End If
+        For Each strTag As String In {"SCHEDULERCHECKNAME", "SCHEDULERCHECKCODE"}
+            Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, strTag, strDatabaseType, 1)
+                If objMaster.IsAlreadyMasterName(If(strTag = "SCHEDULERCHECKNAME", txt_Name.Text.Trim, txt_ShortName.Text.Trim), intMasterId, 0, strDatabaseType) Then
+                    MessageBox.Show("Please Check Scheduler Name and Short Name !", "Name Already Exist   ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return False
+                End If
+            End Using
+        Next
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Saves the scheduler: its type (Report, or SMSEMAIL for SMS and e-mail) and the time of day it runs.
+    ''' </summary>
+    Private Function SaveScheduler() As Boolean
+        Dim objDataSet As New DataSet
+        Dim dt As DataTable = objDataSet.Tables.Add("Master_info")
+        dt.Columns.Add("id", GetType(Integer))
+        dt.Columns.Add("short_name")
+        dt.Columns.Add("name")
+        dt.Columns.Add("type")
+        dt.Columns.Add("time_", GetType(Date))
+        dt.Rows.Add(intMasterId, txt_ShortName.Text.Trim, txt_Name.Text.Trim, If(ddl_Type.Text = "SMS & Email", "SMSEMAIL", "Report"),
+                    New Date(1900, 1, 1, dtp_Time.Value.Hour, dtp_Time.Value.Minute, 0))
+        Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "SCHEDULER", strDatabaseType, 1)
+            If strCallType.ToUpper = "NEW" Then Return objMaster.AddMaster(objDataSet, strDatabaseType)
+            Return objMaster.UpdateMaster(objDataSet, strDatabaseType)
+        End Using
+    End Function
+
+    Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
+        Try
+            If Not CheckControl() Then Exit Sub
+            Dim enmMessage As MessageBoxMessage = If(strCallType.ToUpper = "NEW", MessageBoxMessage.Save, MessageBoxMessage.Update)
+            Dim enmCaption As Caption = If(strCallType.ToUpper = "NEW", Caption.Save, Caption.Update)
+            If MessageBox.Show(ConfirmationMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+            If SaveScheduler() Then
+                MessageBox.Show(ResultMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Me.Close()
+            End If
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try

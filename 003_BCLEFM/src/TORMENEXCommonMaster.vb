@@ -2821,7 +2821,7 @@ Public Class TORMENEXCommonMaster : Implements IDisposable
     End Function
     Public Function IsExistsScheduler(ByVal type As String, Optional ByVal strDbtype As String = "SQL") As Boolean
         Try
-            objDALCommonMaster.IsExistsScheduler(type, strDbtype)
+            Return objDALCommonMaster.IsExistsScheduler(type, strDbtype)
         Catch ex As Exception
             Throw New System.Exception(ex.Message, ex.InnerException)
         End Try
@@ -2858,6 +2858,13 @@ Public Class TORMENEXCommonMaster : Implements IDisposable
         End Try
     End Function
 
+    Public Function Execute_SetStatus(ByVal intReportGroupID As Integer, ByVal withdate As Date, Optional ByVal strDbType As String = "SQL") As Integer
+        Try
+            Return objDALCommonMaster.Execute_SetStatus(intReportGroupID, withdate, strDbType)
+        Catch ex As Exception
+            Throw New System.Exception(ex.Message, ex.InnerException)
+        End Try
+    End Function
     Public Function Execute_AutoReportCaller(ByVal intReportGroupID As Integer, ByVal dtApplyFrom As Date, ByVal strCaller As String, ByVal strTag As String, Optional ByVal strDbType As String = "SQL") As DataSet
         Try
             Return objDALCommonMaster.Execute_AutoReportCaller(intReportGroupID, dtApplyFrom, strCaller, strTag, strDbType)

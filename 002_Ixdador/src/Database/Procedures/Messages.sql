@@ -107,3 +107,97 @@ BEGIN
         ORDER BY p.Att_PunchRecDate
 END
 GO
+-- The report scheduler. A report group (ReportGroupMain) has its reports and how often each goes out
+-- (Report_Group_Tra, by report_groupid) and the employees who get them (ReportGroupEmpRelation, by id); each day
+-- the mailer lists those employees in ReportGroupEmpTra, mails them, and marks them sent (status 1).
+
+-- Deletes a report group with its reports, employees and mailing days.
+CREATE PROCEDURE sp_delReportGroupMain @id int
+AS
+BEGIN
+    DELETE FROM Report_Group_Tra WHERE report_groupid = @id
+    DELETE FROM ReportGroupEmpRelation WHERE id = @id
+    DELETE FROM ReportGroupEmpTra WHERE report_groupid = @id
+    DELETE FROM ReportGroupMain WHERE id = @id
+END
+GO
+-- Lists the group's employees who are to get its reports of @withdate, once a day.
+CREATE PROCEDURE sp_ReportGroupEmpTra @report_groupid int, @withdate datetime
+AS
+BEGIN
+    DECLARE @day datetime
+    SET @day = cast(convert(varchar(10), @withdate, 101) as datetime)
+    INSERT INTO ReportGroupEmpTra (report_groupid, emp_id, fromdate, todate, tag, status)
+        SELECT DISTINCT @report_groupid, r.emp_id, @day, @day, 'EMPLOYEE', 0 FROM ReportGroupEmpRelation r
+        WHERE r.id = @report_groupid AND r.emp_id NOT IN
+            (SELECT emp_id FROM ReportGroupEmpTra WHERE report_groupid = @report_groupid AND fromdate = @day)
+END
+GO
+-- @caller reportgrouptra: the group's reports due on @withdate (daily ones every day, weekly ones on their
+-- weekday, monthly ones on the 1st, yearly ones on 1 January; @tag ALL: all of them); getemp: the group's employees not yet mailed that
+-- day, with their e-mail address.
+CREATE PROCEDURE sp_AutoReportMailer @withdate datetime, @report_groupid int, @caller varchar(100), @tag varchar(100)
+AS
+BEGIN
+    DECLARE @day datetime
+    SET @day = cast(convert(varchar(10), @withdate, 101) as datetime)
+    IF @caller = 'reportgrouptra'
+        SELECT a.report_groupid, a.name, a.report_id, isnull(m.report_name, a.filterby) AS report_name, a.daily, a.weekly, a.monthly,
+            a.yearly, a.weekdayno, a.caller
+        FROM Report_Group_Tra a LEFT OUTER JOIN Report_Master m ON a.report_id = m.id
+        WHERE a.report_groupid = @report_groupid
+            AND (@tag = 'ALL' OR isnull(a.daily, 0) = 1 OR (isnull(a.weekly, 0) = 1 AND datepart(dw, @day) = isnull(a.weekdayno, 1))
+                OR (isnull(a.monthly, 0) = 1 AND day(@day) = 1) OR (isnull(a.yearly, 0) = 1 AND day(@day) = 1 AND month(@day) = 1))
+        ORDER BY a.sno
+    ELSE
+        SELECT t.emp_id, e.employee_code, isnull(e.employee_fname, '') + ' ' + isnull(e.employee_lname, '') AS employee_name, e.email
+        FROM ReportGroupEmpTra t INNER JOIN employees e ON t.emp_id = e.employee_id
+        WHERE t.report_groupid = @report_groupid AND t.fromdate = @day AND isnull(t.status, 0) = 0
+        ORDER BY e.employee_code
+END
+GO
+-- One report group (0: every group).
+CREATE PROCEDURE sp_getReportGroup @reportgroupid int
+AS
+BEGIN
+    SELECT id, name, shortname, reportconfig_id, empconfig_id, withdate, tag_type FROM ReportGroupMain
+        WHERE @reportgroupid = 0 OR id = @reportgroupid ORDER BY name
+END
+GO
+-- The reports a group can send.
+CREATE PROCEDURE sp_getReportMaster
+AS
+BEGIN
+    SELECT id AS report_id, header_id, report_name, header, caller_id, daily, weekly, monthly, yearly FROM Report_Master
+        WHERE id > 0 ORDER BY id
+END
+GO
+-- Marks the group's employees of @withdate mailed.
+CREATE PROCEDURE sp_setstatus @report_groupid int, @withdate datetime
+AS
+BEGIN
+    UPDATE ReportGroupEmpTra SET status = 1
+        WHERE report_groupid = @report_groupid AND fromdate = cast(convert(varchar(10), @withdate, 101) as datetime)
+END
+GO
+-- The scheduled report (caller 35, rptSchedulerReport): each working employee's first and last punch of each day
+-- from @from to @to, and the minutes late against the shift, under the report's name @report.
+CREATE PROCEDURE sp_mis_report @from datetime, @to datetime, @report varchar(200), @emp varchar(8000)
+AS
+BEGIN
+    SELECT Emp_id, convert(varchar(10), Att_PunchRecDate, 103) AS att_date, min(Att_PunchRecDate) AS in_time, max(Att_PunchRecDate) AS out_time
+        INTO #Punch FROM Tran_DeviceAttRec
+        WHERE tag_type = 'EMPLOYEE' AND Att_PunchRecDate >= cast(convert(varchar(10), @from, 101) as datetime)
+            AND Att_PunchRecDate < dateadd(dd, 1, cast(convert(varchar(10), @to, 101) as datetime))
+        GROUP BY Emp_id, convert(varchar(10), Att_PunchRecDate, 103)
+    SELECT @report AS report_name, e.employee_code AS [Employee Code], isnull(e.employee_fname, '') + ' ' + isnull(e.employee_lname, '') AS [Employee Name],
+        p.att_date AS [Date], convert(varchar(5), p.in_time, 108) AS [In Time],
+        CASE WHEN p.out_time > p.in_time THEN convert(varchar(5), p.out_time, 108) ELSE '' END AS [Out Time],
+        CASE WHEN s.shift_start IS NOT NULL AND convert(varchar(5), p.in_time, 108) > convert(varchar(5), s.shift_start, 108)
+            THEN datediff(mi, cast(convert(varchar(5), s.shift_start, 108) as datetime), cast(convert(varchar(5), p.in_time, 108) as datetime)) ELSE 0 END AS [Late Minute]
+    FROM #Punch p INNER JOIN employees e ON p.Emp_id = e.employee_id
+        LEFT OUTER JOIN shift_master s ON e.shift_id = s.id
+    WHERE convert(varchar(10), e.left_date, 103) = '01/01/1900' AND (@emp = '' OR ',' + @emp + ',' LIKE '%,' + cast(e.employee_id as varchar(20)) + ',%')
+    ORDER BY e.employee_code, p.in_time
+END
+GO
