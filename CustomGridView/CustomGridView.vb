@@ -146,6 +146,39 @@ Namespace CustomGridView
             End If
         End Sub
 
+        Private blnCommitting As Boolean
+
+        ''' <summary>
+        ''' Whether the current cell holds a change not yet committed: Mono's grid keeps this only
+        ''' for text it edits, so a check box clicked and not yet committed counts too.
+        ''' </summary>
+        Public Shadows ReadOnly Property IsCurrentCellDirty As Boolean
+            Get
+                Dim chkCell As DataGridViewCheckBoxCell = TryCast(CurrentCell, DataGridViewCheckBoxCell)
+                Return MyBase.IsCurrentCellDirty OrElse (Not blnCommitting AndAlso chkCell IsNot Nothing AndAlso chkCell.EditingCellValueChanged)
+            End Get
+        End Property
+
+        ''' <summary>Commits the current cell's edit; a committed check box counts as dirty no more, as on Windows.</summary>
+        Public Shadows Function CommitEdit(ByVal context As DataGridViewDataErrorContexts) As Boolean
+            Dim blnCommitted As Boolean
+            ' The commit raises CellValueChanged, whose handlers may ask again whether to commit.
+            blnCommitting = True
+            Try
+                blnCommitted = MyBase.CommitEdit(context)
+            Finally
+                blnCommitting = False
+            End Try
+            Dim chkCell As DataGridViewCheckBoxCell = TryCast(CurrentCell, DataGridViewCheckBoxCell)
+            If blnCommitted AndAlso chkCell IsNot Nothing Then chkCell.EditingCellValueChanged = False
+            Return blnCommitted
+        End Function
+
+        ''' <summary>A check box cell was clicked: CurrentCellDirtyStateChanged, as the grid raises it on Windows.</summary>
+        Friend Sub CheckBoxClicked()
+            OnCurrentCellDirtyStateChanged(EventArgs.Empty)
+        End Sub
+
         Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
             If Not CellEditColorBegin.IsEmpty Then Me(e.ColumnIndex, e.RowIndex).Style.BackColor = CellEditColorBegin
             MyBase.OnCellBeginEdit(e)
@@ -180,8 +213,9 @@ Namespace CustomGridView
     End Class
 
     ''' <summary>
-    ''' A check box cell that also shows and toggles the 0/1 numbers the forms' tables hold (chk,
-    ''' applied), as on Windows: Mono's cell reads only Boolean and CheckState values.
+    ''' A check box cell that also shows and toggles the 0/1 numbers and the "True"/"False" texts the
+    ''' forms' tables hold (chk, applied), as on Windows: Mono's cell reads only Boolean and
+    ''' CheckState values.
     ''' </summary>
     Friend Class NumberCheckBoxCell
         Inherits DataGridViewCheckBoxCell
@@ -190,24 +224,41 @@ Namespace CustomGridView
             Return value IsNot Nothing AndAlso Not TypeOf value Is Boolean AndAlso Not TypeOf value Is CheckState AndAlso Not TypeOf value Is DBNull AndAlso IsNumeric(value)
         End Function
 
+        ''' <summary>Whether the value is a number or the text of a Boolean; blnChecked is its state.</summary>
+        Private Shared Function IsForeign(ByVal value As Object, ByRef blnChecked As Boolean) As Boolean
+            If TypeOf value Is String AndAlso Boolean.TryParse(CStr(value), blnChecked) Then Return True
+            If IsNumber(value) Then blnChecked = CDbl(value) <> 0 : Return True
+            Return False
+        End Function
+
         Protected Overrides Sub Paint(ByVal graphics As Graphics, ByVal clipBounds As Rectangle, ByVal cellBounds As Rectangle, ByVal rowIndex As Integer, ByVal cellState As DataGridViewElementStates,
                                       ByVal value As Object, ByVal formattedValue As Object, ByVal errorText As String, ByVal cellStyle As DataGridViewCellStyle,
                                       ByVal advancedBorderStyle As DataGridViewAdvancedBorderStyle, ByVal paintParts As DataGridViewPaintParts)
-            If EditingCellValueChanged OrElse Not IsNumber(value) Then
+            Dim blnChecked As Boolean
+            If EditingCellValueChanged OrElse Not IsForeign(value, blnChecked) Then
                 MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts)
                 Return
             End If
             MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts And Not DataGridViewPaintParts.ContentForeground)
             If (paintParts And DataGridViewPaintParts.ContentForeground) <> 0 Then
                 CheckBoxRenderer.DrawCheckBox(graphics, New Point(cellBounds.X + (cellBounds.Width - 13) \ 2, cellBounds.Y + (cellBounds.Height - 13) \ 2),
-                                              If(CDbl(value) <> 0, VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
+                                              If(blnChecked, VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
             End If
         End Sub
 
-        ''' <summary>Mono's click checks a number it reads as neither state; a checked one is clicked once more.</summary>
+        ''' <summary>
+        ''' Mono's click checks a number or text it reads as neither state; a checked one is clicked
+        ''' once more.
+        ''' As on Windows, the click makes the current cell dirty before the grid raises
+        ''' CellContentClick, so a form that commits on CurrentCellDirtyStateChanged reads the new
+        ''' value there (Mono's cell only marks it for a later commit).
+        ''' </summary>
         Protected Overrides Sub OnContentClick(ByVal e As DataGridViewCellEventArgs)
-            If Not Me.ReadOnly AndAlso Not EditingCellValueChanged AndAlso IsNumber(Value) AndAlso CDbl(Value) <> 0 Then MyBase.OnContentClick(e)
+            Dim blnChecked As Boolean
+            If Not Me.ReadOnly AndAlso Not EditingCellValueChanged AndAlso IsForeign(Value, blnChecked) AndAlso blnChecked Then MyBase.OnContentClick(e)
             MyBase.OnContentClick(e)
+            Dim grid As CustomGridView = TryCast(DataGridView, CustomGridView)
+            If EditingCellValueChanged AndAlso grid IsNot Nothing Then grid.CheckBoxClicked()
         End Sub
     End Class
 
