@@ -24,6 +24,7 @@ Namespace CustomGridView
         Public Sub New(ByVal container As IContainer)
             container.Add(Me)
             AutoGenerateColumns = False
+            RowTemplate = New TemplateRow
         End Sub
 
         ''' <summary>The columns, found by name without regard to case as the forms look them up.</summary>
@@ -210,6 +211,21 @@ Namespace CustomGridView
                 Return Nothing
             End Get
         End Property
+    End Class
+
+    ''' <summary>
+    ''' The grid's row template: a row made from it gets its own copy of the template's cell style,
+    ''' as on Windows (Mono's copy shares it, so colouring one row, a device that did not answer,
+    ''' coloured them all).
+    ''' </summary>
+    Friend Class TemplateRow
+        Inherits DataGridViewRow
+
+        Public Overrides Function Clone() As Object
+            Dim dgvRow As DataGridViewRow = CType(MyBase.Clone(), DataGridViewRow)
+            If HasDefaultCellStyle AndAlso dgvRow.DefaultCellStyle Is DefaultCellStyle Then dgvRow.DefaultCellStyle = New DataGridViewCellStyle(DefaultCellStyle)
+            Return dgvRow
+        End Function
     End Class
 
     ''' <summary>
