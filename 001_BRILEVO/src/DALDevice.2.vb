@@ -124,9 +124,9 @@ Partial Public Class DALDevice
             If strDbType.ToUpper = "SQL" Then
                 SQL = "select Dev_Id,Dev_Code,Dev_Name,Dev_SortName,b.name as Dev_Location,Dev_Type,a.Product,Dev_Direction" & _
                         ",Dev_ConType,Dev_Ip,Dev_PortNum,Dev_BaudRate,Dev_Pwd,Dev_ComPort" & _
-                      ",Dev_LastLogDown,Dev_WorkingStat,server_ip,UniqueId,dev_sno,dev_for,a.dev_location as dev_location_id" & _
+                      ",Dev_LastLogDown,Dev_WorkingStat,server_ip,UniqueId,dev_sno,dev_for,a.dev_location as dev_location_id,isnull(c.school_nm,'') as company_nm" & _
                       ",(Case When IsNumeric(Dev_Code)=1 then Right(Replicate('0',50)+Dev_Code,49) else Left(Dev_Code + Replicate('',50),49) end) as row_num " & _
-                      "from Device_info a inner join branch_master b on a.Dev_Location=b.id where a.tag_type=@tag_type Order by row_num"
+                      "from Device_info a inner join branch_master b on a.Dev_Location=b.id left outer join school_master c on a.Comp_id=c.id where a.tag_type=@tag_type Order by row_num"
             ElseIf strDbType.ToUpper = "ACCESS" Then
                 ' Access cannot order by a column alias, so the padding expression for Row_num
                 ' is written out again in the Order by. Unlike the SQL branch, this query has

@@ -828,7 +828,7 @@ Public Class UserControl_Attendance
                 End If
                 ' The calls that follow pass strstaticTable, built here from the selected ids.
                 ModGeneral.CraeteStaticBulk_EmpTable(dt_SelEmployee, strDbtype)
-                Dim comp12 As New frmAddManual_Punch("VIEW", dtp_To.Value.Date, strEmpId, intReportType, "PUNCH_CORRECTION", strDbtype)
+                Dim comp12 As New frmDateWisePunch("VIEW", dtp_To.Value.Date, strEmpId, intReportType, "PUNCH_DAILY", 0, strDbtype)
                 comp12.ShowInTaskbar = False
                 comp12.ShowDialog()
             ElseIf strFrmTag.ToUpper = "CALCULATE_DAYS" Then
@@ -928,7 +928,7 @@ Public Class UserControl_Attendance
                 Using objTORMENEXEmployee As New TORMENEXCommonMaster(G_ConString, "DELETE_DUPLICATE_PUNCH", strDbtype, 1)
                     objTORMENEXEmployee.DML_Punch(strstaticTable, dt_From, dt_To, strDbtype, 0)
                 End Using
-                Dim comp122 As New frmAddManual_Punch("MODIFY", dtp_To.Value.Date, strEmpId, 0, "PUNCH_CORRECTION", strDbtype)
+                Dim comp122 As New frmDateWisePunch("MODIFY", dtp_To.Value.Date, strEmpId, 0, "PUNCH_DAILY", 0, strDbtype)
                 comp122.ShowInTaskbar = False
                 comp122.ShowDialog()
             End If
@@ -1030,7 +1030,7 @@ Public Class UserControl_Attendance
         Try
             If strFrmTag.ToUpper = "PUNCH_DAILY" Then
                 Get_EmployeeID_List()
-                Dim comp11 As New frmAddManual_Punch("NEW", dtp_To.Value.Date, strEmpId, 0, "PUNCH_CORRECTION", "SQL")
+                Dim comp11 As New frmDateWisePunch("NEW", dtp_To.Value.Date, strEmpId, 0, "PUNCH_DAILY", 0, "SQL")
                 comp11.ShowInTaskbar = False
                 comp11.ShowDialog()
             End If
@@ -1077,7 +1077,7 @@ Public Class UserControl_Attendance
                 dt_From = dtp_From.Value
                 dt_To = dtp_To.Value
                 Get_EmployeeID_List()
-                Dim comp As New frmAddManual_Punch("MODIFY", dt_To.Date, strEmpId, 0, "ATTENDANCE_PROCESS", strDbtype)
+                Dim comp As New frmDateWisePunch("MODIFY", dt_To.Date, strEmpId, 0, "ATTENDANCE_PROCESS", 0, strDbtype)
                 comp.ShowInTaskbar = False
                 comp.ShowDialog()
             ElseIf strFrmTag.ToUpper = "CALCULATE_DAYS" Then

@@ -33,8 +33,6 @@ Partial Class UserControl_StudentAttendanceList
         Me.dtp_To = New System.Windows.Forms.DateTimePicker()
         Me.lbl_Session = New System.Windows.Forms.Label()
         Me.ddl_Session = New CustomComboBox()
-        Me.lbl_Class = New System.Windows.Forms.Label()
-        Me.ddl_Class = New CustomComboBox()
         Me.lbl_Search = New System.Windows.Forms.Label()
         Me.txt_Search = New CustomTextBox.CustomTextBox(Me.components)
         Me.dgvMain = New CustomGridView.CustomGridView.CustomGridView(Me.components)
@@ -218,33 +216,12 @@ Partial Class UserControl_StudentAttendanceList
         Me.ddl_Session.Size = New System.Drawing.Size(110, 22)
         Me.ddl_Session.TabIndex = 12
         '
-        'lbl_Class
-        '
-        Me.lbl_Class.AutoSize = True
-        Me.lbl_Class.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_Class.ForeColor = System.Drawing.Color.White
-        Me.lbl_Class.Location = New System.Drawing.Point(434, 41)
-        Me.lbl_Class.Name = "lbl_Class"
-        Me.lbl_Class.Size = New System.Drawing.Size(39, 14)
-        Me.lbl_Class.TabIndex = 13
-        Me.lbl_Class.Text = "Class"
-        '
-        'ddl_Class
-        '
-        Me.ddl_Class.ColumnNum = 1
-        Me.ddl_Class.ColumnWidth = "90"
-        Me.ddl_Class.DropDownStyle = CustomComboBox.CustomDropDownStyle.DropDownList
-        Me.ddl_Class.Location = New System.Drawing.Point(470, 38)
-        Me.ddl_Class.Name = "ddl_Class"
-        Me.ddl_Class.Size = New System.Drawing.Size(110, 22)
-        Me.ddl_Class.TabIndex = 14
-        '
         'lbl_Search
         '
         Me.lbl_Search.AutoSize = True
         Me.lbl_Search.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_Search.ForeColor = System.Drawing.Color.White
-        Me.lbl_Search.Location = New System.Drawing.Point(590, 41)
+        Me.lbl_Search.Location = New System.Drawing.Point(434, 41)
         Me.lbl_Search.Name = "lbl_Search"
         Me.lbl_Search.Size = New System.Drawing.Size(46, 14)
         Me.lbl_Search.TabIndex = 15
@@ -252,7 +229,7 @@ Partial Class UserControl_StudentAttendanceList
         '
         'txt_Search
         '
-        Me.txt_Search.Location = New System.Drawing.Point(632, 38)
+        Me.txt_Search.Location = New System.Drawing.Point(480, 38)
         Me.txt_Search.MaxLength = 50
         Me.txt_Search.Name = "txt_Search"
         Me.txt_Search.Size = New System.Drawing.Size(130, 21)
@@ -287,8 +264,6 @@ Partial Class UserControl_StudentAttendanceList
         Me.Controls.Add(Me.dtp_To)
         Me.Controls.Add(Me.lbl_Session)
         Me.Controls.Add(Me.ddl_Session)
-        Me.Controls.Add(Me.lbl_Class)
-        Me.Controls.Add(Me.ddl_Class)
         Me.Controls.Add(Me.lbl_Search)
         Me.Controls.Add(Me.txt_Search)
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -315,8 +290,6 @@ Partial Class UserControl_StudentAttendanceList
     Friend WithEvents dtp_To As System.Windows.Forms.DateTimePicker
     Friend WithEvents lbl_Session As System.Windows.Forms.Label
     Friend WithEvents ddl_Session As CustomComboBox
-    Friend WithEvents lbl_Class As System.Windows.Forms.Label
-    Friend WithEvents ddl_Class As CustomComboBox
     Friend WithEvents lbl_Search As System.Windows.Forms.Label
     Friend WithEvents txt_Search As CustomTextBox.CustomTextBox
     Friend WithEvents dgvMain As CustomGridView.CustomGridView.CustomGridView

@@ -90,7 +90,7 @@ Public Class frmCalCulateStuAtt
 
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
        
-        Me.Dispose()
+        Me.Close()
     End Sub
 
    
@@ -135,7 +135,7 @@ Public Class frmCalCulateStuAtt
                 Me.Cursor = Cursors.Default
                 MessageBox.Show("Attendance process completed successfully", "Attendance calculated", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The form closes only on success. On failure it stays open so the user can retry.
-                Dispose()
+                Me.Close()
 
             End Using
 

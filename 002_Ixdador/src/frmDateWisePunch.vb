@@ -2,8 +2,9 @@ Imports System.Runtime.InteropServices
 
 ''' <summary>
 ''' Adds manual punches for one date. Apply copies one in time, out time and device to every listed
-''' student. Save bulk-loads the rows into a scratch copy of tran_dailyattrec, moves them into
-''' tran_deviceattrec one student at a time, and then drops the scratch table.
+''' student (form type PUNCH_DAILY_STU) or employee (PUNCH_DAILY; ATTENDANCE_PROCESS processes their day
+''' first). Save bulk-loads the rows into a scratch copy of tran_dailyattrec, moves them into
+''' tran_deviceattrec one person at a time, and then drops the scratch table.
 ''' </summary>
 Public Class frmDateWisePunch
 
@@ -17,6 +18,8 @@ Public Class frmDateWisePunch
     Private strFormType As String
     Private strDatabaseType As String
     Private strStudent_Id As String
+    ''' <summary>STUDENT for PUNCH_DAILY_STU, EMPLOYEE for the employees' form types: the punches' tag_type.</summary>
+    Private strTagType As String
     Private strDev_Code As String
     Private strTableName As String
     Private intRepType As String
@@ -43,12 +46,12 @@ Public Class frmDateWisePunch
             ' handlers below are attached.
             If cboDeviceName.Items.Count = 0 Then
                 MessageBox.Show("Device Not Found....", "Confirmation", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Me.Dispose()
+                Me.Close()
                 Return
             End If
-            ' The grid is filled only for PUNCH_DAILY_STU, and Save writes only for that form
-            ' type. With the default PUNCH_CORRECTION the grid stays empty.
-            If strFormType.ToUpper = "PUNCH_DAILY_STU" Then
+            ' The grid is filled, and Save writes, for the students' and the employees' form types.
+            ' With the default PUNCH_CORRECTION the grid stays empty.
+            If strFormType.ToUpper <> "PUNCH_CORRECTION" Then
                 Fill_Punch_Grid()
             End If
             If strCallType.ToUpper = "VIEW" Then
@@ -85,7 +88,7 @@ Public Class frmDateWisePunch
             cboDeviceName.Items.Clear()
             cboDeviceName.LoadingType = Ixdador.CustomComboBox.CaricamentoCombo.AutoDal_DB
             ' Dev_Code is the last source column and has zero width in ColumnWidth, so it is
-            ' hidden in the drop-down. Save looks the selected Col3 value up in Dt_Device by
+            ' hidden in the drop-down. Save looks the selected Col4 value up in Dt_Device by
             ' dev_code.
             cboDeviceName.SourceDataString = New String() {"Dev_Name", "Dev_Location", "company_nm", "Dev_Code"}
             cboDeviceName.SourceDataTable = Dt_Device
@@ -101,8 +104,10 @@ Public Class frmDateWisePunch
         intSessionID = SessionId
         strCallType = strCallMode
         dt_Endval = dt_SelecteDate
-        ' The student set passed to the stored procedure comes from m_Variable.strstaticTable.
-        strStudent_Id = m_Variable.strstaticTable
+        ' The people passed to the stored procedure come from m_Variable.strstaticTable; the
+        ' employees' Calculate passes them as the list of ids it built.
+        strStudent_Id = If(strFrmType.ToUpper = "ATTENDANCE_PROCESS", strBuild_Stu_id.ToString, m_Variable.strstaticTable)
+        strTagType = If(strFrmType.ToUpper = "PUNCH_DAILY_STU", "STUDENT", "EMPLOYEE")
         intReportType = intRep_Type
         strFormType = strFrmType
         strDatabaseType = strDbtype
@@ -120,7 +125,12 @@ Public Class frmDateWisePunch
                 intRepType = 3
             End If
             Dim Dt_Punch As New DataTable
-            Using bclass As New BCLEFM.TORMENEXCommonMaster(m_Variable.G_ConString, "PUNCH_DAILY_STU", strDatabaseType, 1)
+            If strFormType.ToUpper = "ATTENDANCE_PROCESS" Then
+                Using bclass As New BCLEFM.TORMENEXCommonMaster(m_Variable.G_ConString, "ATTENDANCE_PROCESS_ALL", strDatabaseType, 1)
+                    bclass.Execute_StoredProcedure(strStudent_Id, dt_Startval, dt_Endval, 0, strDatabaseType, 0, "")
+                End Using
+            End If
+            Using bclass As New BCLEFM.TORMENEXCommonMaster(m_Variable.G_ConString, If(strTagType = "STUDENT", "PUNCH_DAILY_STU", "PUNCH_DAILY"), strDatabaseType, 1)
                 Dt_Punch = bclass.Execute_StoredProcedure(strStudent_Id, dt_Startval, dt_Endval, CInt(intRepType), strDatabaseType, intSessionID, "").Tables("Attendance_info")
             End Using
             If blnNew Or blnEdit Then
@@ -134,9 +144,9 @@ Public Class frmDateWisePunch
             dgv_Attendance.GridDateFormat = "dd/MM/yyyy"
             dgv_Attendance.CreateTextBox("punch_month", "punch_month", 0, True, False)
             dgv_Attendance.CreateTextBox("emp_id", "emp_id", 0, True, False)
-            dgv_Attendance.CreateTextBox("Employee Code", "Enrollment No", 80, True, True)
+            dgv_Attendance.CreateTextBox("Employee Code", If(strTagType = "STUDENT", "Enrollment No", "Employee Code"), 80, True, True)
             dgv_Attendance.CreateTextBox("Card_No", "Card No", 80, True, True)
-            dgv_Attendance.CreateTextBox("Employee Name", "Student Name", 250, True, True)
+            dgv_Attendance.CreateTextBox("Employee Name", If(strTagType = "STUDENT", "Student Name", "Employee Name"), 250, True, True)
             dgv_Attendance.CreateDatePicker("enter_time", "In Time", 120, False, True, "dd/MM/yyyy HH:mm")
             dgv_Attendance.CreateDatePicker("out_time", "Out Time", 120, False, True, "dd/MM/yyyy HH:mm")
             dgv_Attendance.CreateTextBox("total_min", "Total Minute", 90, True, True)
@@ -206,8 +216,8 @@ Public Class frmDateWisePunch
             If MessageBox.Show("Are You Sure To Apply For All Student....?", "Please Confirm", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 btn_Save.Enabled = True
                 btn_Export.Enabled = True
-                ' Apply and Save both read the device code from the selected item's Col3.
-                strDev_Code = Me.cboDeviceName.SelectedItem.Col3
+                ' Apply and Save both read the device code from the selected item's Col4.
+                strDev_Code = Me.cboDeviceName.SelectedItem.Col4
                 Dim dtFirstDay As Date
                 Dim value As Integer
                 Dim intstart As Integer
@@ -245,7 +255,7 @@ Public Class frmDateWisePunch
             End If
         Else
             If System.Windows.Forms.MessageBox.Show(ConfirmationMessage(m_Variable.MessageBoxMessage.Close), GetCaption(m_Variable.Caption.Close), System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
-                Me.Dispose()
+                Me.Close()
             End If
         End If
     End Sub
@@ -344,14 +354,14 @@ Public Class frmDateWisePunch
                 Dim arrsqry(2) As String
                 Dim rowDevice As DataRow()
                 Dim strLocationId As Integer
-                strDev_Code = Me.cboDeviceName.SelectedItem.Col3
+                strDev_Code = Me.cboDeviceName.SelectedItem.Col4
                 ' If no device row matches the code, strLocationId stays 0 and is written as the
                 ' location for every row.
                 rowDevice = Dt_Device.Select("dev_code='" & strDev_Code & "'")
                 If rowDevice.Length > 0 Then
                     strLocationId = CInt(rowDevice(0).Item("dev_location_id"))
                 End If
-                If strFormType.ToUpper = "PUNCH_DAILY_STU" Then
+                If strFormType.ToUpper <> "PUNCH_CORRECTION" Then
 
                     Dim intStu As Integer
                     If strDatabaseType.ToUpper = "SQL" Then
@@ -388,9 +398,11 @@ Public Class frmDateWisePunch
                         End Using
                     End If
                     Dim DtTran As New DataTable
-                    ' DtTran refers to the same table as Dt_Attendance, not a copy, so the column
-                    ' removals below also change the table bound to the grid.
-                    DtTran = Dt_Attendance
+                    ' DtTran is a copy of Dt_Attendance (with the current row's edit committed first):
+                    ' under Mono the grid bound to Dt_Attendance fails to paint once columns of its
+                    ' table are removed.
+                    Me.BindingContext(Dt_Attendance).EndCurrentEdit()
+                    DtTran = Dt_Attendance.Copy
                     ' These display-only columns are removed before the bulk insert. Every other
                     ' column created in Fill_Punch_Grid is sent to the scratch table.
                     DtTran.Columns.Remove("holiday_group")
@@ -432,8 +444,8 @@ Public Class frmDateWisePunch
                                     ' An out punch already stored for this student in the same
                                     ' month is not inserted again. If in and out are equal, for
                                     ' example both 09:00, only the in punch row is added.
-                                    strSql = strSql + " insert into tran_deviceattrec (Punch_month,Emp_id,Card_Number,Att_PunchDownDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,tran_id,shift_id,tag_type) select distinct  Punch_month,Emp_id,Card_Number,Att_PunchDownDate, in_time as Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,in_time as Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,NULL,NULL,'STUDENT' as tag_type" &
-                                                    " from " & strTableName & " where  in_time = '" & dt_Startval.ToString("MM/dd/yyyy HH:mm") & "'  and  emp_id =" & intStuId.ToString & "  insert into tran_deviceattrec (Punch_month,Emp_id,Card_Number,Att_PunchDownDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,tran_id,shift_id,tag_type) select distinct  Punch_month,Emp_id,Card_Number,Att_PunchDownDate, out_time as Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,out_time as Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,NULL,NULL,'STUDENT' as tag_type" &
+                                    strSql = strSql + " insert into tran_deviceattrec (Punch_month,Emp_id,Card_Number,Att_PunchDownDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,tran_id,shift_id,tag_type) select distinct  Punch_month,Emp_id,Card_Number,Att_PunchDownDate, in_time as Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,in_time as Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,NULL,NULL,'" & strTagType & "' as tag_type" &
+                                                    " from " & strTableName & " where  in_time = '" & dt_Startval.ToString("MM/dd/yyyy HH:mm") & "'  and  emp_id =" & intStuId.ToString & "  insert into tran_deviceattrec (Punch_month,Emp_id,Card_Number,Att_PunchDownDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,tran_id,shift_id,tag_type) select distinct  Punch_month,Emp_id,Card_Number,Att_PunchDownDate, out_time as Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,out_time as Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,NULL,NULL,'" & strTagType & "' as tag_type" &
                                                     " from " & strTableName & " a where  out_time = '" & dt_Endval.ToString("MM/dd/yyyy HH:mm") &
                                                     "' and emp_id =" & intStuId.ToString & "   and  out_time not in (select Att_PunchRecDate from tran_deviceattrec b where b.emp_id=a.emp_id and month(b.Punch_month)=" & dt_Endval.Month & " and year(b.Punch_month)=" & dt_Endval.Year & ")  "
 
@@ -449,9 +461,9 @@ Public Class frmDateWisePunch
                                     ' Unlike the SQL branch, this takes every scratch row for the
                                     ' student whose Att_PunchRecDate falls anywhere in the whole
                                     ' days from start to end. It does not match the exact in time.
-                                    arrsqry(1) = "insert into tran_deviceattrec (Punch_month,Emp_id,Card_Number,Att_PunchDownDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,tran_id,shift_id,tag_type) select distinct  Punch_month,Emp_id,Card_Number,Att_PunchDownDate, in_time as Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,iif(isnull(remarks),'',remarks),NULL,NULL,'STUDENT' as tag_type" &
+                                    arrsqry(1) = "insert into tran_deviceattrec (Punch_month,Emp_id,Card_Number,Att_PunchDownDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,tran_id,shift_id,tag_type) select distinct  Punch_month,Emp_id,Card_Number,Att_PunchDownDate, in_time as Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,iif(isnull(remarks),'',remarks),NULL,NULL,'" & strTagType & "' as tag_type" &
                                                     " from " & strTableName & " where emp_id=" & intStuId.ToString & " and  cdate(Att_PunchRecDate) between  cdate('" & dt_Startval.ToString("yyyy/MM/dd") & " 00:00:00')  and  cdate('" & dt_Endval.ToString("yyyy/MM/dd") & " 23:59:59') "
-                                    arrsqry(2) = "insert into tran_deviceattrec (Punch_month,Emp_id,Card_Number,Att_PunchDownDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,tran_id,shift_id,tag_type) select distinct  Punch_month,Emp_id,Card_Number,Att_PunchDownDate, out_time as Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,iif(isnull(remarks),'',remarks),NULL,NULL,'STUDENT' as tag_type" &
+                                    arrsqry(2) = "insert into tran_deviceattrec (Punch_month,Emp_id,Card_Number,Att_PunchDownDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,tran_id,shift_id,tag_type) select distinct  Punch_month,Emp_id,Card_Number,Att_PunchDownDate, out_time as Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,iif(isnull(remarks),'',remarks),NULL,NULL,'" & strTagType & "' as tag_type" &
                                                     " from " & strTableName & " a where a.emp_id=" & intStuId.ToString & "   and  cdate(out_time) not in (select cdate(Att_PunchRecDate) from tran_deviceattrec b where b.emp_id=a.emp_id and month(b.Att_PunchRecDate)=" & dt_Startval.Month.ToString & "  and  year(b.Att_PunchRecDate)=" & dt_Startval.Year.ToString & ")  "
 
                                     Using bclass1 As New BCLEFM.TORMENEXCommonMaster(m_Variable.G_ConString, "", strDatabaseType, 1)
@@ -465,9 +477,9 @@ Public Class frmDateWisePunch
                                     ' To_Date is given an explicit mask, so the text is parsed the
                                     ' same way whatever the session's date format is.
                                     arrsqry(0) = "delete from tran_deviceattrec where Att_PunchRecDate in ( To_Date('" & dt_Startval.ToString("dd-MM-yyyy HH:mm:ss") & "','DD-MM-YYYY HH24:MI:SS'),To_Date('" & dt_Endval.ToString("dd-MM-yyyy HH:mm:ss") & "','DD-MM-YYYY HH24:MI:SS') )  and emp_id =" & intStuId.ToString & "  "
-                                    arrsqry(1) = "insert into tran_deviceattrec (Punch_month,Emp_id,Card_Number,Att_PunchDownDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,tag_type) select distinct  Punch_month,Emp_id,Card_Number,Att_PunchDownDate, in_time as Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,'STUDENT' as tag_type" &
+                                    arrsqry(1) = "insert into tran_deviceattrec (Punch_month,Emp_id,Card_Number,Att_PunchDownDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,tag_type) select distinct  Punch_month,Emp_id,Card_Number,Att_PunchDownDate, in_time as Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,'" & strTagType & "' as tag_type" &
                                                     " from " & strTableName & " where emp_id=" & intStuId.ToString & " and  Att_PunchRecDate between  To_Date('" & dt_Startval.ToString("dd-MM-yyyy") & " 00:00:00','DD-MM-YYYY HH24:MI:SS') and To_Date('" & dt_Endval.ToString("dd-MM-yyyy") & " 23:59:59','DD-MM-YYYY HH24:MI:SS')"
-                                    arrsqry(2) = "insert into tran_deviceattrec (Punch_month,Emp_id,Card_Number,Att_PunchDownDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,tag_type) select distinct  Punch_month,Emp_id,Card_Number,Att_PunchDownDate, out_time as Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,'STUDENT' as tag_type" &
+                                    arrsqry(2) = "insert into tran_deviceattrec (Punch_month,Emp_id,Card_Number,Att_PunchDownDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,tag_type) select distinct  Punch_month,Emp_id,Card_Number,Att_PunchDownDate, out_time as Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Punch_RawDate,Dev_Verify,Punch_Tag,Aprved_Tag,Apl_userid,comp_id,remarks,'" & strTagType & "' as tag_type" &
                                                     " from " & strTableName & " a where a.emp_id=" & intStuId.ToString & "   and  out_time not in (select Att_PunchRecDate from tran_deviceattrec b where b.emp_id=a.emp_id and to_char(Att_PunchRecDate,'mm')=" & dt_Startval.Month.ToString & "  and  to_char(Att_PunchRecDate,'yyyy')=" & dt_Startval.Year.ToString & ")"
                                     Using bclass1 As New BCLEFM.TORMENEXCommonMaster(m_Variable.G_ConString, "", strDatabaseType, 1)
                                         Try
@@ -500,9 +512,9 @@ Public Class frmDateWisePunch
             df.Dispose()
             MsgBox(ex.Message)
         Finally
-            ' Finally disposes the form on every path, including the early return for a missing
+            ' Finally closes the form on every path, including the early return for a missing
             ' device and a No answer to the save prompt.
-            Me.Dispose()
+            Me.Close()
         End Try
     End Sub
 

@@ -23,8 +23,6 @@ Partial Class frmEmpMonthly_Working
         Me.pnl_Header = New System.Windows.Forms.Panel()
         Me.btn_Exit = New System.Windows.Forms.Button()
         Me.btn_Save = New System.Windows.Forms.Button()
-        Me.btn_CalculateSalary = New System.Windows.Forms.Button()
-        Me.btn_print = New System.Windows.Forms.Button()
         Me.lbl_Header = New System.Windows.Forms.Label()
         Me.lbl_From = New System.Windows.Forms.Label()
         Me.dtp_From = New System.Windows.Forms.DateTimePicker()
@@ -42,8 +40,6 @@ Partial Class frmEmpMonthly_Working
         Me.pnl_Header.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.pnl_Header.Controls.Add(Me.btn_Exit)
         Me.pnl_Header.Controls.Add(Me.btn_Save)
-        Me.pnl_Header.Controls.Add(Me.btn_CalculateSalary)
-        Me.pnl_Header.Controls.Add(Me.btn_print)
         Me.pnl_Header.Controls.Add(Me.lbl_Header)
         Me.pnl_Header.Dock = System.Windows.Forms.DockStyle.Top
         Me.pnl_Header.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -86,47 +82,9 @@ Partial Class frmEmpMonthly_Working
         Me.btn_Save.Name = "btn_Save"
         Me.btn_Save.Size = New System.Drawing.Size(80, 30)
         Me.btn_Save.TabIndex = 2
-        Me.btn_Save.Text = "&Save"
+        Me.btn_Save.Text = "&Process"
         Me.btn_Save.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btn_Save.UseVisualStyleBackColor = False
-        '
-        'btn_CalculateSalary
-        '
-        Me.btn_CalculateSalary.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btn_CalculateSalary.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.btn_CalculateSalary.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DodgerBlue
-        Me.btn_CalculateSalary.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DodgerBlue
-        Me.btn_CalculateSalary.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btn_CalculateSalary.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btn_CalculateSalary.ForeColor = System.Drawing.Color.White
-        Me.btn_CalculateSalary.Image = My.Resources.Resources.Save_icon
-        Me.btn_CalculateSalary.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_CalculateSalary.Location = New System.Drawing.Point(437, 1)
-        Me.btn_CalculateSalary.Name = "btn_CalculateSalary"
-        Me.btn_CalculateSalary.Size = New System.Drawing.Size(158, 30)
-        Me.btn_CalculateSalary.TabIndex = 3
-        Me.btn_CalculateSalary.Text = "&Calculate Salary"
-        Me.btn_CalculateSalary.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btn_CalculateSalary.UseVisualStyleBackColor = False
-        '
-        'btn_print
-        '
-        Me.btn_print.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btn_print.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.btn_print.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DodgerBlue
-        Me.btn_print.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DodgerBlue
-        Me.btn_print.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btn_print.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btn_print.ForeColor = System.Drawing.Color.White
-        Me.btn_print.Image = My.Resources.Resources.Save_icon
-        Me.btn_print.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_print.Location = New System.Drawing.Point(356, 1)
-        Me.btn_print.Name = "btn_print"
-        Me.btn_print.Size = New System.Drawing.Size(80, 30)
-        Me.btn_print.TabIndex = 4
-        Me.btn_print.Text = "&Print"
-        Me.btn_print.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btn_print.UseVisualStyleBackColor = False
         '
         'lbl_Header
         '
@@ -137,7 +95,7 @@ Partial Class frmEmpMonthly_Working
         Me.lbl_Header.Name = "lbl_Header"
         Me.lbl_Header.Size = New System.Drawing.Size(265, 19)
         Me.lbl_Header.TabIndex = 5
-        Me.lbl_Header.Text = "Attendance and Salary Process"
+        Me.lbl_Header.Text = "Attendance Process"
         '
         'lbl_From
         '
@@ -216,7 +174,7 @@ Partial Class frmEmpMonthly_Working
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "frmEmpMonthly_Working"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Attendance and Salary Process"
+        Me.Text = "Attendance Process"
         Me.pnl_Header.ResumeLayout(False)
         Me.pnl_Header.PerformLayout()
         CType(Me.dgv_Working, System.ComponentModel.ISupportInitialize).EndInit()
@@ -227,8 +185,6 @@ Partial Class frmEmpMonthly_Working
     Friend WithEvents pnl_Header As System.Windows.Forms.Panel
     Friend WithEvents btn_Exit As System.Windows.Forms.Button
     Friend WithEvents btn_Save As System.Windows.Forms.Button
-    Friend WithEvents btn_CalculateSalary As System.Windows.Forms.Button
-    Friend WithEvents btn_print As System.Windows.Forms.Button
     Friend WithEvents lbl_Header As System.Windows.Forms.Label
     Friend WithEvents lbl_From As System.Windows.Forms.Label
     Friend WithEvents dtp_From As System.Windows.Forms.DateTimePicker

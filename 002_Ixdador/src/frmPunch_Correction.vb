@@ -76,7 +76,7 @@ Public Class frmPunch_Correction
             If Dt_Device.Rows.Count = 0 Then
                 MessageBox.Show("Device Not Found....", "Confirmation", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 ' Exit Sub follows Dispose directly, so no further control is touched.
-                Me.Dispose()
+                Me.Close()
                 Exit Sub
             End If
             ' intPunch_Status indexes ddl_punchType: 0 is All Punch, 1 is Missed Punch, 2 is
@@ -375,7 +375,7 @@ Public Class frmPunch_Correction
                     Me.Dt_EmpPunch.RejectChanges()
                 End If
             ElseIf btn_Exit.Text = "E&xit" Then
-                Me.Dispose()
+                Me.Close()
             End If
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -1028,7 +1028,7 @@ Public Class frmPunch_Correction
                     ' Daily attendance rows for the employee and range are deleted from
                     ' finalday_attendance before the grid's rows are written.
                     If strDatabaseType.ToUpper = "SQL" Then
-                        strSql = "delete from finalday_attendance where emp_id=" & Me.intEmployee_id.ToString & " and  convert(varchar(10),in_time,103) between '" & Me.dt_Startval.ToString("MM/dd/yyyy") & " 00:00:00'  and  '" & Me.dt_Endval.ToString("MM/dd/yyyy") & " 23:59:59'  "
+                        strSql = "delete from finalday_attendance where emp_id=" & Me.intEmployee_id.ToString & " and  Att_month between '" & Me.dt_Startval.ToString("MM/dd/yyyy") & " 00:00:00'  and  '" & Me.dt_Endval.ToString("MM/dd/yyyy") & " 23:59:59'  "
 
                     ElseIf strDatabaseType.ToUpper = "ACCESS" Then
                         strSql = "delete from finalday_attendance where emp_id=" & Me.intEmployee_id.ToString & " and  cdate(in_time) between '" & Me.dt_Startval.ToString("yyyy/MM/dd") & " 00:00:00'  and  '" & Me.dt_Endval.ToString("yyyy/MM/dd") & " 23:59:59'  "
@@ -1043,12 +1043,9 @@ Public Class frmPunch_Correction
                     Dt_EmpPunch.Columns.Remove("Employee Name")
 
                     Using DBAgent As New BCLEFM.TORMENEXDevice(G_ConString, 0, strDatabaseType)
-                        Dim int_Res As Integer
-                        int_Res = DBAgent.BulkInsert_tran(Me.Dt_EmpPunch, "finalday_attendance", strSql, strDatabaseType)
-                        ' The returned count is reported as days updated; zero or less is reported
-                        ' as a failure.
-                        If int_Res > 0 Then
-                            MessageBox.Show("Total " & Convert.ToUInt64(int_Res) & " Days Updated For Selected Employee...!", "Record Save", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        ' BulkInsert_tran tells only success; the days written are the grid's rows.
+                        If DBAgent.BulkInsert_tran(Me.Dt_EmpPunch, "finalday_attendance", strSql, strDatabaseType) Then
+                            MessageBox.Show("Total " & Convert.ToUInt64(Me.Dt_EmpPunch.Rows.Count) & " Days Updated For Selected Employee...!", "Record Save", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Else
                             MessageBox.Show("Insert Employee Attendance Failed", "Try again", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
@@ -1067,7 +1064,7 @@ Public Class frmPunch_Correction
             ' confirmation, the early Exit Sub for an empty grid, and any exception. So the window
             ' always closes once Save has been clicked.
             df.Dispose()
-            Me.Dispose()
+            Me.Close()
         End Try
     End Sub
 
