@@ -570,6 +570,17 @@ Partial Public Class DalCommonMaster
                         AddParameter("@sms_body", SqlDbType.VarChar, 160, .Item("sms_body"))
                         AddParameter("@remarks", SqlDbType.VarChar, 200, .Item("remarks"))
                     End With
+                ElseIf strMasterTag.ToUpper = "SMSEMAIL_LOG" Then
+                    ' One SMS or e-mail that went out, stamped with the server's time.
+                    SQL = "insert into tbl_SMSEmail_Log (userId,user_type,TranactionTime,logtype,mobileNo,SMS,SMSResponse,emailId,Email,EmailResponse) " & _
+                        "values (@userId,@user_type,getdate(),@logtype,@mobileNo,@SMS,@SMSResponse,@emailId,@Email,@EmailResponse)"
+                    InitializeCommand(strDbType)
+                    With Master.Tables("Master_info").Rows(0)
+                        AddParameter("@userId", SqlDbType.Int, 32, .Item("userId"))
+                        For Each strCol As String In {"user_type", "logtype", "mobileNo", "SMS", "SMSResponse", "emailId", "Email", "EmailResponse"}
+                            AddParameter("@" & strCol, SqlDbType.NVarChar, -1, .Item(strCol))
+                        Next
+                    End With
                 ElseIf strMasterTag.ToUpper = "SMSAPI" Then
                     ' api and message are each sent up to 500 characters wide.
                     SQL = "insert into tbl_sms_api (id,name,short_name,api,message,remarks) values(@id,@name,@short_name,@api,@message,@remarks)"
@@ -780,6 +791,18 @@ Partial Public Class DalCommonMaster
                     AddParameter("@sub_type", SqlDbType.NVarChar, 50, Master.Tables("Master_info").Rows(0).Item("sub_type"))
                     AddParameter("@remarks", SqlDbType.NVarChar, 50, Master.Tables("Master_info").Rows(0).Item("remarks"))
                     AddParameter("@chkdes", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0).Item("chkdes"))
+                ElseIf strMasterTag.ToUpper = "REPORTGROUPCONFIG" Or strMasterTag.ToUpper = "REPORTCONFIGTRA" Or strMasterTag.ToUpper = "REPORTGROUPEMP" Or strMasterTag.ToUpper = "SCHEDULER" Then
+                    ' The report scheduler's rows, one per call: a report group, a report of a group, an
+                    ' employee of a group, the scheduler. Every column of the row is a parameter.
+                    Dim strTable As String = New Dictionary(Of String, String) From {{"REPORTGROUPCONFIG", "ReportGroupMain"}, {"REPORTCONFIGTRA", "Report_Group_Tra"},
+                                                                                    {"REPORTGROUPEMP", "ReportGroupEmpRelation"}, {"SCHEDULER", "scheduler_master"}}(strMasterTag.ToUpper)
+                    Dim lstCols As List(Of String) = Master.Tables("Master_info").Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName).ToList()
+                    SQL = "insert into " & strTable & " (" & String.Join(",", lstCols) & ") values (@" & String.Join(",@", lstCols) & ")"
+                    InitializeCommand(strDbType)
+                    For Each strCol As String In lstCols
+                        Dim tyCol As Type = Master.Tables("Master_info").Columns(strCol).DataType
+                        AddParameter("@" & strCol, If(tyCol Is GetType(Integer), SqlDbType.Int, If(tyCol Is GetType(Date), SqlDbType.DateTime, SqlDbType.NVarChar)), 0, Master.Tables("Master_info").Rows(0)(strCol))
+                    Next
                 ElseIf strMasterTag.ToUpper = "EMAILSMS" Then
                     ' Positional exec: six values in the order written, which must match
                     ' sp_InsertEmailSmsInterval. The four times go as full DateTime values.
