@@ -72,6 +72,12 @@ Partial Public Class DalCommonMaster
 
                 ElseIf strMasterTag.ToUpper = "SHIFTGROUPDTL" Then
                     SQL = "Delete from grp_master_assign where grp_id= " & strParaChar & "Master_Id "
+                ElseIf strMasterTag.ToUpper = "SHIFTBREAK" Then
+                    ' The breaks of one shift, before its modified breaks are added again.
+                    SQL = "Delete from shiftbreak_dtl where shift_id= " & strParaChar & "Master_Id "
+                ElseIf strMasterTag.ToUpper = "ROSTERDETAILS" Then
+                    ' The days of one roster, before its modified days are added again.
+                    SQL = "Delete from roster_tra where roster_id= " & strParaChar & "Master_Id "
                 ElseIf strMasterTag.ToUpper = "EMP_Q" Then
                     SQL = "delete from qualification where sno= " & strParaChar & "Master_Id"
                 ElseIf strMasterTag.ToUpper = "EMP_E" Then

@@ -260,6 +260,18 @@ Partial Public Class DalCommonMaster
                     AddParameter("@grace_before", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0).Item("grace_before"))
                     AddParameter("@grace_after", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0).Item("grace_after"))
 
+                ElseIf strMasterTag.ToUpper = "SHIFTBREAK" Then
+                    ' One break of a shift per call, as on Access and Oracle.
+                    SQL = "insert into shiftbreak_dtl (shift_id,name,start_time,end_time,total_minute,applicable_month) values (@shift_id,@name,@start_time,@end_time,@Total_minute,@applicable_month)"
+
+                    InitializeCommand(strDbType)
+                    AddParameter("@shift_id", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0).Item("shift_id"))
+                    AddParameter("@name", SqlDbType.NVarChar, 30, Master.Tables("Master_info").Rows(0).Item("name"))
+                    AddParameter("@start_time", SqlDbType.DateTime, 16, Master.Tables("Master_info").Rows(0).Item("start_time"))
+                    AddParameter("@end_time", SqlDbType.DateTime, 16, Master.Tables("Master_info").Rows(0).Item("end_time"))
+                    AddParameter("@Total_minute", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0).Item("Total_minute"))
+                    AddParameter("@applicable_month", SqlDbType.DateTime, 16, Master.Tables("Master_info").Rows(0).Item("applicable_month"))
+
                 ElseIf strMasterTag.ToUpper = "SHIFTGROUP" Then
                     ' Shift groups go into the same emp_common_master table but send only id,
                     ' name, tag_type and disp_name. remarks, without_pay and is_maternity are left

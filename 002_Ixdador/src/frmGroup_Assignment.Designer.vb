@@ -28,12 +28,14 @@ Partial Class frmGroup_Assignment
         Me.txt_Name = New CustomTextBox.CustomTextBox(Me.components)
         Me.lbl_ApplicableMonth = New System.Windows.Forms.Label()
         Me.dtp_ApplicableMonth = New System.Windows.Forms.DateTimePicker()
-        Me.lbl_Remarks = New System.Windows.Forms.Label()
-        Me.txt_Remarks = New CustomTextBox.CustomTextBox(Me.components)
+        Me.lbl_DispName = New System.Windows.Forms.Label()
+        Me.txt_DispName = New CustomTextBox.CustomTextBox(Me.components)
         Me.lbl_Shift = New System.Windows.Forms.Label()
         Me.dgv_Shift = New CustomGridView.CustomGridView.CustomGridView(Me.components)
+        Me.ep = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.pnl_Header.SuspendLayout()
         CType(Me.dgv_Shift, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ep, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'pnl_Header
@@ -112,7 +114,7 @@ Partial Class frmGroup_Assignment
         'txt_Name
         '
         Me.txt_Name.Location = New System.Drawing.Point(150, 50)
-        Me.txt_Name.MaxLength = 50
+        Me.txt_Name.MaxLength = 100
         Me.txt_Name.Name = "txt_Name"
         Me.txt_Name.Size = New System.Drawing.Size(260, 21)
         Me.txt_Name.TabIndex = 5
@@ -136,23 +138,23 @@ Partial Class frmGroup_Assignment
         Me.dtp_ApplicableMonth.Size = New System.Drawing.Size(100, 21)
         Me.dtp_ApplicableMonth.TabIndex = 7
         '
-        'lbl_Remarks
+        'lbl_DispName
         '
-        Me.lbl_Remarks.AutoSize = True
-        Me.lbl_Remarks.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_Remarks.Location = New System.Drawing.Point(15, 107)
-        Me.lbl_Remarks.Name = "lbl_Remarks"
-        Me.lbl_Remarks.Size = New System.Drawing.Size(53, 14)
-        Me.lbl_Remarks.TabIndex = 8
-        Me.lbl_Remarks.Text = "Remarks"
+        Me.lbl_DispName.AutoSize = True
+        Me.lbl_DispName.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_DispName.Location = New System.Drawing.Point(15, 107)
+        Me.lbl_DispName.Name = "lbl_DispName"
+        Me.lbl_DispName.Size = New System.Drawing.Size(74, 14)
+        Me.lbl_DispName.TabIndex = 8
+        Me.lbl_DispName.Text = "Short Name"
         '
-        'txt_Remarks
+        'txt_DispName
         '
-        Me.txt_Remarks.Location = New System.Drawing.Point(150, 104)
-        Me.txt_Remarks.MaxLength = 100
-        Me.txt_Remarks.Name = "txt_Remarks"
-        Me.txt_Remarks.Size = New System.Drawing.Size(260, 21)
-        Me.txt_Remarks.TabIndex = 9
+        Me.txt_DispName.Location = New System.Drawing.Point(150, 104)
+        Me.txt_DispName.MaxLength = 20
+        Me.txt_DispName.Name = "txt_DispName"
+        Me.txt_DispName.Size = New System.Drawing.Size(260, 21)
+        Me.txt_DispName.TabIndex = 9
         '
         'lbl_Shift
         '
@@ -177,6 +179,10 @@ Partial Class frmGroup_Assignment
         Me.dgv_Shift.Size = New System.Drawing.Size(490, 180)
         Me.dgv_Shift.TabIndex = 11
         '
+        'ep
+        '
+        Me.ep.ContainerControl = Me
+        '
         'frmGroup_Assignment
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -184,8 +190,8 @@ Partial Class frmGroup_Assignment
         Me.ClientSize = New System.Drawing.Size(520, 353)
         Me.Controls.Add(Me.dgv_Shift)
         Me.Controls.Add(Me.lbl_Shift)
-        Me.Controls.Add(Me.txt_Remarks)
-        Me.Controls.Add(Me.lbl_Remarks)
+        Me.Controls.Add(Me.txt_DispName)
+        Me.Controls.Add(Me.lbl_DispName)
         Me.Controls.Add(Me.dtp_ApplicableMonth)
         Me.Controls.Add(Me.lbl_ApplicableMonth)
         Me.Controls.Add(Me.txt_Name)
@@ -199,6 +205,7 @@ Partial Class frmGroup_Assignment
         Me.pnl_Header.ResumeLayout(False)
         Me.pnl_Header.PerformLayout()
         CType(Me.dgv_Shift, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ep, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -211,8 +218,9 @@ Partial Class frmGroup_Assignment
     Friend WithEvents txt_Name As CustomTextBox.CustomTextBox
     Friend WithEvents lbl_ApplicableMonth As System.Windows.Forms.Label
     Friend WithEvents dtp_ApplicableMonth As System.Windows.Forms.DateTimePicker
-    Friend WithEvents lbl_Remarks As System.Windows.Forms.Label
-    Friend WithEvents txt_Remarks As CustomTextBox.CustomTextBox
+    Friend WithEvents lbl_DispName As System.Windows.Forms.Label
+    Friend WithEvents txt_DispName As CustomTextBox.CustomTextBox
     Friend WithEvents lbl_Shift As System.Windows.Forms.Label
     Friend WithEvents dgv_Shift As CustomGridView.CustomGridView.CustomGridView
+    Friend WithEvents ep As System.Windows.Forms.ErrorProvider
 End Class

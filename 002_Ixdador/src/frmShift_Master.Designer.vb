@@ -44,8 +44,16 @@ Partial Class frmShift_Master
         Me.dtp_ApplyMonth = New System.Windows.Forms.DateTimePicker()
         Me.lbl_Break = New System.Windows.Forms.Label()
         Me.dgv_Break = New CustomGridView.CustomGridView.CustomGridView(Me.components)
+        Me.chk_NightShift = New System.Windows.Forms.CheckBox()
+        Me.txt_BreakName = New CustomTextBox.CustomTextBox(Me.components)
+        Me.dtp_BreakStart = New System.Windows.Forms.DateTimePicker()
+        Me.dtp_BreakEnd = New System.Windows.Forms.DateTimePicker()
+        Me.btn_AddBreak = New System.Windows.Forms.Button()
+        Me.btn_RemoveBreak = New System.Windows.Forms.Button()
+        Me.ep = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.pnl_Header.SuspendLayout()
         CType(Me.dgv_Break, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ep, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'pnl_Header
@@ -142,7 +150,7 @@ Partial Class frmShift_Master
         'txt_DispName
         '
         Me.txt_DispName.Location = New System.Drawing.Point(150, 77)
-        Me.txt_DispName.MaxLength = 10
+        Me.txt_DispName.MaxLength = 20
         Me.txt_DispName.Name = "txt_DispName"
         Me.txt_DispName.Size = New System.Drawing.Size(260, 21)
         Me.txt_DispName.TabIndex = 7
@@ -200,6 +208,7 @@ Partial Class frmShift_Master
         'txt_GraceBefore
         '
         Me.txt_GraceBefore.Location = New System.Drawing.Point(150, 158)
+        Me.txt_GraceBefore.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.KTB_INPUTTYPE_WHOLENUMBER
         Me.txt_GraceBefore.MaxLength = 4
         Me.txt_GraceBefore.Name = "txt_GraceBefore"
         Me.txt_GraceBefore.Size = New System.Drawing.Size(80, 21)
@@ -218,6 +227,7 @@ Partial Class frmShift_Master
         'txt_GraceAfter
         '
         Me.txt_GraceAfter.Location = New System.Drawing.Point(150, 185)
+        Me.txt_GraceAfter.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.KTB_INPUTTYPE_WHOLENUMBER
         Me.txt_GraceAfter.MaxLength = 4
         Me.txt_GraceAfter.Name = "txt_GraceAfter"
         Me.txt_GraceAfter.Size = New System.Drawing.Size(80, 21)
@@ -256,6 +266,7 @@ Partial Class frmShift_Master
         'txt_HalfDayMinWork
         '
         Me.txt_HalfDayMinWork.Location = New System.Drawing.Point(150, 239)
+        Me.txt_HalfDayMinWork.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.KTB_INPUTTYPE_WHOLENUMBER
         Me.txt_HalfDayMinWork.MaxLength = 4
         Me.txt_HalfDayMinWork.Name = "txt_HalfDayMinWork"
         Me.txt_HalfDayMinWork.Size = New System.Drawing.Size(80, 21)
@@ -297,17 +308,86 @@ Partial Class frmShift_Master
         Me.dgv_Break.AllowUserToResizeRows = False
         Me.dgv_Break.BackgroundColor = System.Drawing.Color.SeaShell
         Me.dgv_Break.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgv_Break.Location = New System.Drawing.Point(15, 313)
+        Me.dgv_Break.Location = New System.Drawing.Point(15, 342)
         Me.dgv_Break.Name = "dgv_Break"
         Me.dgv_Break.RowHeadersVisible = False
         Me.dgv_Break.Size = New System.Drawing.Size(490, 120)
-        Me.dgv_Break.TabIndex = 23
+        Me.dgv_Break.TabIndex = 29
+        '
+        'chk_NightShift
+        '
+        Me.chk_NightShift.AutoSize = True
+        Me.chk_NightShift.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_NightShift.Location = New System.Drawing.Point(245, 132)
+        Me.chk_NightShift.Name = "chk_NightShift"
+        Me.chk_NightShift.Size = New System.Drawing.Size(190, 18)
+        Me.chk_NightShift.TabIndex = 12
+        Me.chk_NightShift.Text = "Night Shift (ends next day)"
+        Me.chk_NightShift.UseVisualStyleBackColor = True
+        '
+        'txt_BreakName
+        '
+        Me.txt_BreakName.Location = New System.Drawing.Point(15, 314)
+        Me.txt_BreakName.MaxLength = 30
+        Me.txt_BreakName.Name = "txt_BreakName"
+        Me.txt_BreakName.Size = New System.Drawing.Size(130, 21)
+        Me.txt_BreakName.TabIndex = 24
+        '
+        'dtp_BreakStart
+        '
+        Me.dtp_BreakStart.CustomFormat = "HH:mm"
+        Me.dtp_BreakStart.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtp_BreakStart.Location = New System.Drawing.Point(150, 314)
+        Me.dtp_BreakStart.Name = "dtp_BreakStart"
+        Me.dtp_BreakStart.ShowUpDown = True
+        Me.dtp_BreakStart.Size = New System.Drawing.Size(70, 21)
+        Me.dtp_BreakStart.TabIndex = 25
+        '
+        'dtp_BreakEnd
+        '
+        Me.dtp_BreakEnd.CustomFormat = "HH:mm"
+        Me.dtp_BreakEnd.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtp_BreakEnd.Location = New System.Drawing.Point(225, 314)
+        Me.dtp_BreakEnd.Name = "dtp_BreakEnd"
+        Me.dtp_BreakEnd.ShowUpDown = True
+        Me.dtp_BreakEnd.Size = New System.Drawing.Size(70, 21)
+        Me.dtp_BreakEnd.TabIndex = 26
+        '
+        'btn_AddBreak
+        '
+        Me.btn_AddBreak.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_AddBreak.Location = New System.Drawing.Point(300, 312)
+        Me.btn_AddBreak.Name = "btn_AddBreak"
+        Me.btn_AddBreak.Size = New System.Drawing.Size(90, 25)
+        Me.btn_AddBreak.TabIndex = 27
+        Me.btn_AddBreak.Text = "&Add Break"
+        Me.btn_AddBreak.UseVisualStyleBackColor = True
+        '
+        'btn_RemoveBreak
+        '
+        Me.btn_RemoveBreak.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_RemoveBreak.Location = New System.Drawing.Point(395, 312)
+        Me.btn_RemoveBreak.Name = "btn_RemoveBreak"
+        Me.btn_RemoveBreak.Size = New System.Drawing.Size(110, 25)
+        Me.btn_RemoveBreak.TabIndex = 28
+        Me.btn_RemoveBreak.Text = "&Remove Break"
+        Me.btn_RemoveBreak.UseVisualStyleBackColor = True
+        '
+        'ep
+        '
+        Me.ep.ContainerControl = Me
         '
         'frmShift_Master
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(520, 455)
+        Me.ClientSize = New System.Drawing.Size(520, 475)
+        Me.Controls.Add(Me.btn_RemoveBreak)
+        Me.Controls.Add(Me.btn_AddBreak)
+        Me.Controls.Add(Me.dtp_BreakEnd)
+        Me.Controls.Add(Me.dtp_BreakStart)
+        Me.Controls.Add(Me.txt_BreakName)
+        Me.Controls.Add(Me.chk_NightShift)
         Me.Controls.Add(Me.dgv_Break)
         Me.Controls.Add(Me.lbl_Break)
         Me.Controls.Add(Me.dtp_ApplyMonth)
@@ -337,6 +417,7 @@ Partial Class frmShift_Master
         Me.pnl_Header.ResumeLayout(False)
         Me.pnl_Header.PerformLayout()
         CType(Me.dgv_Break, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ep, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -365,4 +446,11 @@ Partial Class frmShift_Master
     Friend WithEvents dtp_ApplyMonth As System.Windows.Forms.DateTimePicker
     Friend WithEvents lbl_Break As System.Windows.Forms.Label
     Friend WithEvents dgv_Break As CustomGridView.CustomGridView.CustomGridView
+    Friend WithEvents chk_NightShift As System.Windows.Forms.CheckBox
+    Friend WithEvents txt_BreakName As CustomTextBox.CustomTextBox
+    Friend WithEvents dtp_BreakStart As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_BreakEnd As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btn_AddBreak As System.Windows.Forms.Button
+    Friend WithEvents btn_RemoveBreak As System.Windows.Forms.Button
+    Friend WithEvents ep As System.Windows.Forms.ErrorProvider
 End Class

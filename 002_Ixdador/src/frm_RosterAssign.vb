@@ -32,11 +32,11 @@ Public Class frm_RosterAssign
             'LOADING COMBOBOX
             Fill_Combo()
 
-            ' Fill_Grid needs a selected roster, so the form is disposed before any grid load when
+            ' Fill_Grid needs a selected roster, so the form is closed before any grid load when
             ' there is none.
             If ddl_Shift.Items.Count = 0 Then
                 MessageBox.Show("Sorry..Roster Not Found", GetCaption(Caption.Require), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Me.Dispose()
+                Me.Close()
                 Exit Sub
             End If
 
@@ -307,8 +307,6 @@ Public Class frm_RosterAssign
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
         If MessageBox.Show("Are You Sure To Close....", "Please Confirm", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbYes Then
             Me.Close()
-            ' Close runs first so closing events fire before the form is disposed.
-            Me.Dispose()
         End If
     End Sub
 
