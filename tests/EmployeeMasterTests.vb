@@ -3,7 +3,8 @@ Imports BCLEFM
 Imports Ixdador
 
 ''' <summary>
-''' The employee master in New mode, on a database made from the program's scripts.
+''' The employee master: its list (UserControlMain "EMPMST") and frm_EmployeeMaster, on a database made from
+''' the program's scripts with the masters an employee points at.
 ''' </summary>
 <Collection("SqlServer")>
 Public Class EmployeeMasterTests
@@ -13,101 +14,182 @@ Public Class EmployeeMasterTests
         Me.fixture = fixture
     End Sub
 
-    ' A company, branch, department, designation, grade and employee group to choose from.
-    Private Function MasterDatabase() As String
+    ' Two branches, a department, designation, grade, employee group, shift and shift group, holiday and leave
+    ' group, the personal masters and a country with a state and a city.
+    Friend Shared Function MasterDatabase(ByVal fixture As SqlServerFixture) As String
         Dim strCon As String = fixture.NewDatabase()
-        Using con As New SqlConnection(strCon)
-            con.Open()
-            For Each strSql As String In {
-                    "insert into school_master (id,code,school_nm) values (1,'C1','City College')",
-                    "insert into branch_master (id,name) values (1,'Delhi')",
-                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (1,'Accounts','DEPARTMENT','Acc','')",
-                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (2,'Clerk','DESIGNATION','Clk','')",
-                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (3,'A','GRADE','A','')",
-                    "insert into category_master_tra (id,name,applicable_date,rule_id,disp_pos,applied,rule_name) values (1,'Staff','2024-01-01',1,1,0,'Late Minute')"}
-                Using cmd As New SqlCommand(strSql, con)
-                    cmd.ExecuteNonQuery()
-                End Using
-            Next
-        End Using
+        Dim lst As New List(Of String) From {
+            "insert into school_master (id,code,school_nm) values (1,'C1','City College')",
+            "insert into branch_master (id,name) values (1,'Delhi')",
+            "insert into branch_master (id,name) values (2,'Pune')",
+            "insert into category_master_tra (id,name,applicable_date,rule_id,disp_pos,applied,rule_name,first_weekly_off) values (1,'Staff','2020-01-01',1,1,0,'Late Minute','Sunday')",
+            "insert into shift_master (id,name,disp_name) values (1,'General','GEN')",
+            "insert into grp_master_assign (grp_id,master_id,tag_type,applicable_month) values (5,1,'SHIFTGROUPDTL','2020-01-01')",
+            "insert into holidaygroup_master (id,holiday_id,group_name,remarks) values (1,0,'National','')",
+            "insert into leavegroup_master (id,leave_id,group_name,total_alwd,start_month,carry_forward_alwd,max_carry_forward,negative_alwd,remarks) values (1,20,'Teaching',10,'" &
+                New Date(Date.Today.Year, 1, 1).ToString("yyyyMMdd") & "','No',0,'No','')",
+            "insert into country_state_city (id,name,parent_id,tag_type) values (1,'India',0,'COUNTRY')",
+            "insert into country_state_city (id,name,parent_id,tag_type) values (2,'Delhi',1,'STATE')",
+            "insert into country_state_city (id,name,parent_id,tag_type) values (3,'New Delhi',2,'CITY')"}
+        For Each strMaster As String In {"1,Accounts,DEPARTMENT", "2,Clerk,DESIGNATION", "3,A,GRADE", "5,Day,SHIFTGROUP", "20,Casual Leave,LEAVETYPE",
+                                         "6,O+,BLOODGROUP", "7,Indian,NATIONALITY", "8,Hindu,RELIGION", "9,General,SOCIALSTATUS", "10,Sales,DEPARTMENT"}
+            Dim s() As String = strMaster.Split(","c)
+            lst.Add("insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (" & s(0) & ",'" & s(1) & "','" & s(2) & "','" & s(1) & "','')")
+        Next
+        LeaveTests.Exec(strCon, lst.ToArray())
         m_Variable.G_ConString = strCon
+        m_Variable.blnSqlServer = True
         m_Variable.intGlobalUserID = 1
         Return strCon
     End Function
 
-    ' Fills the record a new employee needs; company, branch, gender and group start on their first entry.
-    Private Shared Sub FillRecord(ByVal frm As frm_EmployeeMaster, ByVal strFirstName As String)
-        frm.txt_EmpId.Text = "E7"
-        frm.txt_CardNo.Text = "1007"
-        frm.txt_EmpFName.Text = strFirstName
-        frm.txt_EmpLName.Text = "Rao"
-        frm.ddl_Designation.SelectedValue = "Clerk"
-        frm.ddl_Department.SelectedValue = "Accounts"
-        frm.ddl_Grade.SelectedValue = "A"
-    End Sub
-
-    ' Clicks Save, answering Yes to every message box it shows; returns their captions.
-    Private Shared Function ClickSave(ByVal frm As frm_EmployeeMaster) As List(Of String)
-        Dim captions As New List(Of String)
-        Using tmr As New Timer()
-            tmr.Interval = 50
-            AddHandler tmr.Tick, Sub()
-                                     For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                         If box.GetType().Name = "MessageBoxForm" Then
-                                             captions.Add(box.Text)
-                                             box.DialogResult = DialogResult.Yes
-                                         End If
-                                     Next
-                                 End Sub
-            tmr.Start()
-            frm.btn_Save.PerformClick()
-            tmr.Stop()
-        End Using
-        Return captions
+    ' An employee as the program's import and the master form leave one.
+    Friend Shared Function EmployeeSql(ByVal intId As Integer, ByVal strName As String, ByVal intBranch As Integer, ByVal strLeft As String) As String
+        Return "insert into employees (employee_id,employee_code,card_no,employee_fname,employee_lname,comp_id,branch_id,department_id,designation_id,grade_id,category_id," &
+               "gender,birth_date,join_date,left_date,leave_group,deleted) values (" & intId & ",'E" & intId & "','10" & intId & "','" & strName & "','Rao',1," & intBranch &
+               ",1,2,3,1,'Male','1990-01-01','2020-01-01','" & strLeft & "',1,0)"
     End Function
 
-    Private Shared Function Employees(ByVal strCon As String) As DataTable
-        Using master As New TORMENEXCommonMaster(strCon, "EMPMST", "SQL", 1)
-            Return master.GetMaster(0, "SQL").Tables("Master_info")
-        End Using
+    Private Shared Function Control(ByVal frm As Form, ByVal strName As String) As Control
+        Return CType(frm.GetType().GetProperty(strName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(frm), Control)
+    End Function
+
+    Private Shared Function Form(ByVal strCall As String, ByVal intEmp As Integer) As frm_EmployeeMaster
+        Dim dt As New DataTable
+        If intEmp > 0 Then
+            Using master As New TORMENEXCommonMaster(m_Variable.G_ConString, "EMPMST_SELECTED", "SQL", 1)
+                dt = master.GetMaster(intEmp, "SQL").Tables(0)
+            End Using
+        End If
+        Dim frm As New frm_EmployeeMaster(strCall, dt, intEmp, "Asha Rao", "SQL")
+        Dialogs.Open(frm)
+        Return frm
     End Function
 
     <Fact>
-    Public Sub New_employee_is_saved_and_listed_by_GetMaster()
-        Dim strCon As String = MasterDatabase()
-        Dim frm As New frm_EmployeeMaster("NEW", New DataTable, 0, "", "SQL")
-        frm.Show()
-        Application.DoEvents()
-        FillRecord(frm, "Asha")
-
-        Assert.Equal({"Save", "Save"}, ClickSave(frm).ToArray())
-
-        Assert.True(frm.IsDisposed)
-        Dim dt As DataTable = Employees(strCon)
-        Assert.Equal(1, dt.Rows.Count)
-        Assert.Equal("E7", dt.Rows(0)("Employee Code"))
-        Assert.Equal("1007", dt.Rows(0)("Card No"))
-        Assert.Equal("Asha Rao", dt.Rows(0)("Employee Name"))
-        Assert.Equal("Delhi", dt.Rows(0)("Branch"))
-        Assert.Equal("Accounts", dt.Rows(0)("Department"))
-        Assert.Equal("Clerk", dt.Rows(0)("Designation"))
-        Assert.Equal("Staff", dt.Rows(0)("Category"))
-        Assert.Equal("Male", dt.Rows(0)("EMP Gender"))
-        Assert.Equal("01/01/1900", dt.Rows(0)("Left Date"))
+    Public Sub List_filters_by_status_branch_and_department_and_searches()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"), EmployeeSql(2, "Ravi", 2, "1900-01-01"), EmployeeSql(3, "Gita", 1, "2023-03-31"),
+                        "update employees set department_id=10 where employee_id=2")
+        Using frm As New Form()
+            Dim uc As New UserControlMain("EMPMST", "Employee Master")
+            frm.Controls.Add(uc)
+            Dialogs.Open(frm)
+            Dim Names = Function() String.Join(",", uc.DgvMain.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("Employee Name").Value.ToString))
+            Assert.Equal("Asha Rao,Ravi Rao", Names())
+            uc.ddl_EmpStatus.SelectedValue = "Left"
+            Assert.Equal("Gita Rao", Names())
+            uc.ddl_EmpStatus.SelectedValue = "All"
+            Assert.Equal("3", uc.lbl_TotalRecord.Text)
+            uc.ddl_Department.SelectedValue = "Sales"
+            Assert.Equal("Ravi Rao", Names())
+            uc.ddl_Department.SelectedValue = "All"
+            Assert.Empty(Dialogs.Answer(Sub() uc.ddl_Location.SelectedValue = "Delhi"))
+            Assert.Equal("Asha Rao", Names())
+            uc.ddl_EmpStatus.SelectedValue = "All"
+            uc.DgvMain.CurrentCell = uc.DgvMain("Employee Name", 0)
+            uc.txt_Search.Text = "G"
+            Assert.Equal("Gita Rao", Names())
+        End Using
     End Sub
 
     <Fact>
-    Public Sub New_employee_without_first_name_is_refused()
-        Dim strCon As String = MasterDatabase()
-        Dim frm As New frm_EmployeeMaster("NEW", New DataTable, 0, "", "SQL")
-        frm.Show()
-        Application.DoEvents()
-        FillRecord(frm, "")
+    Public Sub Every_field_saved_by_New_reads_back_in_Modify_and_an_update_keeps_the_others()
+        Dim strCon As String = MasterDatabase(fixture)
+        Dim texts As New Dictionary(Of String, String) From {
+            {"txt_EmpId", "E7"}, {"txt_CardNo", "1007"}, {"txt_EmpFName", "Asha"}, {"txt_EmpLName", "Rao"}, {"txt_MachineCode", "3"},
+            {"txt_FathFName", "Mohan"}, {"txt_FathLName", "Rao"}, {"txt_MothFName", "Sita"}, {"txt_MothLName", "Devi"}, {"txt_SpouFName", "Ravi"},
+            {"txt_SpouLName", "Iyer"}, {"txt_BankAC", "12345"}, {"txt_BankName", "SBI"}, {"txt_BankBranch", "Saket"}, {"txt_IfscCode", "SBIN0001"},
+            {"txt_AadharNo", "9999"}, {"txt_BirthPlace", "Agra"}, {"txt_ResAdd1", "1 Main Road"}, {"txt_ResAdd2", "Saket"}, {"txt_ResPincode", "110017"},
+            {"txt_PerAdd1", "2 Mall Road"}, {"txt_PerAdd2", "Agra"}, {"txt_PerPincode", "282001"}, {"txt_Phone", "011222"}, {"txt_MobileNo", "98100"},
+            {"txt_Email", "asha@example.com"}, {"txt_ExtensionNo", "12"}, {"txt_EmergencyNo", "98111"}}
+        Dim combos As New Dictionary(Of String, String) From {
+            {"ddl_Designation", "Clerk"}, {"ddl_Department", "Accounts"}, {"ddl_Grade", "A"}, {"ddl_Gender", "Female"}, {"ddl_EmploymentType", "Contract"},
+            {"ddl_MaritalStatus", "Married"}, {"ddl_PhysicalStatus", "Good"}, {"ddl_PayType", "Cheque"}, {"ddl_OTApply", "Yes"}, {"ddl_AutoShift", "Yes"},
+            {"ddl_Blood_Grp", "O+"}, {"ddl_Natinality", "Indian"}, {"ddl_Religion", "Hindu"}, {"ddl_Social_Status", "General"}, {"ddl_HolidayGroup", "National"},
+            {"ddl_LeaveGroup", "Teaching"}, {"ddl_ShiftEmp", "General"}, {"ddl_ShiftGroup", "Day"}, {"ddl_Branch", "Pune"},
+            {"ddl_Country_Res", "India"}, {"ddl_State_Res", "Delhi"}, {"ddl_City_Res", "New Delhi"}, {"ddl_Country_Per", "India"}, {"ddl_State_Per", "Delhi"}, {"ddl_City_Per", "New Delhi"}}
+        Dim dates As New Dictionary(Of String, Date) From {{"dtp_DOB", #5/4/1990#}, {"dtp_DOJ", #6/1/2015#}, {"dtp_DOC", #6/1/2016#}, {"dtp_Marriage", #2/3/2018#}}
 
-        Assert.Equal({"First Name is Required"}, ClickSave(frm).ToArray())
+        Dim frm As frm_EmployeeMaster = Form("NEW", 0)
+        For Each kv In texts : Control(frm, kv.Key).Text = kv.Value : Next
+        For Each kv In combos : CType(Control(frm, kv.Key), CustomComboBox).SelectedValue = kv.Value : Next
+        For Each kv In dates : CType(Control(frm, kv.Key), DateTimePicker).Value = kv.Value : Next
+        frm.chk_EmpActive.Checked = False
+        Assert.Equal({"Save", "Save"}, Dialogs.Answer(Sub() frm.btn_Save.PerformClick()).ToArray())
 
-        Assert.False(frm.IsDisposed)
-        Assert.Equal(0, Employees(strCon).Rows.Count)
+        frm = Form("MODIFY", 1)
+        For Each kv In texts : Assert.Equal(kv.Value, Control(frm, kv.Key).Text) : Next
+        For Each kv In combos : Assert.Equal(kv.Value, Control(frm, kv.Key).Text) : Next
+        For Each kv In dates : Assert.Equal(kv.Value, CType(Control(frm, kv.Key), DateTimePicker).Value.Date) : Next
+        Assert.False(frm.chk_EmpActive.Checked)
+        frm.txt_EmpLName.Text = "Sharma"
+        Assert.Equal({"Update", "Update"}, Dialogs.Answer(Sub() frm.btn_Save.PerformClick()).ToArray())
+        Assert.Equal({CObj("Sharma"), "asha@example.com", 2, 1, 0}, LeaveTests.Query(strCon, "select employee_lname, email, branch_id, leave_group, is_active from employees").Rows(0).ItemArray)
+    End Sub
+
+    <Fact>
+    Public Sub Save_is_refused_without_a_first_name_for_a_code_in_use_and_for_joining_before_birth()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"))
+        Dim Refused = Function(strCode As String, strName As String, dtBirth As Date) As String()
+                          Dim frm As frm_EmployeeMaster = Form("NEW", 0)
+                          frm.txt_EmpId.Text = strCode
+                          frm.txt_CardNo.Text = "2002"
+                          frm.txt_EmpFName.Text = strName
+                          frm.ddl_Designation.SelectedValue = "Clerk"
+                          frm.ddl_Department.SelectedValue = "Accounts"
+                          frm.ddl_Grade.SelectedValue = "A"
+                          frm.dtp_DOB.Value = dtBirth
+                          frm.dtp_DOJ.Value = #6/1/2015#
+                          Dim captions As List(Of String) = Dialogs.Answer(Sub() frm.btn_Save.PerformClick())
+                          Assert.False(frm.IsDisposed)
+                          frm.Dispose()
+                          Return captions.ToArray()
+                      End Function
+        Assert.Equal({"First Name is Required"}, Refused("E2", "", #1/1/1900#))
+        Assert.Equal({"Duplicate Employee Code"}, Refused("E1", "Ravi", #1/1/1900#))
+        Assert.Equal({"Invalid Date of Joining"}, Refused("E2", "Ravi", #7/1/2015#))
+        Assert.Equal(1, LeaveTests.Query(strCon, "select * from employees").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub New_stops_at_the_licences_employee_count()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"))
+        Dim intValid As Integer = m_Variable.intValid_Emp
+        Try
+            m_Variable.intValid_Emp = 1
+            Using frm As New Form()
+                Dim uc As New UserControlMain("EMPMST", "Employee Master")
+                frm.Controls.Add(uc)
+                Dialogs.Open(frm)
+                Dim blnOpened As Boolean = False
+                Assert.Equal({"Upgrade License"}, Dialogs.Answer(Sub() uc.btn_New.PerformClick(),
+                                                                 Function(f)
+                                                                     blnOpened = blnOpened Or (f.Name = "frm_EmployeeMaster" And f.Modal)
+                                                                     Return False
+                                                                 End Function).ToArray())
+                Assert.False(blnOpened)
+            End Using
+        Finally
+            m_Variable.intValid_Emp = intValid
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Assign_gives_the_employee_a_leave_group_and_credits_its_leaves()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"), "update employees set leave_group=0")
+        Dim frm As frm_EmployeeMaster = Form("ASSIGN", 1)
+        Assert.False(frm.btn_Save.Enabled)
+        frm.ddl_LeaveGroup.SelectedValue = "Teaching"
+        Assert.Equal(New Date(Date.Today.Year, 1, 1), frm.dtp_ForYear.Value.Date)
+        Assert.Equal({"Save"}, Dialogs.Answer(Sub() frm.btn_SaveLeave.PerformClick()).ToArray())
+        Assert.Equal(1, CType(frm.dgv_LeaveDetail.DataSource, DataTable).Rows.Count)
+        Assert.Equal(10.0, CDbl(frm.dgv_LeaveDetail("balance", 0).Value))
         frm.Dispose()
+        Assert.Equal(1, LeaveTests.Query(strCon, "select leave_group from employees").Rows(0)(0))
+        Assert.Equal({CObj(20), 10.0, 10.0}, LeaveTests.Query(strCon, "select leave_id, opening, balance from emp_leave where employee_id=1 and leave_group=1").Rows(0).ItemArray)
     End Sub
 End Class

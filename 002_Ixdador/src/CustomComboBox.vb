@@ -172,7 +172,7 @@ Public Class CustomComboBox
     ''' <summary>
     ''' Setting a table fills the list with its rows, whatever LoadingType says (the forms pair
     ''' tables with every setting): the fields named in SourceDataString, or the first field,
-    ''' become Col1 to Col4 of each item.
+    ''' become Col1 to Col4 of each item; a field the table lacks stays empty.
     ''' </summary>
     Public Property SourceDataTable As DataTable
         Get
@@ -187,7 +187,7 @@ Public Class CustomComboBox
                 For Each row As DataRow In value.Rows
                     Dim strCols As String() = {"", "", "", ""}
                     For intCol As Integer = 0 To Math.Min(strFields.Length, 4) - 1
-                        strCols(intCol) = row(strFields(intCol)).ToString
+                        If value.Columns.Contains(strFields(intCol)) Then strCols(intCol) = row(strFields(intCol)).ToString
                     Next
                     Items.Add(New MTGCComboBoxItem(strCols(0), strCols(1), strCols(2), strCols(3)))
                 Next

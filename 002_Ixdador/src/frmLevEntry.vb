@@ -73,7 +73,6 @@ Public Class frmLevEntry
                 If Dt_EmpLeave_Taken.Rows.Count = 0 And blnNew = False Then
                     MessageBox.Show("No Record Found for Selected Employee ", "Confirmation ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Me.Close()
-                    Me.Dispose()
                     Exit Sub
                 End If
 
@@ -96,7 +95,6 @@ Public Class frmLevEntry
                 If Dt_EmpLeave_Taken.Rows.Count = 0 And blnNew = False Then
                     MessageBox.Show("No Record Found for Selected Employee ", "Confirmation ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Me.Close()
-                    Me.Dispose()
                     Exit Sub
                 End If
                 Fill_All_Combo()                'Fill Leave, Approval, Duration, Year and Month Combo
@@ -693,7 +691,7 @@ Public Class frmLevEntry
 
                         MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
                         ' Closes the form after a successful save.
-                        Me.Dispose()
+                        Me.Close()
                     Else
                         MessageBox.Show("Error during Save Process !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
@@ -721,7 +719,7 @@ Public Class frmLevEntry
                         End If
                         FillGrid_LeaveTaken()
                         MessageBox.Show(ResultMessage(MessageBoxMessage.Update), GetCaption(Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        Me.Dispose()
+                        Me.Close()
                     Else
                         MessageBox.Show("Error during Update Process !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
@@ -733,7 +731,7 @@ Public Class frmLevEntry
     End Sub
 
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Public Sub New()
@@ -805,13 +803,13 @@ Public Class frmLevEntry
             ddl_ApprovedBy.Text = IIf(IsDBNull(dgv_LeaveTaken.Item("approval", e.RowIndex).Value), "", dgv_LeaveTaken.Item("approval", e.RowIndex).Value)
             txt_reason.Text = IIf(IsDBNull(dgv_LeaveTaken.Item("reason", e.RowIndex).Value), "", dgv_LeaveTaken.Item("reason", e.RowIndex).Value)
             txtRemark.Text = IIf(IsDBNull(dgv_LeaveTaken.Item("remarks", e.RowIndex).Value), "", dgv_LeaveTaken.Item("remarks", e.RowIndex).Value)
-            dtp_StartTime.Text = CDate(IIf(IsDBNull(dgv_LeaveTaken.Item("start_time", e.RowIndex).Value), "01/01/1900", dgv_LeaveTaken.Item("start_time", e.RowIndex).Value))
+            dtp_StartTime.Value = CDate(IIf(IsDBNull(dgv_LeaveTaken.Item("start_time", e.RowIndex).Value), "01/01/1900", dgv_LeaveTaken.Item("start_time", e.RowIndex).Value))
 
             ' A cell value of Nothing is handled apart from DBNull; both give a zero time.
             If dgv_LeaveTaken.Item("end_time", e.RowIndex).Value Is Nothing Then
                 dtp_EndTime.Value = "1900-01-01 00:00"
             Else
-                dtp_EndTime.Text = IIf(IsDBNull(dgv_LeaveTaken.Item("end_time", e.RowIndex).Value), "01/01/1900", dgv_LeaveTaken.Item("end_time", e.RowIndex).Value)
+                dtp_EndTime.Value = CDate(IIf(IsDBNull(dgv_LeaveTaken.Item("end_time", e.RowIndex).Value), "01/01/1900", dgv_LeaveTaken.Item("end_time", e.RowIndex).Value))
             End If
 
 

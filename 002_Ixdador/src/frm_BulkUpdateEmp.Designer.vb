@@ -31,6 +31,10 @@ Partial Class frm_BulkUpdateEmp
         Me.lbl_Employee = New System.Windows.Forms.Label()
         Me.dgv_Employee = New CustomGridView.CustomGridView.CustomGridView(Me.components)
         Me.chk_AllEmp = New System.Windows.Forms.CheckBox()
+        Me.lbl_Branch = New System.Windows.Forms.Label()
+        Me.ddl_Branch = New CustomComboBox()
+        Me.lbl_Department = New System.Windows.Forms.Label()
+        Me.ddl_Department = New CustomComboBox()
         Me.pnl_Header.SuspendLayout()
         CType(Me.dgv_Employee, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -172,11 +176,55 @@ Partial Class frm_BulkUpdateEmp
         Me.chk_AllEmp.Text = "Select all employees"
         Me.chk_AllEmp.UseVisualStyleBackColor = True
         '
+        'lbl_Branch
+        '
+        Me.lbl_Branch.AutoSize = True
+        Me.lbl_Branch.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_Branch.Location = New System.Drawing.Point(420, 53)
+        Me.lbl_Branch.Name = "lbl_Branch"
+        Me.lbl_Branch.Size = New System.Drawing.Size(46, 14)
+        Me.lbl_Branch.TabIndex = 11
+        Me.lbl_Branch.Text = "Branch"
+        '
+        'ddl_Branch
+        '
+        Me.ddl_Branch.ColumnNum = 1
+        Me.ddl_Branch.ColumnWidth = "130"
+        Me.ddl_Branch.DropDownStyle = CustomComboBox.CustomDropDownStyle.DropDownList
+        Me.ddl_Branch.Location = New System.Drawing.Point(495, 50)
+        Me.ddl_Branch.Name = "ddl_Branch"
+        Me.ddl_Branch.Size = New System.Drawing.Size(130, 22)
+        Me.ddl_Branch.TabIndex = 12
+        '
+        'lbl_Department
+        '
+        Me.lbl_Department.AutoSize = True
+        Me.lbl_Department.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_Department.Location = New System.Drawing.Point(420, 81)
+        Me.lbl_Department.Name = "lbl_Department"
+        Me.lbl_Department.Size = New System.Drawing.Size(72, 14)
+        Me.lbl_Department.TabIndex = 13
+        Me.lbl_Department.Text = "Department"
+        '
+        'ddl_Department
+        '
+        Me.ddl_Department.ColumnNum = 1
+        Me.ddl_Department.ColumnWidth = "130"
+        Me.ddl_Department.DropDownStyle = CustomComboBox.CustomDropDownStyle.DropDownList
+        Me.ddl_Department.Location = New System.Drawing.Point(495, 78)
+        Me.ddl_Department.Name = "ddl_Department"
+        Me.ddl_Department.Size = New System.Drawing.Size(130, 22)
+        Me.ddl_Department.TabIndex = 14
+        '
         'frm_BulkUpdateEmp
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(640, 475)
+        Me.Controls.Add(Me.ddl_Department)
+        Me.Controls.Add(Me.lbl_Department)
+        Me.Controls.Add(Me.ddl_Branch)
+        Me.Controls.Add(Me.lbl_Branch)
         Me.Controls.Add(Me.chk_AllEmp)
         Me.Controls.Add(Me.dgv_Employee)
         Me.Controls.Add(Me.lbl_Employee)
@@ -208,4 +256,8 @@ Partial Class frm_BulkUpdateEmp
     Friend WithEvents lbl_Employee As System.Windows.Forms.Label
     Friend WithEvents dgv_Employee As CustomGridView.CustomGridView.CustomGridView
     Friend WithEvents chk_AllEmp As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_Branch As System.Windows.Forms.Label
+    Friend WithEvents ddl_Branch As CustomComboBox
+    Friend WithEvents lbl_Department As System.Windows.Forms.Label
+    Friend WithEvents ddl_Department As CustomComboBox
 End Class

@@ -17,6 +17,7 @@ Partial Public Class frm_EmployeeMaster
     Dim blnEdit As Boolean
     Dim Dt_EmpGroup As DataTable                                                 'Employee groups with their weekly offs
     Dim Dt_CSC As DataTable                                                      'Countries, states and cities
+    Dim Dt_LeaveGroup As DataTable                                               'Leave groups with their first month
     Dim strFile As String = ""
     Dim OpenFileDialog1 As New OpenFileDialog()
 
@@ -69,7 +70,9 @@ Partial Public Class frm_EmployeeMaster
                     chk_AllTabs.Enabled = True
                     chk_DateDetails.Enabled = True
                     chk_GroupDtl.Enabled = True
+                    btn_SaveLeave.Enabled = strCallType.ToUpper = "ASSIGN"
                 End If
+                Fill_LeaveDetail()
                 If strCallType.ToUpper = "ASSIGN" Then
                     chk_AllTabs.Checked = True
                     tc_EmpDetails.SelectedTab = tb_Leave
@@ -122,7 +125,7 @@ Partial Public Class frm_EmployeeMaster
         Fill_Combo(ddl_HolidayGroup, "HOLIDAYGROUP", "group_name", True)
         Fill_Combo(ddl_ShiftEmp, "SHIFTMASTER", "name", True)
         Fill_Combo(ddl_ShiftRoster, "ROSTERMASTER", "name")
-        Fill_Combo(ddl_LeaveGroup, "SELECT_LEAVEGROUP", "group_name", True)
+        Dt_LeaveGroup = Fill_Combo(ddl_LeaveGroup, "SELECT_LEAVEGROUP", "group_name", True)
         Fill_Combo(ddl_Blood_Grp, "BLOODGROUP", "name")
         Fill_Combo(ddl_Natinality, "NATIONALITY", "name")
         Fill_Combo(ddl_Religion, "RELIGION", "name")
@@ -326,6 +329,11 @@ Partial Public Class frm_EmployeeMaster
                 Exit Function
             End If
 
+            If dtp_DOB.Value.Date <> #1/1/1900# And dtp_DOJ.Value.Date <= dtp_DOB.Value.Date Then
+                MessageBox.Show("Please check...Date of Joining should be greater than Date of Birth", "Invalid Date of Joining", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                dtp_DOJ.Focus()
+                Exit Function
+            End If
             If dtp_Left.Value.Date <> #1/1/1900# And dtp_Left.Value.Date <= dtp_DOJ.Value.Date Then
                 MessageBox.Show("Please check...Left Date should be greater than Date of Joining", "Invalid Left Date", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 dtp_Left.Focus()
@@ -459,7 +467,7 @@ Partial Public Class frm_EmployeeMaster
                         Save_Image(strFile, intMaxEmpId, "Employee_Photo", "image for Employee_Photo", strDatabaseType)
                     End If
                     MessageBox.Show(ResultMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    Dispose()
+                    Me.Close()
                 End If
             End If
         Catch ex As Exception
@@ -486,6 +494,51 @@ Partial Public Class frm_EmployeeMaster
             ShowErrorMessage(ex)
         End Try
     End Sub
+
+#Region "Leave"
+    ''' <summary>
+    ''' The employee's leave balances for his current leave year.
+    ''' </summary>
+    Private Sub Fill_LeaveDetail()
+        Using objMaster As New TORMENEXCommonMaster(G_ConString, "EMP_LEAVE_DTL", strDatabaseType, intGlobalUserID)
+            dgv_LeaveDetail.DataSource = objMaster.GetMasterById(intMaxEmpId, Date.Now.Date, strDatabaseType).Tables("Master_info")
+        End Using
+        dgv_LeaveDetail.CreateTextBox("leave_type", "Leave Type", 150, True, True)
+        dgv_LeaveDetail.CreateTextBox("opening", "Opening", 80, True, True)
+        dgv_LeaveDetail.CreateTextBox("taken", "Taken", 80, True, True)
+        dgv_LeaveDetail.CreateTextBox("balance", "Balance", 80, True, True)
+        dgv_LeaveDetail.CreateTextBox("for_period", "Period", 180, True, True)
+    End Sub
+
+    ''' <summary>
+    ''' A leave group's year starts in the month of its first setting: the latest such start by today.
+    ''' </summary>
+    Private Sub ddl_LeaveGroup_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ddl_LeaveGroup.SelectedIndexChanged
+        If Dt_LeaveGroup Is Nothing Then Exit Sub
+        Dim drGroup() As DataRow = Dt_LeaveGroup.Select("id=" & Val(Get_Id(ddl_LeaveGroup).ToString))
+        If drGroup.Length = 0 OrElse IsDBNull(drGroup(0)("start_month")) Then Exit Sub
+        Dim dtStart As New Date(Date.Today.Year, CDate(drGroup(0)("start_month")).Month, 1)
+        If dtStart > Date.Today Then dtStart = dtStart.AddYears(-1)
+        dtp_ForYear.Value = dtStart
+    End Sub
+
+    ''' <summary>
+    ''' Gives the employee the chosen leave group and credits its leaves for the year applicable from.
+    ''' </summary>
+    Private Sub btn_SaveLeave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SaveLeave.Click
+        Try
+            If IsInvalidField(ddl_LeaveGroup, ep, "Please select Leave Group !", "Leave Group is Required") = False Then Exit Sub
+            Dim dtStart As New Date(dtp_ForYear.Value.Year, dtp_ForYear.Value.Month, 1)
+            Using objMaster As New TORMENEXCommonMaster(G_ConString, "LEAVEGROUP", strDatabaseType, intGlobalUserID)
+                objMaster.DML_Punch(intMaxEmpId.ToString, dtStart, dtStart.AddYears(1).AddDays(-1), strDatabaseType, Get_Id(ddl_LeaveGroup))
+            End Using
+            Fill_LeaveDetail()
+            MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+#End Region
 
 #Region "Pages and sections"
     Private Sub Show_Tabs(ByVal blnAll As Boolean)

@@ -46,7 +46,7 @@ Public Class frm_LeaveGroup
                 txt_LeaveGroup.Text = strNewText
                 txt_LeaveGroup.Focus()
                 date_Applicable = New Date(System.DateTime.Now.Year, 1, 1)
-                dtp_Applicable.Text = date_Applicable
+                dtp_Applicable.Value = date_Applicable
                 btn_Apply.Enabled = False
             ElseIf strCallType.ToUpper = "MODIFY" Then
                 Fill_Data()
@@ -117,10 +117,10 @@ Public Class frm_LeaveGroup
                 '**************************Assign Leave Type***************************************
                 txt_LeaveGroup.Text = Trim(Dt_SelectedMaster.Rows(0)("group_name"))
                 txt_remarks.Text = Trim(Dt_SelectedMaster.Rows(0)("remarks"))
-                dtp_Applicable.Text = Dt_SelectedMaster.Rows(0)("start_month")
-                dtp_YearFrom.Text = Dt_SelectedMaster.Rows(0)("year_start_month")
+                dtp_Applicable.Value = Dt_SelectedMaster.Rows(0)("start_month")
+                dtp_YearFrom.Value = Dt_SelectedMaster.Rows(0)("year_start_month")
                 ' Same derivation as dtp_YearFrom_ValueChanged.
-                dtp_YearTill.Text = dtp_YearFrom.Value.Date.AddYears(1).AddMonths(-1)
+                dtp_YearTill.Value = dtp_YearFrom.Value.Date.AddYears(1).AddMonths(-1)
                 ' Set before Fill_DataGrid and Fill_Rule, which query by this month.
                 date_Applicable = Dt_SelectedMaster.Rows(0)("start_month").ToString()
             End If
@@ -504,7 +504,7 @@ Public Class frm_LeaveGroup
                     If AddLeaveGroup() = True Then
                         AddLeaveRule()
                         MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        Me.Dispose()
+                        Me.Close()
                     End If
                 End If
             ElseIf blnEdit = True Then
@@ -517,7 +517,7 @@ Public Class frm_LeaveGroup
                             Attendance_Process_All()
                         End If
                         MessageBox.Show(ResultMessage(MessageBoxMessage.Update), GetCaption(Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        Me.Dispose()
+                        Me.Close()
                     End If
                 End If
             End If
@@ -718,7 +718,7 @@ Public Class frm_LeaveGroup
     End Sub
 
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub TextBox_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
@@ -870,7 +870,7 @@ Public Class frm_LeaveGroup
     ''' </summary>
     Private Sub dtp_YearFrom_ValueChanged(sender As Object, e As EventArgs) Handles dtp_YearFrom.ValueChanged
         Try
-            dtp_YearTill.Text = dtp_YearFrom.Value.Date.AddYears(1).AddMonths(-1)
+            dtp_YearTill.Value = dtp_YearFrom.Value.Date.AddYears(1).AddMonths(-1)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try

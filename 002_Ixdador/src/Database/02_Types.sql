@@ -7,3 +7,10 @@ CREATE TYPE ImportStudentType AS TABLE (School_Name nvarchar(200), Session nvarc
     Father_Email nvarchar(100), Mother_Name nvarchar(100), Mother_Mobile nvarchar(100), Mother_Email nvarchar(100), Student_Aadhar_No nvarchar(99),
     Address nvarchar(500), Failure_Reason nvarchar(max))
 GO
+-- @Import_Employee of SP_Import_Employee: the employee import file of frmImportEmp, its 15 columns and
+-- Failure_Reason, all text (dates as yyyyMMdd).
+CREATE TYPE ImportEmployeeType AS TABLE (Company nvarchar(100), Employee_Code nvarchar(50), Card_No nvarchar(50), Machine_No nvarchar(50),
+    First_Name nvarchar(100), Last_Name nvarchar(100), Birth_Date nvarchar(30), Join_Date nvarchar(30), Employment_Type nvarchar(50),
+    Confirm_Date nvarchar(30), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
+    Gender nvarchar(10), Failure_Reason nvarchar(max))
+GO

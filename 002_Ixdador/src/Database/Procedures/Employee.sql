@@ -142,3 +142,91 @@ BEGIN
     UPDATE employees SET deleted=1, del_time=getdate(), del_by=@Master_Id2 WHERE employee_id=@Master_Id
 END
 GO
+-- Imports the employees of @Import_Employee (InsertFromTableReturn IMPORT_EMPLOYEE): a row whose code or card
+-- an employee (or a student, the card) already has, or which repeats a code or card of the file, is refused and
+-- returned with the reason; the others become employees, the companies, branches, departments, designations
+-- and grades they name are made where missing, and what a row leaves empty takes the employee master's
+-- defaults. @CountRecord tells how many were imported and refused.
+CREATE PROCEDURE SP_Import_Employee @Import_Employee ImportEmployeeType READONLY, @CountRecord nvarchar(2000) OUTPUT
+AS
+BEGIN
+    SELECT ltrim(rtrim(isnull(Company, ''))) AS Company, ltrim(rtrim(isnull(Employee_Code, ''))) AS Employee_Code,
+        ltrim(rtrim(isnull(Card_No, ''))) AS Card_No, ltrim(rtrim(isnull(Machine_No, ''))) AS Machine_No,
+        ltrim(rtrim(isnull(First_Name, ''))) AS First_Name, ltrim(rtrim(isnull(Last_Name, ''))) AS Last_Name,
+        Birth_Date, Join_Date, ltrim(rtrim(isnull(Employment_Type, ''))) AS Employment_Type, Confirm_Date,
+        ltrim(rtrim(isnull(Branch, ''))) AS Branch, ltrim(rtrim(isnull(Department, ''))) AS Department,
+        ltrim(rtrim(isnull(Designation, ''))) AS Designation, ltrim(rtrim(isnull(Grade, ''))) AS Grade,
+        ltrim(rtrim(isnull(Gender, ''))) AS Gender, Failure_Reason
+    INTO #Emp FROM @Import_Employee
+    UPDATE #Emp SET Card_No = Employee_Code WHERE Card_No = ''
+    UPDATE #Emp SET Failure_Reason = 'Employee Code and First Name are required'
+        WHERE Failure_Reason IS NULL AND (Employee_Code = '' OR First_Name = '')
+    UPDATE #Emp SET Failure_Reason = 'Employee Code already exists'
+        WHERE Failure_Reason IS NULL AND Employee_Code IN (SELECT ltrim(rtrim(employee_code)) FROM employees)
+    UPDATE #Emp SET Failure_Reason = 'Card No already exists'
+        WHERE Failure_Reason IS NULL AND (Card_No IN (SELECT ltrim(rtrim(card_no)) FROM employees)
+            OR Card_No IN (SELECT ltrim(rtrim(Card_no)) FROM student_master WHERE isnull(Is_delete, 'N') <> 'Y'))
+    UPDATE #Emp SET Failure_Reason = 'Employee Code repeated in the file'
+        WHERE Failure_Reason IS NULL AND Employee_Code IN (SELECT Employee_Code FROM #Emp GROUP BY Employee_Code HAVING count(*) > 1)
+    UPDATE #Emp SET Failure_Reason = 'Card No repeated in the file'
+        WHERE Failure_Reason IS NULL AND Card_No IN (SELECT Card_No FROM #Emp GROUP BY Card_No HAVING count(*) > 1)
+
+    INSERT INTO school_master (id, code, school_nm, addressL1, addressL2, phone_no, email_id, school_tag)
+        SELECT (SELECT isnull(max(id), 0) FROM school_master) + row_number() OVER (ORDER BY Company), 'Import', Company, '', '', '', '', 'YES'
+        FROM (SELECT DISTINCT Company FROM #Emp WHERE Failure_Reason IS NULL AND Company <> '') n
+        WHERE Company NOT IN (SELECT school_nm FROM school_master)
+    INSERT INTO branch_master (id, name)
+        SELECT (SELECT isnull(max(id), 0) FROM branch_master) + row_number() OVER (ORDER BY Branch), Branch
+        FROM (SELECT DISTINCT Branch FROM #Emp WHERE Failure_Reason IS NULL AND Branch <> '') n
+        WHERE Branch NOT IN (SELECT name FROM branch_master)
+    INSERT INTO emp_common_master (id, name, tag_type, disp_name, remarks)
+        SELECT (SELECT isnull(max(id), 0) FROM emp_common_master WHERE id < 1000) + row_number() OVER (ORDER BY Department), Department, 'DEPARTMENT', Department, ''
+        FROM (SELECT DISTINCT Department FROM #Emp WHERE Failure_Reason IS NULL AND Department <> '') n
+        WHERE Department NOT IN (SELECT name FROM emp_common_master WHERE tag_type = 'DEPARTMENT')
+    INSERT INTO emp_common_master (id, name, tag_type, disp_name, remarks)
+        SELECT (SELECT isnull(max(id), 0) FROM emp_common_master WHERE id < 1000) + row_number() OVER (ORDER BY Designation), Designation, 'DESIGNATION', Designation, ''
+        FROM (SELECT DISTINCT Designation FROM #Emp WHERE Failure_Reason IS NULL AND Designation <> '') n
+        WHERE Designation NOT IN (SELECT name FROM emp_common_master WHERE tag_type = 'DESIGNATION')
+    INSERT INTO emp_common_master (id, name, tag_type, disp_name, remarks)
+        SELECT (SELECT isnull(max(id), 0) FROM emp_common_master WHERE id < 1000) + row_number() OVER (ORDER BY Grade), Grade, 'GRADE', Grade, ''
+        FROM (SELECT DISTINCT Grade FROM #Emp WHERE Failure_Reason IS NULL AND Grade <> '') n
+        WHERE Grade NOT IN (SELECT name FROM emp_common_master WHERE tag_type = 'GRADE')
+
+    INSERT INTO employees (employee_id, employee_code, employee_fname, employee_lname, gender, comp_id, branch_id, department_id,
+        designation_id, grade_id, category_id, birth_date, join_date, confirm_date, resig_date, left_date, retire_date, Marriage_Date,
+        card_no, machine_no, employment_type, holiday_group, leave_group, shift_groupid, shift_id, ot_alwd, autoshift_alwd,
+        marital_status, dev_admin, is_active, deleted, del_time, del_by)
+    SELECT (SELECT isnull(max(employee_id), 0) FROM employees) + row_number() OVER (ORDER BY e.Employee_Code), e.Employee_Code,
+        e.First_Name, e.Last_Name, CASE WHEN e.Gender IN ('Male', 'Female') THEN e.Gender ELSE 'Male' END,
+        isnull((SELECT min(id) FROM school_master WHERE school_nm = e.Company), (SELECT min(id) FROM school_master)),
+        isnull((SELECT min(id) FROM branch_master WHERE name = e.Branch), (SELECT min(id) FROM branch_master)),
+        isnull((SELECT min(id) FROM emp_common_master WHERE name = e.Department AND tag_type = 'DEPARTMENT'),
+            (SELECT min(id) FROM emp_common_master WHERE tag_type = 'DEPARTMENT')),
+        isnull((SELECT min(id) FROM emp_common_master WHERE name = e.Designation AND tag_type = 'DESIGNATION'),
+            (SELECT min(id) FROM emp_common_master WHERE tag_type = 'DESIGNATION')),
+        isnull((SELECT min(id) FROM emp_common_master WHERE name = e.Grade AND tag_type = 'GRADE'),
+            (SELECT min(id) FROM emp_common_master WHERE tag_type = 'GRADE')),
+        (SELECT min(id) FROM category_master_tra),
+        isnull(convert(datetime, nullif(e.Birth_Date, '')), '19000101'), isnull(convert(datetime, nullif(e.Join_Date, '')), '19000101'),
+        isnull(convert(datetime, nullif(e.Confirm_Date, '')), '19000101'), '19000101', '19000101', '19000101', '19000101',
+        e.Card_No, e.Machine_No, CASE WHEN e.Employment_Type = '' THEN 'Permanent' ELSE e.Employment_Type END,
+        (SELECT min(id) FROM holidaygroup_master), (SELECT min(id) FROM leavegroup_master),
+        (SELECT min(grp_id) FROM grp_master_assign),
+        (SELECT min(master_id) FROM grp_master_assign WHERE grp_id = (SELECT min(grp_id) FROM grp_master_assign)),
+        'No', 'No', 'Unmarried', 'USER', 1, 0, '19000101', 0
+    FROM #Emp e WHERE e.Failure_Reason IS NULL
+
+    SELECT @CountRecord = cast(sum(CASE WHEN Failure_Reason IS NULL THEN 1 ELSE 0 END) AS varchar(10)) + ' imported, '
+        + cast(sum(CASE WHEN Failure_Reason IS NULL THEN 0 ELSE 1 END) AS varchar(10)) + ' refused' FROM #Emp
+    SELECT Company, Employee_Code, Card_No, Machine_No, First_Name, Last_Name, Birth_Date, Join_Date, Employment_Type, Confirm_Date,
+        Branch, Department, Designation, Grade, Gender, Failure_Reason
+    FROM #Emp WHERE Failure_Reason IS NOT NULL
+END
+GO
+-- The image of kind @strTag_Type (an employee's photo...) kept for @intMasterId in tbl_image (GetImage).
+CREATE PROCEDURE sp_GetImageByID @intMasterId int, @strTag_Type varchar(20)
+AS
+BEGIN
+    SELECT img_data FROM tbl_image WHERE emp_id = @intMasterId AND img_tag = @strTag_Type
+END
+GO
