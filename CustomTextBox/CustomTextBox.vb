@@ -19,7 +19,6 @@ Public Class CustomTextBox
         ALPHABETSWITHSPACE = 2
         AlphabeticWithSpace_BothCase = 2
         KTB_ALPHA_WHIT_SPC = 2
-        CharWithSpace = 2
         ' letters and digits
         AlphaNumeric = 3
         AlfaNumericChars = 3
@@ -28,6 +27,8 @@ Public Class CustomTextBox
         AlphaNumericSpace = 4
         KTB_INPUTTYPE_ALPHA_NUMERIC_WITH_SPACE = 4
         AlphaNumericIgnoringSpaces = 4
+        ' the student's card number: characters, digits among them, and spaces
+        CharWithSpace = 4
         ' letters, digits and underscores
         KTB_INPUTTYPE_IDENTIFIER = 5
         ' digits only
