@@ -134,12 +134,12 @@ Partial Public Class frmStudentMaster
                 End If
                 objRow.Item("social_status") = intSocStatus_Id
                 objRow.Item("blood_group") = intBloodGrp_Id
-                objRow.Item("physical_status") = ddlPhysical.SelectedText.ToString()
+                objRow.Item("physical_status") = ddlPhysical.SelectedValue.ToString()
                 objRow.Item("nationality") = intNationality_Id
                 objRow.Item("religion") = intReligion_Id
 
                 objRow.Item("Stu_aadhar") = txt_Aadhaar.Text
-                objRow.Item("Live_with") = ddl_Living.SelectedText.ToString()
+                objRow.Item("Live_with") = ddl_Living.SelectedValue.ToString()
                 objRow.Item("Emergency_contactName") = txt_Contactname.Text
                 objRow.Item("Emergency_ph") = txt_phone.Text
                 objRow.Item("Emergency_mobile") = txt_Mobile.Text

@@ -317,16 +317,13 @@ Partial Public Class frmStudentMaster
     End Sub
     Private Sub chk_AllTabs_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_AllTabs.CheckedChanged
         Try
+            ' Personal Info, which holds this check box, stays the first tab; only the parents' tab
+            ' comes and goes (under Mono, clearing the pages while the focus is in one of them fails).
             If chk_AllTabs.Checked = True Then
-                ' All pages are removed and added again in a fixed order, so Personal Info is
-                ' always the first tab.
-                tc_EmpDetails.TabPages.Clear()
-                tc_EmpDetails.TabPages.Add(Tb_Personal_Info)
-                tc_EmpDetails.TabPages.Add(tb_Parent_Detail)
+                If Not tc_EmpDetails.TabPages.Contains(tb_Parent_Detail) Then tc_EmpDetails.TabPages.Add(tb_Parent_Detail)
             Else
                 ' When unchecked, only the Personal Info tab is shown.
-                tc_EmpDetails.TabPages.Clear()
-                tc_EmpDetails.TabPages.Add(Tb_Personal_Info)
+                tc_EmpDetails.TabPages.Remove(tb_Parent_Detail)
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
