@@ -345,8 +345,9 @@ Partial Public Class DalCommonMaster
                         SQL = "select id, class_name, disp_name, section_name, tot_student, min_age, duration_type, total_duration, room_no, order_no, " & _
                             "parent_id, seniority from class_master where parent_id=@intEmpId order by order_no"
                     Case "CLASSSECTION"
+                        ' The sections of one class; "All" classes (0) have none, so the list offers "All".
                         SQL = "select id, isnull(section_name,disp_name) as Name, parent_id from class_master " & _
-                            "where (@intEmpId=0 and parent_id>0) or parent_id=@intEmpId order by order_no"
+                            "where @intEmpId>0 and parent_id=@intEmpId order by order_no"
                     Case "CLASS_FOR_SESSION", "CLASS_FORSTUDENTLISTFORM"
                         ' With no session given, the classes of the default session.
                         SQL = "select distinct a.id, a.class_name, a.class_name as [Class Name] from class_master a " & _
