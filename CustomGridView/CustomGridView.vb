@@ -65,6 +65,22 @@ Namespace CustomGridView
             End Set
         End Property
 
+        Private blnCommitting As Boolean
+
+        ''' <summary>
+        ''' Commits the current cell once: Mono raises CellValueChanged again from inside the commit,
+        ''' and a handler that commits from there (as the forms' check box handlers do) would recurse.
+        ''' </summary>
+        Public Shadows Function CommitEdit(ByVal context As DataGridViewDataErrorContexts) As Boolean
+            If blnCommitting Then Return True
+            blnCommitting = True
+            Try
+                Return MyBase.CommitEdit(context)
+            Finally
+                blnCommitting = False
+            End Try
+        End Function
+
         Public Sub CreateTextBox(ByVal strName As String, ByVal strHeader As String, ByVal intWidth As Integer, ByVal blnReadOnly As Boolean, ByVal blnVisible As Boolean)
             AddColumn(New DataGridViewTextBoxColumn, strName, strHeader, intWidth, blnReadOnly, blnVisible)
         End Sub
