@@ -399,15 +399,14 @@ Partial Public Class DalCommonMaster
                             "left outer join Student_Attendance t on t.stu_id=a.student_id and convert(varchar(10),t.Att_month,103)=convert(varchar(10),getdate(),103) " & _
                             "where isnull(a.Is_delete,'N')<>'Y' and (@intEmpId=0 or a.session_id=@intEmpId) order by a.admin_no"
                     Case "STUDENTMST_SELECTED"
-                        ' One student's record as frmStudentMaster shows it: names for the ids its combos list,
-                        ' dates as its pickers' dd/MM/yyyy text.
+                        ' One student's record as frmStudentMaster shows it, with names for the ids its combos list.
                         SQL = "select a.student_id, isnull(a.admin_no,'') as admin_no, isnull(a.Card_no,'') as card_no, isnull(a.enroll_no,'') as enroll_no, " & _
                             "isnull(b.name,'') as Branch, isnull(se.session_name,'') as session_name, isnull(p.class_name,isnull(c.class_name,'')) as class_name, " & _
                             "isnull(a.stu_Fname,'') as stu_Fname, isnull(a.stu_Lname,'') as stu_Lname, isnull(a.father_name,'') as Father_Name, " & _
                             "isnull(a.mother_name,'') as Mother_Name, isnull(a.guardian_name,'') as Guardian_name, r.name as Religion, ss.name as Socialstatus, " & _
-                            "n.name as nationality, bg.name as BloodGroup, isnull(a.gender,'') as gender, convert(varchar(10),isnull(a.birth_date,'01/01/1900'),103) as birth_date, " & _
-                            "isnull(s.school_nm,'') as school, convert(varchar(10),isnull(a.admin_date,'01/01/1900'),103) as Admin_date, " & _
-                            "convert(varchar(10),isnull(a.left_date,'01/01/1900'),103) as Left_date, a.physical_status as Physical_status, isnull(a.stu_aadhar_no,'') as Stu_aadhar_no, " & _
+                            "n.name as nationality, bg.name as BloodGroup, isnull(a.gender,'') as gender, isnull(a.birth_date,'01/01/1900') as birth_date, " & _
+                            "isnull(s.school_nm,'') as school, isnull(a.admin_date,'01/01/1900') as Admin_date, " & _
+                            "isnull(a.left_date,'01/01/1900') as Left_date, a.physical_status as Physical_status, isnull(a.stu_aadhar_no,'') as Stu_aadhar_no, " & _
                             "a.emergency_contact_name, a.emergency_ph, a.emergency_mobile, g.group_name as studentGroup, sh.name as shift, h.group_name as holidays, " & _
                             "sg.name as shiftgroup, a.live_with, a.birth_place as Birth_place, a.family_name as Family_name, a.nickname, isnull(a.Sms_alert,'N') as sms_alert, " & _
                             "isnull(a.Email_Alert,'N') as email_alert, a.struck_remarks, a.struck_off, a.Registration_no, a.class_id, a.session_id, a.branch_id, a.school_id " & _

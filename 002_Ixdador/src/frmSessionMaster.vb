@@ -283,7 +283,7 @@ Public Class frmSessionMaster
             Dt_SelectedMaster = ds_filtr.Tables(0)
             If Dt_SelectedMaster.Rows.Count > 0 Then
                 dtp_SessionStart.Value = Dt_SelectedMaster.Rows(0).Item("start_date").ToString
-                dtp_SessionEnd.Text = Dt_SelectedMaster.Rows(0).Item("end_date").ToString
+                dtp_SessionEnd.Value = Dt_SelectedMaster.Rows(0).Item("end_date").ToString
                 txt_Session_name.Text = IIf(IsDBNull(Dt_SelectedMaster.Rows(0).Item("session_name")) = True, "", Dt_SelectedMaster.Rows(0).Item("session_name"))
                 txt_duartion.Text = IIf(IsDBNull(Dt_SelectedMaster.Rows(0).Item("total_duration")) = True, "", Dt_SelectedMaster.Rows(0).Item("total_duration"))
                 txt_Remark.Text = Dt_SelectedMaster.Rows(0).Item("remarks").ToString

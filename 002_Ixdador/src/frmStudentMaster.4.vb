@@ -34,11 +34,11 @@ Partial Public Class frmStudentMaster
 
                 ddl_Gender.Text = Trim(Dt_SelectedStudent.Rows(0)("gender"))
 
-                dtp_DOB.Text = Trim(Dt_SelectedStudent.Rows(0)("birth_date"))
+                dtp_DOB.Value = Trim(Dt_SelectedStudent.Rows(0)("birth_date"))
 
                 ddl_School.Text = Trim(Dt_SelectedStudent.Rows(0)("school"))
-                dtp_DOA.Text = Trim(Dt_SelectedStudent.Rows(0)("Admin_date"))
-                dtp_Left.Text = Trim(Dt_SelectedStudent.Rows(0)("Left_date"))
+                dtp_DOA.Value = Trim(Dt_SelectedStudent.Rows(0)("Admin_date"))
+                dtp_Left.Value = Trim(Dt_SelectedStudent.Rows(0)("Left_date"))
                 ' ToString turns DBNull into "", so these columns may be null without raising an
                 ' error.
                 ddlPhysical.Text = Trim(Dt_SelectedStudent.Rows(0)("Physical_status").ToString)

@@ -74,8 +74,8 @@ Public Shared Function ReleaseCapture() As Boolean
                 dtpFrom.Value = CDate(Dt_SelectedMaster.Rows(0).Item("start_date").ToString())
                 dtpend_date.Value = CDate(Dt_SelectedMaster.Rows(0).Item("end_date").ToString())
                 txt_remarks.Text = Dt_SelectedMaster.Rows(0).Item("remarks").ToString()
-                dtp_StartTime.Text = Dt_SelectedMaster.Rows(0).Item("start_time").ToString()
-                dtp_EndTime.Text = Dt_SelectedMaster.Rows(0).Item("end_time").ToString()
+                dtp_StartTime.Value = Dt_SelectedMaster.Rows(0).Item("start_time").ToString()
+                dtp_EndTime.Value = Dt_SelectedMaster.Rows(0).Item("end_time").ToString()
                 Chk_IsActive.Checked = (CBool(Dt_SelectedMaster.Rows(0).Item("IsActive").ToString()))
                 chk_SmsReq.Checked = (CBool(Dt_SelectedMaster.Rows(0).Item("IsSmsRequired").ToString()))
             End If

@@ -114,7 +114,7 @@ Public Class frm_StudentGroupMaster
                 txt_CategoryName.Text = Dt_SelectedMaster.Rows(0)("name")
                 ddl_WeeklyOff_I.Text = Dt_SelectedMaster.Rows(0)("first_weekly_off")
                 ddl_WeeklyOff_II.Text = Dt_SelectedMaster.Rows(0)("second_weekly_off")
-                dtp_Applicable.Text = Dt_SelectedMaster.Rows(0)("applicable_date")
+                dtp_Applicable.Value = Dt_SelectedMaster.Rows(0)("applicable_date")
                 txt_Remarks.Text = Dt_SelectedMaster.Rows(0)("remarks").ToString
                 ' This keeps the stored date for FillApply_WeeklyOff and for the date-changed test
                 ' in UpdateCategoryMaster.

@@ -24,7 +24,7 @@ BEGIN
     WHERE id=@id
 END
 GO
--- Edit_Session_With_User: the session (its end date as the edit screen's dd/MM/yyyy text), then the classes assigned to it (while there are any, the
+-- Edit_Session_With_User: the session, then the classes assigned to it (while there are any, the
 -- edit screen keeps the dates). View_Session_With_Assign_Class: the session, then every class with
 -- chk 1 where it is assigned and Enablecheck the number of the session's students in it or in its
 -- sections (such a class can't be unassigned).
@@ -32,8 +32,7 @@ CREATE PROCEDURE Get_Session_Edit
     @ReqType nvarchar(100), @session_id int, @user_id int = 1
 AS
 BEGIN
-    SELECT id, start_date, convert(varchar(10), end_date, 103) AS end_date, session_name, total_duration, max_duration,
-        isnull(remarks,'') AS remarks, is_default
+    SELECT id, start_date, end_date, session_name, total_duration, max_duration, isnull(remarks,'') AS remarks, is_default
     FROM session_master WHERE id=@session_id
     IF @ReqType = 'Edit_Session_With_User'
         SELECT b.sno, b.session_id, b.class_id, a.class_name FROM session_master_tra b
