@@ -67,6 +67,10 @@ Namespace CustomGridView
 
         Private blnCommitting As Boolean
 
+        Friend Sub RaiseCurrentCellDirtyStateChanged()
+            OnCurrentCellDirtyStateChanged(EventArgs.Empty)
+        End Sub
+
         ''' <summary>
         ''' Commits the current cell once: Mono raises CellValueChanged again from inside the commit,
         ''' and a handler that commits from there (as the forms' check box handlers do) would recurse.
@@ -196,35 +200,48 @@ Namespace CustomGridView
     End Class
 
     ''' <summary>
-    ''' A check box cell that also shows and toggles the 0/1 numbers the forms' tables hold (chk,
-    ''' applied), as on Windows: Mono's cell reads only Boolean and CheckState values.
+    ''' A check box cell as Windows has it, for the 0/1 numbers the forms' tables hold (chk, applied) as
+    ''' for Booleans: Mono's cell reads only Boolean and CheckState values, and a click neither makes the
+    ''' cell dirty nor commits as it does there. Here a click sets the cell's value at once, then raises
+    ''' CurrentCellDirtyStateChanged, and the value is what a commit of the cell hands back.
     ''' </summary>
     Friend Class NumberCheckBoxCell
         Inherits DataGridViewCheckBoxCell
 
-        Private Shared Function IsNumber(ByVal value As Object) As Boolean
-            Return value IsNot Nothing AndAlso Not TypeOf value Is Boolean AndAlso Not TypeOf value Is CheckState AndAlso Not TypeOf value Is DBNull AndAlso IsNumeric(value)
+        Private Shared Function IsChecked(ByVal value As Object) As Boolean
+            If value Is Nothing OrElse TypeOf value Is DBNull Then Return False
+            If TypeOf value Is CheckState Then Return CType(value, CheckState) = CheckState.Checked
+            If TypeOf value Is Boolean Then Return CBool(value)
+            Return IsNumeric(value) AndAlso CDbl(value) <> 0
         End Function
 
         Protected Overrides Sub Paint(ByVal graphics As Graphics, ByVal clipBounds As Rectangle, ByVal cellBounds As Rectangle, ByVal rowIndex As Integer, ByVal cellState As DataGridViewElementStates,
                                       ByVal value As Object, ByVal formattedValue As Object, ByVal errorText As String, ByVal cellStyle As DataGridViewCellStyle,
                                       ByVal advancedBorderStyle As DataGridViewAdvancedBorderStyle, ByVal paintParts As DataGridViewPaintParts)
-            If EditingCellValueChanged OrElse Not IsNumber(value) Then
-                MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts)
-                Return
-            End If
             MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts And Not DataGridViewPaintParts.ContentForeground)
             If (paintParts And DataGridViewPaintParts.ContentForeground) <> 0 Then
                 CheckBoxRenderer.DrawCheckBox(graphics, New Point(cellBounds.X + (cellBounds.Width - 13) \ 2, cellBounds.Y + (cellBounds.Height - 13) \ 2),
-                                              If(CDbl(value) <> 0, VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
+                                              If(IsChecked(value), VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
             End If
         End Sub
 
-        ''' <summary>Mono's click checks a number it reads as neither state; a checked one is clicked once more.</summary>
         Protected Overrides Sub OnContentClick(ByVal e As DataGridViewCellEventArgs)
-            If Not Me.ReadOnly AndAlso Not EditingCellValueChanged AndAlso IsNumber(Value) AndAlso CDbl(Value) <> 0 Then MyBase.OnContentClick(e)
-            MyBase.OnContentClick(e)
+            If Me.ReadOnly OrElse DataGridView Is Nothing Then Return
+            Dim blnChecked As Boolean = Not IsChecked(Value)
+            If TypeOf Value Is Boolean OrElse ValueType Is GetType(Boolean) Then
+                Value = blnChecked
+            Else
+                Value = If(blnChecked, 1, 0)
+            End If
+            Dim grid As CustomGridView = TryCast(DataGridView, CustomGridView)
+            If grid IsNot Nothing Then grid.RaiseCurrentCellDirtyStateChanged()
         End Sub
+
+        ''' <summary>A commit of the cell keeps the value the click set.</summary>
+        Public Overrides Function GetEditingCellFormattedValue(ByVal context As DataGridViewDataErrorContexts) As Object
+            If ThreeState Then Return If(IsChecked(Value), CheckState.Checked, CheckState.Unchecked)
+            Return IsChecked(Value)
+        End Function
     End Class
 
     Friend Class DatePickerCell
