@@ -515,6 +515,10 @@ Public Class frmAssignBatchSubjetcs
             ' Clearing the source first makes the grid drop the previous month's columns before
             ' the new table is bound.
             dgv_daySub.DataSource = Nothing
+            ' The calendar shows the table's own columns (Monday to Sunday), which no Create… call
+            ' makes: the grid generates them from the table, as a DataGridView does by default.
+            dgv_daySub.Columns.Clear()
+            dgv_daySub.AutoGenerateColumns = True
             dgv_daySub.DataSource = dt_cal
 
             dgv_daySub.MultiSelect = True
