@@ -66,6 +66,26 @@ Namespace CustomGridView
             End Set
         End Property
 
+        Private blnCommitting As Boolean
+
+        Friend Sub RaiseCurrentCellDirtyStateChanged()
+            OnCurrentCellDirtyStateChanged(EventArgs.Empty)
+        End Sub
+
+        ''' <summary>
+        ''' Commits the current cell once: Mono raises CellValueChanged again from inside the commit,
+        ''' and a handler that commits from there (as the forms' check box handlers do) would recurse.
+        ''' </summary>
+        Public Shadows Function CommitEdit(ByVal context As DataGridViewDataErrorContexts) As Boolean
+            If blnCommitting Then Return True
+            blnCommitting = True
+            Try
+                Return MyBase.CommitEdit(context)
+            Finally
+                blnCommitting = False
+            End Try
+        End Function
+
         Public Sub CreateTextBox(ByVal strName As String, ByVal strHeader As String, ByVal intWidth As Integer, ByVal blnReadOnly As Boolean, ByVal blnVisible As Boolean)
             AddColumn(New DataGridViewTextBoxColumn, strName, strHeader, intWidth, blnReadOnly, blnVisible)
         End Sub
@@ -147,39 +167,6 @@ Namespace CustomGridView
             End If
         End Sub
 
-        Private blnCommitting As Boolean
-
-        ''' <summary>
-        ''' Whether the current cell holds a change not yet committed: Mono's grid keeps this only
-        ''' for text it edits, so a check box clicked and not yet committed counts too.
-        ''' </summary>
-        Public Shadows ReadOnly Property IsCurrentCellDirty As Boolean
-            Get
-                Dim chkCell As DataGridViewCheckBoxCell = TryCast(CurrentCell, DataGridViewCheckBoxCell)
-                Return MyBase.IsCurrentCellDirty OrElse (Not blnCommitting AndAlso chkCell IsNot Nothing AndAlso chkCell.EditingCellValueChanged)
-            End Get
-        End Property
-
-        ''' <summary>Commits the current cell's edit; a committed check box counts as dirty no more, as on Windows.</summary>
-        Public Shadows Function CommitEdit(ByVal context As DataGridViewDataErrorContexts) As Boolean
-            Dim blnCommitted As Boolean
-            ' The commit raises CellValueChanged, whose handlers may ask again whether to commit.
-            blnCommitting = True
-            Try
-                blnCommitted = MyBase.CommitEdit(context)
-            Finally
-                blnCommitting = False
-            End Try
-            Dim chkCell As DataGridViewCheckBoxCell = TryCast(CurrentCell, DataGridViewCheckBoxCell)
-            If blnCommitted AndAlso chkCell IsNot Nothing Then chkCell.EditingCellValueChanged = False
-            Return blnCommitted
-        End Function
-
-        ''' <summary>A check box cell was clicked: CurrentCellDirtyStateChanged, as the grid raises it on Windows.</summary>
-        Friend Sub CheckBoxClicked()
-            OnCurrentCellDirtyStateChanged(EventArgs.Empty)
-        End Sub
-
         Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
             If Not CellEditColorBegin.IsEmpty Then Me(e.ColumnIndex, e.RowIndex).Style.BackColor = CellEditColorBegin
             MyBase.OnCellBeginEdit(e)
@@ -229,53 +216,53 @@ Namespace CustomGridView
     End Class
 
     ''' <summary>
-    ''' A check box cell that also shows and toggles the 0/1 numbers and the "True"/"False" texts the
-    ''' forms' tables hold (chk, applied), as on Windows: Mono's cell reads only Boolean and
-    ''' CheckState values.
+    ''' A check box cell as Windows has it, for the 0/1 numbers and "True"/"False" texts the forms'
+    ''' tables hold (chk, applied) as for Booleans: Mono's cell reads only Boolean and CheckState
+    ''' values, and a click neither makes the cell dirty nor commits as it does there. Here a click
+    ''' sets the cell's value at once, then raises CurrentCellDirtyStateChanged, and the value is what
+    ''' a commit of the cell hands back.
     ''' </summary>
     Friend Class NumberCheckBoxCell
         Inherits DataGridViewCheckBoxCell
 
-        Private Shared Function IsNumber(ByVal value As Object) As Boolean
-            Return value IsNot Nothing AndAlso Not TypeOf value Is Boolean AndAlso Not TypeOf value Is CheckState AndAlso Not TypeOf value Is DBNull AndAlso IsNumeric(value)
-        End Function
-
-        ''' <summary>Whether the value is a number or the text of a Boolean; blnChecked is its state.</summary>
-        Private Shared Function IsForeign(ByVal value As Object, ByRef blnChecked As Boolean) As Boolean
-            If TypeOf value Is String AndAlso Boolean.TryParse(CStr(value), blnChecked) Then Return True
-            If IsNumber(value) Then blnChecked = CDbl(value) <> 0 : Return True
-            Return False
+        Private Shared Function IsChecked(ByVal value As Object) As Boolean
+            If value Is Nothing OrElse TypeOf value Is DBNull Then Return False
+            If TypeOf value Is CheckState Then Return CType(value, CheckState) = CheckState.Checked
+            If TypeOf value Is Boolean Then Return CBool(value)
+            Dim blnText As Boolean
+            If TypeOf value Is String AndAlso Boolean.TryParse(CStr(value), blnText) Then Return blnText
+            Return IsNumeric(value) AndAlso CDbl(value) <> 0
         End Function
 
         Protected Overrides Sub Paint(ByVal graphics As Graphics, ByVal clipBounds As Rectangle, ByVal cellBounds As Rectangle, ByVal rowIndex As Integer, ByVal cellState As DataGridViewElementStates,
                                       ByVal value As Object, ByVal formattedValue As Object, ByVal errorText As String, ByVal cellStyle As DataGridViewCellStyle,
                                       ByVal advancedBorderStyle As DataGridViewAdvancedBorderStyle, ByVal paintParts As DataGridViewPaintParts)
-            Dim blnChecked As Boolean
-            If EditingCellValueChanged OrElse Not IsForeign(value, blnChecked) Then
-                MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts)
-                Return
-            End If
             MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts And Not DataGridViewPaintParts.ContentForeground)
             If (paintParts And DataGridViewPaintParts.ContentForeground) <> 0 Then
                 CheckBoxRenderer.DrawCheckBox(graphics, New Point(cellBounds.X + (cellBounds.Width - 13) \ 2, cellBounds.Y + (cellBounds.Height - 13) \ 2),
-                                              If(blnChecked, VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
+                                              If(IsChecked(value), VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
             End If
         End Sub
 
-        ''' <summary>
-        ''' Mono's click checks a number or text it reads as neither state; a checked one is clicked
-        ''' once more.
-        ''' As on Windows, the click makes the current cell dirty before the grid raises
-        ''' CellContentClick, so a form that commits on CurrentCellDirtyStateChanged reads the new
-        ''' value there (Mono's cell only marks it for a later commit).
-        ''' </summary>
         Protected Overrides Sub OnContentClick(ByVal e As DataGridViewCellEventArgs)
-            Dim blnChecked As Boolean
-            If Not Me.ReadOnly AndAlso Not EditingCellValueChanged AndAlso IsForeign(Value, blnChecked) AndAlso blnChecked Then MyBase.OnContentClick(e)
-            MyBase.OnContentClick(e)
+            If Me.ReadOnly OrElse DataGridView Is Nothing Then Return
+            Dim blnChecked As Boolean = Not IsChecked(Value)
+            If TypeOf Value Is Boolean OrElse ValueType Is GetType(Boolean) Then
+                Value = blnChecked
+            ElseIf TypeOf Value Is String AndAlso Not IsNumeric(Value) Then
+                Value = blnChecked.ToString()
+            Else
+                Value = If(blnChecked, 1, 0)
+            End If
             Dim grid As CustomGridView = TryCast(DataGridView, CustomGridView)
-            If EditingCellValueChanged AndAlso grid IsNot Nothing Then grid.CheckBoxClicked()
+            If grid IsNot Nothing Then grid.RaiseCurrentCellDirtyStateChanged()
         End Sub
+
+        ''' <summary>A commit of the cell keeps the value the click set.</summary>
+        Public Overrides Function GetEditingCellFormattedValue(ByVal context As DataGridViewDataErrorContexts) As Object
+            If ThreeState Then Return If(IsChecked(Value), CheckState.Checked, CheckState.Unchecked)
+            Return IsChecked(Value)
+        End Function
     End Class
 
     Friend Class DatePickerCell
