@@ -11,7 +11,7 @@ Partial Public Class DALDevice : Inherits DALBase
             Dim objDs As New DataSet
             If strDbtype.ToUpper = "SQL" Then
                 Select Case intCaller
-                    Case 0, 1, 2, 3                        ' Device Reading
+                    Case 0, 1, 2, 3, 6                     ' Device Reading
                         If strMaxMin.ToUpper = "MIN" Then
                             ' Style 102 gives yyyy.mm.dd in 10 characters, so casting it back
                             ' drops the time: a punch at 14:32 comes back as midnight of the same
@@ -89,8 +89,7 @@ Partial Public Class DALDevice : Inherits DALBase
                 End Select
             Else
                 Select Case intCaller
-                    ' Only this branch maps caller 6. Callers 25 and 26 are handled only by the
-                    ' SQL branch.
+                    ' Callers 25 and 26 are handled only by the SQL branch.
                     Case 0, 1, 2, 3, 6                       ' Device Reading
                         If strMaxMin.ToUpper = "MIN" Then
                             ' The other branch reads Punch_RawDate for device readings, but this

@@ -88,8 +88,8 @@ Partial Public Class DalCommonMaster
                             "ltrim(rtrim(isnull(a.employee_fname,''))) + ' ' + ltrim(rtrim(isnull(a.employee_lname,''))) as [Employee Name], " & _
                             "isnull(a.father_fname,'') + ' ' + isnull(a.father_lname,'') as [Father Name], convert(varchar(10),a.birth_date,103) as [Birth Date], " & _
                             "convert(varchar(10),a.join_date,103) as [Joining Date], isnull(a.employment_type,'') as [Employment Type], a.employee_id, a.branch_id, " & _
-                            "a.department_id, convert(varchar(10),a.left_date,103) as [left date], convert(varchar(19),a.left_date,120) as left_date, " & _
-                            "convert(varchar(19),a.join_date,120) as join_date, a.comp_id, a.shift_groupid, a.shift_id, a.designation_id, a.grade_id, a.category_id, " & _
+                            "a.department_id, convert(varchar(10),a.left_date,103) as [left date], a.left_date, " & _
+                            "a.join_date, a.comp_id, a.shift_groupid, a.shift_id, a.designation_id, a.grade_id, a.category_id, " & _
                             "a.paygroup_id, " & strEmpRowNum & " as row_num from employees a where 1=1" & _
                             UserPermission("branch", "a.branch_id", "department", "a.department_id", "designation", "a.designation_id", "CATEGORY", "a.category_id") & _
                             " order by row_num"
@@ -280,7 +280,8 @@ Partial Public Class DalCommonMaster
                             "a.Dev_Ip, a.Dev_PortNum, a.Dev_BaudRate, a.Dev_Pwd, a.Dev_ComPort, a.Dev_LastLogDown, a.Dev_WorkingStat, a.Dev_Location as Branch_id, " & _
                             "a.Product, a.server_ip, a.UniqueId, a.dev_sno from Device_info a inner join branch_master b on a.Dev_Location=b.id order by a.Dev_Name"
                     Case "SELECT_DEVICE"
-                        SQL = "select isnull(dev_name,'') as dev_name, dev_code as dev_id from Device_info"
+                        ' As GetMasterById gives it: an "All" row (id 0) first, then each terminal by its id.
+                        SQL = "select 'All' as dev_name, 0 as dev_id union select isnull(dev_name,'') as dev_name, isnull(dev_id,0) as dev_id from Device_info order by dev_id"
                     Case "SELECT_DEV"
                         SQL = "select 1 as chk, dev_code as dev_id, dev_name, Dev_Location as dev_Location from Device_info order by dev_name"
                     Case "SELECT_DEV_LOC"

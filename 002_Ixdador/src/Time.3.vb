@@ -537,12 +537,12 @@ Partial Public Class Time
     End Sub
 
     Private Sub DailtyAttReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailtyAttReport.Click
-        Dim objDailyReportCaller As New frm_ReportCaller_Daily("DAILY", "Daily Attendance Report", 0, strDbtype)
+        Dim objDailyReportCaller As New frm_ReportCaller("DAILY", "Daily Attendance Report", 0, strDbtype)
         objDailyReportCaller.ShowDialog()
     End Sub
 
     Private Sub EmployeeMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeeMonthlyReport.Click
-        Dim objMonthlyReportCaller As New frm_ReportCallerMonthly("MONTHLY", "Monthly Attendance Report", 6, strDbtype)
+        Dim objMonthlyReportCaller As New frm_ReportCaller("MONTHLY", "Monthly Attendance Report", 6, strDbtype)
         objMonthlyReportCaller.ShowDialog()
     End Sub
 
@@ -556,7 +556,7 @@ Partial Public Class Time
     End Sub
 
     Private Sub EmployeeLeaveReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeeLeaveReport.Click
-        Dim objMonthlyReportCaller As New frmLeaveReportCaller("LEAVE", "Employee Leave Report", 8, strDbtype)
+        Dim objMonthlyReportCaller As New frm_ReportCaller("LEAVE", "Employee Leave Report", 8, strDbtype)
         objMonthlyReportCaller.ShowDialog()
     End Sub
 

@@ -76,13 +76,13 @@ Public Class frmReportsViewer
 
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        ' The report document is closed and disposed before the form, so it is released together
-        ' with the viewer.
+        ' The report document is closed and disposed before the form closes, so it is released
+        ' together with the viewer.
         If rd IsNot Nothing Then
             rd.Close()
             rd.Dispose()
         End If
-        Me.Dispose()
+        Me.Close()
   
     End Sub
     ''' <summary>
@@ -110,7 +110,7 @@ Public Class frmReportsViewer
     End Sub
 
     ''' <summary>
-    ''' Each case loads its data, then either shows a no-record message and disposes the form, or
+    ''' Each case loads its data, then either shows a no-record message and closes the form, or
     ''' builds the matching report and hands it to the viewer. The test is usually on the first
     ''' table.
     ''' </summary>
@@ -128,13 +128,13 @@ Public Class frmReportsViewer
                             LoadEmployee(intCaller, m_Variable.strstaticTable, dtpFrom, dtpTo, Condition1, Condition4, Condition5, Condition6)
                         End If
 
-                        ' Dispose closes the form from inside its own Load event. The Finally at
+                        ' Close ends the dialog from inside its own Load event. The Finally at
                         ' the end of Load still runs afterwards.
                         If objEmpDataSet.Tables(0).Rows.Count = 0 Then
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
 
                         Else
                                 ' These tests upper-case Condition4, so lower- or mixed-case
@@ -206,7 +206,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             ' The rewrite is kept in the field. The report receives DETAIL, while
                             ' LoadEmployee above already got the original CARDWISE value.
@@ -239,7 +239,7 @@ Public Class frmReportsViewer
                         ' payslip tables have data.
                         If objEmpDataSet.Tables("Emp_Earning").Rows.Count = 0 Then
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             rd = New rptPaySlip
                             Me.Cursor = Cursors.WaitCursor
@@ -272,7 +272,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             rd = New rptSalary_Matrix
                             Me.Cursor = Cursors.WaitCursor
@@ -304,7 +304,7 @@ Public Class frmReportsViewer
                                 df.Close()
                                 df.Dispose()
                                 MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                                Me.Dispose()
+                                Me.Close()
                             Else
                                 rd = New rpt_MonthlyAttendance
                                 Me.Cursor = Cursors.WaitCursor
@@ -325,7 +325,7 @@ Public Class frmReportsViewer
                                 df.Close()
                                 df.Dispose()
                                 MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                                Me.Dispose()
+                                Me.Close()
                             Else
                                 rd = New rpt_percentage_summery
                                 Me.Cursor = Cursors.WaitCursor
@@ -345,7 +345,7 @@ Public Class frmReportsViewer
                                 df.Close()
                                 df.Dispose()
                                 MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                                Me.Dispose()
+                                Me.Close()
                             Else
                                 rd = New rpt_Summary
                                 Me.Cursor = Cursors.WaitCursor
@@ -365,7 +365,7 @@ Public Class frmReportsViewer
                                 df.Close()
                                 df.Dispose()
                                 MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                                Me.Dispose()
+                                Me.Close()
                             Else
                                 rd = New rpt_LateOverStay
                                 Me.Cursor = Cursors.WaitCursor
@@ -408,7 +408,7 @@ Public Class frmReportsViewer
                                 df.Close()
                                 df.Dispose()
                                 MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                                Me.Dispose()
+                                Me.Close()
                             Else
                                 rd = New rpt_DailyAttCust
                                 Me.Cursor = Cursors.WaitCursor
@@ -429,7 +429,7 @@ Public Class frmReportsViewer
                                 df.Close()
                                 df.Dispose()
                                 MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                                Me.Dispose()
+                                Me.Close()
                             Else
                                 rd = New rptDailyAtt3MIndia
                                 Me.Cursor = Cursors.WaitCursor
@@ -447,7 +447,7 @@ Public Class frmReportsViewer
                                 df.Close()
                                 df.Dispose()
                                 MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                                Me.Dispose()
+                                Me.Close()
                             Else
                                 rd = New rpt_EmpOblator
                                 Me.Cursor = Cursors.WaitCursor
@@ -473,7 +473,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             rd = New rptEmployee_Info
                             Me.Cursor = Cursors.WaitCursor
@@ -498,7 +498,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             If Condition2.ToUpper = "LEAVEREGISTER" Then
                                 rd = New rpt_LeaveRegister
@@ -532,7 +532,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             rd = New rpt_LeaveReport
                             Me.Cursor = Cursors.WaitCursor
@@ -556,7 +556,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             rd = New rpt_ShiftSchedule
                             Me.Cursor = Cursors.WaitCursor
@@ -582,7 +582,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             ' Roster master and company lists use the landscape layout, which also
                             ' takes the company name. Every other master type gets the portrait
@@ -630,7 +630,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             rd = New rpt_Memo
                             Me.Cursor = Cursors.WaitCursor
@@ -657,7 +657,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             rd = New rpt_memoCont
                             Me.Cursor = Cursors.WaitCursor
@@ -682,7 +682,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             rd = New rpt_ContLate
                             Me.Cursor = Cursors.WaitCursor
@@ -711,7 +711,7 @@ Public Class frmReportsViewer
                                 df.Close()
                                 df.Dispose()
                                 MsgBox("Sorry... No Record Found !", MsgBoxStyle.Exclamation, "Record not Found")
-                                Me.Dispose()
+                                Me.Close()
                             Else
 
                                 rd = New rpt_TimeLossDaily
@@ -731,7 +731,7 @@ Public Class frmReportsViewer
                                 df.Close()
                                 df.Dispose()
                                 MsgBox("Sorry... No Record Found !", MsgBoxStyle.Exclamation, "Record not Found")
-                                Me.Dispose()
+                                Me.Close()
                             Else
 
                                 rd = New rpt_OverTime
@@ -758,7 +758,7 @@ Public Class frmReportsViewer
                             ' This branch does not close df before returning; the Finally at the
                             ' end of Load does.
                             MsgBox("Sorry... No Record Found ! ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                             Exit Sub
                         End If
                         ' Condition5 must hold at least three parts joined by "~". For example,
@@ -790,7 +790,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             rd = New rptLeftJoinEmp
                             Me.Cursor = Cursors.WaitCursor
@@ -816,7 +816,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             rd = New rpt_emp_image
 
@@ -840,7 +840,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                        
                             rd = New rpt_Emp_Working_Left
@@ -864,7 +864,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                       
                             rd = New rpt_Count_Employee
@@ -891,7 +891,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !           ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
 
                             rd = New rptSchedulerReport
@@ -915,7 +915,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !   ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
 
                             ' Only Dev_1 and Dev_2 build a report. Other values leave the viewer
@@ -942,7 +942,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !   ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             ' Condition2 values other than these three leave the viewer empty.
                             If Condition2 = "STUDENT_WISEATT_PER" Then 'Student Wise Att %
@@ -1005,7 +1005,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !   ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
                         Else
                             ' Only these six batch kinds build a report; any other Condition2
                             ' leaves the viewer empty.
@@ -1031,7 +1031,7 @@ Public Class frmReportsViewer
                             df.Close()
                             df.Dispose()
                             MsgBox("Sorry... No Record Found !   ", MsgBoxStyle.Exclamation, "Record not Found")
-                            Me.Dispose()
+                            Me.Close()
 
                         Else
 

@@ -278,6 +278,8 @@ Partial Public Class frm_ReportCaller
                 Lbl_Rect1.Visible = True
                 Lbl_Rect1.Text = "General Report"
                 Line_Rect1.Visible = True
+            ElseIf strCallType.ToUpper = "DAILY" Or strCallType.ToUpper = "MONTHLY" Or strCallType.ToUpper = "LEAVE" Then
+                Show_ReportButtons()
             End If
 
             ' Only app types 1, 2 and 3 rename the tab; any other value keeps the designer text.

@@ -258,6 +258,21 @@ Partial Public Class frm_ReportCaller
             End If
 
             Select Case Caller
+                Case 1, 2, 3 'Present/absent, punch and daily attendance reports
+                    If Validation() Then Exit Sub
+                    Get_DeviceID()
+                    Dim strKind As String = Checked_ReportKind(strSubHeader)
+                    Parameter3 = Report_Period(strSubHeader)
+                    Dim frm As frmReportsViewer
+                    If Caller = 1 Then
+                        frm = New frmReportsViewer(Caller, strEmpID, dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, strKind, strSubHeader, Parameter3, Parameter1, "", Nothing, "", strDbType)
+                    ElseIf Caller = 2 Then
+                        ' The punch status (0 all, 1 missed, 2 complete) goes first, as a number.
+                        frm = New frmReportsViewer(Caller, strEmpID, dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, ddl_PunchType.SelectedIndex.ToString, strSubHeader, Parameter3, strKind, ddl_PunchFrom.Text.Trim, Nothing, strDevID, strDbType)
+                    Else
+                        frm = New frmReportsViewer(Caller, strEmpID, dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter3, strKind, ddl_PunchFrom.Text.Trim, strDevID, Nothing, Parameter1, strDbType)
+                    End If
+                    frm.ShowDialog()
                 Case 4 'salary slip
                     str_Header = String.Empty
                     ' The salary slip always ignores the chosen grouping.
@@ -289,9 +304,12 @@ Partial Public Class frm_ReportCaller
                     Dim frm As New frmReportsViewer(Caller, strEmpID.ToString(), dtp_From.Value.Date, dtp_Till.Value.Date, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, Parameter3, "", "", Nothing, "", strDbType)
                     frm.ShowDialog()
 
-                ' No report is opened for this caller.
-                Case 6 'Attendance dynamic info
-
+                Case 6 'Monthly attendance
+                    If Validation() Then Exit Sub
+                    Parameter2 = Checked_ReportKind(strSubHeader)
+                    Parameter3 = Report_Period(strSubHeader)
+                    Dim frm As New frmReportsViewer(Caller, strEmpID, dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, Parameter3, "", "", Nothing, "", strDbType)
+                    frm.ShowDialog()
                 Case 7 ' employee infor
                     ' With only Employee Code selected, no field would be left once it is removed
                     ' below.
@@ -323,9 +341,20 @@ Partial Public Class frm_ReportCaller
                         frm.ShowDialog()
                     End If
 
-                ' No report is opened for this caller.
-                Case 8 'Attendance Register
-
+                Case 8 'Leave reports
+                    Parameter2 = Checked_ReportKind(strSubHeader)
+                    Parameter3 = Report_Period(strSubHeader)
+                    Dim strLeaveId As String = If(ddl_MachineNo.SelectedItem Is Nothing, "-999", ddl_MachineNo.SelectedItem.Col2)
+                    Dim strCond As String = ""
+                    If Parameter2 = "LEAVEREGISTER" Then
+                        ' The register's entries and its totals are both read for the selected employees.
+                        strCond = m_Variable.strstaticTable & "," & m_Variable.strstaticTable
+                    ElseIf Parameter2.EndsWith("MATRIX") Then
+                        strCond = Parameter2
+                    End If
+                    ' Only approved leave ("A") is reported.
+                    Dim frm As New frmReportsViewer(Caller, strEmpID, dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, Parameter3, strLeaveId, strCond, Nothing, "A", strDbType)
+                    frm.ShowDialog()
                 Case 9 ' Attendance On Duty
                     If RadioButton1.Checked = True Then
                         Parameter2 = "YEARLYMATRIX"
@@ -399,7 +428,6 @@ Partial Public Class frm_ReportCaller
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
         Try
             Me.Close()
-            Me.Dispose()
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try

@@ -33,9 +33,9 @@ Partial Public Class frm_ReportCaller
     ''' </summary>
     Private Sub Filter_EmployeeList()
         Try
-            ' With no employees loaded there is nothing to filter, so the count label and the
-            ' employee grid are left untouched.
-            If Dt_EmpList.Rows.Count = 0 Then Exit Sub
+            ' With no employees loaded (Load fills the filter lists before the employees) there is
+            ' nothing to filter, so the count label and the employee grid are left untouched.
+            If Dt_EmpList Is Nothing OrElse Dt_EmpList.Rows.Count = 0 Then Exit Sub
             Dim strFilterCon As String
             Dim strTillDate As String
             Dim strLeftDate As String

@@ -13,6 +13,94 @@ Partial Public Class frm_ReportCaller
 #End Region
 
 #Region "User Defined Functions"
+    ''' <summary>The report buttons in their order on the form: 1 to 10 in the first box, 11 to 14 in the second.</summary>
+    Private Function ReportButtons() As RadioButton()
+        Return New RadioButton() {RadioButton1, RadioButton2, RadioButton3, RadioButton4, RadioButton5, RadioButton6, RadioButton7,
+                                  RadioButton8, RadioButton9, RadioButton10, RadioButton11, RadioButton12, RadioButton13, RadioButton14}
+    End Function
+
+    ''' <summary>
+    ''' Title and kind ("Title|KIND") of each report button in daily, monthly and leave mode; the kind
+    ''' is the report's condition that frmReportsViewer and GetReport_DataSet read. Daily buttons 1 to 8
+    ''' are daily attendance (caller 3), 9 and 10 present and absent (caller 1), 11 to 14 punch reports
+    ''' (caller 2), as their CheckedChanged handlers set.
+    ''' </summary>
+    Private Function ReportKinds() As String()
+        Select Case strCallType.ToUpper
+            Case "DAILY"
+                Return New String() {"Daily Attendance|DETAIL", "Card Wise Attendance|CARDWISE", "Half Day|HALFDAY", "Late Arrival|LATE_ARR",
+                    "Early Departure|EARLY_DEP", "Over Time|OVERTIME", "Missed Punch|MISSED_PUNCH", "Time Loss|TOTAL_LOSS", "Present|PRESENT", "Absent|ABSENT",
+                    "Punch Summary|GRPSUMMARY", "Punch Detail|GRPDETAIL", "Punch Matrix|MATRIX", "Punch with Image|PUNCH_IMAGE"}
+            Case "MONTHLY"
+                Return New String() {"Monthly Summary|SUMMARY", "Monthly Detail|DETAIL", "Muster Roll|MROLL", "Performance Register|PR", "Early Arrival|EARLY_ARR",
+                    "Late Arrival|LATE_ARR", "Early Departure|EARLY_DEP", "Over Time|OVERTIME", "Absent|ABSENT", "Attendance Percentage|E",
+                    "Late and Over Stay|LATE_OVERSTAY", "Over Time Summary|OVERTIME_SUMM", "Early Departure Summary|EARLY_DEP_SUMM", "Form 12|FORM12"}
+            Case Else
+                Return New String() {"Leave Card|LEAVECARD", "Leave Detail|DETAIL", "Previous Leave Taken|PREVIOUSTAKEN", "Leave Matrix|MATRIX",
+                    "Yearly Leave Matrix|YEARLYMATRIX", "Leave Register|LEAVEREGISTER"}
+        End Select
+    End Function
+
+    ''' <summary>Names and shows the report buttons of daily, monthly or leave mode and checks the first.</summary>
+    Private Sub Show_ReportButtons()
+        Dim arrKinds() As String = ReportKinds()
+        Dim arrButtons() As RadioButton = ReportButtons()
+        For intRow = 0 To arrButtons.Length - 1
+            arrButtons(intRow).Visible = intRow < arrKinds.Length
+            If intRow < arrKinds.Length Then arrButtons(intRow).Text = arrKinds(intRow).Split("|"c)(0)
+        Next
+        Rectangle_1.Visible = True
+        Lbl_Rect1.Visible = True
+        Line_Rect1.Visible = True
+        Rectangle_2.Visible = arrKinds.Length > 10
+        Lbl_Rect2.Visible = arrKinds.Length > 10
+        Line_Rect2.Visible = arrKinds.Length > 10
+        If strCallType.ToUpper = "MONTHLY" Then
+            Lbl_Rect1.Text = "Monthly Attendance"
+            Lbl_Rect2.Text = "Summary Report"
+            ddl_FilterBy.SelectedIndex = 2
+        ElseIf strCallType.ToUpper = "LEAVE" Then
+            Lbl_Rect1.Text = "Leave Report"
+            ddl_FilterBy.SelectedIndex = 1
+            Lbl_MachineNo.Text = "Leave Type"
+            Lbl_MachineNo.Visible = True
+            ddl_MachineNo.Visible = True
+        End If
+        RadioButton1.Checked = True
+    End Sub
+
+    ''' <summary>The kind of the checked report button (see ReportKinds); strTitle gets its title.</summary>
+    Private Function Checked_ReportKind(ByRef strTitle As String) As String
+        Dim arrKinds() As String = ReportKinds()
+        Dim arrButtons() As RadioButton = ReportButtons()
+        For intRow = 0 To arrKinds.Length - 1
+            If arrButtons(intRow).Checked Then
+                strTitle = arrKinds(intRow).Split("|"c)(0)
+                Return arrKinds(intRow).Split("|"c)(1)
+            End If
+        Next
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' Sets dt_Startval and dt_Endval from the filter (the From day, the period, or the month of the
+    ''' From date) and returns the report's heading: strTitle, then the day, period or month.
+    ''' </summary>
+    Private Function Report_Period(ByVal strTitle As String) As String
+        If ddl_FilterBy.Text.Trim.ToUpper = "DATE WISE" Then
+            dt_Startval = dtp_From.Value.Date
+            dt_Endval = dtp_From.Value.Date
+            Return strTitle & Chr(13) & "On Dated  : " & dtp_From.Text.Trim
+        ElseIf ddl_FilterBy.Text.Trim.ToUpper = "PERIOD WISE" Then
+            dt_Startval = dtp_From.Value.Date
+            dt_Endval = dtp_Till.Value.Date
+            Return strTitle & Chr(13) & "For Period   : " & dtp_From.Text.Trim & " To " & dtp_Till.Text.Trim
+        End If
+        dt_Startval = New DateTime(dtp_From.Value.Year, dtp_From.Value.Month, 1)
+        dt_Endval = Custom_Date(dt_Startval, "M", "F")
+        Return strTitle & Chr(13) & "For the Month of  : " & dtp_From.Value.ToString("MMMM/yyyy")
+    End Function
+
     Private Sub Fill_TextBox_PrintSeq()
         Try
             strFld = String.Empty
