@@ -275,6 +275,27 @@ Partial Public Class DalCommonMaster
                             "case upper(a.User_Type) when 'U' then 'User' when 'E' then 'Employee' end as UserType, " & _
                             "case upper(a.Role_Type) when 'N' then 'Normal' when 'S' then 'Super' end as RoleType " & _
                             "from tbl_ApprovelMaster a inner join login_info b on a.emp_userid=b.id"
+                    Case "EMPMSTT"
+                        ' Employees no other login is linked to; intEmpId is the login being edited (0 new).
+                        SQL = "select a.employee_id, ltrim(rtrim(a.employee_code)) as Employee_Code, ltrim(rtrim(isnull(a.employee_fname,''))) + ' ' + ltrim(rtrim(isnull(a.employee_lname,''))) as Employee_Name " & _
+                            "from employees a where a.employee_id not in (select isnull(emp_id,0) from login_info where id<>@intEmpId) order by a.employee_code"
+                    Case "SELECT_USER"
+                        ' Logins other than the administrator that hold no allowed masters yet.
+                        SQL = "select distinct 0 as chk, login_name as name, id from login_info where id>1 and id not in (select distinct userid from user_app_permission)"
+                    Case "USERAPPROVER"
+                        ' Logins that are not approvers yet.
+                        SQL = "select a.id, isnull(ltrim(rtrim(b.employee_code)),'') as employee_code, isnull(b.card_no,'') as card_no, ltrim(rtrim(a.login_name)) as login_name, " & _
+                            "isnull(b.employee_fname,'') + ' ' + isnull(b.employee_lname,'') as Employee_Name from login_info a left join employees b on a.emp_id=b.employee_id " & _
+                            "where a.id not in (select emp_userid from tbl_ApprovelMaster) order by a.login_name"
+                    Case "TEAM_MEMBER_INFO"
+                        ' Live employees with the approver whose team each is in (Approvel_Id, 0 for none).
+                        SQL = "select distinct a.employee_id, ltrim(rtrim(a.employee_code)) as Employee_Code, a.card_no as Card_No, " & _
+                            "ltrim(rtrim(isnull(a.employee_fname,''))) + ' ' + ltrim(rtrim(isnull(a.employee_lname,''))) as Employee_Name, b.name as Branch, c.name as Department, " & _
+                            "d.name as Designation, isnull(g.emp_id,0) as Aasigned, isnull(g.App_id,0) as Approvel_Id, isnull(g.Tag_type,'') as Tag_Type, " & _
+                            strEmpRowNum & " as Row_num from employees a left join branch_master b on a.branch_id=b.id " & _
+                            "left join emp_common_master c on a.department_id=c.id and c.tag_type='DEPARTMENT' " & _
+                            "left join emp_common_master d on a.designation_id=d.id and d.tag_type='DESIGNATION' left join tbl_team g on a.employee_id=g.emp_id " & _
+                            "where convert(varchar(10),isnull(a.left_date,'01/01/1900'),103)='01/01/1900'" & UserPermission("branch", "a.branch_id") & " order by Row_num"
                     Case "FRMBACKUPFINGRE"
                         SQL = "select 0 as chk, a.Dev_Id, a.Dev_Code, a.Dev_Name, a.Dev_SortName, b.name as Dev_Location, a.Dev_Direction, a.Dev_ConType, a.Dev_Type, " & _
                             "a.Dev_Ip, a.Dev_PortNum, a.Dev_BaudRate, a.Dev_Pwd, a.Dev_ComPort, a.Dev_LastLogDown, a.Dev_WorkingStat, a.Dev_Location as Branch_id, " & _

@@ -126,7 +126,7 @@ Public Class frmAppSettings
             ' rule must come back first; with no rows it falls back to "No".
             m_Variable.strAutoReportStat = Dt_Rules.Rows(0).Item("value").ToString()
             If m_Variable.strAutoReportStat.ToUpper() = "YES" Then
-                ' Raised before Dispose so subscribers get the status while the form still exists.
+                ' Raised before Close so subscribers get the status while the form still exists.
                 RaiseEvent MyEvent("YES")
             Else
                 RaiseEvent MyEvent("NO")
@@ -135,7 +135,7 @@ Public Class frmAppSettings
             m_Variable.strAutoReportStat = "No"
             RaiseEvent MyEvent("NO")
         End If
-        Dispose()
+        Me.Close()
     End Sub
 
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As PaintEventArgs)

@@ -29,7 +29,7 @@ Partial Class frmApproverMaster
         Me.lbl_UserType = New System.Windows.Forms.Label()
         Me.ddl_UserType = New CustomComboBox()
         Me.lbl_Remarks = New System.Windows.Forms.Label()
-        Me.txt_Remarks = New CustomTextBox.CustomTextBox(Me.components)
+        Me.ddl_RoleType = New CustomComboBox()
         Me.pnl_Header.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -142,24 +142,26 @@ Partial Class frmApproverMaster
         Me.lbl_Remarks.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_Remarks.Location = New System.Drawing.Point(15, 109)
         Me.lbl_Remarks.Name = "lbl_Remarks"
-        Me.lbl_Remarks.Size = New System.Drawing.Size(53, 14)
+        Me.lbl_Remarks.Size = New System.Drawing.Size(63, 14)
         Me.lbl_Remarks.TabIndex = 8
-        Me.lbl_Remarks.Text = "Remarks"
+        Me.lbl_Remarks.Text = "Role Type"
         '
-        'txt_Remarks
+        'ddl_RoleType
         '
-        Me.txt_Remarks.Location = New System.Drawing.Point(150, 106)
-        Me.txt_Remarks.MaxLength = 100
-        Me.txt_Remarks.Name = "txt_Remarks"
-        Me.txt_Remarks.Size = New System.Drawing.Size(255, 21)
-        Me.txt_Remarks.TabIndex = 9
+        Me.ddl_RoleType.ColumnNum = 1
+        Me.ddl_RoleType.ColumnWidth = "235"
+        Me.ddl_RoleType.DropDownStyle = CustomComboBox.CustomDropDownStyle.DropDownList
+        Me.ddl_RoleType.Location = New System.Drawing.Point(150, 106)
+        Me.ddl_RoleType.Name = "ddl_RoleType"
+        Me.ddl_RoleType.Size = New System.Drawing.Size(255, 22)
+        Me.ddl_RoleType.TabIndex = 9
         '
         'frmApproverMaster
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(430, 145)
-        Me.Controls.Add(Me.txt_Remarks)
+        Me.Controls.Add(Me.ddl_RoleType)
         Me.Controls.Add(Me.lbl_Remarks)
         Me.Controls.Add(Me.ddl_UserType)
         Me.Controls.Add(Me.lbl_UserType)
@@ -186,5 +188,5 @@ Partial Class frmApproverMaster
     Friend WithEvents lbl_UserType As System.Windows.Forms.Label
     Friend WithEvents ddl_UserType As CustomComboBox
     Friend WithEvents lbl_Remarks As System.Windows.Forms.Label
-    Friend WithEvents txt_Remarks As CustomTextBox.CustomTextBox
+    Friend WithEvents ddl_RoleType As CustomComboBox
 End Class

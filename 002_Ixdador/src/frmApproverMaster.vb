@@ -1,5 +1,6 @@
 ''' <summary>
-''' Creates, modifies or shows one leave approver (tbl_ApprovelMaster).
+''' Creates, modifies or shows one approver (tbl_ApprovelMaster): a login that approves leave, on duty
+''' or attendance for the employees of its team (Team Management).
 ''' </summary>
 Public Class frmApproverMaster
 #Region "Variable Declaration"
@@ -9,6 +10,7 @@ Public Class frmApproverMaster
     Private intMasterId As Integer
     Private Dt_SelectedMaster As DataTable
     Private strDatabaseType As String
+    Private dt_Login As New DataTable
     ''' <summary>
     ''' WM_NCLBUTTONDOWN with HT_CAPTION makes a press on the header drag the borderless form.
     ''' </summary>
@@ -34,11 +36,73 @@ Public Class frmApproverMaster
                 Me.Text = strFormName
                 lbl_Header.Text = strFormName
             End If
+            ddl_UserType.Items.AddRange(New Object() {"Leave", "On Duty", "Attendance"})
+            ddl_RoleType.Items.AddRange(New Object() {"Normal", "Super"})
+            ddl_RoleType.SelectedIndex = 0
+            If strCallType.ToUpper = "NEW" Then
+                ' Logins that are not approvers yet.
+                Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "USERAPPROVER", strDatabaseType, intGlobalUserID)
+                    dt_Login = objMaster.GetMaster(0, strDatabaseType).Tables("Master_info")
+                End Using
+                ddl_Approver.LoadingType = CustomComboBox.CaricamentoCombo.DataTable
+                ddl_Approver.SourceDataString = New String(0) {"login_name"}
+                ddl_Approver.SourceDataTable = dt_Login
+            ElseIf Dt_SelectedMaster IsNot Nothing AndAlso Dt_SelectedMaster.Rows.Count > 0 Then
+                With Dt_SelectedMaster.Rows(0)
+                    ddl_Approver.Items.Add(.Item("UserName").ToString)
+                    ddl_Approver.SelectedIndex = 0
+                    ddl_Approver.Enabled = False
+                    ddl_UserType.Text = .Item("ApprovelType").ToString
+                    ddl_RoleType.Text = .Item("RoleType").ToString
+                End With
+            End If
             If strCallType.ToUpper = "VIEW" Then
                 ModGeneral.Enable_False(Me)
                 btn_Save.Enabled = False
             End If
             AddHandler Me.Paint, AddressOf BorderPaint
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Saves the login as approver of leave, on duty or attendance (Tag_Type L, O, A), as a user
+    ''' (User_Type U) with a normal or super role (Role_Type N, S); a changed approver is written anew.
+    ''' </summary>
+    Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
+        Try
+            If strCallType.ToUpper = "NEW" Then
+                Dim rows() As DataRow = dt_Login.Select("login_name='" & ddl_Approver.Text.Replace("'", "''") & "'")
+                If rows.Length = 0 Then
+                    MessageBox.Show("Please Select Approver !", "Approver is Required", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    ddl_Approver.Focus()
+                    Exit Sub
+                End If
+                intMasterId = CInt(rows(0)("id"))
+            End If
+            If ddl_UserType.SelectedIndex < 0 Then
+                MessageBox.Show("Please Select Approver Type !", "Approver Type is Required", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                ddl_UserType.Focus()
+                Exit Sub
+            End If
+            Dim enmMessage As MessageBoxMessage = If(strCallType.ToUpper = "NEW", MessageBoxMessage.Save, MessageBoxMessage.Update)
+            Dim enmCaption As Caption = If(strCallType.ToUpper = "NEW", Caption.Save, Caption.Update)
+            If MessageBox.Show(ConfirmationMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+            Dim dtApprover As New DataTable
+            For Each strCol As String In {"sno", "emp_userid", "userName", "Tag_Type", "User_Type", "Role_Type"}
+                dtApprover.Columns.Add(strCol)
+            Next
+            Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "APPROVER", strDatabaseType, intGlobalUserID)
+                Dim intSno As Integer = 1 + objMaster.GetMaster(0, strDatabaseType).Tables("Master_info").AsEnumerable().Select(Function(r) CInt(r("sno"))).DefaultIfEmpty(0).Max()
+                dtApprover.Rows.Add(intSno, intMasterId, ddl_Approver.Text.Trim, "LOA".Substring(ddl_UserType.SelectedIndex, 1), "U", If(ddl_RoleType.Text = "Super", "S", "N"))
+                If strCallType.ToUpper <> "NEW" Then objMaster.DeleteMaster(intMasterId, Now.Date, 0, strDatabaseType)
+            End Using
+            Using objDevice As New BCLEFM.TORMENEXDevice(G_ConString, 0, strDatabaseType)
+                If Not objDevice.BulkInsert_tran(dtApprover, "tbl_ApprovelMaster", "", strDatabaseType) Then Throw New Exception("Error during Save Process !")
+            End Using
+            MessageBox.Show(ResultMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.Close()
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try

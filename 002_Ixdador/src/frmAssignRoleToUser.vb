@@ -62,7 +62,7 @@ Public Class frmAssignRoleToUser
                 dt_Role = objBLL.Execute_SP_User("ROLE", strDatabaseType, 0, 0, "").Tables("User_info")
                 If dt_Role.Rows.Count = 0 Then
                     MessageBox.Show("There is no Role found", "Role", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Me.Dispose()
+                    Me.Close()
                 End If
 
             End Using
@@ -92,7 +92,7 @@ Public Class frmAssignRoleToUser
 
                 If dt_Users.Rows.Count = 0 Then
                     MessageBox.Show("Please create user....", "User Not Found...", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Me.Dispose()
+                    Me.Close()
                     Exit Sub
                 End If
 
@@ -161,11 +161,11 @@ Public Class frmAssignRoleToUser
 
             Dim intID As Integer
             Dim strName As String
-            For i As Integer = 0 To dt.Rows.Count - 1
-                intID = IIf(IsDBNull(dt.Rows(i)("id").ToString), 0, dt.Rows(i)("id").ToString())
-                strName = IIf(IsDBNull(dt.Rows(i)("login_name").ToString), "", dt.Rows(i)("login_name").ToString())
-                ' Every row of the copy is tested, so if the current login user's id is anywhere
-                ' in the list, the whole assign or remove is refused.
+            For i As Integer = 0 To row.Length - 1
+                intID = IIf(IsDBNull(row(i)("id").ToString), 0, row(i)("id").ToString())
+                strName = IIf(IsDBNull(row(i)("login_name").ToString), "", row(i)("login_name").ToString())
+                ' If the current login user is among the selected rows, the whole assign or remove
+                ' is refused.
                 If intID = intGlobalUserID Then
                     MessageBox.Show(strName.ToUpper() & "  is current login user you can't remove it's role", "Validation", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Return False
@@ -193,7 +193,7 @@ Public Class frmAssignRoleToUser
     End Sub
 
     Private Sub btn_Exit_Click(sender As Object, e As EventArgs) Handles btn_Exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btn_Assign_Click(sender As Object, e As EventArgs) Handles btn_Assign.Click

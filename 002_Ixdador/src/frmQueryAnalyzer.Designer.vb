@@ -26,6 +26,8 @@ Partial Class frmQueryAnalyzer
         Me.lbl_Header = New System.Windows.Forms.Label()
         Me.lbl_Query = New System.Windows.Forms.Label()
         Me.txt_Query = New CustomTextBox.CustomTextBox(Me.components)
+        Me.lbl_Password = New System.Windows.Forms.Label()
+        Me.txt_Password = New CustomTextBox.CustomTextBox(Me.components)
         Me.lbl_Result = New System.Windows.Forms.Label()
         Me.dgv_Result = New CustomGridView.CustomGridView.CustomGridView(Me.components)
         Me.pnl_Header.SuspendLayout()
@@ -115,6 +117,25 @@ Partial Class frmQueryAnalyzer
         Me.txt_Query.Size = New System.Drawing.Size(530, 120)
         Me.txt_Query.TabIndex = 5
         '
+        'lbl_Password
+        '
+        Me.lbl_Password.AutoSize = True
+        Me.lbl_Password.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_Password.Location = New System.Drawing.Point(15, 83)
+        Me.lbl_Password.Name = "lbl_Password"
+        Me.lbl_Password.Size = New System.Drawing.Size(61, 14)
+        Me.lbl_Password.TabIndex = 8
+        Me.lbl_Password.Text = "Password"
+        '
+        'txt_Password
+        '
+        Me.txt_Password.Location = New System.Drawing.Point(15, 101)
+        Me.txt_Password.MaxLength = 100
+        Me.txt_Password.Name = "txt_Password"
+        Me.txt_Password.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.txt_Password.Size = New System.Drawing.Size(125, 21)
+        Me.txt_Password.TabIndex = 9
+        '
         'lbl_Result
         '
         Me.lbl_Result.AutoSize = True
@@ -144,6 +165,8 @@ Partial Class frmQueryAnalyzer
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(700, 478)
         Me.Controls.Add(Me.dgv_Result)
+        Me.Controls.Add(Me.txt_Password)
+        Me.Controls.Add(Me.lbl_Password)
         Me.Controls.Add(Me.lbl_Result)
         Me.Controls.Add(Me.txt_Query)
         Me.Controls.Add(Me.lbl_Query)
@@ -166,6 +189,8 @@ Partial Class frmQueryAnalyzer
     Friend WithEvents lbl_Header As System.Windows.Forms.Label
     Friend WithEvents lbl_Query As System.Windows.Forms.Label
     Friend WithEvents txt_Query As CustomTextBox.CustomTextBox
+    Friend WithEvents lbl_Password As System.Windows.Forms.Label
+    Friend WithEvents txt_Password As CustomTextBox.CustomTextBox
     Friend WithEvents lbl_Result As System.Windows.Forms.Label
     Friend WithEvents dgv_Result As CustomGridView.CustomGridView.CustomGridView
 End Class

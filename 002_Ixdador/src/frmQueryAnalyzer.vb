@@ -26,6 +26,34 @@ Public Class frmQueryAnalyzer
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Runs the query typed on the program's database once the password the program holds
+    ''' (strQueryAnalyzerPassword) is typed as it is, and shows the rows it returns or the server's error.
+    ''' </summary>
+    Private Sub btn_Execute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Execute.Click
+        If txt_Password.Text <> strQueryAnalyzerPassword Then
+            MessageBox.Show("Please Enter the Query Analyzer Password !", "Wrong Password", MessageBoxButtons.OK, MessageBoxIcon.Stop)
+            txt_Password.Focus()
+            Exit Sub
+        End If
+        If txt_Query.Text.Trim = "" Then
+            MessageBox.Show("Please Enter a Query !", "Query is Required", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            txt_Query.Focus()
+            Exit Sub
+        End If
+        Try
+            Using objDevice As New BCLEFM.TORMENEXDevice(G_ConString, 0, strDatabaseType)
+                dgv_Result.AutoGenerateColumns = True
+                dgv_Result.DataSource = objDevice.ExecuteProcedure(txt_Query.Text, strDatabaseType)
+            End Using
+            lbl_Result.Text = "Result : " & dgv_Result.RowCount & " row(s)"
+        Catch ex As Exception
+            dgv_Result.DataSource = Nothing
+            lbl_Result.Text = "Result"
+            MessageBox.Show(ex.Message, "Query Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
         Me.Close()
     End Sub

@@ -27,9 +27,8 @@ Partial Class frmUserAccess
         Me.lbl_User = New System.Windows.Forms.Label()
         Me.lbl_UserName = New System.Windows.Forms.Label()
         Me.lbl_Access = New System.Windows.Forms.Label()
-        Me.dgv_Access = New CustomGridView.CustomGridView.CustomGridView(Me.components)
+        Me.pnl_Access = New System.Windows.Forms.FlowLayoutPanel()
         Me.pnl_Header.SuspendLayout()
-        CType(Me.dgv_Access, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'pnl_Header
@@ -125,25 +124,23 @@ Partial Class frmUserAccess
         Me.lbl_Access.TabIndex = 6
         Me.lbl_Access.Text = "Access Rights"
         '
-        'dgv_Access
+        'pnl_Access
         '
-        Me.dgv_Access.AllowUserToAddRows = False
-        Me.dgv_Access.AllowUserToDeleteRows = False
-        Me.dgv_Access.AllowUserToResizeRows = False
-        Me.dgv_Access.BackgroundColor = System.Drawing.Color.SeaShell
-        Me.dgv_Access.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgv_Access.Location = New System.Drawing.Point(15, 97)
-        Me.dgv_Access.Name = "dgv_Access"
-        Me.dgv_Access.RowHeadersVisible = False
-        Me.dgv_Access.Size = New System.Drawing.Size(530, 260)
-        Me.dgv_Access.TabIndex = 7
+        Me.pnl_Access.AutoScroll = True
+        Me.pnl_Access.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.pnl_Access.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.pnl_Access.Location = New System.Drawing.Point(15, 97)
+        Me.pnl_Access.Name = "pnl_Access"
+        Me.pnl_Access.Size = New System.Drawing.Size(530, 260)
+        Me.pnl_Access.TabIndex = 7
+        Me.pnl_Access.WrapContents = False
         '
         'frmUserAccess
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(560, 379)
-        Me.Controls.Add(Me.dgv_Access)
+        Me.Controls.Add(Me.pnl_Access)
         Me.Controls.Add(Me.lbl_Access)
         Me.Controls.Add(Me.lbl_UserName)
         Me.Controls.Add(Me.lbl_User)
@@ -155,7 +152,6 @@ Partial Class frmUserAccess
         Me.Text = "User Access"
         Me.pnl_Header.ResumeLayout(False)
         Me.pnl_Header.PerformLayout()
-        CType(Me.dgv_Access, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -167,5 +163,5 @@ Partial Class frmUserAccess
     Friend WithEvents lbl_User As System.Windows.Forms.Label
     Friend WithEvents lbl_UserName As System.Windows.Forms.Label
     Friend WithEvents lbl_Access As System.Windows.Forms.Label
-    Friend WithEvents dgv_Access As CustomGridView.CustomGridView.CustomGridView
+    Friend WithEvents pnl_Access As System.Windows.Forms.FlowLayoutPanel
 End Class

@@ -49,13 +49,40 @@ Public Class TORMENEXUser : Implements IDisposable
     End Function
 
     ''' <summary>
-    ''' Table User_info: ROLE the roles, USER the logins with their role, CHECK the role of user
+    ''' Table User_info: ROLE the roles, RIGHTS the forms a role holds, USER the logins with their role, CHECK the role of user
     ''' intUserId, INSERT gives that user role intId, ACCESS the rights of the user's role.
     ''' strOption is not read.
     ''' </summary>
     Public Function Execute_SP_User(ByVal strTag As String, ByVal strDbType As String, ByVal intId As Integer, ByVal intUserId As Integer, ByVal strOption As String) As DataSet
         Try
             Return objDALCommonMaster.Execute_SP_User(strTag, strDbType, intId, intUserId)
+        Catch ex As Exception
+            Throw New System.Exception(ex.Message, ex.InnerException)
+        End Try
+    End Function
+
+    ''' <summary>Adds (id 0) or updates the login in table Users_info; returns its id.</summary>
+    Public Function SaveUser(ByVal Master As DataSet, Optional ByVal strDbType As String = "SQL") As Integer
+        Try
+            Return objDALCommonMaster.SaveUser(Master, strDbType)
+        Catch ex As Exception
+            Throw New System.Exception(ex.Message, ex.InnerException)
+        End Try
+    End Function
+
+    ''' <summary>Sets the rights of role intRoleId per form (dtForms: id, chk).</summary>
+    Public Function SaveRights(ByVal intRoleId As Integer, ByVal strRoleName As String, ByVal dtForms As DataTable, Optional ByVal strDbType As String = "SQL") As Boolean
+        Try
+            Return objDALCommonMaster.SaveRights(intRoleId, strRoleName, dtForms, strDbType)
+        Catch ex As Exception
+            Throw New System.Exception(ex.Message, ex.InnerException)
+        End Try
+    End Function
+
+    ''' <summary>Makes the employees given the team of approver intApproverId.</summary>
+    Public Function SaveTeam(ByVal intApproverId As Integer, ByVal strTagType As String, ByVal intEmpIds As IEnumerable(Of Integer), Optional ByVal strDbType As String = "SQL") As Boolean
+        Try
+            Return objDALCommonMaster.SaveTeam(intApproverId, strTagType, intEmpIds, strDbType)
         Catch ex As Exception
             Throw New System.Exception(ex.Message, ex.InnerException)
         End Try
