@@ -102,7 +102,7 @@ Partial Class frmUserAccess
         Me.lbl_User.Name = "lbl_User"
         Me.lbl_User.Size = New System.Drawing.Size(32, 14)
         Me.lbl_User.TabIndex = 4
-        Me.lbl_User.Text = "User"
+        Me.lbl_User.Text = "Role"
         '
         'lbl_UserName
         '
