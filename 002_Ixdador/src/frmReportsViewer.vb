@@ -1241,7 +1241,7 @@ Public Class frmReportsViewer
                 Exit Sub
             End If
             FilePath = saveFileDialog1.FileName
-            ' FilterIndex counts the Filter entries from 1, so the mapping 1 Excel, 2 PDF, 3 Word
+            ' FilterIndex counts the Filter entries from 1, so the mapping 1 Excel, 2 PDF, 3 Word, 4 CSV
             ' must change if the Filter entries are reordered.
             If saveFileDialog1.FilterIndex = 1 Then
                 crExportOptions.ExportFormatType = ExportFormatType.Excel
@@ -1252,6 +1252,9 @@ Public Class frmReportsViewer
             ElseIf saveFileDialog1.FilterIndex = 3 Then
                 crExportOptions.ExportFormatType = ExportFormatType.WordForWindows
                 ExportCrystolReport(FilePath, crformatTypeWord, crExportOptions)
+            ElseIf saveFileDialog1.FilterIndex = 4 Then
+                crExportOptions.ExportFormatType = ExportFormatType.CharacterSeparatedValues
+                ExportCrystolReport(FilePath, New CharacterSeparatedValuesFormatOptions, crExportOptions)
             ElseIf saveFileDialog1.FilterIndex = 5 Then
             End If
             ' Exports rd using the ExportOptions that ExportCrystolReport wrote into it. If no

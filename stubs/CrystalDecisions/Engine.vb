@@ -2,7 +2,7 @@
 ' rendered here, so a report is its title, its parameter values and the tables of data it was
 ' given. The viewer shows those tables as grids; Export writes them to the chosen file as plain
 ' text in the format asked for (tab-separated text for Excel, a text-only PDF, an RTF document for
-' Word). Only the members the program uses are here.
+' Word, comma-separated values). Only the members the program uses are here.
 Imports System.ComponentModel
 Imports System.Text
 Imports CrystalDecisions.Shared
@@ -71,6 +71,9 @@ Namespace CrystalReports.Engine
                     File.WriteAllBytes(objDisk.DiskFileName, PlainPdf(TextLines(True)))
                 Case ExportFormatType.WordForWindows
                     File.WriteAllText(objDisk.DiskFileName, PlainRtf(TextLines(True)), Encoding.ASCII)
+                Case ExportFormatType.CharacterSeparatedValues
+                    ' The tab-separated lines with each cell quoted and the cells separated by commas.
+                    File.WriteAllLines(objDisk.DiskFileName, TextLines(False).Select(Function(l) String.Join(",", l.Split(ControlChars.Tab).Select(Function(c) """" & c.Replace("""", """""") & """").ToArray())), Encoding.UTF8)
             End Select
         End Sub
 

@@ -6,6 +6,7 @@ Namespace [Shared]
         Excel
         PortableDocFormat
         WordForWindows
+        CharacterSeparatedValues
     End Enum
 
     Public Enum ExportDestinationType
@@ -38,6 +39,10 @@ Namespace [Shared]
     End Class
 
     Public Class HTMLFormatOptions
+        Implements ExportFormatOptions
+    End Class
+
+    Public Class CharacterSeparatedValuesFormatOptions
         Implements ExportFormatOptions
     End Class
 
