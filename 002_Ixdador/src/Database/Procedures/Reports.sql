@@ -4,9 +4,11 @@
 -- 1002 weekly offs, 1003 holiday, 1004 absent, 1005 present, 1006 on duty, 1007 not applicable, else the leave
 -- type of a leave day; I_Half and II_Half the status of each half), and emp_working_tra, the month's totals.
 -- @strEmpId names the selected-employee table (ModGeneral.CraeteStaticBulk_EmpTable, column emp_id) or lists
--- employee ids separated by commas. Times of day are shown as hours:minutes.
+-- employee ids separated by commas. Times of day are shown as hours:minutes. The helpers MySP_ReportEmployees,
+-- MySP_ReportDays, MySP_ReportPunches, MySP_SalaryPaid and sp_Leave_Days fill temporary tables their caller creates
+-- (#RptEmp, #RptDay, #RptPunch, #RptPay, #RptLeaveDay), as an INSERT ... EXEC can't be nested.
 
--- The employees of @strEmpId with the columns the reports show of each; row_num orders them by code.
+-- The employees of @strEmpId into #RptEmp with the columns the reports show of each; row_num orders them by code.
 CREATE PROCEDURE MySP_ReportEmployees @strEmpId varchar(8000)
 AS
 BEGIN
@@ -25,7 +27,7 @@ BEGIN
             SET @list = substring(@list, @pos + 1, 8000)
         END
     END
-    SELECT a.employee_id, ltrim(rtrim(isnull(a.employee_code, ''))) AS [Employee Code],
+    INSERT INTO #RptEmp SELECT a.employee_id, ltrim(rtrim(isnull(a.employee_code, ''))) AS [Employee Code],
         ltrim(rtrim(isnull(a.employee_fname, ''))) + ' ' + ltrim(rtrim(isnull(a.employee_lname, ''))) AS [Employee Name],
         isnull(a.card_no, '') AS card_no, ltrim(rtrim(isnull(a.father_fname, '') + ' ' + isnull(a.father_lname, ''))) AS [Father Name],
         isnull(b.name, '') AS Branch, isnull(c.name, '') AS Department, isnull(d.name, '') AS Designation, isnull(g.name, '') AS Grade,
@@ -42,17 +44,15 @@ BEGIN
     WHERE a.employee_id IN (SELECT emp_id FROM #RptList)
 END
 GO
--- The processed days of the employees of @strEmpId from @dtFrom to @dtTo, each half with its status, and each
+-- The processed days of the employees of #RptEmp from @dtFrom to @dtTo into #RptDay, each half with its status, and each
 -- day's counts (0.5 a half) of present, absent, leave, holiday, weekly off, on duty and paid days (all but absent
--- and not applicable).
-CREATE PROCEDURE MySP_ReportDays @strEmpId varchar(8000), @dtFrom datetime, @dtTo datetime
+-- and not applicable); shift_start and shift_end are the day's shift placed on its date (the end on the next day
+-- when it is not after the start).
+CREATE PROCEDURE MySP_ReportDays @dtFrom datetime, @dtTo datetime
 AS
 BEGIN
-    CREATE TABLE #DayEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
-        [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
-        [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
-        left_date datetime, row_num nvarchar(60))
-    INSERT INTO #DayEmp EXEC MySP_ReportEmployees @strEmpId
+    INSERT INTO #RptDay (employee_id, Att_month, In_Time, Out_Time, Tot_Min, ot_minute, late_minute, early_minute, work_id, I_Half, II_Half,
+            shift_id, present, absent, on_leave, holiday, weeklyoff, on_duty, paid, status_name, status_code, half_code)
     SELECT f.Emp_id AS employee_id, f.Att_month, f.In_Time, f.Out_Time, isnull(f.Tot_Min, 0) AS Tot_Min, isnull(f.ot_minute, 0) AS ot_minute,
         isnull(f.shift_late_minute, 0) AS late_minute, isnull(f.early_dep_minute, 0) AS early_minute, f.work_id, f.I_Half, f.II_Half, f.shift_id,
         CASE WHEN f.I_Half = 1005 THEN 0.5 ELSE 0 END + CASE WHEN f.II_Half = 1005 THEN 0.5 ELSE 0 END AS present,
@@ -67,11 +67,15 @@ BEGIN
         isnull(m.name, '') AS status_name, isnull(m.disp_name, '') AS status_code,
         CASE WHEN f.I_Half = f.II_Half THEN isnull(h1.disp_name, '') ELSE isnull(h1.disp_name, '') + '/' + isnull(h2.disp_name, '') END AS half_code
     FROM FinalDay_Attendance f
-        INNER JOIN #DayEmp e ON e.employee_id = f.Emp_id
+        INNER JOIN #RptEmp e ON e.employee_id = f.Emp_id
         LEFT OUTER JOIN emp_common_master m ON m.id = f.work_id
         LEFT OUTER JOIN emp_common_master h1 ON h1.id = f.I_Half
         LEFT OUTER JOIN emp_common_master h2 ON h2.id = f.II_Half
     WHERE f.Att_month >= convert(varchar(10), @dtFrom, 101) AND f.Att_month <= @dtTo
+    UPDATE #RptDay SET
+        shift_start = (SELECT dateadd(minute, datepart(hour, s.shift_start) * 60 + datepart(minute, s.shift_start), #RptDay.Att_month) FROM shift_master s WHERE s.id = #RptDay.shift_id),
+        shift_end = (SELECT dateadd(minute, datepart(hour, s.shift_end) * 60 + datepart(minute, s.shift_end), #RptDay.Att_month) FROM shift_master s WHERE s.id = #RptDay.shift_id)
+    UPDATE #RptDay SET shift_end = dateadd(day, 1, shift_end) WHERE shift_end <= shift_start
 END
 GO
 -- Caller 1: the days of the range on which the employees were present (@intWorkId 1005), on duty (1006) or
@@ -79,51 +83,46 @@ GO
 CREATE PROCEDURE MySP_PresentAbsent @strEmpId varchar(8000), @dtFrom datetime, @dtTo datetime, @intWorkId int
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportEmployees @strEmpId
     SELECT e.[Employee Code], e.[Employee Name], e.Branch, e.Department, e.Designation, e.Grade, e.card_no AS [Card No], e.[Machine No],
         isnull(f.In_Time, f.Att_month) AS att_punchrecdate, isnull(f.remarks, '') AS remarks, convert(varchar(10), f.Att_month, 103) AS Punch_Date,
         row_number() OVER (ORDER BY f.Att_month, e.row_num) AS Sr_NO, isnull(m.name, '') AS InOut, e.[Company Name], e.Comp_Address,
         isnull(f.Punch_Tag, '') AS punch_from, f.Aprved_Tag AS aprved_tag, isnull(s.name, '') AS shift,
         convert(varchar(5), f.In_Time, 108) AS in_time, convert(varchar(5), f.Out_Time, 108) AS out_time, e.row_num
     FROM FinalDay_Attendance f
-        INNER JOIN #Emp e ON e.employee_id = f.Emp_id
+        INNER JOIN #RptEmp e ON e.employee_id = f.Emp_id
         LEFT OUTER JOIN shift_master s ON s.id = f.shift_id
         LEFT OUTER JOIN emp_common_master m ON m.id = f.work_id
     WHERE f.Att_month >= convert(varchar(10), @dtFrom, 101) AND f.Att_month <= @dtTo AND (f.I_Half = @intWorkId OR f.II_Half = @intWorkId)
     ORDER BY f.Att_month, e.row_num
 END
 GO
--- The punches of the employees in the range, from the device @strDevId (Device_info.Dev_Id; 0 any) and of
+-- The punches of the employees of #RptEmp in the range into #RptPunch, from the device @strDevId (Device_info.Dev_Id; 0 any) and of
 -- @strPunchFrom ('Device', 'Manual'; 'All' any), numbered within each day; in_out is IN for the 1st, 3rd... punch
 -- of a day and OUT for the others. @intPunchType keeps the days with an odd count of punches (1, a missed punch)
 -- or an even one (2); 0 keeps all.
-CREATE PROCEDURE MySP_ReportPunches @intPunchType int, @dtFrom datetime, @dtTo datetime, @strEmpId varchar(8000), @strPunchFrom varchar(30), @strDevId varchar(30)
+CREATE PROCEDURE MySP_ReportPunches @intPunchType int, @dtFrom datetime, @dtTo datetime, @strPunchFrom varchar(30), @strDevId varchar(30)
 AS
 BEGIN
-    CREATE TABLE #PunchEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
-        [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
-        [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
-        left_date datetime, row_num nvarchar(60))
-    INSERT INTO #PunchEmp EXEC MySP_ReportEmployees @strEmpId
     SELECT p.Emp_id AS employee_id, p.Att_PunchRecDate, convert(varchar(10), p.Att_PunchRecDate, 112) AS punch_day, isnull(p.Punch_Tag, '') AS punch_from,
         p.Aprved_Tag AS aprved_tag, isnull(p.remarks, '') AS remarks, p.punch_img, isnull(v.Dev_Name, p.Dev_Id) AS dev_name,
         row_number() OVER (PARTITION BY p.Emp_id, convert(varchar(10), p.Att_PunchRecDate, 112) ORDER BY p.Att_PunchRecDate) AS seq
         INTO #Punch
         FROM Tran_DeviceAttRec p
-            INNER JOIN #PunchEmp e ON e.employee_id = p.Emp_id
+            INNER JOIN #RptEmp e ON e.employee_id = p.Emp_id
             LEFT OUTER JOIN Device_info v ON v.Dev_Code = p.Dev_Id
         WHERE p.Att_PunchRecDate BETWEEN @dtFrom AND @dtTo AND isnull(p.tag_type, 'EMPLOYEE') = 'EMPLOYEE'
             AND (isnull(@strPunchFrom, '') IN ('', 'All') OR p.Punch_Tag = @strPunchFrom)
             AND (isnull(@strDevId, '0') IN ('', '0') OR v.Dev_Id = cast(@strDevId AS int))
     SELECT employee_id, punch_day, count(*) AS punches INTO #PunchDay FROM #Punch GROUP BY employee_id, punch_day
-    SELECT e.*, p.Att_PunchRecDate, p.punch_day, p.punch_from, p.aprved_tag, p.remarks, p.punch_img, p.dev_name, p.seq, d.punches,
+    INSERT INTO #RptPunch SELECT e.*, p.Att_PunchRecDate, p.punch_day, p.punch_from, p.aprved_tag, p.remarks, p.punch_img, p.dev_name, p.seq, d.punches,
         CASE WHEN p.seq % 2 = 1 THEN 'IN' ELSE 'OUT' END AS in_out
     FROM #Punch p
-        INNER JOIN #PunchEmp e ON e.employee_id = p.employee_id
+        INNER JOIN #RptEmp e ON e.employee_id = p.employee_id
         INNER JOIN #PunchDay d ON d.employee_id = p.employee_id AND d.punch_day = p.punch_day
     WHERE isnull(@intPunchType, 0) = 0 OR (@intPunchType = 1 AND d.punches % 2 = 1) OR (@intPunchType = 2 AND d.punches % 2 = 0)
 END
@@ -132,51 +131,66 @@ GO
 CREATE PROCEDURE MySP_PunchDetail @intPunchType int, @dtFrom datetime, @dtTo datetime, @strEmpId varchar(8000), @strPunchFrom varchar(30), @strDevId varchar(30)
 AS
 BEGIN
-    CREATE TABLE #P (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50), [Father Name] nvarchar(210),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+        [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
+        [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
+        left_date datetime, row_num nvarchar(60))
+    CREATE TABLE #RptPunch (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50), [Father Name] nvarchar(210),
         Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100), [Machine No] nvarchar(50),
         [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime, left_date datetime, row_num nvarchar(60),
         Att_PunchRecDate datetime, punch_day varchar(8), punch_from nvarchar(30), aprved_tag nvarchar(1), remarks nvarchar(100),
         punch_img varbinary(max), dev_name nvarchar(150), seq int, punches int, in_out varchar(3))
-    INSERT INTO #P EXEC MySP_ReportPunches @intPunchType, @dtFrom, @dtTo, @strEmpId, @strPunchFrom, @strDevId
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportPunches @intPunchType, @dtFrom, @dtTo, @strPunchFrom, @strDevId
     SELECT [Employee Code], [Employee Name], Branch, Department, Designation, Grade, card_no AS [Card No], [Machine No], Att_PunchRecDate AS att_punchrecdate,
         remarks, convert(varchar(10), Att_PunchRecDate, 103) AS Punch_Date, seq AS Sr_NO, in_out AS InOut, [Company Name], Comp_Address, punch_from, aprved_tag,
         dev_name AS shift, convert(varchar(5), Att_PunchRecDate, 108) AS in_time, '' AS out_time, row_num
-    FROM #P ORDER BY row_num, Att_PunchRecDate
+    FROM #RptPunch ORDER BY row_num, Att_PunchRecDate
 END
 GO
 -- Caller 2, PUNCH_IMAGE: each punch with the picture the terminal took and the employee's photo.
 CREATE PROCEDURE MySP_PunchDetail_WithImage @intPunchType int, @dtFrom datetime, @dtTo datetime, @strEmpId varchar(8000), @strPunchFrom varchar(30), @strDevId varchar(30)
 AS
 BEGIN
-    CREATE TABLE #P (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50), [Father Name] nvarchar(210),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+        [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
+        [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
+        left_date datetime, row_num nvarchar(60))
+    CREATE TABLE #RptPunch (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50), [Father Name] nvarchar(210),
         Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100), [Machine No] nvarchar(50),
         [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime, left_date datetime, row_num nvarchar(60),
         Att_PunchRecDate datetime, punch_day varchar(8), punch_from nvarchar(30), aprved_tag nvarchar(1), remarks nvarchar(100),
         punch_img varbinary(max), dev_name nvarchar(150), seq int, punches int, in_out varchar(3))
-    INSERT INTO #P EXEC MySP_ReportPunches @intPunchType, @dtFrom, @dtTo, @strEmpId, @strPunchFrom, @strDevId
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportPunches @intPunchType, @dtFrom, @dtTo, @strPunchFrom, @strDevId
     SELECT p.[Employee Code], p.[Employee Name], p.Branch, p.Department, p.Designation, p.Grade, p.card_no AS [Card No], p.[Machine No],
         p.Att_PunchRecDate AS att_punchrecdate, p.remarks, convert(varchar(10), p.Att_PunchRecDate, 103) AS Punch_Date, p.seq AS Sr_NO, p.in_out AS InOut,
         p.[Company Name], p.Comp_Address, p.punch_from, p.aprved_tag, p.dev_name AS shift, convert(varchar(5), p.Att_PunchRecDate, 108) AS in_time,
         '' AS out_time, p.punch_img, (SELECT max(i.img_data) FROM tbl_image i WHERE i.emp_id = p.employee_id AND i.img_tag = 'Employee_Photo') AS emp_img, p.row_num
-    FROM #P p ORDER BY p.row_num, p.Att_PunchRecDate
+    FROM #RptPunch p ORDER BY p.row_num, p.Att_PunchRecDate
 END
 GO
 -- Caller 2, GRPSUMMARY: each day's first and last punch and how many there were.
 CREATE PROCEDURE MySP_PunchSummary @intPunchType int, @dtFrom datetime, @dtTo datetime, @strEmpId varchar(8000), @strPunchFrom varchar(30), @strDevId varchar(30)
 AS
 BEGIN
-    CREATE TABLE #P (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50), [Father Name] nvarchar(210),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+        [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
+        [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
+        left_date datetime, row_num nvarchar(60))
+    CREATE TABLE #RptPunch (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50), [Father Name] nvarchar(210),
         Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100), [Machine No] nvarchar(50),
         [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime, left_date datetime, row_num nvarchar(60),
         Att_PunchRecDate datetime, punch_day varchar(8), punch_from nvarchar(30), aprved_tag nvarchar(1), remarks nvarchar(100),
         punch_img varbinary(max), dev_name nvarchar(150), seq int, punches int, in_out varchar(3))
-    INSERT INTO #P EXEC MySP_ReportPunches @intPunchType, @dtFrom, @dtTo, @strEmpId, @strPunchFrom, @strDevId
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportPunches @intPunchType, @dtFrom, @dtTo, @strPunchFrom, @strDevId
     SELECT [Employee Code], [Employee Name], Branch, Department, Designation, Grade, card_no AS [Card No], [Machine No], min(Att_PunchRecDate) AS att_punchrecdate,
         CASE WHEN max(punches) % 2 = 1 THEN 'Missed Punch' ELSE '' END AS remarks, convert(varchar(10), min(Att_PunchRecDate), 103) AS Punch_Date,
         max(punches) AS Sr_NO, cast(max(punches) AS varchar(10)) + ' Punch(es)' AS InOut, [Company Name], Comp_Address,
         convert(varchar(5), min(Att_PunchRecDate), 108) AS in_time,
         CASE WHEN max(punches) > 1 THEN convert(varchar(5), max(Att_PunchRecDate), 108) ELSE '' END AS out_time, row_num
-    FROM #P
+    FROM #RptPunch
     GROUP BY employee_id, punch_day, [Employee Code], [Employee Name], Branch, Department, Designation, Grade, card_no, [Machine No], [Company Name], Comp_Address, row_num
     ORDER BY row_num, punch_day
 END
@@ -186,23 +200,28 @@ CREATE PROCEDURE MySP_PunchMatrix @intPunchType int, @dtFrom datetime, @dtTo dat
 AS
 BEGIN
     DECLARE @intSeq int, @intMax int
-    CREATE TABLE #P (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50), [Father Name] nvarchar(210),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+        [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
+        [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
+        left_date datetime, row_num nvarchar(60))
+    CREATE TABLE #RptPunch (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50), [Father Name] nvarchar(210),
         Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100), [Machine No] nvarchar(50),
         [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime, left_date datetime, row_num nvarchar(60),
         Att_PunchRecDate datetime, punch_day varchar(8), punch_from nvarchar(30), aprved_tag nvarchar(1), remarks nvarchar(100),
         punch_img varbinary(max), dev_name nvarchar(150), seq int, punches int, in_out varchar(3))
-    INSERT INTO #P EXEC MySP_ReportPunches @intPunchType, @dtFrom, @dtTo, @strEmpId, @strPunchFrom, @strDevId
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportPunches @intPunchType, @dtFrom, @dtTo, @strPunchFrom, @strDevId
     SELECT [Employee Code], [Employee Name], Branch, Department, Designation, Grade, card_no AS [Card No], [Machine No], Att_PunchRecDate AS att_punchrecdate,
         CASE WHEN punches % 2 = 1 THEN 'Missed Punch' ELSE '' END AS remarks, convert(varchar(10), Att_PunchRecDate, 103) AS Punch_Date, punches AS Sr_NO,
         cast(convert(varchar(5), Att_PunchRecDate, 108) AS nvarchar(400)) AS InOut, [Company Name], Comp_Address, row_num, employee_id, punch_day
-        INTO #Matrix FROM #P WHERE seq = 1
+        INTO #Matrix FROM #RptPunch WHERE seq = 1
     SET @intSeq = 2
-    SELECT @intMax = isnull(max(seq), 0) FROM #P
+    SELECT @intMax = isnull(max(seq), 0) FROM #RptPunch
     WHILE @intSeq <= @intMax
     BEGIN
-        UPDATE #Matrix SET InOut = InOut + ', ' + (SELECT convert(varchar(5), p.Att_PunchRecDate, 108) FROM #P p
+        UPDATE #Matrix SET InOut = InOut + ', ' + (SELECT convert(varchar(5), p.Att_PunchRecDate, 108) FROM #RptPunch p
                 WHERE p.employee_id = #Matrix.employee_id AND p.punch_day = #Matrix.punch_day AND p.seq = @intSeq)
-            WHERE EXISTS (SELECT 1 FROM #P p WHERE p.employee_id = #Matrix.employee_id AND p.punch_day = #Matrix.punch_day AND p.seq = @intSeq)
+            WHERE EXISTS (SELECT 1 FROM #RptPunch p WHERE p.employee_id = #Matrix.employee_id AND p.punch_day = #Matrix.punch_day AND p.seq = @intSeq)
         SET @intSeq = @intSeq + 1
     END
     SELECT [Employee Code], [Employee Name], Branch, Department, Designation, Grade, [Card No], [Machine No], att_punchrecdate, remarks, Punch_Date, Sr_NO,
@@ -220,11 +239,11 @@ CREATE PROCEDURE MySP_DailyAttendance @strEmpId varchar(8000), @dtFrom datetime,
     @strGroupBy varchar(10), @strRepType varchar(30)
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportEmployees @strEmpId
     SELECT e.[Employee Code], e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], f.Att_month AS att_month, f.Emp_id AS emp_id,
         convert(varchar(5), f.In_Time, 108) AS in_time, convert(varchar(5), f.Out_Time, 108) AS out_time, isnull(f.Punch_Tag, '') AS punch_tag,
         f.Dev_Id AS dev_id, f.shiftgroup_id, f.shift_id, isnull(f.Tot_Min, 0) AS tot_min, isnull(f.ot_minute, 0) AS ot_minute,
@@ -240,7 +259,7 @@ BEGIN
         e.row_num
         INTO #Daily
     FROM FinalDay_Attendance f
-        INNER JOIN #Emp e ON e.employee_id = f.Emp_id
+        INNER JOIN #RptEmp e ON e.employee_id = f.Emp_id
         LEFT OUTER JOIN shift_master s ON s.id = f.shift_id
         LEFT OUTER JOIN emp_common_master m ON m.id = f.work_id
         LEFT OUTER JOIN emp_common_master g ON g.id = f.shiftgroup_id AND g.tag_type = 'SHIFTGROUP'
@@ -270,36 +289,27 @@ BEGIN
     EXEC MySP_DailyAttendance @strEmpId, @dtFrom, @dtTo, @strPunchFrom, @strDevId, @strGroupBy, 'HALFDAY'
 END
 GO
--- The salary of the month @intYear-@intMonth of the employees of @strEmpId (all employees with ''): each allowance
+-- The salary of the month @intYear-@intMonth of the employees of #RptEmp into #RptPay: each allowance
 -- (alw_nature E) and deduction (D) of the employee's latest rates in emp_allowance_tra up to that month
 -- (alw_amount the monthly rate). An allowance is paid for the paid days of the processed month (emp_working_tra
 -- tot_att_days) out of the days of the month; a deduction is taken whole.
-CREATE PROCEDURE MySP_SalaryPaid @strEmpId varchar(8000), @intYear int, @intMonth int
+CREATE PROCEDURE MySP_SalaryPaid @intYear int, @intMonth int
 AS
 BEGIN
     DECLARE @dMonth datetime, @intDays int
-    SET @dMonth = cast(cast(@intYear AS varchar(4)) + '-' + right('0' + cast(@intMonth AS varchar(2)), 2) + '-01' AS datetime)
+    SET @dMonth = cast(cast(@intYear AS varchar(4)) + right('0' + cast(@intMonth AS varchar(2)), 2) + '01' AS datetime)
     SET @intDays = datediff(day, @dMonth, dateadd(month, 1, @dMonth))
-    CREATE TABLE #PayEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
-        [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
-        [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
-        left_date datetime, row_num nvarchar(60))
-    IF isnull(@strEmpId, '') = ''
-        INSERT INTO #PayEmp (employee_id) SELECT DISTINCT employee_id FROM emp_allowance_tra
-    ELSE
-        INSERT INTO #PayEmp EXEC MySP_ReportEmployees @strEmpId
     SELECT a.employee_id, max(a.month_date) AS rate_month INTO #RateMonth
-        FROM emp_allowance_tra a INNER JOIN #PayEmp e ON e.employee_id = a.employee_id
+        FROM emp_allowance_tra a INNER JOIN #RptEmp e ON e.employee_id = a.employee_id
         WHERE a.month_date < dateadd(month, 1, @dMonth)
         GROUP BY a.employee_id
-    SELECT @dMonth AS month_date, a.employee_id, a.alw_id, a.alw_name, a.alw_nature, isnull(a.alw_amount, 0) AS rate,
+    INSERT INTO #RptPay SELECT @dMonth AS month_date, a.employee_id, a.alw_id, a.alw_name, a.alw_nature, isnull(a.alw_amount, 0) AS rate,
         CASE WHEN a.alw_nature = 'D' THEN isnull(a.alw_amount, 0)
             ELSE round(isnull(a.alw_amount, 0) * isnull(w.tot_att_days, 0) / @intDays, 2) END AS paid,
         isnull(w.tot_att_days, 0) AS days
     FROM emp_allowance_tra a
         INNER JOIN #RateMonth r ON r.employee_id = a.employee_id AND r.rate_month = a.month_date
         LEFT OUTER JOIN emp_working_tra w ON w.employee_id = a.employee_id AND month(w.month_date) = @intMonth AND year(w.month_date) = @intYear
-    ORDER BY a.employee_id, a.alw_nature DESC, a.alw_id
 END
 GO
 -- Caller 4: the pay slip of each employee: his details, gross rate, deductions and net pay (paid) for the paid
@@ -307,13 +317,13 @@ GO
 CREATE PROCEDURE MySP_PaySlip @strEmpId varchar(8000), @intYear int, @intMonth int
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #Pay (month_date datetime, employee_id int, alw_id int, alw_name nvarchar(50), alw_nature nvarchar(1), rate float, paid float, days float)
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
-    INSERT INTO #Pay EXEC MySP_SalaryPaid @strEmpId, @intYear, @intMonth
+    CREATE TABLE #RptPay (month_date datetime, employee_id int, alw_id int, alw_name nvarchar(50), alw_nature nvarchar(1), rate float, paid float, days float)
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_SalaryPaid @intYear, @intMonth
     SELECT e.employee_id, e.[Employee Code] AS Employee_Code, e.card_no AS [Card No], e.[Employee Name], e.[Father Name], e.Branch AS Location, e.Department,
         e.Designation, convert(varchar(10), e.join_date, 103) AS [Joining Date], isnull(a.bank_account, '') AS bank_account,
         ltrim(isnull(a.res_address1, '') + ' ' + isnull(a.res_address2, '')) AS Address, isnull(a.res_mobile_no, '') AS [Mobile No],
@@ -322,9 +332,9 @@ BEGIN
         convert(varchar(10), a.birth_date, 103) AS dob, isnull(a.email, '') AS email, a.comp_id AS Comp_ID, e.[Company Name], e.Comp_Address,
         sum(CASE WHEN p.alw_nature = 'D' THEN 0 ELSE p.rate END) AS alw_rate, sum(CASE WHEN p.alw_nature = 'D' THEN p.rate ELSE 0 END) AS ded_rate,
         sum(CASE WHEN p.alw_nature = 'D' THEN p.paid ELSE 0 END) AS ded_amt, isnull(a.gender, '') AS gender, e.Grade, e.row_num
-    FROM #Emp e
+    FROM #RptEmp e
         INNER JOIN employees a ON a.employee_id = e.employee_id
-        INNER JOIN #Pay p ON p.employee_id = e.employee_id
+        INNER JOIN #RptPay p ON p.employee_id = e.employee_id
         LEFT OUTER JOIN emp_working_tra w ON w.employee_id = e.employee_id AND month(w.month_date) = @intMonth AND year(w.month_date) = @intYear
     GROUP BY e.employee_id, e.[Employee Code], e.card_no, e.[Employee Name], e.[Father Name], e.Branch, e.Department, e.Designation, e.join_date,
         a.bank_account, a.res_address1, a.res_address2, a.res_mobile_no, w.tot_minute, a.birth_date, a.email, a.comp_id, e.[Company Name], e.Comp_Address,
@@ -336,39 +346,49 @@ GO
 CREATE PROCEDURE MySP_EmpEarningPaySlip @intYear int, @intMonth int
 AS
 BEGIN
-    CREATE TABLE #Pay (month_date datetime, employee_id int, alw_id int, alw_name nvarchar(50), alw_nature nvarchar(1), rate float, paid float, days float)
-    INSERT INTO #Pay EXEC MySP_SalaryPaid '', @intYear, @intMonth
-    SELECT month_date, employee_id, alw_id, alw_name, rate, paid FROM #Pay WHERE alw_nature = 'E' ORDER BY employee_id, alw_id
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+        [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
+        [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
+        left_date datetime, row_num nvarchar(60))
+    CREATE TABLE #RptPay (month_date datetime, employee_id int, alw_id int, alw_name nvarchar(50), alw_nature nvarchar(1), rate float, paid float, days float)
+    INSERT INTO #RptEmp (employee_id) SELECT DISTINCT employee_id FROM emp_allowance_tra
+    EXEC MySP_SalaryPaid @intYear, @intMonth
+    SELECT month_date, employee_id, alw_id, alw_name, rate, paid FROM #RptPay WHERE alw_nature = 'E' ORDER BY employee_id, alw_id
 END
 GO
 -- The pay slip's deductions (caller 4).
 CREATE PROCEDURE MySP_EmpDedPaySlip @intYear int, @intMonth int
 AS
 BEGIN
-    CREATE TABLE #Pay (month_date datetime, employee_id int, alw_id int, alw_name nvarchar(50), alw_nature nvarchar(1), rate float, paid float, days float)
-    INSERT INTO #Pay EXEC MySP_SalaryPaid '', @intYear, @intMonth
-    SELECT month_date, employee_id, alw_id, alw_name, rate, paid FROM #Pay WHERE alw_nature = 'D' ORDER BY employee_id, alw_id
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+        [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
+        [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
+        left_date datetime, row_num nvarchar(60))
+    CREATE TABLE #RptPay (month_date datetime, employee_id int, alw_id int, alw_name nvarchar(50), alw_nature nvarchar(1), rate float, paid float, days float)
+    INSERT INTO #RptEmp (employee_id) SELECT DISTINCT employee_id FROM emp_allowance_tra
+    EXEC MySP_SalaryPaid @intYear, @intMonth
+    SELECT month_date, employee_id, alw_id, alw_name, rate, paid FROM #RptPay WHERE alw_nature = 'D' ORDER BY employee_id, alw_id
 END
 GO
 -- Caller 5, SUMMARY: each employee's days of the month (emp_working_tra), earnings, deductions and net pay (paid).
 CREATE PROCEDURE MySP_SalarySummary @strEmpId varchar(8000), @intYear int, @intMonth int
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #Pay (month_date datetime, employee_id int, alw_id int, alw_name nvarchar(50), alw_nature nvarchar(1), rate float, paid float, days float)
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
-    INSERT INTO #Pay EXEC MySP_SalaryPaid @strEmpId, @intYear, @intMonth
+    CREATE TABLE #RptPay (month_date datetime, employee_id int, alw_id int, alw_name nvarchar(50), alw_nature nvarchar(1), rate float, paid float, days float)
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_SalaryPaid @intYear, @intMonth
     SELECT max(p.month_date) AS month_date, e.employee_id, isnull(w.tot_absent, 0) AS tot_absent, isnull(w.tot_present, 0) AS tot_present,
         isnull(w.tot_leave, 0) AS tot_leave, isnull(w.tot_holiday, 0) AS tot_holiday, isnull(w.tot_att_days, 0) AS tot_att_days,
         isnull(w.tot_weeklyoff, 0) AS tot_weeklyoff, isnull(w.tot_ot, 0) AS tot_ot, isnull(w.total_od, 0) AS total_od,
         sum(CASE WHEN p.alw_nature = 'E' THEN p.paid ELSE 0 END) AS earning, sum(CASE WHEN p.alw_nature = 'D' THEN p.paid ELSE 0 END) AS deduction,
         sum(CASE WHEN p.alw_nature = 'D' THEN -p.paid ELSE p.paid END) AS paid, e.[Employee Code] AS employee_code, e.[Employee Name], e.Branch,
         e.Department, e.Designation, e.[Machine No], e.[Company Name], e.Comp_Address, e.card_no, e.row_num
-    FROM #Emp e
-        INNER JOIN #Pay p ON p.employee_id = e.employee_id
+    FROM #RptEmp e
+        INNER JOIN #RptPay p ON p.employee_id = e.employee_id
         LEFT OUTER JOIN emp_working_tra w ON w.employee_id = e.employee_id AND month(w.month_date) = @intMonth AND year(w.month_date) = @intYear
     GROUP BY e.employee_id, w.tot_absent, w.tot_present, w.tot_leave, w.tot_holiday, w.tot_att_days, w.tot_weeklyoff, w.tot_ot, w.total_od,
         e.[Employee Code], e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], e.[Company Name], e.Comp_Address, e.card_no, e.row_num
@@ -379,16 +399,16 @@ GO
 CREATE PROCEDURE MySP_SalaryPaidMatrix @strEmpId varchar(8000), @intYear int, @intMonth int
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #Pay (month_date datetime, employee_id int, alw_id int, alw_name nvarchar(50), alw_nature nvarchar(1), rate float, paid float, days float)
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
-    INSERT INTO #Pay EXEC MySP_SalaryPaid @strEmpId, @intYear, @intMonth
+    CREATE TABLE #RptPay (month_date datetime, employee_id int, alw_id int, alw_name nvarchar(50), alw_nature nvarchar(1), rate float, paid float, days float)
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_SalaryPaid @intYear, @intMonth
     SELECT p.month_date, e.employee_id, p.alw_id, p.alw_name, p.alw_nature, p.paid, p.alw_name AS Field_Name, cast(p.paid AS varchar(30)) AS Field_Value,
         e.[Employee Code] AS employee_code, e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], e.[Company Name], e.card_no, e.row_num
-    FROM #Emp e INNER JOIN #Pay p ON p.employee_id = e.employee_id
+    FROM #RptEmp e INNER JOIN #RptPay p ON p.employee_id = e.employee_id
     ORDER BY e.row_num, p.alw_nature DESC, p.alw_id
 END
 GO
@@ -396,16 +416,16 @@ GO
 CREATE PROCEDURE MySP_SalaryRateMatrix @strEmpId varchar(8000), @intYear int, @intMonth int
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #Pay (month_date datetime, employee_id int, alw_id int, alw_name nvarchar(50), alw_nature nvarchar(1), rate float, paid float, days float)
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
-    INSERT INTO #Pay EXEC MySP_SalaryPaid @strEmpId, @intYear, @intMonth
+    CREATE TABLE #RptPay (month_date datetime, employee_id int, alw_id int, alw_name nvarchar(50), alw_nature nvarchar(1), rate float, paid float, days float)
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_SalaryPaid @intYear, @intMonth
     SELECT p.month_date, e.employee_id, p.alw_id, p.alw_name, p.alw_nature, p.rate AS paid, p.alw_name AS Field_Name, cast(p.rate AS varchar(30)) AS Field_Value,
         e.[Employee Code] AS employee_code, e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], e.[Company Name], e.card_no, e.row_num
-    FROM #Emp e INNER JOIN #Pay p ON p.employee_id = e.employee_id
+    FROM #RptEmp e INNER JOIN #RptPay p ON p.employee_id = e.employee_id
     ORDER BY e.row_num, p.alw_nature DESC, p.alw_id
 END
 GO
@@ -414,15 +434,16 @@ GO
 CREATE PROCEDURE MySP_MonthlySummary @strEmpId varchar(8000), @dtFrom datetime, @dtTo datetime
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #Day (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
+    CREATE TABLE #RptDay (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
         early_minute int, work_id int, I_Half int, II_Half int, shift_id int, present float, absent float, on_leave float, holiday float,
-        weeklyoff float, on_duty float, paid float, status_name nvarchar(100), status_code nvarchar(100), half_code nvarchar(210))
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
-    INSERT INTO #Day EXEC MySP_ReportDays @strEmpId, @dtFrom, @dtTo
+        weeklyoff float, on_duty float, paid float, status_name nvarchar(100), status_code nvarchar(100), half_code nvarchar(210),
+        shift_start datetime, shift_end datetime)
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportDays @dtFrom, @dtTo
     SELECT min(d.Att_month) AS month_date, e.employee_id, sum(d.absent) AS tot_absent, sum(d.present) AS tot_present, sum(d.on_leave) AS tot_leave,
         sum(d.holiday) AS tot_holiday, sum(d.paid) AS tot_att_days, sum(d.weeklyoff) AS tot_weeklyoff, sum(d.ot_minute) AS tot_ot,
         sum(d.Tot_Min) AS tot_minute, sum(d.on_duty) AS total_od,
@@ -430,7 +451,7 @@ BEGIN
         cast(sum(d.ot_minute) / 60 AS varchar(10)) + ':' + right('0' + cast(sum(d.ot_minute) % 60 AS varchar(2)), 2) AS total_ot,
         e.[Employee Code] AS employee_code, e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], e.[Company Name],
         e.Comp_Address, e.card_no, e.[Father Name] AS father_name, e.row_num
-    FROM #Emp e INNER JOIN #Day d ON d.employee_id = e.employee_id
+    FROM #RptEmp e INNER JOIN #RptDay d ON d.employee_id = e.employee_id
     GROUP BY e.employee_id, e.[Employee Code], e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], e.[Company Name],
         e.Comp_Address, e.card_no, e.[Father Name], e.row_num
     ORDER BY e.row_num
@@ -443,18 +464,19 @@ GO
 CREATE PROCEDURE MySP_ReportDayRows @strEmpId varchar(8000), @dtFrom datetime, @dtTo datetime, @strKind varchar(30)
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #Day (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
+    CREATE TABLE #RptDay (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
         early_minute int, work_id int, I_Half int, II_Half int, shift_id int, present float, absent float, on_leave float, holiday float,
-        weeklyoff float, on_duty float, paid float, status_name nvarchar(100), status_code nvarchar(100), half_code nvarchar(210))
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
-    INSERT INTO #Day EXEC MySP_ReportDays @strEmpId, @dtFrom, @dtTo
+        weeklyoff float, on_duty float, paid float, status_name nvarchar(100), status_code nvarchar(100), half_code nvarchar(210),
+        shift_start datetime, shift_end datetime)
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportDays @dtFrom, @dtTo
     SELECT employee_id, sum(absent) AS tot_absent, sum(present) AS tot_present, sum(on_leave) AS tot_leave, sum(holiday) AS tot_holiday,
         sum(paid) AS tot_att_days, sum(weeklyoff) AS tot_weeklyoff, sum(ot_minute) AS tot_ot, sum(Tot_Min) AS tot_minute, sum(on_duty) AS total_od
-        INTO #Total FROM #Day GROUP BY employee_id
+        INTO #Total FROM #RptDay GROUP BY employee_id
     SELECT d.Att_month AS month_date, e.employee_id, t.tot_absent, t.tot_present, t.tot_leave, t.tot_holiday, t.tot_att_days, t.tot_weeklyoff,
         t.tot_ot, t.tot_minute, t.total_od,
         cast(t.tot_minute / 60 AS varchar(10)) + ':' + right('0' + cast(cast(t.tot_minute AS int) % 60 AS varchar(2)), 2) AS tot_hour,
@@ -467,8 +489,8 @@ BEGIN
                 ELSE convert(varchar(5), d.In_Time, 108) + '-' + isnull(convert(varchar(5), d.Out_Time, 108), '') END
         END AS Field_Value,
         e.[Company Name], e.Comp_Address, e.card_no, e.[Father Name] AS father_name, d.half_code AS I_II_half, e.row_num
-    FROM #Emp e
-        INNER JOIN #Day d ON d.employee_id = e.employee_id
+    FROM #RptEmp e
+        INNER JOIN #RptDay d ON d.employee_id = e.employee_id
         INNER JOIN #Total t ON t.employee_id = e.employee_id
     ORDER BY e.row_num, d.Att_month
 END
@@ -492,21 +514,22 @@ GO
 CREATE PROCEDURE MySP_Form_12_Summary @strEmpId varchar(8000), @dtFrom datetime, @dtTo datetime
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #Day (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
+    CREATE TABLE #RptDay (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
         early_minute int, work_id int, I_Half int, II_Half int, shift_id int, present float, absent float, on_leave float, holiday float,
-        weeklyoff float, on_duty float, paid float, status_name nvarchar(100), status_code nvarchar(100), half_code nvarchar(210))
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
-    INSERT INTO #Day EXEC MySP_ReportDays @strEmpId, @dtFrom, @dtTo
+        weeklyoff float, on_duty float, paid float, status_name nvarchar(100), status_code nvarchar(100), half_code nvarchar(210),
+        shift_start datetime, shift_end datetime)
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportDays @dtFrom, @dtTo
     SELECT e.employee_id, e.[Employee Code] AS Employee_Code, e.card_no AS [Card No], e.[Employee Name], e.[Father Name], e.Branch AS Location,
         e.Department, e.Designation, convert(varchar(10), e.join_date, 103) AS [Joining Date],
         cast(sum(d.Tot_Min) / 60 AS varchar(10)) + ':' + right('0' + cast(sum(d.Tot_Min) % 60 AS varchar(2)), 2) AS tot_hour,
         1 AS sno, 'Days Worked' AS day_status, sum(d.present) + sum(d.on_duty) AS days, e.[Company Name], e.Comp_Address, e.Grade,
         CASE WHEN convert(varchar(10), e.left_date, 112) = '19000101' THEN '' ELSE convert(varchar(10), e.left_date, 103) END AS [Left Date], e.row_num
-    FROM #Emp e INNER JOIN #Day d ON d.employee_id = e.employee_id
+    FROM #RptEmp e INNER JOIN #RptDay d ON d.employee_id = e.employee_id
     GROUP BY e.employee_id, e.[Employee Code], e.card_no, e.[Employee Name], e.[Father Name], e.Branch, e.Department, e.Designation, e.join_date,
         e.[Company Name], e.Comp_Address, e.Grade, e.left_date, e.row_num
     ORDER BY e.row_num
@@ -524,13 +547,14 @@ GO
 CREATE PROCEDURE MySP_PerformanceReg @strEmpId varchar(8000), @dtFrom datetime, @dtTo datetime
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #Day (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
+    CREATE TABLE #RptDay (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
         early_minute int, work_id int, I_Half int, II_Half int, shift_id int, present float, absent float, on_leave float, holiday float,
-        weeklyoff float, on_duty float, paid float, status_name nvarchar(100), status_code nvarchar(100), half_code nvarchar(210))
+        weeklyoff float, on_duty float, paid float, status_name nvarchar(100), status_code nvarchar(100), half_code nvarchar(210),
+        shift_start datetime, shift_end datetime)
     CREATE TABLE #Figure (sno int, Field_Name varchar(10))
     INSERT INTO #Figure VALUES (1, 'In')
     INSERT INTO #Figure VALUES (2, 'Out')
@@ -539,8 +563,8 @@ BEGIN
     INSERT INTO #Figure VALUES (5, 'Early')
     INSERT INTO #Figure VALUES (6, 'OT')
     INSERT INTO #Figure VALUES (7, 'Status')
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
-    INSERT INTO #Day EXEC MySP_ReportDays @strEmpId, @dtFrom, @dtTo
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportDays @dtFrom, @dtTo
     SELECT d.Att_month AS month_date, e.employee_id, d.Tot_Min AS tot_minute, d.ot_minute AS tot_ot, d.status_name AS day_status,
         e.[Employee Code] AS employee_code, e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], g.sno, g.Field_Name,
         CASE g.sno
@@ -553,27 +577,10 @@ BEGIN
             ELSE d.half_code
         END AS Field_Value,
         e.[Company Name], e.Comp_Address, e.card_no, e.row_num
-    FROM #Emp e
-        INNER JOIN #Day d ON d.employee_id = e.employee_id
+    FROM #RptEmp e
+        INNER JOIN #RptDay d ON d.employee_id = e.employee_id
         CROSS JOIN #Figure g
     ORDER BY e.row_num, d.Att_month, g.sno
-END
-GO
--- The shift times of each processed day: the clock times of the day's shift placed on its date (the end on the
--- next day when it is not after the start).
-CREATE PROCEDURE MySP_ReportShiftTimes @strEmpId varchar(8000), @dtFrom datetime, @dtTo datetime
-AS
-BEGIN
-    CREATE TABLE #ShiftDay (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
-        early_minute int, work_id int, I_Half int, II_Half int, shift_id int, present float, absent float, on_leave float, holiday float,
-        weeklyoff float, on_duty float, paid float, status_name nvarchar(100), status_code nvarchar(100), half_code nvarchar(210))
-    INSERT INTO #ShiftDay EXEC MySP_ReportDays @strEmpId, @dtFrom, @dtTo
-    SELECT d.*, dateadd(minute, datepart(hour, s.shift_start) * 60 + datepart(minute, s.shift_start), d.Att_month) AS shift_start,
-        dateadd(minute, datepart(hour, s.shift_end) * 60 + datepart(minute, s.shift_end), d.Att_month) AS shift_end
-        INTO #ShiftTimed
-        FROM #ShiftDay d LEFT OUTER JOIN shift_master s ON s.id = d.shift_id
-    UPDATE #ShiftTimed SET shift_end = dateadd(day, 1, shift_end) WHERE shift_end <= shift_start
-    SELECT * FROM #ShiftTimed
 END
 GO
 -- Caller 6, LATE_ARR, EARLY_ARR, EARLY_DEP, LATE_DEP, OVERTIME, ABSENT: the days the employee came late, came
@@ -582,16 +589,16 @@ GO
 CREATE PROCEDURE MySP_PerformanceReg_Timing @strEmpId varchar(8000), @dtFrom datetime, @dtTo datetime, @strType varchar(30)
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #Timed (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
+    CREATE TABLE #RptDay (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
         early_minute int, work_id int, I_Half int, II_Half int, shift_id int, present float, absent float, on_leave float, holiday float,
         weeklyoff float, on_duty float, paid float, status_name nvarchar(100), status_code nvarchar(100), half_code nvarchar(210),
         shift_start datetime, shift_end datetime)
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
-    INSERT INTO #Timed EXEC MySP_ReportShiftTimes @strEmpId, @dtFrom, @dtTo
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportDays @dtFrom, @dtTo
     SELECT t.*, CASE @strType
             WHEN 'LATE_ARR' THEN t.late_minute
             WHEN 'EARLY_DEP' THEN t.early_minute
@@ -599,7 +606,7 @@ BEGIN
             WHEN 'EARLY_ARR' THEN CASE WHEN t.In_Time < t.shift_start THEN datediff(minute, t.In_Time, t.shift_start) ELSE 0 END
             WHEN 'LATE_DEP' THEN CASE WHEN t.Out_Time > t.shift_end THEN datediff(minute, t.shift_end, t.Out_Time) ELSE 0 END
             ELSE 0 END AS minutes
-        INTO #Kept FROM #Timed t
+        INTO #Kept FROM #RptDay t
     DELETE FROM #Kept WHERE (@strType = 'ABSENT' AND absent = 0) OR (@strType <> 'ABSENT' AND minutes <= 0)
     SELECT k.Att_month AS month_date, e.employee_id, k.Tot_Min AS tot_minute, k.minutes AS tot_ot, k.absent AS tot_absent,
         cast(k.Tot_Min / 60 AS varchar(10)) + ':' + right('0' + cast(k.Tot_Min % 60 AS varchar(2)), 2) AS tot_hour,
@@ -609,7 +616,7 @@ BEGIN
             ELSE cast(k.minutes / 60 AS varchar(10)) + ':' + right('0' + cast(k.minutes % 60 AS varchar(2)), 2) END AS Field_Value,
         isnull(convert(varchar(5), k.In_Time, 108), '') + '-' + isnull(convert(varchar(5), k.Out_Time, 108), '') AS I_II_half,
         e.[Company Name], e.Comp_Address, e.card_no, e.row_num
-    FROM #Kept k INNER JOIN #Emp e ON e.employee_id = k.employee_id
+    FROM #Kept k INNER JOIN #RptEmp e ON e.employee_id = k.employee_id
     ORDER BY e.row_num, k.Att_month
 END
 GO
@@ -618,15 +625,16 @@ GO
 CREATE PROCEDURE MySP_Performance_Percentage @strEmpId varchar(8000), @dtFrom datetime, @dtTo datetime, @strType varchar(10)
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #Day (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
+    CREATE TABLE #RptDay (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
         early_minute int, work_id int, I_Half int, II_Half int, shift_id int, present float, absent float, on_leave float, holiday float,
-        weeklyoff float, on_duty float, paid float, status_name nvarchar(100), status_code nvarchar(100), half_code nvarchar(210))
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
-    INSERT INTO #Day EXEC MySP_ReportDays @strEmpId, @dtFrom, @dtTo
+        weeklyoff float, on_duty float, paid float, status_name nvarchar(100), status_code nvarchar(100), half_code nvarchar(210),
+        shift_start datetime, shift_end datetime)
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportDays @dtFrom, @dtTo
     SELECT CASE WHEN @strType = 'D' THEN 0 ELSE e.employee_id END AS employee_id,
         CASE WHEN @strType = 'D' THEN '' ELSE e.[Employee Code] END AS Employee_Code, CASE WHEN @strType = 'D' THEN '' ELSE e.card_no END AS Card_no,
         CASE WHEN @strType = 'D' THEN '' ELSE e.[Employee Name] END AS [Employee Name], CASE WHEN @strType = 'D' THEN '' ELSE e.Branch END AS Branch,
@@ -636,7 +644,7 @@ BEGIN
         sum(d.weeklyoff) AS tot_weeklyoff, sum(d.ot_minute) AS tot_ot, sum(d.on_duty) AS total_od, sum(d.paid) AS tot_att_days,
         sum(d.Tot_Min) AS tot_minute, count(*) AS days, count(DISTINCT e.employee_id) AS total_emp
         INTO #Total
-    FROM #Emp e INNER JOIN #Day d ON d.employee_id = e.employee_id
+    FROM #RptEmp e INNER JOIN #RptDay d ON d.employee_id = e.employee_id
     GROUP BY CASE WHEN @strType = 'D' THEN 0 ELSE e.employee_id END, CASE WHEN @strType = 'D' THEN '' ELSE e.[Employee Code] END,
         CASE WHEN @strType = 'D' THEN '' ELSE e.card_no END, CASE WHEN @strType = 'D' THEN '' ELSE e.[Employee Name] END,
         CASE WHEN @strType = 'D' THEN '' ELSE e.Branch END, e.Department, CASE WHEN @strType = 'D' THEN '' ELSE e.Designation END,
@@ -657,20 +665,20 @@ GO
 CREATE PROCEDURE MySP_PerformanceReg_TimingSummery @strEmpId varchar(8000), @dtFrom datetime, @dtTo datetime, @strType varchar(30)
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #Timed (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
+    CREATE TABLE #RptDay (employee_id int, Att_month datetime, In_Time datetime, Out_Time datetime, Tot_Min int, ot_minute int, late_minute int,
         early_minute int, work_id int, I_Half int, II_Half int, shift_id int, present float, absent float, on_leave float, holiday float,
         weeklyoff float, on_duty float, paid float, status_name nvarchar(100), status_code nvarchar(100), half_code nvarchar(210),
         shift_start datetime, shift_end datetime)
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
-    INSERT INTO #Timed EXEC MySP_ReportShiftTimes @strEmpId, @dtFrom, @dtTo
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportDays @dtFrom, @dtTo
     SELECT employee_id, late_minute, early_minute, ot_minute,
         CASE WHEN In_Time < shift_start THEN datediff(minute, In_Time, shift_start) ELSE 0 END AS early_arr,
         CASE WHEN Out_Time > shift_end THEN datediff(minute, shift_end, Out_Time) ELSE 0 END AS late_dep
-        INTO #Minute FROM #Timed
+        INTO #Minute FROM #RptDay
     SELECT employee_id,
         sum(CASE WHEN late_minute > 0 THEN 1 ELSE 0 END) AS late_days, sum(late_minute) AS late_min,
         sum(CASE WHEN early_minute > 0 THEN 1 ELSE 0 END) AS early_days, sum(early_minute) AS early_min,
@@ -686,7 +694,7 @@ BEGIN
             s.early_days AS EarlyDep_Days,
             cast(s.late_min / 60 AS varchar(10)) + ':' + right('0' + cast(s.late_min % 60 AS varchar(2)), 2) AS ExcessHour,
             cast((s.late_min + s.early_min) / 60 AS varchar(10)) + ':' + right('0' + cast((s.late_min + s.early_min) % 60 AS varchar(2)), 2) AS total_loss
-        FROM #Sum s INNER JOIN #Emp e ON e.employee_id = s.employee_id
+        FROM #Sum s INNER JOIN #RptEmp e ON e.employee_id = s.employee_id
         WHERE @strType = 'LATE_OVERSTAY' OR s.late_min + s.early_min > 0
         ORDER BY e.row_num
     ELSE
@@ -696,7 +704,7 @@ BEGIN
             cast((CASE @strType WHEN 'EARLY_DEP_SUMM' THEN s.early_min WHEN 'EARLY_ARR_SUMM' THEN s.arr_min ELSE s.ot_min END) / 60 AS varchar(10)) + ':'
                 + right('0' + cast((CASE @strType WHEN 'EARLY_DEP_SUMM' THEN s.early_min WHEN 'EARLY_ARR_SUMM' THEN s.arr_min ELSE s.ot_min END) % 60 AS varchar(2)), 2) AS [Total Hrs],
             e.[Employee Code] AS Employee_code, e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], e.[Company Name], e.card_no
-        FROM #Sum s INNER JOIN #Emp e ON e.employee_id = s.employee_id
+        FROM #Sum s INNER JOIN #RptEmp e ON e.employee_id = s.employee_id
         WHERE CASE @strType WHEN 'EARLY_DEP_SUMM' THEN s.early_days WHEN 'EARLY_ARR_SUMM' THEN s.arr_days ELSE s.ot_days END > 0
         ORDER BY e.row_num
 END
@@ -706,11 +714,11 @@ GO
 CREATE PROCEDURE MySP_EmployeeInfoList @EmpList varchar(8000), @DispFields varchar(8000)
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @EmpList
+    EXEC MySP_ReportEmployees @EmpList
     SELECT CONVERT(NVARCHAR(500), [Employee Code]) AS [Employee Code], CONVERT(NVARCHAR(500), [Employee Name]) AS [Employee Name],
         CONVERT(NVARCHAR(500), [Father Name]) AS [Father Name], CONVERT(NVARCHAR(500), [Branch]) AS [Branch], CONVERT(NVARCHAR(500), [Department]) AS [Department],
         CONVERT(NVARCHAR(500), [Designation]) AS [Designation], CONVERT(NVARCHAR(500), [Category]) AS [Category], CONVERT(NVARCHAR(500), [Birth Date]) AS [Birth Date],
@@ -725,7 +733,7 @@ BEGIN
         CONVERT(NVARCHAR(500), [Emergency No]) AS [Emergency No], CONVERT(NVARCHAR(500), [Spouse Name]) AS [Spouse Name],
         CONVERT(NVARCHAR(500), [Shift Name]) AS [Shift Name], CONVERT(NVARCHAR(500), [Branch]) AS [VBranch], CONVERT(NVARCHAR(500), [Department]) AS [VDepartment],
         CONVERT(NVARCHAR(500), [Designation]) AS [VDesignation], [employee_id], CONVERT(NVARCHAR(500), [Machine No]) AS [VMachine No]
-        INTO #EmpInfo FROM View_Employees WHERE employee_id IN (SELECT employee_id FROM #Emp)
+        INTO #EmpInfo FROM View_Employees WHERE employee_id IN (SELECT employee_id FROM #RptEmp)
     CREATE TABLE #EmpInfoFinal (sno int, Field_Name nvarchar(100), Field_Value nvarchar(500), employee_id int, [Employee Code] nvarchar(500),
         VBranch nvarchar(500), VDepartment nvarchar(500), VDesignation nvarchar(500), [VMachine No] nvarchar(500))
     EXEC ('insert into #EmpInfoFinal select 0, Field_Name, Field_Value, employee_id, [Employee Code], VBranch, VDepartment, VDesignation, [VMachine No] '
@@ -733,21 +741,16 @@ BEGIN
     UPDATE #EmpInfoFinal SET sno = 1 + len(left(@DispFields, charindex('[' + Field_Name + ']', @DispFields)))
         - len(replace(left(@DispFields, charindex('[' + Field_Name + ']', @DispFields)), ']', ''))
     SELECT f.sno, f.Field_Name, f.Field_Value, f.employee_id, f.[Employee Code], f.VBranch, f.VDepartment, f.VDesignation, f.[VMachine No], e.row_num
-    FROM #EmpInfoFinal f INNER JOIN #Emp e ON e.employee_id = f.employee_id
+    FROM #EmpInfoFinal f INNER JOIN #RptEmp e ON e.employee_id = f.employee_id
     ORDER BY e.row_num, f.sno
 END
 GO
--- The approved leave of the employees of @strEmpId on each day from @dtFrom to @dtTo, of leave type @strLeave
+-- The approved leave of the employees of #RptEmp into #RptLeaveDay, on each day from @dtFrom to @dtTo, of leave type @strLeave
 -- (-999 every leave type but on duty, 1006): a Full Day entry counts 1 a day, a Half Day entry 0.5.
-CREATE PROCEDURE sp_Leave_Days @dtFrom datetime, @dtTo datetime, @strLeave varchar(30), @strEmpId varchar(8000)
+CREATE PROCEDURE sp_Leave_Days @dtFrom datetime, @dtTo datetime, @strLeave varchar(30)
 AS
 BEGIN
     DECLARE @d datetime, @dEnd datetime
-    CREATE TABLE #LeaveEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
-        [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
-        [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
-        left_date datetime, row_num nvarchar(60))
-    INSERT INTO #LeaveEmp EXEC MySP_ReportEmployees @strEmpId
     CREATE TABLE #Dates (att_date datetime)
     SET @d = convert(varchar(10), @dtFrom, 101)
     SET @dEnd = convert(varchar(10), @dtTo, 101)
@@ -756,9 +759,9 @@ BEGIN
         INSERT INTO #Dates VALUES (@d)
         SET @d = dateadd(day, 1, @d)
     END
-    SELECT l.id AS entry_id, l.employee_id, l.leave_id, t.att_date, CASE WHEN l.leave_status = 'Half Day' THEN 0.5 ELSE 1 END AS days
+    INSERT INTO #RptLeaveDay SELECT l.id AS entry_id, l.employee_id, l.leave_id, t.att_date, CASE WHEN l.leave_status = 'Half Day' THEN 0.5 ELSE 1 END AS days
     FROM emp_leave_entry l
-        INNER JOIN #LeaveEmp e ON e.employee_id = l.employee_id
+        INNER JOIN #RptEmp e ON e.employee_id = l.employee_id
         INNER JOIN #Dates t ON t.att_date BETWEEN convert(varchar(10), l.leave_from, 101) AND l.leave_till
     WHERE isnull(l.is_approved, 'A') = 'A'
         AND ((isnull(@strLeave, '-999') IN ('-999', '') AND l.leave_id <> 1006) OR cast(l.leave_id AS varchar(30)) = @strLeave)
@@ -769,20 +772,20 @@ GO
 CREATE PROCEDURE sp_Leave_Detail @dtFrom datetime, @dtTo datetime, @strLeave varchar(30), @strEmpId varchar(8000), @strStatus varchar(10)
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #LeaveDay (entry_id int, employee_id int, leave_id int, att_date datetime, days float)
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
-    INSERT INTO #LeaveDay EXEC sp_Leave_Days @dtFrom, @dtTo, @strLeave, @strEmpId
+    CREATE TABLE #RptLeaveDay (entry_id int, employee_id int, leave_id int, att_date datetime, days float)
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC sp_Leave_Days @dtFrom, @dtTo, @strLeave
     SELECT e.[Employee Code], e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], e.employee_id, isnull(c.name, '') AS leave_type,
         sum(d.days) AS taken, year(l.leave_from) AS [year], e.[Company Name], e.Comp_Address, isnull(c.disp_name, '') AS disp_name,
         convert(varchar(10), l.leave_from, 103) AS FromDate, convert(varchar(10), l.leave_till, 103) AS ToDate, l.leave_status,
         datename(month, l.leave_from) AS MonthName, month(l.leave_from) AS [Month], isnull(l.reason, '') AS reason, e.row_num, l.leave_id
-    FROM #LeaveDay d
+    FROM #RptLeaveDay d
         INNER JOIN emp_leave_entry l ON l.id = d.entry_id
-        INNER JOIN #Emp e ON e.employee_id = d.employee_id
+        INNER JOIN #RptEmp e ON e.employee_id = d.employee_id
         LEFT OUTER JOIN emp_common_master c ON c.id = l.leave_id
     WHERE isnull(@strStatus, '') IN ('', isnull(l.is_approved, 'A'))
     GROUP BY e.[Employee Code], e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], e.employee_id, c.name, e.[Company Name],
@@ -797,33 +800,34 @@ CREATE PROCEDURE sp_Leave_Balance @dtFrom datetime, @dtTo datetime, @strLeave va
 AS
 BEGIN
     DECLARE @dYear datetime
-    CREATE TABLE #BalEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #Taken (entry_id int, employee_id int, leave_id int, att_date datetime, days float)
-    CREATE TABLE #Before (entry_id int, employee_id int, leave_id int, att_date datetime, days float)
-    INSERT INTO #BalEmp EXEC MySP_ReportEmployees @strEmpId
+    CREATE TABLE #RptLeaveDay (entry_id int, employee_id int, leave_id int, att_date datetime, days float)
+    EXEC MySP_ReportEmployees @strEmpId
     SELECT b.employee_id, b.leave_id, b.opening, b.for_year INTO #Opening FROM emp_leave b
-        INNER JOIN #BalEmp e ON e.employee_id = b.employee_id
+        INNER JOIN #RptEmp e ON e.employee_id = b.employee_id
         WHERE b.for_year = (SELECT max(x.for_year) FROM emp_leave x WHERE x.employee_id = b.employee_id AND x.leave_id = b.leave_id
             AND x.for_year <= @dtFrom)
             AND ((isnull(@strLeave, '-999') IN ('-999', '') AND b.leave_id <> 1006) OR cast(b.leave_id AS varchar(30)) = @strLeave)
-    SELECT @dYear = isnull(min(for_year), cast(cast(year(@dtFrom) AS varchar(4)) + '-01-01' AS datetime)) FROM #Opening
-    INSERT INTO #Taken EXEC sp_Leave_Days @dtFrom, @dtTo, @strLeave, @strEmpId
+    SELECT @dYear = isnull(min(for_year), cast(cast(year(@dtFrom) AS varchar(4)) + '0101' AS datetime)) FROM #Opening
+    EXEC sp_Leave_Days @dtFrom, @dtTo, @strLeave
+    SELECT * INTO #Taken FROM #RptLeaveDay
+    DELETE FROM #RptLeaveDay
     IF @dYear < convert(varchar(10), @dtFrom, 101)
     BEGIN
         SET @dtTo = dateadd(day, -1, convert(varchar(10), @dtFrom, 101))
-        INSERT INTO #Before EXEC sp_Leave_Days @dYear, @dtTo, @strLeave, @strEmpId
+        EXEC sp_Leave_Days @dYear, @dtTo, @strLeave
     END
     SELECT employee_id, leave_id INTO #Kind FROM #Opening UNION SELECT employee_id, leave_id FROM #Taken
     SELECT e.[Employee Code], e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], e.employee_id, isnull(c.name, '') AS leave_type,
         isnull(o.opening, 0) AS opening, isnull((SELECT sum(t.days) FROM #Taken t WHERE t.employee_id = k.employee_id AND t.leave_id = k.leave_id), 0) AS taken,
         year(@dtFrom) AS [year], e.[Company Name], e.Comp_Address, isnull(c.disp_name, '') AS disp_name,
-        isnull((SELECT sum(t.days) FROM #Before t WHERE t.employee_id = k.employee_id AND t.leave_id = k.leave_id), 0) AS [Previous Taken], e.row_num, k.leave_id
+        isnull((SELECT sum(t.days) FROM #RptLeaveDay t WHERE t.employee_id = k.employee_id AND t.leave_id = k.leave_id), 0) AS [Previous Taken], e.row_num, k.leave_id
         INTO #Balance
     FROM #Kind k
-        INNER JOIN #BalEmp e ON e.employee_id = k.employee_id
+        INNER JOIN #RptEmp e ON e.employee_id = k.employee_id
         LEFT OUTER JOIN #Opening o ON o.employee_id = k.employee_id AND o.leave_id = k.leave_id
         LEFT OUTER JOIN emp_common_master c ON c.id = k.leave_id
     SELECT [Employee Code], [Employee Name], Branch, Department, Designation, [Machine No], employee_id, leave_type, opening, taken, [year],
@@ -851,19 +855,19 @@ GO
 CREATE PROCEDURE sp_Leave_Detail_Matrix @dtFrom datetime, @dtTo datetime, @strLeave varchar(30), @strEmpId varchar(8000), @strKind varchar(30)
 AS
 BEGIN
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    CREATE TABLE #LeaveDay (entry_id int, employee_id int, leave_id int, att_date datetime, days float)
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
-    INSERT INTO #LeaveDay EXEC sp_Leave_Days @dtFrom, @dtTo, @strLeave, @strEmpId
+    CREATE TABLE #RptLeaveDay (entry_id int, employee_id int, leave_id int, att_date datetime, days float)
+    EXEC MySP_ReportEmployees @strEmpId
+    EXEC sp_Leave_Days @dtFrom, @dtTo, @strLeave
     SELECT e.[Employee Code], e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], e.employee_id, isnull(c.name, '') AS leave_type,
         sum(d.days) AS taken, CASE WHEN @strKind = 'YEARLYMATRIX' THEN year(d.att_date) ELSE year(@dtFrom) END AS [year], e.[Company Name], e.Comp_Address,
         isnull(c.disp_name, '') AS disp_name, CASE WHEN @strKind = 'YEARLYMATRIX' THEN datename(month, d.att_date) ELSE '' END AS MonthName,
         CASE WHEN @strKind = 'YEARLYMATRIX' THEN month(d.att_date) ELSE 0 END AS [Month], e.row_num, d.leave_id
-    FROM #LeaveDay d
-        INNER JOIN #Emp e ON e.employee_id = d.employee_id
+    FROM #RptLeaveDay d
+        INNER JOIN #RptEmp e ON e.employee_id = d.employee_id
         LEFT OUTER JOIN emp_common_master c ON c.id = d.leave_id
     GROUP BY e.[Employee Code], e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], e.employee_id, c.name, e.[Company Name],
         e.Comp_Address, c.disp_name, e.row_num, d.leave_id,
@@ -893,11 +897,11 @@ CREATE PROCEDURE MySP_EmpShiftSchedule @strEmpId varchar(8000), @dtFrom datetime
 AS
 BEGIN
     DECLARE @d datetime, @dEnd datetime
-    CREATE TABLE #Emp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
+    CREATE TABLE #RptEmp (employee_id int, [Employee Code] nvarchar(50), [Employee Name] nvarchar(210), card_no nvarchar(50),
         [Father Name] nvarchar(210), Branch nvarchar(100), Department nvarchar(100), Designation nvarchar(100), Grade nvarchar(100),
         [Machine No] nvarchar(50), [Company Name] nvarchar(100), Comp_Address nvarchar(210), shift_id int, join_date datetime,
         left_date datetime, row_num nvarchar(60))
-    INSERT INTO #Emp EXEC MySP_ReportEmployees @strEmpId
+    EXEC MySP_ReportEmployees @strEmpId
     CREATE TABLE #Dates (att_date datetime)
     SET @d = convert(varchar(10), @dtFrom, 101)
     SET @dEnd = convert(varchar(10), @dtTo, 101)
@@ -908,13 +912,13 @@ BEGIN
     END
     SELECT e.employee_id, t.att_date, isnull((SELECT max(s.shift_id) FROM emp_shift_schedule s WHERE s.employee_id = e.employee_id
             AND convert(varchar(10), s.month_date, 112) = convert(varchar(10), t.att_date, 112) AND s.shift_id > 0), e.shift_id) AS shift_id
-        INTO #Shift FROM #Emp e CROSS JOIN #Dates t
+        INTO #Shift FROM #RptEmp e CROSS JOIN #Dates t
     SELECT year(x.att_date) AS ShiftYear, month(x.att_date) AS ShiftMonth, datename(month, x.att_date) AS month_name, day(x.att_date) AS month_day,
         datename(weekday, x.att_date) AS week_name, x.att_date AS month_date, e.employee_id, x.shift_id, isnull(s.name, '') AS ShiftName,
         convert(varchar(5), s.shift_start, 108) AS shift_start, convert(varchar(5), s.shift_end, 108) AS shift_end, isnull(c.name, '') AS Curr_Shift,
         e.[Employee Code], e.[Employee Name], e.Branch, e.Department, e.Designation, e.[Machine No], e.[Company Name], e.Comp_Address, e.row_num
     FROM #Shift x
-        INNER JOIN #Emp e ON e.employee_id = x.employee_id
+        INNER JOIN #RptEmp e ON e.employee_id = x.employee_id
         LEFT OUTER JOIN shift_master s ON s.id = x.shift_id
         LEFT OUTER JOIN shift_master c ON c.id = e.shift_id
     ORDER BY e.row_num, x.att_date
