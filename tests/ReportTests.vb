@@ -10,7 +10,8 @@ Imports Ixdador
 ''' made from the program's scripts: employees E1 Asha and E2 Ravi of group Staff (Sunday off, break
 ''' deducted) on the General shift (10:00-18:30, 30 minutes' break), holiday 8 March, March 2024 processed.
 ''' E1: 4th on time, 5th 20 minutes late, 6th absent, 7th casual leave. E2: 4th an hour over, 5th half an
-''' hour early, 6th one punch, 7th on duty.
+''' hour early, 6th one punch, 7th on duty. E1 has 12 casual leaves for 2024, rates Basic 31000 and Advance 500
+''' for March, and the Morning shift on the 12th by roster.
 ''' </summary>
 <Collection("SqlServer")>
 Public Class ReportTests
