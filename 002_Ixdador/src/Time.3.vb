@@ -673,4 +673,30 @@ Partial Public Class Time
         End If
     End Sub
 
+    ''' <summary>
+    ''' Opens the tutorials of the screen last tagged by VideoHelp_Tag.
+    ''' </summary>
+    Private Sub btn_VideoHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_VideoHelp.Click
+        Dim objVideo As New frmVideo(strVTag)
+        objVideo.ShowInTaskbar = True
+        objVideo.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Alternates yellow/black and red/white on each tick, so the help button blinks.
+    ''' </summary>
+    Private Sub Timer_VidoHelp_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_VidoHelp.Tick
+        Try
+            If btn_VideoHelp.BackColor = Color.Yellow Then
+                btn_VideoHelp.BackColor = Color.Red
+                btn_VideoHelp.ForeColor = Color.White
+            Else
+                btn_VideoHelp.BackColor = Color.Yellow
+                btn_VideoHelp.ForeColor = Color.Black
+            End If
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
 End Class

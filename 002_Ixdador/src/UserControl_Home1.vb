@@ -99,11 +99,11 @@ Public Class UserControl_Home1
         objform.ShowDialog()
     End Sub
 
-    Private Sub lbl_Tot_Emp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lbl_Tot_Emp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl_Live_Emp.Click
         Dim objform As New Frm_SMSEmail_List("TOT_EMP", strDbtype, "Total Employee List")
         objform.ShowDialog()
     End Sub
-    Private Sub lbl_Tot_Stu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lbl_Tot_Stu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl_Live_Stu.Click
         Dim objform As New Frm_SMSEmail_List("TOT_STU", strDbtype, "Total Student List")
         objform.ShowDialog()
     End Sub

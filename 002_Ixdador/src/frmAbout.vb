@@ -35,7 +35,7 @@ Public Class frmAbout
     End Sub
 
     Private Sub btn_close_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_close.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)

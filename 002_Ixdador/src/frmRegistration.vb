@@ -247,10 +247,10 @@ Public Class frmRegistration
             Application.Exit()
         Else
             If strActStatus = String.Empty Then
-                Me.Dispose()
+                Me.Close()
             Else
                 If strActStatus = "A" Then
-                    Me.Dispose()
+                    Me.Close()
                 End If
             End If
         End If

@@ -392,7 +392,7 @@ Public Class frmUpdateLic
             strLicpath = G_AplPath
             If File.Exists(strLicpath & "\" & "LicServer.ini") = False Then
                 MessageBox.Show("sorry could not register with the License server", "configure file is missing", MessageBoxButtons.OK)
-                Me.Dispose()
+                Me.Close()
                 Exit Sub
             End If
             ' LicServer.ini decrypts to at least four "^"-separated fields: server, port, user id
@@ -620,9 +620,9 @@ Public Class frmUpdateLic
         If strActStatus = "D" Then
             Application.Exit()
         ElseIf strActStatus = String.Empty Then
-            Me.Dispose()
+            Me.Close()
         ElseIf strActStatus = "A" Then
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
     ''' <summary>

@@ -636,8 +636,9 @@ Public Class frmVideo
     End Sub
 
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        ' Dispose closes the window and also releases the player control it contains.
-        Dispose()
+        ' Close, not Dispose: under Mono a modal form disposed from its own handler leaves every
+        ' other window refusing input.
+        Me.Close()
     End Sub
 
     Private Sub btn_Maximize_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Maximize.Click

@@ -121,10 +121,31 @@ BEGIN
 END
 GO
 -- Today's SMS (@MasterName SMS_LOG) or e-mails (EMAIL_LOG) of the log, one row per message with the person it went
--- to: code or admission number, card, name, department or class, and EMPLOYEE or STUDENT.
+-- to: code or admission number, card, name, department or class, and EMPLOYEE or STUDENT. TOT_EMP and TOT_STU list
+-- the employees or students who have not left, as the home screen's totals count them.
 CREATE PROCEDURE sp_getSMSEmail_StuEmp_List @MasterName nvarchar(100)
 AS
 BEGIN
+    IF @MasterName = 'TOT_EMP'
+    BEGIN
+        SELECT a.employee_code, a.card_no, isnull(a.employee_fname, '') + ' ' + isnull(a.employee_lname, '') AS name,
+            isnull(c.name, '') AS department
+        FROM employees a
+            LEFT OUTER JOIN emp_common_master c ON a.department_id = c.id AND c.tag_type = 'DEPARTMENT'
+        WHERE convert(varchar(10), a.left_date, 103) = '01/01/1900' AND isnull(a.deleted, 0) = 0
+        ORDER BY a.employee_code
+        RETURN
+    END
+    IF @MasterName = 'TOT_STU'
+    BEGIN
+        SELECT a.admin_no AS employee_code, a.Card_no AS card_no, isnull(a.stu_Fname, '') + ' ' + isnull(a.stu_Lname, '') AS name,
+            isnull(c.class_name, '') AS department
+        FROM student_master a
+            LEFT OUTER JOIN class_master c ON a.class_id = c.id
+        WHERE convert(varchar(10), a.left_date, 103) = '01/01/1900' AND isnull(a.Is_delete, 'N') <> 'Y'
+        ORDER BY a.admin_no
+        RETURN
+    END
     SELECT userId, user_type INTO #Log FROM tbl_SMSEmail_Log
         WHERE convert(varchar(10), TranactionTime, 103) = convert(varchar(10), getdate(), 103)
             AND ((@MasterName = 'SMS_LOG' AND isnull(SMS, '') <> '') OR (@MasterName = 'EMAIL_LOG' AND isnull(Email, '') <> ''))
