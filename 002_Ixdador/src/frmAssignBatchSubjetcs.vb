@@ -475,7 +475,7 @@ Public Class frmAssignBatchSubjetcs
                         ' without inserting anything.
                         If dtdataAdd.Rows.Count = 0 Then
                             MessageBox.Show("Please check, no data found for selected period ", "Data not found", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            Me.Dispose()
+                            Me.Close()
                             Exit Sub
                         End If
                         Dim intSubAdd = objTORMENEXSubAdd.BulkRecordInsert(dtdataAdd, "assign_batch_subject", strDatabaseType)
@@ -490,7 +490,7 @@ Public Class frmAssignBatchSubjetcs
 
                     End Using
                     MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    Me.Dispose()
+                    Me.Close()
 
                 Else
                     Exit Sub
@@ -515,6 +515,10 @@ Public Class frmAssignBatchSubjetcs
             ' Clearing the source first makes the grid drop the previous month's columns before
             ' the new table is bound.
             dgv_daySub.DataSource = Nothing
+            ' The calendar shows the table's own columns (Monday to Sunday), which no Create… call
+            ' makes: the grid generates them from the table, as a DataGridView does by default.
+            dgv_daySub.Columns.Clear()
+            dgv_daySub.AutoGenerateColumns = True
             dgv_daySub.DataSource = dt_cal
 
             dgv_daySub.MultiSelect = True
@@ -640,7 +644,7 @@ Public Class frmAssignBatchSubjetcs
         SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
     End Sub
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>

@@ -114,7 +114,7 @@ Public Class frm_StudentGroupMaster
                 txt_CategoryName.Text = Dt_SelectedMaster.Rows(0)("name")
                 ddl_WeeklyOff_I.Text = Dt_SelectedMaster.Rows(0)("first_weekly_off")
                 ddl_WeeklyOff_II.Text = Dt_SelectedMaster.Rows(0)("second_weekly_off")
-                dtp_Applicable.Text = Dt_SelectedMaster.Rows(0)("applicable_date")
+                dtp_Applicable.Value = Dt_SelectedMaster.Rows(0)("applicable_date")
                 txt_Remarks.Text = Dt_SelectedMaster.Rows(0)("remarks").ToString
                 ' This keeps the stored date for FillApply_WeeklyOff and for the date-changed test
                 ' in UpdateCategoryMaster.
@@ -416,7 +416,7 @@ Public Class frm_StudentGroupMaster
                         AddCategoryMaster_Tra()
                         Add_WeeklyOff_II()
                         MessageBox.Show(ResultMessage(m_Variable.MessageBoxMessage.Save), GetCaption(m_Variable.Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        Me.Dispose()
+                        Me.Close()
                     End If
                 Else
                     Disable_DataGrid()
@@ -430,13 +430,13 @@ Public Class frm_StudentGroupMaster
                         If Not m_Variable.blnWizardOn Then
                             MessageBox.Show(ResultMessage(m_Variable.MessageBoxMessage.Update), GetCaption(m_Variable.Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
-                        Me.Dispose()
+                        Me.Close()
                     Else
                         Disable_DataGrid()
                     End If
                 Else
                     UpdateCategoryMaster()
-                    Me.Dispose()
+                    Me.Close()
                 End If
 
             End If
@@ -701,7 +701,7 @@ Public Class frm_StudentGroupMaster
         intRes = MessageBox.Show(ConfirmationMessage(m_Variable.MessageBoxMessage.Close), GetCaption(m_Variable.Caption.Close), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
         If intRes = Windows.Forms.DialogResult.Yes Then
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
     ''' <summary>
