@@ -286,6 +286,11 @@ Public Class ShiftTests
         Assert.Equal(1, Query(strCon, "select shift_roasterid from employees where employee_id=7").Rows(0)(0))
         Assert.Equal(1, frm.dgv_EmployeeDetails.RowCount)
 
+        ' A roster employees are on is not modified.
+        Dim frmRoster = Shown(New frmRoster_Master("MODIFY", Row(List(strCon, "ROSTERMASTER"), "id=1"), 0, "SQL"))
+        Assert.Equal({"Roster in Use"}, Click(frmRoster.btn_Save).ToArray())
+        frmRoster.Close()
+
         ' The second roster covers the same days: the employee already has them.
         Using check As New TORMENEXCommonMaster(strCon, "", "SQL", 1)
             Dim dtEmp As New DataTable
