@@ -44,20 +44,37 @@ Public Class ShiftTests
 
     ' Clicks the button, answering Yes to every message box it shows; returns their captions.
     Private Shared Function Click(ByVal btn As Button) As List(Of String)
+        Return Answering(AddressOf btn.PerformClick)
+    End Function
+
+    Private Shared Function Answering(ByVal action As Action) As List(Of String)
+        Return InDialog(Of Form)(action, Nothing)
+    End Function
+
+    ' Runs open, answering Yes to every message box; when work is given, open shows a modal
+    ' dialog of type T, and work gets it once it is up. Returns the message boxes' captions.
+    Private Shared Function InDialog(Of T As Form)(ByVal open As Action, ByVal work As Action(Of T)) As List(Of String)
         Dim captions As New List(Of String)
-        Using tmr As New Timer()
-            tmr.Interval = 50
-            AddHandler tmr.Tick, Sub()
-                                     For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                         If box.GetType().Name = "MessageBoxForm" Then
-                                             captions.Add(box.Text)
-                                             box.DialogResult = DialogResult.Yes
-                                         End If
-                                     Next
-                                 End Sub
-            tmr.Start()
-            btn.PerformClick()
-            tmr.Stop()
+        Using tmrBox As New Timer(), tmrDialog As New Timer()
+            tmrBox.Interval = 50
+            tmrDialog.Interval = 50
+            AddHandler tmrBox.Tick, Sub()
+                                        For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                            If box.GetType().Name = "MessageBoxForm" Then
+                                                captions.Add(box.Text)
+                                                box.DialogResult = DialogResult.Yes
+                                            End If
+                                        Next
+                                    End Sub
+            AddHandler tmrDialog.Tick, Sub()
+                                           Dim frm As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                           If frm Is Nothing Then Exit Sub
+                                           tmrDialog.Stop()
+                                           work(frm)
+                                       End Sub
+            tmrBox.Start()
+            If work IsNot Nothing Then tmrDialog.Start()
+            open()
         End Using
         Return captions
     End Function
@@ -68,13 +85,14 @@ Public Class ShiftTests
         Return frm
     End Function
 
-    ' The list's rows of a tag, as UserControlMain loads them; Select picks the one the list hands a form.
+    ' The list's rows of a tag, as UserControlMain loads them.
     Private Shared Function List(ByVal strCon As String, ByVal strTag As String) As DataTable
         Using master As New TORMENEXCommonMaster(strCon, strTag, "SQL", 1)
             Return master.GetMaster(0, "SQL").Tables("Master_info")
         End Using
     End Function
 
+    ' The rows strFilter keeps, as the list hands the selected row to a form.
     Private Shared Function Row(ByVal dt As DataTable, ByVal strFilter As String) As DataTable
         dt.DefaultView.RowFilter = strFilter
         Return dt.DefaultView.ToTable()
@@ -93,53 +111,63 @@ Public Class ShiftTests
     End Function
 
     <Fact>
-    Public Sub Shift_master_saves_a_shift_with_its_breaks_and_modifies_it()
+    Public Sub Shift_master_list_adds_a_shift_with_its_breaks_and_modifies_it()
         Dim strCon As String = Database()
-        Dim frm = Shown(New frmShift_Master("NEW", New DataTable, 0, "SQL"))
-        frm.txt_Name.Text = "Morning"
-        frm.txt_DispName.Text = "MOR"
-        frm.dtp_ShiftStart.Value = At(6)
-        frm.dtp_ShiftEnd.Value = At(14)
-        frm.txt_GraceBefore.Text = "5"
-        frm.txt_GraceAfter.Text = "10"
-        frm.dtp_HalfDayEnd.Value = At(10)
-        frm.txt_HalfDayMinWork.Text = "240"
-        frm.txt_BreakName.Text = "Tea"
-        frm.dtp_BreakStart.Value = At(9)
-        frm.dtp_BreakEnd.Value = At(9.25)
-        frm.btn_AddBreak.PerformClick()
-        Assert.Equal({"Save", "Save"}, Click(frm.btn_Save).ToArray())
-        Assert.True(frm.IsDisposed)
+        Using host As New Form()
+            Dim uc As New UserControlMain("SHIFTMASTER", "Shift Details")
+            host.Controls.Add(uc)
+            host.Show()
+            Application.DoEvents()
+            Assert.Equal({"Save", "Save"}, InDialog(Of frmShift_Master)(AddressOf uc.btn_New.PerformClick,
+                Sub(frm)
+                    frm.txt_Name.Text = "Morning"
+                    frm.txt_DispName.Text = "MOR"
+                    frm.dtp_ShiftStart.Value = At(6)
+                    frm.dtp_ShiftEnd.Value = At(14)
+                    frm.txt_GraceBefore.Text = "5"
+                    frm.txt_GraceAfter.Text = "10"
+                    frm.dtp_HalfDayEnd.Value = At(10)
+                    frm.txt_HalfDayMinWork.Text = "240"
+                    frm.txt_BreakName.Text = "Tea"
+                    frm.dtp_BreakStart.Value = At(9)
+                    frm.dtp_BreakEnd.Value = At(9.25)
+                    frm.btn_AddBreak.PerformClick()
+                    frm.btn_Save.PerformClick()
+                End Sub).ToArray())
 
-        Dim dt As DataTable = Row(List(strCon, "SHIFTMASTER"), "name='Morning'")
-        Assert.Equal(1, dt.Rows.Count)
-        Assert.Equal("MOR", dt.Rows(0)("disp_name"))
-        Assert.Equal(#1/1/1900 6:00:00 AM#, dt.Rows(0)("shift_start"))
-        Assert.Equal(#1/1/1900 2:00:00 PM#, dt.Rows(0)("shift_end"))
-        Assert.Equal(480, dt.Rows(0)("shift_minute"))
-        Assert.Equal("Day Shift", dt.Rows(0)("shift_status"))
-        Assert.Equal(1, dt.Rows(0)("totalbreak_no"))
-        Assert.Equal(5, dt.Rows(0)("grace_before"))
-        Assert.Equal(10, dt.Rows(0)("grace_after"))
-        Assert.Equal(#1/1/1900 10:00:00 AM#, dt.Rows(0)("halfday_end"))
-        Assert.Equal(240, dt.Rows(0)("halfday_minwork"))
-        Dim dtBreak As DataTable = Query(strCon, "select name, start_time, end_time, total_minute from shiftbreak_dtl")
-        Assert.Equal(1, dtBreak.Rows.Count)
-        Assert.Equal("Tea", dtBreak.Rows(0)("name"))
-        Assert.Equal(15, dtBreak.Rows(0)("total_minute"))
+            Assert.Equal(1, uc.DgvMain.RowCount)
+            Dim dt As DataTable = Row(List(strCon, "SHIFTMASTER"), "name='Morning'")
+            Assert.Equal("MOR", dt.Rows(0)("disp_name"))
+            Assert.Equal(#1/1/1900 6:00:00 AM#, dt.Rows(0)("shift_start"))
+            Assert.Equal(#1/1/1900 2:00:00 PM#, dt.Rows(0)("shift_end"))
+            Assert.Equal(480, dt.Rows(0)("shift_minute"))
+            Assert.Equal("Day Shift", dt.Rows(0)("shift_status"))
+            Assert.Equal(1, dt.Rows(0)("totalbreak_no"))
+            Assert.Equal(5, dt.Rows(0)("grace_before"))
+            Assert.Equal(10, dt.Rows(0)("grace_after"))
+            Assert.Equal(#1/1/1900 10:00:00 AM#, dt.Rows(0)("halfday_end"))
+            Assert.Equal(240, dt.Rows(0)("halfday_minwork"))
+            Dim dtBreak As DataTable = Query(strCon, "select name, start_time, end_time, total_minute from shiftbreak_dtl")
+            Assert.Equal(1, dtBreak.Rows.Count)
+            Assert.Equal("Tea", dtBreak.Rows(0)("name"))
+            Assert.Equal(15, dtBreak.Rows(0)("total_minute"))
 
-        ' Modify: the shift ends an hour later and loses its break.
-        frm = Shown(New frmShift_Master("MODIFY", dt, 0, "SQL"))
-        Assert.Equal("Morning", frm.txt_Name.Text)
-        Assert.Equal(1, frm.dgv_Break.RowCount)
-        frm.dtp_ShiftEnd.Value = At(15)
-        frm.dgv_Break.CurrentCell = frm.dgv_Break("name", 0)
-        frm.btn_RemoveBreak.PerformClick()
-        Assert.Equal({"Update", "Update"}, Click(frm.btn_Save).ToArray())
-        dt = Row(List(strCon, "SHIFTMASTER"), "name='Morning'")
-        Assert.Equal(540, dt.Rows(0)("shift_minute"))
-        Assert.Equal(0, dt.Rows(0)("totalbreak_no"))
-        Assert.Equal(0, Query(strCon, "select * from shiftbreak_dtl").Rows.Count)
+            ' Modify the listed shift: it ends an hour later and loses its break.
+            uc.DgvMain.CurrentCell = uc.DgvMain("disp_name", 0)
+            Assert.Equal({"Update", "Update"}, InDialog(Of frmShift_Master)(AddressOf uc.btn_Modify.PerformClick,
+                Sub(frm)
+                    Assert.Equal("Morning", frm.txt_Name.Text)
+                    Assert.Equal(1, frm.dgv_Break.RowCount)
+                    frm.dtp_ShiftEnd.Value = At(15)
+                    frm.dgv_Break.CurrentCell = frm.dgv_Break("name", 0)
+                    frm.btn_RemoveBreak.PerformClick()
+                    frm.btn_Save.PerformClick()
+                End Sub).ToArray())
+            dt = Row(List(strCon, "SHIFTMASTER"), "name='Morning'")
+            Assert.Equal(540, dt.Rows(0)("shift_minute"))
+            Assert.Equal(0, dt.Rows(0)("totalbreak_no"))
+            Assert.Equal(0, Query(strCon, "select * from shiftbreak_dtl").Rows.Count)
+        End Using
     End Sub
 
     <Fact>
@@ -269,6 +297,14 @@ Public Class ShiftTests
             Next
         Next
         Dim strCon As String = Database(rows.ToArray())
+
+        ' With no roster the scheduler says so and closes.
+        Database(strShiftRows)
+        Dim frmNone As New frm_RosterAssign("SQL")
+        Assert.Equal({"Require"}, Answering(AddressOf frmNone.Show).ToArray())
+        Assert.False(frmNone.Visible)
+        frmNone.Dispose()
+        m_Variable.G_ConString = strCon
 
         Dim frm = Shown(New frm_RosterAssign("SQL"))
         Assert.Equal("R1", frm.ddl_Shift.SelectedValue)
