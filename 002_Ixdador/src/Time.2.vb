@@ -678,7 +678,6 @@ Partial Public Class Time
         Dim frmSched As New frm_RosterAssign(strDbtype)
         strBtnName = ShiftScheduler.Text.Trim
         frmSched.ShowDialog()
-        frmSched.Dispose()
     End Sub
 
 

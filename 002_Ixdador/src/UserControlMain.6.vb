@@ -164,19 +164,16 @@ Partial Public Class UserControlMain
                 Dim ObjShift As New frmShift_Master("NEW", Dt_Filter_Record, 0, strDbtype)
                 ObjShift.ShowInTaskbar = False
                 ObjShift.ShowDialog()
-                ObjShift.Dispose()
 
             ElseIf strFrmTag.ToUpper = "SHIFTGROUP" Then
                 Dim Objshift_assign As New frmGroup_Assignment("NEW", Dt_Filter_Record, 0, "Group Details", strDbtype)
                 Objshift_assign.ShowInTaskbar = False
                 Objshift_assign.ShowDialog()
-                Objshift_assign.Dispose()
 
             ElseIf strFrmTag.ToUpper = "ROSTERMASTER" Then
                 Dim ObjRoster_Master As New frmRoster_Master("NEW", Dt_Filter_Record, 0, strDbtype)
                 ObjRoster_Master.ShowInTaskbar = False
                 ObjRoster_Master.ShowDialog()
-                ObjRoster_Master.Dispose()
 
             ElseIf strFrmTag.ToUpper = "LEAVEGROUP" Then
 

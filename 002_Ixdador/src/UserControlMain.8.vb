@@ -156,17 +156,14 @@ Partial Public Class UserControlMain
                 Dim ShiftMst As New frmShift_Master("MODIFY", Dt_Filter_Record, 0, strDbtype)
                 ShiftMst.ShowInTaskbar = False
                 ShiftMst.ShowDialog()
-                ShiftMst.Dispose()
             ElseIf strFrmTag.ToUpper = "SHIFTGROUP" Then
                 Dim ShiftGrp As New frmGroup_Assignment("MODIFY", Dt_Filter_Record, 0, "Group Details", strDbtype)
                 ShiftGrp.ShowInTaskbar = False
                 ShiftGrp.ShowDialog()
-                ShiftGrp.Dispose()
             ElseIf strFrmTag.ToUpper = "ROSTERMASTER" Then
                 Dim RosterMst As New frmRoster_Master("MODIFY", Dt_Filter_Record, 0, strDbtype)
                 RosterMst.ShowInTaskbar = False
                 RosterMst.ShowDialog()
-                RosterMst.Dispose()
             ElseIf strFrmTag.ToUpper = "LEAVEGROUP" Then
                 strFormName = "Leave Group Modification"
                 Dim LevGrp As New frm_LeaveGroup("MODIFY", strFormName, intMaster_Id, Dt_Filter_Record, "", strDbtype)

@@ -111,17 +111,14 @@ Partial Public Class UserControlMain
                 Dim form_id As New frmShift_Master("VIEW", Dt_Filter_Record, 0, strDbtype)
                 form_id.ShowInTaskbar = False
                 form_id.ShowDialog()
-                form_id.Dispose()
             ElseIf strFrmTag.ToUpper = "SHIFTGROUP" Then
                 Dim form_id As New frmGroup_Assignment("VIEW", Dt_Filter_Record, 0, "Group Details", strDbtype)
                 form_id.ShowInTaskbar = False
                 form_id.ShowDialog()
-                form_id.Dispose()
             ElseIf strFrmTag.ToUpper = "ROSTERMASTER" Then
                 Dim form_id As New frmRoster_Master("VIEW", Dt_Filter_Record, 0, strDbtype)
                 form_id.ShowInTaskbar = False
                 form_id.ShowDialog()
-                form_id.Dispose()
             ElseIf strFrmTag.ToUpper = "LEAVEGROUP" Then
                 strFormName = "Leave Group Master "
                 Dim form_id As New frm_LeaveGroup("VIEW", strFormName, intMaster_Id, Dt_Filter_Record, "", strDbtype)
