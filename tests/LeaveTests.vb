@@ -114,11 +114,19 @@ Public Class LeaveTests
         Dialogs.Open(frm)
         frm.txt_LeaveGroup.Text = "Teaching"
         frm.dtp_YearFrom.Value = dtYear
-        For Each dr As DataRow In CType(frm.dgv_LeaveList.DataSource, DataTable).Rows
-            If dr("leave_type").ToString = "CL" Then
-                dr("chk") = 1 : dr("total_alwd") = 10 : dr("negative_alwd") = "No" : dr("carry_forward_alwd") = "Yes" : dr("max_carry_forward") = 2
-            End If
-        Next
+        ' CL is ticked as a click does it under Mono (the tick is committed as the cell is left), which
+        ' opens its row for the allowances.
+        Dim dgv As DataGridView = frm.dgv_LeaveList
+        Dim intRow As Integer = dgv.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells("leave_type").Value.ToString = "CL").Index
+        Assert.True(dgv("total_alwd", intRow).ReadOnly)
+        dgv.CurrentCell = dgv("chk", intRow)
+        GetType(DataGridViewCell).GetMethod("OnContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
+            .Invoke(dgv.CurrentCell, {New DataGridViewCellEventArgs(dgv.CurrentCell.ColumnIndex, intRow)})
+        dgv.EndEdit()
+        Assert.False(dgv("total_alwd", intRow).ReadOnly)
+        Dim dr As DataRow = CType(dgv.DataSource, DataTable).Rows(intRow)
+        Assert.Equal(1, CInt(dr("chk")))
+        dr("total_alwd") = 10 : dr("negative_alwd") = "No" : dr("carry_forward_alwd") = "Yes" : dr("max_carry_forward") = 2
         Assert.Equal({"Save", "Save"}, Dialogs.Answer(Sub() frm.btn_Save.PerformClick()).ToArray())
         Dim dtGroup As DataTable = Query(strCon, "select id, leave_id, group_name, total_alwd, start_month, carry_forward_alwd, max_carry_forward from leavegroup_master")
         Assert.Equal(1, dtGroup.Rows.Count)

@@ -75,7 +75,8 @@ Partial Public Class DalCommonMaster
                         SQL = "select distinct ltrim(rtrim(a.employee_code)) as [Employee Code], isnull(a.card_no,'') as card_no, " & _
                             "ltrim(rtrim(isnull(a.employee_fname,''))) + ' ' + ltrim(rtrim(isnull(a.employee_lname,''))) as [Employee Name], " & _
                             "isnull(a.father_fname,'') + ' ' + isnull(a.father_lname,'') as [Father Name], b.name as [Branch], c.name as [Department], " & _
-                            "d.name as [Designation], f.name as [Category], a.gender as [Gender], convert(varchar(10),a.join_date,103) as [Joining Date], " & _
+                            "d.name as [Designation], f.name as [Category], a.gender as [Gender], convert(varchar(10),a.birth_date,103) as [Birth Date], " & _
+                            "convert(varchar(10),a.join_date,103) as [Joining Date], " & _
                             "convert(varchar(10),isnull(a.left_date,'01/01/1900'),103) as [Left Date], a.comp_id, a.employee_id, a.leave_group, " & _
                             strEmpRowNum & " as row_num from employees a inner join branch_master b on a.branch_id=b.id " & _
                             "inner join emp_common_master c on a.department_id=c.id and c.tag_type='DEPARTMENT' " & _

@@ -541,10 +541,17 @@ Partial Public Class frm_EmployeeMaster
 #End Region
 
 #Region "Pages and sections"
+    ''' <summary>
+    ''' The other pages are added after the employee's own or taken away; the page in front stays.
+    ''' </summary>
     Private Sub Show_Tabs(ByVal blnAll As Boolean)
-        tc_EmpDetails.TabPages.Clear()
-        tc_EmpDetails.TabPages.AddRange(New TabPage() {Tb_Personal_Info, tb_EmpDtl, tb_Communication})
-        If blnAll Then tc_EmpDetails.TabPages.AddRange(New TabPage() {tb_QualificationNExperience, tb_AlwDed, tb_Leave, tb_Shift})
+        For Each tb As TabPage In New TabPage() {tb_QualificationNExperience, tb_AlwDed, tb_Leave, tb_Shift}
+            If Not blnAll Then
+                tc_EmpDetails.TabPages.Remove(tb)
+            ElseIf Not tc_EmpDetails.TabPages.Contains(tb) Then
+                tc_EmpDetails.TabPages.Add(tb)
+            End If
+        Next
     End Sub
 
     Private Sub chk_AllTabs_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_AllTabs.CheckedChanged
