@@ -118,12 +118,15 @@ Public Class LeaveTests
         ' opens its row for the allowances.
         Dim dgv As DataGridView = frm.dgv_LeaveList
         Dim intRow As Integer = dgv.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells("leave_type").Value.ToString = "CL").Index
-        Assert.True(dgv("total_alwd", intRow).ReadOnly)
+        dgv.CurrentCell = dgv("total_alwd", intRow)
+        Assert.False(dgv.BeginEdit(True))
         dgv.CurrentCell = dgv("chk", intRow)
         GetType(DataGridViewCell).GetMethod("OnContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
             .Invoke(dgv.CurrentCell, {New DataGridViewCellEventArgs(dgv.CurrentCell.ColumnIndex, intRow)})
         dgv.EndEdit()
-        Assert.False(dgv("total_alwd", intRow).ReadOnly)
+        dgv.CurrentCell = dgv("total_alwd", intRow)
+        Assert.True(dgv.BeginEdit(True))
+        dgv.EndEdit()
         Dim dr As DataRow = CType(dgv.DataSource, DataTable).Rows(intRow)
         Assert.Equal(1, CInt(dr("chk")))
         dr("total_alwd") = 10 : dr("negative_alwd") = "No" : dr("carry_forward_alwd") = "Yes" : dr("max_carry_forward") = 2

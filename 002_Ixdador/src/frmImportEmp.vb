@@ -52,7 +52,7 @@ Public Class frmImportEmp
 
     ''' <summary>
     ''' Reads the file into the list; a row the import would refuse (no code or first name, a date that
-    ''' is no yyyy-MM-dd, joining before birth) gets its reason at once. Dates go on as yyyyMMdd.
+    ''' is no yyyy-MM-dd, joining before birth) gets its reason at once.
     ''' </summary>
     Friend Sub Read_File(ByVal strFile As String)
         Dim strLines() As String = File.ReadAllLines(strFile)
@@ -84,9 +84,7 @@ Public Class frmImportEmp
             For Each strDate As String In {"Birth_Date", "Join_Date", "Confirm_Date"}
                 Dim dtValue As Date
                 If drEmp(strDate).ToString = "" Then Continue For
-                If Date.TryParseExact(drEmp(strDate).ToString, "yyyy-MM-dd", Nothing, Globalization.DateTimeStyles.None, dtValue) Then
-                    drEmp(strDate) = dtValue.ToString("yyyyMMdd")
-                Else
+                If Not Date.TryParseExact(drEmp(strDate).ToString, "yyyy-MM-dd", Nothing, Globalization.DateTimeStyles.None, dtValue) Then
                     lstReason.Add("Invalid " & strDate.Replace("_", " ") & " (yyyy-MM-dd)")
                 End If
             Next
@@ -129,6 +127,12 @@ Public Class frmImportEmp
             For Each drEmp As DataRow In Dt_Import.Rows
                 If IsDBNull(drEmp("Failure_Reason")) AndAlso dtSend.Rows.Count >= intFree Then drEmp("Failure_Reason") = "Please upgrade license to add more Employees."
                 If IsDBNull(drEmp("Failure_Reason")) Then dtSend.ImportRow(drEmp) Else dtRefused.ImportRow(drEmp)
+            Next
+            ' The dates go on as yyyyMMdd, which SQL Server reads the same under any date format.
+            For Each drEmp As DataRow In dtSend.Rows
+                For Each strDate As String In {"Birth_Date", "Join_Date", "Confirm_Date"}
+                    If drEmp(strDate).ToString <> "" Then drEmp(strDate) = Date.ParseExact(drEmp(strDate).ToString, "yyyy-MM-dd", Nothing).ToString("yyyyMMdd")
+                Next
             Next
             Dim intImported As Integer = 0
             If dtSend.Rows.Count > 0 Then

@@ -271,6 +271,10 @@ Public Class frm_LeaveGroup
                 dgv_LeaveList.Columns("leave_type").DefaultCellStyle.BackColor = Color.LightGray
                 dgv_LeaveList.Columns("chk").ReadOnly = False
                 dgv_LeaveList.Columns("chk").DefaultCellStyle.BackColor = Color.White
+                ' Mono keeps every cell of a read-only column read-only; the rows below lock each cell.
+                For intCol = 4 To dgv_LeaveList.Columns.Count - 1
+                    dgv_LeaveList.Columns(intCol).ReadOnly = False
+                Next
                 For intRow = 0 To dgv_LeaveList.Rows.Count - 1
                     ' chk may come back as DBNull, a Boolean or a number. Rows that are not ticked
                     ' get columns 4 onward locked, so allowances can be entered only for selected
