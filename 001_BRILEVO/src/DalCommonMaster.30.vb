@@ -276,6 +276,27 @@ Partial Public Class DalCommonMaster
                             "case upper(a.User_Type) when 'U' then 'User' when 'E' then 'Employee' end as UserType, " & _
                             "case upper(a.Role_Type) when 'N' then 'Normal' when 'S' then 'Super' end as RoleType " & _
                             "from tbl_ApprovelMaster a inner join login_info b on a.emp_userid=b.id"
+                    Case "EMPMSTT"
+                        ' Employees no other login is linked to; intEmpId is the login being edited (0 new).
+                        SQL = "select a.employee_id, ltrim(rtrim(a.employee_code)) as Employee_Code, ltrim(rtrim(isnull(a.employee_fname,''))) + ' ' + ltrim(rtrim(isnull(a.employee_lname,''))) as Employee_Name " & _
+                            "from employees a where a.employee_id not in (select isnull(emp_id,0) from login_info where id<>@intEmpId) order by a.employee_code"
+                    Case "SELECT_USER"
+                        ' Logins other than the administrator that hold no allowed masters yet.
+                        SQL = "select distinct 0 as chk, login_name as name, id from login_info where id>1 and id not in (select distinct userid from user_app_permission)"
+                    Case "USERAPPROVER"
+                        ' Logins that are not approvers yet.
+                        SQL = "select a.id, isnull(ltrim(rtrim(b.employee_code)),'') as employee_code, isnull(b.card_no,'') as card_no, ltrim(rtrim(a.login_name)) as login_name, " & _
+                            "isnull(b.employee_fname,'') + ' ' + isnull(b.employee_lname,'') as Employee_Name from login_info a left join employees b on a.emp_id=b.employee_id " & _
+                            "where a.id not in (select emp_userid from tbl_ApprovelMaster) order by a.login_name"
+                    Case "TEAM_MEMBER_INFO"
+                        ' Live employees with the approver whose team each is in (Approvel_Id, 0 for none).
+                        SQL = "select distinct a.employee_id, ltrim(rtrim(a.employee_code)) as Employee_Code, a.card_no as Card_No, " & _
+                            "ltrim(rtrim(isnull(a.employee_fname,''))) + ' ' + ltrim(rtrim(isnull(a.employee_lname,''))) as Employee_Name, b.name as Branch, c.name as Department, " & _
+                            "d.name as Designation, isnull(g.emp_id,0) as Aasigned, isnull(g.App_id,0) as Approvel_Id, isnull(g.Tag_type,'') as Tag_Type, " & _
+                            strEmpRowNum & " as Row_num from employees a left join branch_master b on a.branch_id=b.id " & _
+                            "left join emp_common_master c on a.department_id=c.id and c.tag_type='DEPARTMENT' " & _
+                            "left join emp_common_master d on a.designation_id=d.id and d.tag_type='DESIGNATION' left join tbl_team g on a.employee_id=g.emp_id " & _
+                            "where convert(varchar(10),isnull(a.left_date,'01/01/1900'),103)='01/01/1900'" & UserPermission("branch", "a.branch_id") & " order by Row_num"
                     Case "FRMBACKUPFINGRE"
                         SQL = "select 0 as chk, a.Dev_Id, a.Dev_Code, a.Dev_Name, a.Dev_SortName, b.name as Dev_Location, a.Dev_Direction, a.Dev_ConType, a.Dev_Type, " & _
                             "a.Dev_Ip, a.Dev_PortNum, a.Dev_BaudRate, a.Dev_Pwd, a.Dev_ComPort, a.Dev_LastLogDown, a.Dev_WorkingStat, a.Dev_Location as Branch_id, " & _
@@ -348,8 +369,9 @@ Partial Public Class DalCommonMaster
                         SQL = "select id, class_name, disp_name, section_name, tot_student, min_age, duration_type, total_duration, room_no, order_no, " & _
                             "parent_id, seniority from class_master where parent_id=@intEmpId order by order_no"
                     Case "CLASSSECTION"
+                        ' The sections of one class; "All" classes (0) have none, so the list offers "All".
                         SQL = "select id, isnull(section_name,disp_name) as Name, parent_id from class_master " & _
-                            "where (@intEmpId=0 and parent_id>0) or parent_id=@intEmpId order by order_no"
+                            "where @intEmpId>0 and parent_id=@intEmpId order by order_no"
                     Case "CLASS_FOR_SESSION", "CLASS_FORSTUDENTLISTFORM"
                         ' With no session given, the classes of the default session.
                         SQL = "select distinct a.id, a.class_name, a.class_name as [Class Name] from class_master a " & _
@@ -401,15 +423,14 @@ Partial Public Class DalCommonMaster
                             "left outer join Student_Attendance t on t.stu_id=a.student_id and convert(varchar(10),t.Att_month,103)=convert(varchar(10),getdate(),103) " & _
                             "where isnull(a.Is_delete,'N')<>'Y' and (@intEmpId=0 or a.session_id=@intEmpId) order by a.admin_no"
                     Case "STUDENTMST_SELECTED"
-                        ' One student's record as frmStudentMaster shows it: names for the ids its combos list,
-                        ' dates as its pickers' dd/MM/yyyy text.
+                        ' One student's record as frmStudentMaster shows it, with names for the ids its combos list.
                         SQL = "select a.student_id, isnull(a.admin_no,'') as admin_no, isnull(a.Card_no,'') as card_no, isnull(a.enroll_no,'') as enroll_no, " & _
                             "isnull(b.name,'') as Branch, isnull(se.session_name,'') as session_name, isnull(p.class_name,isnull(c.class_name,'')) as class_name, " & _
                             "isnull(a.stu_Fname,'') as stu_Fname, isnull(a.stu_Lname,'') as stu_Lname, isnull(a.father_name,'') as Father_Name, " & _
                             "isnull(a.mother_name,'') as Mother_Name, isnull(a.guardian_name,'') as Guardian_name, r.name as Religion, ss.name as Socialstatus, " & _
-                            "n.name as nationality, bg.name as BloodGroup, isnull(a.gender,'') as gender, convert(varchar(10),isnull(a.birth_date,'01/01/1900'),103) as birth_date, " & _
-                            "isnull(s.school_nm,'') as school, convert(varchar(10),isnull(a.admin_date,'01/01/1900'),103) as Admin_date, " & _
-                            "convert(varchar(10),isnull(a.left_date,'01/01/1900'),103) as Left_date, a.physical_status as Physical_status, isnull(a.stu_aadhar_no,'') as Stu_aadhar_no, " & _
+                            "n.name as nationality, bg.name as BloodGroup, isnull(a.gender,'') as gender, isnull(a.birth_date,'01/01/1900') as birth_date, " & _
+                            "isnull(s.school_nm,'') as school, isnull(a.admin_date,'01/01/1900') as Admin_date, " & _
+                            "isnull(a.left_date,'01/01/1900') as Left_date, a.physical_status as Physical_status, isnull(a.stu_aadhar_no,'') as Stu_aadhar_no, " & _
                             "a.emergency_contact_name, a.emergency_ph, a.emergency_mobile, g.group_name as studentGroup, sh.name as shift, h.group_name as holidays, " & _
                             "sg.name as shiftgroup, a.live_with, a.birth_place as Birth_place, a.family_name as Family_name, a.nickname, isnull(a.Sms_alert,'N') as sms_alert, " & _
                             "isnull(a.Email_Alert,'N') as email_alert, a.struck_remarks, a.struck_off, a.Registration_no, a.class_id, a.session_id, a.branch_id, a.school_id " & _
