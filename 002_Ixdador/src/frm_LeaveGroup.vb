@@ -27,6 +27,7 @@ Public Class frm_LeaveGroup
     Private date_Applicable, dt_apply_from As Date
     Private df As MyProgress
     Private intRow, intCol, intTotalAlwd As Integer
+    Private blnChkChanged As Boolean
 
     ''' <summary>
     ''' Fill_Data must precede Fill_DataGrid because it sets date_Applicable. Fill_LeaveCombo needs
@@ -270,6 +271,10 @@ Public Class frm_LeaveGroup
                 dgv_LeaveList.Columns("leave_type").DefaultCellStyle.BackColor = Color.LightGray
                 dgv_LeaveList.Columns("chk").ReadOnly = False
                 dgv_LeaveList.Columns("chk").DefaultCellStyle.BackColor = Color.White
+                ' Mono keeps every cell of a read-only column read-only; the rows below lock each cell.
+                For intCol = 4 To dgv_LeaveList.Columns.Count - 1
+                    dgv_LeaveList.Columns(intCol).ReadOnly = False
+                Next
                 For intRow = 0 To dgv_LeaveList.Rows.Count - 1
                     ' chk may come back as DBNull, a Boolean or a number. Rows that are not ticked
                     ' get columns 4 onward locked, so allowances can be entered only for selected
@@ -967,13 +972,18 @@ Public Class frm_LeaveGroup
     End Sub
 
     Private Sub dgv_LeaveList_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_LeaveList.CellValueChanged
+        If blnDataLoad = True Or blnChkChanged Then Exit Sub
         Try
-            If blnDataLoad = True Then Exit Sub
             If TypeOf dgv_LeaveList.CurrentCell Is DataGridViewCheckBoxCell Then
-                dgv_LeaveList.CommitEdit(DataGridViewDataErrorContexts.Commit)
+                ' Mono commits a tick itself and raises no CurrentCellDirtyStateChanged, so that
+                ' handler's work is done from here; its commit raises this event again, passed over.
+                blnChkChanged = True
+                dgv_LeaveList_CurrentCellDirtyStateChanged(sender, e)
             End If
         Catch ex As Exception
             ShowErrorMessage(ex)
+        Finally
+            blnChkChanged = False
         End Try
     End Sub
 
