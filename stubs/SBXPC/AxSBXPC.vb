@@ -433,26 +433,41 @@ Namespace Global.AxSBXPCLib
         ''' <summary>
         ''' The SDK takes the address of the caller's pinned array as a 32-bit number, as a 32-bit
         ''' program passes it. In a 64-bit process (Mono on x86-64) IntPtr.ToInt32 keeps only the
-        ''' low half of the address, so the high half is taken from this process's managed heap (a
-        ''' pinned array of our own) and the address is used only if an array of the same element
-        ''' type is found there; intLength gets its length. IntPtr.Zero when none is.
+        ''' low half of the address, so the high half is looked for among this process's readable
+        ''' mappings (/proc/self/maps; a large array lies apart from the small ones), and an address
+        ''' is used only if an array of the same element type as a pinned array of our own is found
+        ''' there; intLength gets its length. IntPtr.Zero when none is.
         ''' </summary>
         Private Shared Function CallerArray(ByVal intAddress As Integer, ByVal typElement As Type, ByRef intLength As Integer) As IntPtr
             Dim hProbe As GCHandle = GCHandle.Alloc(Array.CreateInstance(typElement, 1), GCHandleType.Pinned)
             Try
                 Dim ptrProbe As IntPtr = hProbe.AddrOfPinnedObject()
-                Dim ptr As IntPtr
-                If IntPtr.Size = 4 Then
-                    ptr = New IntPtr(intAddress)
-                Else
-                    ptr = New IntPtr((ptrProbe.ToInt64() And &HFFFFFFFF00000000L) Or (CLng(intAddress) And &HFFFFFFFFL))
-                End If
                 ' The array's type word sits before its length, which sits just before the data:
                 ' four pointers before the data on Mono, two on the .NET Framework.
                 Dim intTypeOffset As Integer = If(Type.GetType("Mono.Runtime") Is Nothing, 2, 4) * IntPtr.Size
-                If Marshal.ReadIntPtr(ptr, -intTypeOffset) <> Marshal.ReadIntPtr(ptrProbe, -intTypeOffset) Then Return IntPtr.Zero
-                intLength = Marshal.ReadInt32(ptr, -IntPtr.Size)
-                Return ptr
+                Dim lstCandidates As New List(Of Long)
+                If IntPtr.Size = 4 Then
+                    lstCandidates.Add(intAddress)
+                Else
+                    Dim lngLow As Long = CLng(intAddress) And &HFFFFFFFFL
+                    For Each strLine As String In IO.File.ReadAllLines("/proc/self/maps")
+                        Dim arrParts() As String = strLine.Split(" "c)
+                        If arrParts.Length < 2 OrElse Not arrParts(1).StartsWith("r") Then Continue For
+                        Dim arrRange() As String = arrParts(0).Split("-"c)
+                        Dim lngStart As Long = Convert.ToInt64(arrRange(0), 16), lngEnd As Long = Convert.ToInt64(arrRange(1), 16)
+                        For Each lngHigh As Long In {lngStart And &HFFFFFFFF00000000L, (lngEnd - 1) And &HFFFFFFFF00000000L}
+                            Dim lngPtr As Long = lngHigh Or lngLow
+                            If lngPtr - intTypeOffset >= lngStart AndAlso lngPtr < lngEnd AndAlso Not lstCandidates.Contains(lngPtr) Then lstCandidates.Add(lngPtr)
+                        Next
+                    Next
+                End If
+                For Each lngPtr As Long In lstCandidates
+                    Dim ptr As New IntPtr(lngPtr)
+                    If Marshal.ReadIntPtr(ptr, -intTypeOffset) <> Marshal.ReadIntPtr(ptrProbe, -intTypeOffset) Then Continue For
+                    intLength = Marshal.ReadInt32(ptr, -IntPtr.Size)
+                    Return ptr
+                Next
+                Return IntPtr.Zero
             Finally
                 hProbe.Free()
             End Try
