@@ -399,8 +399,8 @@ Public Class StartPathTests
     End Sub
 
     ''' <summary>
-    ''' This machine's licence as the start path leaves it: a trial in a registry key and a file of
-    ''' the test's own, and a company_rules row; each returns the state to compare with afterwards.
+    ''' The trial's registry values and licence file (the test's own) and the company_rules licence
+    ''' row, joined, to compare before and after.
     ''' </summary>
     Private Shared Function TrialState(ByVal strCon As String) As String
         Return String.Join("|", LicRegConfig.ReadRegistry(m_Variable.strRegPathG).Select(Function(kv) kv.Value)) & "|" &
