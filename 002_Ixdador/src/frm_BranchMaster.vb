@@ -256,7 +256,7 @@ Public Class frm_BranchMaster
         InitializeComponent()
     End Sub
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
     Public Function AddBranchMaster() As Boolean
         Try
@@ -434,7 +434,7 @@ Public Class frm_BranchMaster
                         MessageBox.Show(ResultMessage(m_Variable.MessageBoxMessage.Save), GetCaption(m_Variable.Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
                         ' The form is disposed only after a successful add; if the add fails, the
                         ' form stays open with its values.
-                        Me.Dispose()
+                        Me.Close()
                     End If
                 End If
 
@@ -451,7 +451,7 @@ Public Class frm_BranchMaster
                     If Not m_Variable.blnWizardOn Then
                         MessageBox.Show(ResultMessage(m_Variable.MessageBoxMessage.Update), GetCaption(m_Variable.Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
-                    Me.Dispose()
+                    Me.Close()
                 Else
                     MessageBox.Show("Error during Update Process !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If

@@ -139,7 +139,7 @@ Public Class frm_CommonMaster
     End Sub
 
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
@@ -265,7 +265,7 @@ Public Class frm_CommonMaster
                         MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
                         ' The form closes only after a successful save. On failure it stays open
                         ' with the entries intact.
-                        Me.Dispose()
+                        Me.Close()
                     End If
                 End If
             ElseIf Me.blnEdit = True Then
@@ -279,7 +279,7 @@ Public Class frm_CommonMaster
                     If Not blnWizardOn Then
                         MessageBox.Show(ResultMessage(MessageBoxMessage.Update), GetCaption(Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
-                    Me.Dispose()
+                    Me.Close()
                 Else
                     Exit Sub
                 End If

@@ -515,7 +515,7 @@ Public Class frm_Company
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
 
         ' Closes without asking, and unsaved edits are lost.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Public Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
@@ -529,7 +529,7 @@ Public Class frm_Company
                         Add_CompRules()
 
                         MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        Me.Dispose()
+                        Me.Close()
                     Else
                         MessageBox.Show("Error during Save Process !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
@@ -548,7 +548,7 @@ Public Class frm_Company
                         Save_Image(strFile, intMaxCompId, "Company_Logo", "Logo for Company", strDatabaseType)
                     End If
                     If Not blnWizardOn Then MessageBox.Show(ResultMessage(MessageBoxMessage.Update), GetCaption(Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    Me.Dispose()
+                    Me.Close()
                 Else
                     MessageBox.Show("Error during Update Process !", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If

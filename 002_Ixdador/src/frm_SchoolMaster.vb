@@ -282,7 +282,7 @@ Public Class frm_SchoolMaster
                     If MessageBox.Show(ConfirmationMessage(m_Variable.MessageBoxMessage.Save), GetCaption(m_Variable.Caption.Save), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                         If AddSchool() Then
                             MessageBox.Show(ResultMessage(m_Variable.MessageBoxMessage.Save), GetCaption(m_Variable.Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            Dispose()
+                            Close()
                         End If
                     Else
                         Exit Sub
@@ -309,7 +309,7 @@ Public Class frm_SchoolMaster
                         If m_Variable.blnWizardOn = False Then
                             MessageBox.Show(ResultMessage(m_Variable.MessageBoxMessage.Update), GetCaption(m_Variable.Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
-                        Dispose()
+                        Close()
                     Else
                         Exit Sub
                     End If
@@ -394,10 +394,10 @@ Public Class frm_SchoolMaster
     End Function
     Public Function Updateschool() As Boolean
         Try
-            Dim imageBytes() As Byte
+            Dim imageBytes() As Byte = Imagedata
             Get_ID()
             ' The image bytes are read only when a new file was picked in this session. Otherwise
-            ' imageBytes stays Nothing.
+            ' the logo the record was opened with is written back.
             If strFile.Length > 0 Then
                 imageBytes = ReadImageFile(strFile)
 
@@ -460,7 +460,7 @@ Public Class frm_SchoolMaster
     End Sub
 
     Private Sub btn_Exit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
