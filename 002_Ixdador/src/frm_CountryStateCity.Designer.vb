@@ -34,6 +34,7 @@ Partial Class frm_CountryStateCity
         Me.txt_PinCode = New CustomTextBox.CustomTextBox(Me.components)
         Me.lbl_Remarks = New System.Windows.Forms.Label()
         Me.txt_Remarks = New CustomTextBox.CustomTextBox(Me.components)
+        Me.ep = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.pnl_Header.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -233,4 +234,5 @@ Partial Class frm_CountryStateCity
     Friend WithEvents txt_PinCode As CustomTextBox.CustomTextBox
     Friend WithEvents lbl_Remarks As System.Windows.Forms.Label
     Friend WithEvents txt_Remarks As CustomTextBox.CustomTextBox
+    Friend WithEvents ep As System.Windows.Forms.ErrorProvider
 End Class
