@@ -36,8 +36,14 @@ Partial Class frm_CategoryMaster
         Me.txt_Remarks = New CustomTextBox.CustomTextBox(Me.components)
         Me.lbl_Rules = New System.Windows.Forms.Label()
         Me.dgv_Rules = New CustomGridView.CustomGridView.CustomGridView(Me.components)
+        Me.lbl_StartDay = New System.Windows.Forms.Label()
+        Me.dtp_StartDay = New System.Windows.Forms.DateTimePicker()
+        Me.lbl_Weeks = New System.Windows.Forms.Label()
+        Me.dgv_WeeklyII_Status = New CustomGridView.CustomGridView.CustomGridView(Me.components)
+        Me.ep = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.pnl_Header.SuspendLayout()
         CType(Me.dgv_Rules, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgv_WeeklyII_Status, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'pnl_Header
@@ -51,7 +57,7 @@ Partial Class frm_CategoryMaster
         Me.pnl_Header.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.pnl_Header.Location = New System.Drawing.Point(0, 0)
         Me.pnl_Header.Name = "pnl_Header"
-        Me.pnl_Header.Size = New System.Drawing.Size(560, 34)
+        Me.pnl_Header.Size = New System.Drawing.Size(760, 34)
         Me.pnl_Header.TabIndex = 0
         '
         'btn_Exit
@@ -65,7 +71,7 @@ Partial Class frm_CategoryMaster
         Me.btn_Exit.ForeColor = System.Drawing.Color.White
         Me.btn_Exit.Image = My.Resources.Resources.close
         Me.btn_Exit.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Exit.Location = New System.Drawing.Point(477, 1)
+        Me.btn_Exit.Location = New System.Drawing.Point(677, 1)
         Me.btn_Exit.Name = "btn_Exit"
         Me.btn_Exit.Size = New System.Drawing.Size(80, 30)
         Me.btn_Exit.TabIndex = 1
@@ -84,7 +90,7 @@ Partial Class frm_CategoryMaster
         Me.btn_Save.ForeColor = System.Drawing.Color.White
         Me.btn_Save.Image = My.Resources.Resources.Save_icon
         Me.btn_Save.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Save.Location = New System.Drawing.Point(396, 1)
+        Me.btn_Save.Location = New System.Drawing.Point(596, 1)
         Me.btn_Save.Name = "btn_Save"
         Me.btn_Save.Size = New System.Drawing.Size(80, 30)
         Me.btn_Save.TabIndex = 2
@@ -202,7 +208,7 @@ Partial Class frm_CategoryMaster
         '
         Me.lbl_Rules.AutoSize = True
         Me.lbl_Rules.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_Rules.Location = New System.Drawing.Point(15, 189)
+        Me.lbl_Rules.Location = New System.Drawing.Point(15, 229)
         Me.lbl_Rules.Name = "lbl_Rules"
         Me.lbl_Rules.Size = New System.Drawing.Size(39, 14)
         Me.lbl_Rules.TabIndex = 14
@@ -215,17 +221,64 @@ Partial Class frm_CategoryMaster
         Me.dgv_Rules.AllowUserToResizeRows = False
         Me.dgv_Rules.BackgroundColor = System.Drawing.Color.SeaShell
         Me.dgv_Rules.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgv_Rules.Location = New System.Drawing.Point(15, 207)
+        Me.dgv_Rules.Location = New System.Drawing.Point(15, 247)
         Me.dgv_Rules.Name = "dgv_Rules"
         Me.dgv_Rules.RowHeadersVisible = False
-        Me.dgv_Rules.Size = New System.Drawing.Size(530, 180)
+        Me.dgv_Rules.Size = New System.Drawing.Size(730, 200)
         Me.dgv_Rules.TabIndex = 15
+        '
+        'lbl_StartDay
+        '
+        Me.lbl_StartDay.AutoSize = True
+        Me.lbl_StartDay.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_StartDay.Location = New System.Drawing.Point(275, 80)
+        Me.lbl_StartDay.Name = "lbl_StartDay"
+        Me.lbl_StartDay.Size = New System.Drawing.Size(95, 14)
+        Me.lbl_StartDay.TabIndex = 16
+        Me.lbl_StartDay.Text = "Month Start Day"
+        '
+        'dtp_StartDay
+        '
+        Me.dtp_StartDay.CustomFormat = "dd"
+        Me.dtp_StartDay.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtp_StartDay.Location = New System.Drawing.Point(380, 77)
+        Me.dtp_StartDay.Name = "dtp_StartDay"
+        Me.dtp_StartDay.ShowUpDown = True
+        Me.dtp_StartDay.Size = New System.Drawing.Size(45, 21)
+        Me.dtp_StartDay.TabIndex = 17
+        '
+        'lbl_Weeks
+        '
+        Me.lbl_Weeks.AutoSize = True
+        Me.lbl_Weeks.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_Weeks.Location = New System.Drawing.Point(440, 40)
+        Me.lbl_Weeks.Name = "lbl_Weeks"
+        Me.lbl_Weeks.Size = New System.Drawing.Size(160, 14)
+        Me.lbl_Weeks.TabIndex = 18
+        Me.lbl_Weeks.Text = "Weeks of Second Weekly Off"
+        '
+        'dgv_WeeklyII_Status
+        '
+        Me.dgv_WeeklyII_Status.AllowUserToAddRows = False
+        Me.dgv_WeeklyII_Status.AllowUserToDeleteRows = False
+        Me.dgv_WeeklyII_Status.AllowUserToResizeRows = False
+        Me.dgv_WeeklyII_Status.BackgroundColor = System.Drawing.Color.SeaShell
+        Me.dgv_WeeklyII_Status.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgv_WeeklyII_Status.Location = New System.Drawing.Point(440, 57)
+        Me.dgv_WeeklyII_Status.Name = "dgv_WeeklyII_Status"
+        Me.dgv_WeeklyII_Status.RowHeadersVisible = False
+        Me.dgv_WeeklyII_Status.Size = New System.Drawing.Size(305, 165)
+        Me.dgv_WeeklyII_Status.TabIndex = 19
         '
         'frm_CategoryMaster
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(560, 409)
+        Me.ClientSize = New System.Drawing.Size(760, 469)
+        Me.Controls.Add(Me.dgv_WeeklyII_Status)
+        Me.Controls.Add(Me.lbl_Weeks)
+        Me.Controls.Add(Me.dtp_StartDay)
+        Me.Controls.Add(Me.lbl_StartDay)
         Me.Controls.Add(Me.dgv_Rules)
         Me.Controls.Add(Me.lbl_Rules)
         Me.Controls.Add(Me.txt_Remarks)
@@ -247,6 +300,7 @@ Partial Class frm_CategoryMaster
         Me.pnl_Header.ResumeLayout(False)
         Me.pnl_Header.PerformLayout()
         CType(Me.dgv_Rules, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dgv_WeeklyII_Status, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -267,4 +321,9 @@ Partial Class frm_CategoryMaster
     Friend WithEvents txt_Remarks As CustomTextBox.CustomTextBox
     Friend WithEvents lbl_Rules As System.Windows.Forms.Label
     Friend WithEvents dgv_Rules As CustomGridView.CustomGridView.CustomGridView
+    Friend WithEvents lbl_StartDay As System.Windows.Forms.Label
+    Friend WithEvents dtp_StartDay As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lbl_Weeks As System.Windows.Forms.Label
+    Friend WithEvents dgv_WeeklyII_Status As CustomGridView.CustomGridView.CustomGridView
+    Friend WithEvents ep As System.Windows.Forms.ErrorProvider
 End Class
