@@ -30,6 +30,7 @@ Partial Class frm_HolidayGroup
         Me.lbl_YearValue = New System.Windows.Forms.Label()
         Me.lbl_Remarks = New System.Windows.Forms.Label()
         Me.txt_Remarks = New CustomTextBox.CustomTextBox(Me.components)
+        Me.ep = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.lbl_Holiday = New System.Windows.Forms.Label()
         Me.dgv_Holiday = New CustomGridView.CustomGridView.CustomGridView(Me.components)
         Me.pnl_Header.SuspendLayout()
@@ -214,6 +215,7 @@ Partial Class frm_HolidayGroup
     Friend WithEvents lbl_YearValue As System.Windows.Forms.Label
     Friend WithEvents lbl_Remarks As System.Windows.Forms.Label
     Friend WithEvents txt_Remarks As CustomTextBox.CustomTextBox
+    Friend WithEvents ep As System.Windows.Forms.ErrorProvider
     Friend WithEvents lbl_Holiday As System.Windows.Forms.Label
     Friend WithEvents dgv_Holiday As CustomGridView.CustomGridView.CustomGridView
 End Class

@@ -32,6 +32,7 @@ Partial Class frm_HolidayMaster
         Me.ddl_Category = New CustomComboBox()
         Me.lbl_Remarks = New System.Windows.Forms.Label()
         Me.txt_Remarks = New CustomTextBox.CustomTextBox(Me.components)
+        Me.ep = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.pnl_Header.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -210,4 +211,5 @@ Partial Class frm_HolidayMaster
     Friend WithEvents ddl_Category As CustomComboBox
     Friend WithEvents lbl_Remarks As System.Windows.Forms.Label
     Friend WithEvents txt_Remarks As CustomTextBox.CustomTextBox
+    Friend WithEvents ep As System.Windows.Forms.ErrorProvider
 End Class

@@ -1,3 +1,4 @@
+Imports BCLEFM
 ''' <summary>
 ''' Creates, modifies or shows one holiday (table holiday_master).
 ''' </summary>
@@ -9,6 +10,7 @@ Public Class frm_HolidayMaster
     Private intMasterId As Integer
     Private Dt_SelectedMaster As DataTable
     Private strDatabaseType As String
+    Private blnNew As Boolean
     ''' <summary>
     ''' WM_NCLBUTTONDOWN with HT_CAPTION makes a press on the header drag the borderless form.
     ''' </summary>
@@ -34,11 +36,101 @@ Public Class frm_HolidayMaster
                 Me.Text = strFormName
                 lbl_Header.Text = strFormName
             End If
+            ddl_Category.Items.Clear()
+            ddl_Category.LoadingType = CustomComboBox.CaricamentoCombo.Manuale
+            For Each strCategory As String In {"National", "Festival", "Optional"}
+                ddl_Category.Items.Add(New MTGCComboBoxItem(strCategory, "", "", ""))
+            Next
+            If strCallType.ToUpper = "NEW" Then
+                blnNew = True
+                Clear_Control(Me)
+                intMasterId = LoadMaxID()
+                txt_Name.Text = strNewText
+                dtp_Date.Value = Now.Date
+                ddl_Category.SelectedIndex = 0
+            ElseIf Dt_SelectedMaster IsNot Nothing AndAlso Dt_SelectedMaster.Rows.Count > 0 Then
+                ' The list shows the date as dd/MM/yyyy text.
+                Dim dr As DataRow = Dt_SelectedMaster.Rows(0)
+                txt_Name.Text = dr("name").ToString.Trim
+                dtp_Date.Value = Date.ParseExact(dr("holiday_date").ToString, "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
+                ddl_Category.SelectedIndex = ddl_Category.FindStringExact(dr("category").ToString.Trim)
+                txt_Remarks.Text = dr("remarks").ToString.Trim
+            End If
             If strCallType.ToUpper = "VIEW" Then
                 ModGeneral.Enable_False(Me)
                 btn_Save.Enabled = False
             End If
             AddHandler Me.Paint, AddressOf BorderPaint
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' If GetMaxMasterID throws, the message is shown and 0 is returned.
+    ''' </summary>
+    Public Function LoadMaxID() As Integer
+        Using objCommon As New TORMENEXCommonMaster(G_ConString, "HOLIDAYMST", strDatabaseType, 1)
+            Try
+                Return objCommon.GetMaxMasterID(strDatabaseType)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message.ToString)
+            End Try
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Name and category are required; the same name may stand on another date, not on the same one.
+    ''' </summary>
+    Public Function CheckControl() As Boolean
+        ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
+        If Not IsInvalidField(txt_Name, ep, "Please Enter Holiday Name !", "Holiday Name is Required") Then Return False
+        If Not IsInvalidField(ddl_Category, ep, "Please Select Category !", "Category is Required") Then Return False
+        Using objCommon As New TORMENEXCommonMaster(G_ConString, "HOLIDAYMST", strDatabaseType, 1)
+            If objCommon.IsAlreadyMasterName(txt_Name.Text.Trim, intMasterId, 0, strDatabaseType, dtp_Date.Value.Date) Then
+                MessageBox.Show("Please Check Holiday, Already Exist on this Date !", "Duplicate Holiday   ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                txt_Name.Focus()
+                Return False
+            End If
+        End Using
+        Return True
+    End Function
+
+    Private Function SaveHoliday() As Boolean
+        Try
+            Using objCommon As New TORMENEXCommonMaster(G_ConString, "HOLIDAYMST", strDatabaseType, 1)
+                Dim ds As DataSet = objCommon.GetNewMasterDS
+                Dim dr As DataRow = ds.Tables("Master_info").NewRow
+                If blnNew Then intMasterId = LoadMaxID()
+                dr("id") = intMasterId
+                dr("name") = txt_Name.Text.Trim
+                dr("date") = dtp_Date.Value.Date
+                dr("category") = ddl_Category.Text
+                dr("remarks") = txt_Remarks.Text.Trim
+                ds.Tables("Master_info").Rows.Add(dr)
+                If blnNew Then
+                    If Not objCommon.AddMaster(ds, strDatabaseType) Then Throw New Exception("Insert Holiday Failed")
+                Else
+                    If Not objCommon.UpdateMaster(ds, strDatabaseType) Then Throw New Exception("Update Holiday Failed")
+                End If
+            End Using
+            Return True
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+        Return False
+    End Function
+
+    Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
+        Try
+            If Not CheckControl() Then Exit Sub
+            Dim enmMessage As MessageBoxMessage = If(blnNew, MessageBoxMessage.Save, MessageBoxMessage.Update)
+            Dim enmCaption As Caption = If(blnNew, Caption.Save, Caption.Update)
+            If MessageBox.Show(ConfirmationMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+            If SaveHoliday() Then
+                MessageBox.Show(ResultMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Me.Close()
+            End If
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
