@@ -430,4 +430,19 @@ Public Class MasterTests
         Assert.Equal({"Onam", "Onam"}, Query("select name from holiday_master").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString).ToArray())
         Close(uc)
     End Sub
+    <Fact>
+    Public Sub List_exports_the_rows_it_shows_to_the_chosen_file()
+        NewDatabase("insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (1,'Graduate','QUALIFICATION','','degree')",
+                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (2,'Diploma','QUALIFICATION','','')")
+        Dim strFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "qualification-" & Guid.NewGuid().ToString("N") & ".xlsx")
+        Dim uc As UserControlMain = OpenList("QUALIFICATION")
+        SelectRow(uc, "name", "Diploma")
+        uc.txt_Search.Text = "Gr"
+
+        Assert.Equal({"Export"}, Driving(Of MessageBoxAnswered)(AddressOf uc.btn_Export.PerformClick, Sub(frm)
+                                                                                                  End Sub, strFile).ToArray())
+        Assert.Equal({"QUALIFICATION,", "Qualification Name,Remarks", "Graduate,degree"}, IO.File.ReadAllLines(strFile).Select(Function(l) l.TrimStart(ChrW(&HFEFF))).ToArray())
+        Close(uc)
+        IO.File.Delete(strFile)
+    End Sub
 End Class
