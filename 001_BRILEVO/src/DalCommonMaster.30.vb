@@ -402,6 +402,9 @@ Partial Public Class DalCommonMaster
                             "left outer join emp_common_master n on a.nationality=n.id and n.tag_type='NATIONALITY' " & _
                             "left outer join emp_common_master r on a.religion=r.id and r.tag_type='RELIGION' " & _
                             "where isnull(a.Is_delete,'N')<>'Y' and (@intEmpId=0 or a.session_id=@intEmpId) order by a.admin_no"
+                        ' The report callers filter their list on these two dates as dates.
+                        If strTag = "REP_STU_LIST" Then SQL = SQL.Replace("convert(varchar(10),a.admin_date,103) as [Admission Date]", "a.admin_date as [Admission Date]") _
+                            .Replace("convert(varchar(10),isnull(a.left_date,'01/01/1900'),103) as [Left Date]", "isnull(a.left_date,'01/01/1900') as [Left Date]")
                     Case "STUDENT"
                         ' Students of a session with today's attendance, for e-mail and SMS templates.
                         SQL = "select 0 as chk, a.student_id as id, a.student_id as userid, a.admin_no as row_num, a.admin_no as [Admission Code], a.Card_no as [Card No.], " & _

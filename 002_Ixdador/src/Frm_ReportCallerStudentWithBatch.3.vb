@@ -183,6 +183,8 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
 
     Sub New(ByVal strCall As String, ByVal strHeaderNm As String, Optional ByVal _strDbType As String = "SQL")
 
+        ' Set before InitializeComponent, so the designer's setting of the pickers reaches no handler.
+        blnLoad = True
         strCallType = strCall
         strHeaderName = strHeaderNm
         strDbType = _strDbType
@@ -192,6 +194,7 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
 
     Sub New(ByVal strCall As String, ByVal strHeaderNm As String, ByVal iCaller As Int32, Optional ByVal _strDbType As String = "SQL")
 
+        blnLoad = True
         strCallType = strCall
         strHeaderName = strHeaderNm
         Caller = iCaller
@@ -370,8 +373,9 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
         Dim struser_cls As String
         Dim strstudent_id As String
         Try
-            ' With no students loaded, the existing filter and grid are left unchanged.
-            If Dt_student.Rows.Count = 0 Then
+            ' With no students loaded (none yet before the Student tab is opened), the existing filter
+            ' and grid are left unchanged.
+            If Dt_student Is Nothing OrElse Dt_student.Rows.Count = 0 Then
                 Exit Sub
             End If
             strSchoolID = New System.Text.StringBuilder

@@ -532,8 +532,9 @@ Partial Public Class Time
     End Sub
 
     Private Sub StudentAttRpeort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StudentAttRpeort.Click
-        Dim objReportCaller As New Frm_ReportCallerStudent("STUDENT", "Student Report", 37, strDbtype)
-        objReportCaller.ShowDialog()
+        Using objReportCaller As New Frm_ReportCallerStudent("STUDENT", "Student Report", 37, strDbtype)
+            objReportCaller.ShowDialog()
+        End Using
     End Sub
 
     Private Sub DailtyAttReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailtyAttReport.Click
@@ -569,41 +570,49 @@ Partial Public Class Time
         objsftmstReport.ShowDialog()
     End Sub
     Private Sub MasterReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MasterReport.Click
-        Dim objsftmstReport As New frm_MasterReportCaller("MASTER", "Master Report", 11, strDbtype)
-        objsftmstReport.ShowDialog()
+        Using objsftmstReport As New frm_MasterReportCaller("MASTER", "Master Report", 11, strDbtype)
+            objsftmstReport.ShowDialog()
+        End Using
     End Sub
 
     Private Sub EmployeeReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeeReport.Click
-        Dim objReportCaller As New frm_ReportLeftJoin("EMP_STATUS", "Employee Information Report", 24, strDbtype)
-        objReportCaller.ShowDialog()
+        Using objReportCaller As New frm_ReportLeftJoin("EMP_STATUS", "Employee Information Report", 24, strDbtype)
+            objReportCaller.ShowDialog()
+        End Using
     End Sub
 
     Private Sub Gr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GraphReport.Click
-        Dim objReportcaller As New frm_ReportCallerGraph("GraphReport", "Attendance Report With Graph", 23, strDbtype)
-        objReportcaller.ShowDialog()
+        Using objReportcaller As New frmGraphViewer("TODAY_PRESENT", "Attendance Report With Graph", True, True, strDbtype)
+            objReportcaller.ShowDialog()
+        End Using
     End Sub
     Private Sub Memo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Memo.Click
-        Dim objMonthlyReportCaller As New frm_ReportCallerMemo("MEMO", "Memo Report", 0, strDbtype)
-        objMonthlyReportCaller.ShowDialog()
+        Using objMonthlyReportCaller As New frm_ReportCallerMemo("MEMO", "Memo Report", 0, strDbtype)
+            objMonthlyReportCaller.ShowDialog()
+        End Using
     End Sub
 
     Private Sub CustomReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomReport.Click
-        Dim objCustomReport_Caller As New frm_CustomReport_Caller(strDbtype)
-        objCustomReport_Caller.ShowDialog()
+        Using objCustomReport_Caller As New frm_CustomReport_Caller(strDbtype)
+            objCustomReport_Caller.ShowDialog()
+        End Using
     End Sub
     Private Sub DeviceStatus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeviceStatus.Click
-        Dim objMonthlyReportCaller As New frm_DeviceListCaller("DEVICE", "Device Report", 0, strDbtype)
-        objMonthlyReportCaller.ShowDialog()
+        Using objMonthlyReportCaller As New frm_DeviceListCaller("DEVICE", "Device Report", 0, strDbtype)
+            objMonthlyReportCaller.ShowDialog()
+        End Using
     End Sub
 
     Private Sub BatchReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BatchReport.Click
-        Dim objMonthlyReportCaller As New frm_BatchReportcaller("BATCH", "Batch Report", 38, strDbtype)
-        objMonthlyReportCaller.ShowDialog()
+        Using objMonthlyReportCaller As New frm_BatchReportcaller("BATCH", "Batch Report", 38, strDbtype)
+            objMonthlyReportCaller.ShowDialog()
+        End Using
     End Sub
 
     Private Sub StudentInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StudentInfo.Click
-        Dim objMonthlyReportCaller As New frm_ReportcallerStudentInfo("STUDENTINFO", "Student Information", 39, strDbtype)
-        objMonthlyReportCaller.ShowDialog()
+        Using objMonthlyReportCaller As New frm_ReportcallerStudentInfo("STUDENTINFO", "Student Information", 39, strDbtype)
+            objMonthlyReportCaller.ShowDialog()
+        End Using
     End Sub
 
     Private Sub ReportSchConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportSchConfig.Click

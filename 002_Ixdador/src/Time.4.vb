@@ -145,7 +145,8 @@ Partial Public Class Time
     End Sub
 
     Private Sub BatchAttendance_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BatchAttendance.Click
-        Dim obj As New Frm_ReportCallerStudentWithBatch("STUDENT", "Student Report", 37, strDbtype)
-        obj.ShowDialog()
+        Using obj As New Frm_ReportCallerStudentWithBatch("STUDENT", "Student Report", 37, strDbtype)
+            obj.ShowDialog()
+        End Using
     End Sub
 End Class

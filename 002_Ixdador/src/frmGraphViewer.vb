@@ -504,7 +504,7 @@ Public Class frmGraphViewer
         End If
     End Sub
     Private Sub btn_Exit_Click(sender As Object, e As EventArgs) Handles btn_Exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub ddl_Company_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ddl_Company.SelectedIndexChanged

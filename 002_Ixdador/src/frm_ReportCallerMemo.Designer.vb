@@ -35,7 +35,10 @@ Partial Class frm_ReportCallerMemo
         Me.lbl_EmpList = New System.Windows.Forms.Label()
         Me.dgv_EmpList = New CustomGridView.CustomGridView.CustomGridView(Me.components)
         Me.chk_AllEmp = New System.Windows.Forms.CheckBox()
+        Me.lbl_Days = New System.Windows.Forms.Label()
+        Me.nud_Days = New System.Windows.Forms.NumericUpDown()
         Me.pnl_Header.SuspendLayout()
+        CType(Me.nud_Days, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dgv_EmpList, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -180,6 +183,26 @@ Partial Class frm_ReportCallerMemo
         Me.dtp_Till.Size = New System.Drawing.Size(110, 21)
         Me.dtp_Till.TabIndex = 11
         '
+        'lbl_Days
+        '
+        Me.lbl_Days.AutoSize = True
+        Me.lbl_Days.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_Days.Location = New System.Drawing.Point(290, 109)
+        Me.lbl_Days.Name = "lbl_Days"
+        Me.lbl_Days.Size = New System.Drawing.Size(90, 14)
+        Me.lbl_Days.TabIndex = 14
+        Me.lbl_Days.Text = "Days in a Row"
+        '
+        'nud_Days
+        '
+        Me.nud_Days.Location = New System.Drawing.Point(390, 106)
+        Me.nud_Days.Maximum = New Decimal(New Integer() {31, 0, 0, 0})
+        Me.nud_Days.Minimum = New Decimal(New Integer() {2, 0, 0, 0})
+        Me.nud_Days.Name = "nud_Days"
+        Me.nud_Days.Size = New System.Drawing.Size(50, 21)
+        Me.nud_Days.TabIndex = 15
+        Me.nud_Days.Value = New Decimal(New Integer() {3, 0, 0, 0})
+        '
         'lbl_EmpList
         '
         Me.lbl_EmpList.AutoSize = True
@@ -219,6 +242,8 @@ Partial Class frm_ReportCallerMemo
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(560, 449)
+        Me.Controls.Add(Me.nud_Days)
+        Me.Controls.Add(Me.lbl_Days)
         Me.Controls.Add(Me.chk_AllEmp)
         Me.Controls.Add(Me.dgv_EmpList)
         Me.Controls.Add(Me.lbl_EmpList)
@@ -239,6 +264,7 @@ Partial Class frm_ReportCallerMemo
         Me.pnl_Header.ResumeLayout(False)
         Me.pnl_Header.PerformLayout()
         CType(Me.dgv_EmpList, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.nud_Days, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -258,4 +284,6 @@ Partial Class frm_ReportCallerMemo
     Friend WithEvents lbl_EmpList As System.Windows.Forms.Label
     Friend WithEvents dgv_EmpList As CustomGridView.CustomGridView.CustomGridView
     Friend WithEvents chk_AllEmp As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_Days As System.Windows.Forms.Label
+    Friend WithEvents nud_Days As System.Windows.Forms.NumericUpDown
 End Class

@@ -14,6 +14,15 @@ Public Class frm_ReportCallerMemo
     Public Const HT_CAPTION As Int32 = &H2
     Declare Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal Msg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Int32
     Declare Function ReleaseCapture Lib "user32.dll" Alias "ReleaseCapture" () As Boolean
+    ''' <summary>
+    ''' The memos offered, as "caption|caller": late arrival, early departure and absence memos for each day
+    ''' (12 to 14) or for each row of days in a row (15 to 17), and the reports of such rows (18 to 20).
+    ''' </summary>
+    Private ReadOnly arrReports() As String = {"Late Arrival Memo|12", "Early Departure Memo|13", "Absent Memo|14",
+        "Continuous Late Arrival Memo|15", "Continuous Early Departure Memo|16", "Continuous Absent Memo|17",
+        "Continuous Late Arrival Report|18", "Continuous Early Departure Report|19", "Continuous Absent Report|20"}
+    Private Dt_EmpList As DataTable
+    Private Dt_Template As DataTable
 #End Region
 
     Public Sub New(ByVal strCall As String, ByVal strHeaderNm As String, ByVal iCaller As Integer, Optional ByVal _strDbType As String = "SQL")
@@ -30,7 +39,93 @@ Public Class frm_ReportCallerMemo
                 Me.Text = strHeaderName
                 lbl_Header.Text = strHeaderName
             End If
+            Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "TEMPLATE_MST", strDbType, intGlobalUserID)
+                Dt_Template = objMaster.GetMaster(0, strDbType).Tables("Master_info")
+            End Using
+            ddl_Template.Items.Clear()
+            For Each drTemplate As DataRow In Dt_Template.Rows
+                ddl_Template.Items.Add(drTemplate("name").ToString)
+            Next
+            ddl_ReportType.Items.Clear()
+            For Each strReport As String In arrReports
+                ddl_ReportType.Items.Add(strReport.Split("|"c)(0))
+            Next
+            ddl_ReportType.SelectedIndex = 0
+            dtp_From.Value = New Date(Now.Year, Now.Month, 1)
+            dtp_Till.Value = Now.Date
+            Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "REP_EMP_LIST", strDbType, intGlobalUserID)
+                Dt_EmpList = objMaster.GetMaster(0, strDbType).Tables("Master_info")
+            End Using
+            dgv_EmpList.DataSource = Dt_EmpList
+            dgv_EmpList.CreateCheckBox("chk", "", 30, False, True, False, False)
+            dgv_EmpList.CreateTextBox("Employee Code", "Employee Code", 100, True, True)
+            dgv_EmpList.CreateTextBox("Employee Name", "Employee Name", 200, True, True)
+            dgv_EmpList.CreateTextBox("Card No", "Card No", 80, True, True)
+            dgv_EmpList.Columns("Employee Name").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+            chk_AllEmp.Checked = True
             AddHandler Me.Paint, AddressOf BorderPaint
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    ''' <summary>Only the continuous memos ask how many days in a row make one.</summary>
+    Private Sub ddl_ReportType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ddl_ReportType.SelectedIndexChanged
+        If ddl_ReportType.SelectedIndex < 0 Then Exit Sub
+        Caller = CInt(arrReports(ddl_ReportType.SelectedIndex).Split("|"c)(1))
+        lbl_Days.Enabled = Caller >= 15 And Caller <= 17
+        nud_Days.Enabled = lbl_Days.Enabled
+        ' The default templates (ModMain's default data) are 1 to 6: late, early and absent, each by date, then
+        ' in a row; the kind's own one is offered first.
+        Dim intTemplateId As Integer = ((Caller - 12) Mod 3) * 2 + If(Caller >= 15, 2, 1)
+        For intRow As Integer = 0 To Dt_Template.Rows.Count - 1
+            If CInt(Dt_Template.Rows(intRow)("id")) = intTemplateId Then ddl_Template.SelectedIndex = intRow
+        Next
+    End Sub
+
+    Private Sub chk_AllEmp_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_AllEmp.CheckedChanged
+        If Dt_EmpList Is Nothing Then Exit Sub
+        For Each drEmp As DataRow In Dt_EmpList.Rows
+            drEmp("chk") = If(chk_AllEmp.Checked, 1, 0)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Prints the chosen memo or report for the ticked employees and the period, on the chosen memo template;
+    ''' no employee, no template for a memo, or a From date after the Till date, is refused.
+    ''' </summary>
+    Private Sub btn_Generate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Generate.Click
+        Try
+            dgv_EmpList.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            Dim dtSelected As DataTable = Dt_EmpList.DefaultView.ToTable
+            dtSelected.DefaultView.RowFilter = "chk=1"
+            dtSelected = dtSelected.DefaultView.ToTable(String.Empty, False, "employee_id")
+            If dtSelected.Rows.Count = 0 Then
+                MessageBox.Show("Please Select Employee...", "Require", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End If
+            If Caller <= 17 And ddl_Template.SelectedIndex < 0 Then
+                MessageBox.Show("Please Select Template...", "Require", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End If
+            If dtp_From.Value.Date > dtp_Till.Value.Date Then
+                MessageBox.Show("From Date can't be greater than Till Date", "Invalid Period Selection", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End If
+            CraeteStaticBulk_EmpTable(dtSelected, strDbType)
+            Dim strTemplateId As String = "0", strTemplate As String = ""
+            If ddl_Template.SelectedIndex >= 0 Then
+                strTemplateId = Dt_Template.Rows(ddl_Template.SelectedIndex)("id").ToString
+                strTemplate = ddl_Template.Text
+            End If
+            Dim strCompNm As String = ""
+            Using objMaster As New BCLEFM.TORMENEXCommonMaster(G_ConString, "SELECT_COMPANY", strDbType, intGlobalUserID)
+                Dim drComp() As DataRow = objMaster.GetMaster(0, strDbType).Tables("Master_info").Select("id=" & Val(Dt_EmpList.Select("chk=1")(0)("comp_id").ToString))
+                If drComp.Length > 0 Then strCompNm = drComp(0)("school_nm").ToString
+            End Using
+            Using frm As New frmReportsViewer(Caller, strstaticTable, dtp_From.Value.Date, dtp_Till.Value.Date, strCompNm, "", ddl_ReportType.Text, strTemplateId, strCompNm, strTemplate, CInt(nud_Days.Value).ToString, Nothing, "", strDbType)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try

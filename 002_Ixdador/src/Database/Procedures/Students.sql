@@ -152,14 +152,19 @@ BEGIN
             @order_no, @parent_id)
 END
 GO
--- The sections of a class or of a year/semester.
+-- The report callers' class list (CLASS_SECTION, by session id): the classes given to session @id
+-- and the years/semesters and sections under them, each ticked.
 CREATE PROCEDURE sp_GetSection
     @id int
 AS
 BEGIN
-    SELECT id, class_name, disp_name, section_name, tot_student, min_age, duration_type, total_duration, room_no, order_no,
-        parent_id, seniority
-    FROM class_master WHERE parent_id=@id ORDER BY order_no
+    SELECT 1 AS chk, c.id, c.class_name, c.disp_name, c.section_name, c.tot_student, c.min_age, c.duration_type, c.total_duration, c.room_no,
+        c.order_no, c.parent_id, c.seniority
+    FROM class_master c
+    WHERE c.id IN (SELECT class_id FROM session_master_tra WHERE session_id=@id)
+        OR c.parent_id IN (SELECT class_id FROM session_master_tra WHERE session_id=@id)
+        OR c.parent_id IN (SELECT y.id FROM class_master y INNER JOIN session_master_tra t ON t.class_id=y.parent_id WHERE t.session_id=@id)
+    ORDER BY c.seniority, c.order_no
 END
 GO
 -- One row, column Caption: empty when the class (or section) and the rows under it were deleted,
