@@ -364,13 +364,16 @@ Public Class StudentTests
     Public Sub Student_master_saves_a_student_then_modify_strikes_it_off_with_its_parents()
         Dim strCon As String = StudentDatabase()
         Dim frm = NewStudent("301", "7001", "Asha")
-        Assert.NotEqual("", frm.ddl_Class.Text)
-        Assert.NotEqual("", frm.txt_RollNo.Text)
+        ' The class list names each section with its class; a student goes into one.
+        Assert.Equal("Nursery A", frm.ddl_Class.Text)
+        frm.ddl_Class.Text = "I B"
+        Assert.Equal("1", frm.txt_RollNo.Text)
         Assert.Equal({"Save: Do you want to save the record?", strSaved}, Click(frm.btn_Save).ToArray())
         Dim dt As DataTable = Query(strCon, "select student_id, Card_no, stu_Fname, father_name, mother_name, class_id, session_id, struck_off from student_master where admin_no='301'")
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal("7001", dt.Rows(0)("Card_no"))
         Assert.Equal("Ravi", dt.Rows(0)("father_name"))
+        Assert.Equal(3, CInt(dt.Rows(0)("class_id")))
         Dim intStudent As Integer = CInt(dt.Rows(0)("student_id"))
 
         ' The admission and card numbers are the student's own.
@@ -390,15 +393,17 @@ Public Class StudentTests
         frm = Shown(New frmStudentMaster("MODIFY", dtSelected, 0, "Asha", "SQL"))
         Assert.Equal("Asha", frm.txt_stuFName.Text)
         Assert.Equal("301", frm.txt_Admission.Text)
+        Assert.Equal("I B", frm.ddl_Class.Text)
         Assert.Equal("NO", frm.DDLSTRUCKOFF.Text.ToUpper())
         frm.DDLSTRUCKOFF.Text = "YES"
         frm.txtRemarks.Text = "Fee due"
         frm.txtFEmail.Text = "ravi@example.com"
         Assert.Equal({"Update: Do you want to update the record?", strSaved}, Click(frm.btn_Save).ToArray())
-        dt = Query(strCon, "select s.struck_off, s.struck_remarks, p.f_email from student_master s left join parent_detail p on p.student_id=s.student_id where s.student_id=" & intStudent)
+        dt = Query(strCon, "select s.struck_off, s.struck_remarks, s.class_id, p.f_email from student_master s left join parent_detail p on p.student_id=s.student_id where s.student_id=" & intStudent)
         Assert.Equal("Y", dt.Rows(0)("struck_off"))
         Assert.Equal("Fee due", dt.Rows(0)("struck_remarks"))
         Assert.Equal("ravi@example.com", dt.Rows(0)("f_email"))
+        Assert.Equal(3, CInt(dt.Rows(0)("class_id")))
     End Sub
 
     <Fact>

@@ -362,9 +362,16 @@ Partial Public Class DalCommonMaster
                         SQL = "select id, session_name, start_date, end_date, total_duration, max_duration, remarks, is_default from session_master"
                         If strTag = "DEFAULT_SESSION" Then SQL = SQL & " where is_default=1"
                         SQL = SQL & " order by is_default desc, start_date desc"
-                    Case "CLASS_MST", "CLASS"
+                    Case "CLASS_MST"
                         SQL = "select id, class_name, disp_name, section_name, tot_student, min_age, duration_type, total_duration, room_no, seniority, order_no, " & _
                             "parent_id from class_master where parent_id in (0,-1) order by seniority"
+                    Case "CLASS"
+                        ' The classes a student is put in (the student list finds a section by the
+                        ' student's class id): a class's sections, or the class, year or semester
+                        ' itself where it has none, each named with what it lies in ("I A").
+                        SQL = "select c.id, " & StudentClassName() & " as class_name, c.disp_name, c.section_name, c.parent_id from class_master c " & _
+                            "left outer join class_master p on c.parent_id=p.id and c.parent_id>0 " & _
+                            "where not exists (select 1 from class_master k where k.parent_id=c.id) order by c.seniority, c.parent_id, c.order_no"
                     Case "GET_SEMYEAR", "GET_SECTION"
                         ' The periods of a class, or the sections of a period: the rows under intEmpId.
                         SQL = "select id, class_name, disp_name, section_name, tot_student, min_age, duration_type, total_duration, room_no, order_no, " & _
@@ -426,7 +433,7 @@ Partial Public Class DalCommonMaster
                     Case "STUDENTMST_SELECTED"
                         ' One student's record as frmStudentMaster shows it, with names for the ids its combos list.
                         SQL = "select a.student_id, isnull(a.admin_no,'') as admin_no, isnull(a.Card_no,'') as card_no, isnull(a.enroll_no,'') as enroll_no, " & _
-                            "isnull(b.name,'') as Branch, isnull(se.session_name,'') as session_name, isnull(p.class_name,isnull(c.class_name,'')) as class_name, " & _
+                            "isnull(b.name,'') as Branch, isnull(se.session_name,'') as session_name, " & StudentClassName() & " as class_name, " & _
                             "isnull(a.stu_Fname,'') as stu_Fname, isnull(a.stu_Lname,'') as stu_Lname, isnull(a.father_name,'') as Father_Name, " & _
                             "isnull(a.mother_name,'') as Mother_Name, isnull(a.guardian_name,'') as Guardian_name, r.name as Religion, ss.name as Socialstatus, " & _
                             "n.name as nationality, bg.name as BloodGroup, isnull(a.gender,'') as gender, isnull(a.birth_date,'01/01/1900') as birth_date, " & _
@@ -496,6 +503,17 @@ Partial Public Class DalCommonMaster
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
+    End Function
+
+    ''' <summary>
+    ''' The name frmStudentMaster gives the class row c (its parent row p joined where c.parent_id&gt;0):
+    ''' the class name, then the year or semester and the section it stands for ("I A",
+    ''' "Diploma DIP-Year1 A").
+    ''' </summary>
+    Private Shared Function StudentClassName() As String
+        Return "rtrim(isnull(c.class_name,'')) + case when isnull(c.section_name,'')<>'' then " & _
+            "case when p.parent_id>0 then ' ' + rtrim(p.disp_name) else '' end + ' ' + rtrim(c.section_name) " & _
+            "when c.parent_id>0 then ' ' + rtrim(c.disp_name) else '' end"
     End Function
 
     ''' <summary>The PARENT_DETAIL columns of one parent (prefix f, m or g), texts never null.</summary>
