@@ -201,13 +201,23 @@ Public Class LeaveTests
     <Fact>
     Public Sub Leave_process_of_the_list_carries_forward_what_the_group_allows()
         Dim strCon As String = LeaveDatabase(True)
+        Exec(strCon, "update leavegroup_master set start_month='" & dtYear.AddYears(-1).ToString("yyyyMMdd") & "'")
         ApplyGroup(dtYear.AddYears(-1))
         ' Last year: 7 CL days (2 carried at most) and 5 EL days (not carried) left.
         Exec(strCon, "update emp_leave set balance=7 where leave_id=20")
-        Dim frm As New frmLeaveProcess("LEAVE_ENTRY", "All", "Delhi", "All", "All", "Teaching", dtYear, dtYear, "SQL")
-        Dialogs.Open(frm)
-        Assert.Equal(2, frm.dgv_Employee.RowCount)
-        Assert.Equal({"Leave Process"}, Dialogs.Answer(Sub() frm.btn_Process.PerformClick()).ToArray())
+        Using frm As New Form()
+            Dim uc As New UserControlMain("LEAVE_ENTRY", "Leave Entry")
+            frm.Controls.Add(uc)
+            Dialogs.Open(frm)
+            Assert.True(uc.btn_LeaveProcess.Visible)
+            Dim intListed As Integer = -1
+            Assert.Equal({"Leave Process"}, Dialogs.Answer(Sub() uc.btn_LeaveProcess.PerformClick(),
+                                                           Function(f)
+                                                               If f.Name = "frmLeaveProcess" AndAlso f.Visible Then intListed = CType(f, frmLeaveProcess).dgv_Employee.RowCount
+                                                               Return Dialogs.Click(f, "frmLeaveProcess", "btn_Process")
+                                                           End Function).ToArray())
+            Assert.Equal(2, intListed)
+        End Using
         Dim dtLeave As DataTable = Query(strCon, "select leave_id, opening, balance, carry_forward from emp_leave where employee_id=1 and for_year='" & dtYear.ToString("yyyyMMdd") & "' order by leave_id")
         Assert.Equal({CObj(20), 12.0, 12.0, 2.0}, dtLeave.Rows(0).ItemArray)
         Assert.Equal({CObj(21), 5.0, 5.0, 0.0}, dtLeave.Rows(1).ItemArray)
@@ -251,11 +261,15 @@ Friend Module Dialogs
                             End Sub))
     End Sub
 
-    ' Clicks the named button of an open dialog of the named form, once the dialog's loop runs.
+    ' Clicks the named button of an open dialog of the named form, once the dialog's loop runs, and
+    ' closes the dialog if the click left it open.
     Friend Function Click(ByVal f As Form, ByVal strForm As String, ByVal strButton As String) As Boolean
         If f.Name <> strForm OrElse Not f.Visible Then Return False
         Dim btn As Button = CType(f.Controls.Find(strButton, True)(0), Button)
-        f.BeginInvoke(New Action(Sub() btn.PerformClick()))
+        f.BeginInvoke(New Action(Sub()
+                                     btn.PerformClick()
+                                     If Not f.IsDisposed Then f.Close()
+                                 End Sub))
         Return True
     End Function
 End Module

@@ -133,13 +133,17 @@ Partial Public Class UserControlMain
     End Sub
 
     ''' <summary>
-    ''' Leave entry: applies the chosen leave group to the employees the filters select, then
-    ''' reloads their balances.
+    ''' Leave entry: opens the chosen group's leave year running now, as the list shows it, for its
+    ''' employees the filters select, then reloads their balances.
     ''' </summary>
     Private Sub btn_LeaveProcess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_LeaveProcess.Click
         Try
             Get_Master_Id()
-            Dim objProcess As New frmLeaveProcess(strFrmTag, ddl_Company.Text, ddl_Location.Text, ddl_Department.Text, "All", ddl_LeaveGroup.Text, date_Applicable, date_Applicable, strDbtype)
+            Dim dtYear As Date = date_Applicable
+            While dtYear.AddYears(1) <= Date.Today
+                dtYear = dtYear.AddYears(1)
+            End While
+            Dim objProcess As New frmLeaveProcess(strFrmTag, ddl_Company.Text, ddl_Location.Text, ddl_Department.Text, "All", ddl_LeaveGroup.Text, dtYear, dtYear, strDbtype)
             objProcess.ShowInTaskbar = False
             objProcess.ShowDialog()
             Fill_MasterGrid()
