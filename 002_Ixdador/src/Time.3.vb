@@ -537,12 +537,12 @@ Partial Public Class Time
     End Sub
 
     Private Sub DailtyAttReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailtyAttReport.Click
-        Dim objDailyReportCaller As New frm_ReportCaller_Daily("DAILY", "Daily Attendance Report", 0, strDbtype)
+        Dim objDailyReportCaller As New frm_ReportCaller("DAILY", "Daily Attendance Report", 0, strDbtype)
         objDailyReportCaller.ShowDialog()
     End Sub
 
     Private Sub EmployeeMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeeMonthlyReport.Click
-        Dim objMonthlyReportCaller As New frm_ReportCallerMonthly("MONTHLY", "Monthly Attendance Report", 6, strDbtype)
+        Dim objMonthlyReportCaller As New frm_ReportCaller("MONTHLY", "Monthly Attendance Report", 6, strDbtype)
         objMonthlyReportCaller.ShowDialog()
     End Sub
 
@@ -556,7 +556,7 @@ Partial Public Class Time
     End Sub
 
     Private Sub EmployeeLeaveReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeeLeaveReport.Click
-        Dim objMonthlyReportCaller As New frmLeaveReportCaller("LEAVE", "Employee Leave Report", 8, strDbtype)
+        Dim objMonthlyReportCaller As New frm_ReportCaller("LEAVE", "Employee Leave Report", 8, strDbtype)
         objMonthlyReportCaller.ShowDialog()
     End Sub
 
@@ -680,6 +680,32 @@ Partial Public Class Time
             btn_VideoHelp.Visible = True
             Timer_VidoHelp.Enabled = True
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Opens the tutorials of the screen last tagged by VideoHelp_Tag.
+    ''' </summary>
+    Private Sub btn_VideoHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_VideoHelp.Click
+        Dim objVideo As New frmVideo(strVTag)
+        objVideo.ShowInTaskbar = True
+        objVideo.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Alternates yellow/black and red/white on each tick, so the help button blinks.
+    ''' </summary>
+    Private Sub Timer_VidoHelp_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_VidoHelp.Tick
+        Try
+            If btn_VideoHelp.BackColor = Color.Yellow Then
+                btn_VideoHelp.BackColor = Color.Red
+                btn_VideoHelp.ForeColor = Color.White
+            Else
+                btn_VideoHelp.BackColor = Color.Yellow
+                btn_VideoHelp.ForeColor = Color.Black
+            End If
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
     End Sub
 
 End Class
