@@ -27,7 +27,6 @@ Public Class frm_LeaveGroup
     Private date_Applicable, dt_apply_from As Date
     Private df As MyProgress
     Private intRow, intCol, intTotalAlwd As Integer
-    Private blnChkChanged As Boolean
 
     ''' <summary>
     ''' Fill_Data must precede Fill_DataGrid because it sets date_Applicable. Fill_LeaveCombo needs
@@ -972,18 +971,13 @@ Public Class frm_LeaveGroup
     End Sub
 
     Private Sub dgv_LeaveList_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_LeaveList.CellValueChanged
-        If blnDataLoad = True Or blnChkChanged Then Exit Sub
         Try
+            If blnDataLoad = True Then Exit Sub
             If TypeOf dgv_LeaveList.CurrentCell Is DataGridViewCheckBoxCell Then
-                ' Mono commits a tick itself and raises no CurrentCellDirtyStateChanged, so that
-                ' handler's work is done from here; its commit raises this event again, passed over.
-                blnChkChanged = True
-                dgv_LeaveList_CurrentCellDirtyStateChanged(sender, e)
+                dgv_LeaveList.CommitEdit(DataGridViewDataErrorContexts.Commit)
             End If
         Catch ex As Exception
             ShowErrorMessage(ex)
-        Finally
-            blnChkChanged = False
         End Try
     End Sub
 
