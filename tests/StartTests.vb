@@ -89,7 +89,7 @@ Public Class StartTests
             End Using
             Assert.True(m_Variable.blnDbAppled)
             Assert.Equal("SQL^SQL^NO^" & strServer & "^sa^Campus#2024^Server", IOFunction.ReadDecriptFile(Path.Combine(m_Variable.G_AplPath, "start_up.ini")))
-            File.Copy(Path.Combine(m_Variable.G_AplPath, "start_up.ini"), strIni, True)
+            If Path.GetFullPath(strIni) <> Path.GetFullPath(Path.Combine(m_Variable.G_AplPath, "start_up.ini")) Then File.Copy(Path.Combine(m_Variable.G_AplPath, "start_up.ini"), strIni, True)
             Exec(m_Variable.G_ConString, "create table Emp_Selected_Random77 (emp_id int)")
 
             ' The login is typed once the dialog is up: first a wrong password, then admin/admin.
