@@ -60,7 +60,9 @@ Namespace Engine
         End Function
 
         Public Shared Function Q(name As String) As String
-            Return """" & name.Replace("""", """""") & """"
+            ' Grave accents, not double quotes: SQLite reads a double-quoted name that is no column
+            ' as a text literal, where SQL Server says "Invalid column name".
+            Return "`" & name.Replace("`", "``") & "`"
         End Function
 
         Public Shared Function Lit(s As String) As String
