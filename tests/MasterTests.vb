@@ -61,7 +61,7 @@ Public Class MasterTests
                                          If frm.GetType().Name = "MessageBoxForm" Then
                                              captions.Add(frm.Text)
                                              frm.DialogResult = DialogResult.Yes
-                                         ElseIf frm.GetType().Name = "DialogForm" AndAlso strFile IsNot Nothing Then
+                                         ElseIf frm.GetType().Name = "DialogForm" AndAlso strFile IsNot Nothing AndAlso frm.Visible Then
                                              ' A file dialog: the file name goes into its editable combo, then Open or Save.
                                              Dim strName As String = strFile
                                              strFile = Nothing
