@@ -50,7 +50,7 @@ Public Class MasterTests
         Dim captions As New List(Of String)
         Dim blnDone As Boolean
         Dim frmDialog As Form = Nothing
-        Dim intTicks As Integer
+        Dim intTicks, intFileTicks As Integer
         Using tmr As New Timer()
             tmr.Interval = 50
             AddHandler tmr.Tick, Sub()
@@ -62,15 +62,18 @@ Public Class MasterTests
                                              captions.Add(frm.Text)
                                              frm.DialogResult = DialogResult.Yes
                                          ElseIf frm.GetType().Name = "DialogForm" AndAlso strFile IsNot Nothing AndAlso frm.Visible Then
-                                             ' A file dialog: the file name goes into its editable combo, then Open or Save.
+                                             ' A file dialog: the file name goes into its editable combo, then Open or Save, again each
+                                             ' second while it stays open; after 10 seconds Cancel, so the test fails rather than waits.
+                                             intFileTicks += 1
                                              Dim strName As String = strFile
-                                             strFile = Nothing
                                              Dim cboName As ComboBox = frm.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                                             Dim btnOk As Button = frm.Controls.OfType(Of Button)().First(Function(c) c.Text = "Open" Or c.Text = "Save")
-                                             frm.BeginInvoke(Sub()
-                                                                 cboName.Text = strName
-                                                                 btnOk.PerformClick()
-                                                             End Sub)
+                                             Dim btnOk As Button = frm.Controls.OfType(Of Button)().First(Function(c) If(intFileTicks < 200, c.Text = "Open" Or c.Text = "Save", c.Text = "Cancel"))
+                                             If intFileTicks Mod 20 = 1 OrElse intFileTicks = 200 Then
+                                                 frm.BeginInvoke(Sub()
+                                                                     cboName.Text = strName
+                                                                     btnOk.PerformClick()
+                                                                 End Sub)
+                                             End If
                                          ElseIf TypeOf frm Is T AndAlso Not blnDone AndAlso frm.Visible Then
                                              blnDone = True
                                              frmDialog = frm
