@@ -143,6 +143,7 @@ Public Class StartPathTests
             Assert.True(objTime.MenuIcon.ShowItemToolTips)
             For Each btn As ToolStripButton In objTime.MenuIcon.Items.OfType(Of ToolStripButton)()
                 Assert.True(btn.AutoToolTip)
+                Assert.NotEqual(objTime.MenuIcon.BackColor.ToArgb(), btn.BackColor.ToArgb())
                 Assert.NotEqual("", btn.Text)
             Next
         End Using

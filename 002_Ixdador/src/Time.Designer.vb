@@ -2144,6 +2144,7 @@ Partial Class Time
         'EmpAttProcess
         '
         Me.EmpAttProcess.AutoSize = False
+        Me.EmpAttProcess.BackColor = System.Drawing.Color.Gray
         Me.EmpAttProcess.BackgroundImage = My.Resources.Resources.Employee_Attendance_Process
         Me.EmpAttProcess.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.EmpAttProcess.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
@@ -2160,6 +2161,7 @@ Partial Class Time
         'StuAttProcess
         '
         Me.StuAttProcess.AutoSize = False
+        Me.StuAttProcess.BackColor = System.Drawing.Color.Gray
         Me.StuAttProcess.BackgroundImage = My.Resources.Resources.student_Attendance_Process
         Me.StuAttProcess.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.StuAttProcess.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
@@ -2176,6 +2178,7 @@ Partial Class Time
         'EmpMaster
         '
         Me.EmpMaster.AutoSize = False
+        Me.EmpMaster.BackColor = System.Drawing.Color.Gray
         Me.EmpMaster.BackgroundImage = My.Resources.Resources.employee_master
         Me.EmpMaster.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.EmpMaster.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
@@ -2192,6 +2195,7 @@ Partial Class Time
         'StuMaster
         '
         Me.StuMaster.AutoSize = False
+        Me.StuMaster.BackColor = System.Drawing.Color.Gray
         Me.StuMaster.BackgroundImage = My.Resources.Resources.student_master_icon
         Me.StuMaster.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.StuMaster.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
@@ -2208,6 +2212,7 @@ Partial Class Time
         'PunchDownload
         '
         Me.PunchDownload.AutoSize = False
+        Me.PunchDownload.BackColor = System.Drawing.Color.Gray
         Me.PunchDownload.BackgroundImage = My.Resources.Resources.punch_download_icon
         Me.PunchDownload.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.PunchDownload.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
@@ -2224,6 +2229,7 @@ Partial Class Time
         'DeviceMaster
         '
         Me.DeviceMaster.AutoSize = False
+        Me.DeviceMaster.BackColor = System.Drawing.Color.Gray
         Me.DeviceMaster.BackgroundImage = My.Resources.Resources.divice_master
         Me.DeviceMaster.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.DeviceMaster.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
@@ -2240,6 +2246,7 @@ Partial Class Time
         'Controller
         '
         Me.Controller.AutoSize = False
+        Me.Controller.BackColor = System.Drawing.Color.Gray
         Me.Controller.BackgroundImage = My.Resources.Resources.Controller
         Me.Controller.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.Controller.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
@@ -2256,6 +2263,7 @@ Partial Class Time
         'DBConfig
         '
         Me.DBConfig.AutoSize = False
+        Me.DBConfig.BackColor = System.Drawing.Color.Gray
         Me.DBConfig.BackgroundImage = My.Resources.Resources.DB_Configuration
         Me.DBConfig.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.DBConfig.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
@@ -2272,6 +2280,7 @@ Partial Class Time
         'BackUpDB
         '
         Me.BackUpDB.AutoSize = False
+        Me.BackUpDB.BackColor = System.Drawing.Color.Gray
         Me.BackUpDB.BackgroundImage = My.Resources.Resources.Backup_Database
         Me.BackUpDB.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.BackUpDB.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
@@ -2288,6 +2297,7 @@ Partial Class Time
         'RestoreDB
         '
         Me.RestoreDB.AutoSize = False
+        Me.RestoreDB.BackColor = System.Drawing.Color.Gray
         Me.RestoreDB.BackgroundImage = My.Resources.Resources.Restore_Database
         Me.RestoreDB.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.RestoreDB.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
@@ -2304,6 +2314,7 @@ Partial Class Time
         'BulkUpdate
         '
         Me.BulkUpdate.AutoSize = False
+        Me.BulkUpdate.BackColor = System.Drawing.Color.Gray
         Me.BulkUpdate.BackgroundImage = My.Resources.Resources.Bulk_Update
         Me.BulkUpdate.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.BulkUpdate.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
@@ -2320,6 +2331,7 @@ Partial Class Time
         'AttLog
         '
         Me.AttLog.AutoSize = False
+        Me.AttLog.BackColor = System.Drawing.Color.Gray
         Me.AttLog.BackgroundImage = My.Resources.Resources.Attendance_Log
         Me.AttLog.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.AttLog.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
@@ -2336,6 +2348,7 @@ Partial Class Time
         'Email_Log
         '
         Me.Email_Log.AutoSize = False
+        Me.Email_Log.BackColor = System.Drawing.Color.Gray
         Me.Email_Log.BackgroundImage = My.Resources.Resources.Email_SMS_Log
         Me.Email_Log.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.Email_Log.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
