@@ -196,6 +196,25 @@ Public Class LeaveTests
         Using master As New TORMENEXCommonMaster(strCon, "EMP_ONDUTY_DTL", "SQL", 1)
             Assert.Equal(1, master.GetMasterById(1, Date.Today, "SQL").Tables("Master_info").Rows.Count)
         End Using
+        ' Drawing on no balance, it leaves the employee among those the group's Apply credits.
+        Using master As New TORMENEXCommonMaster(strCon, "LEAVEGROUP", "SQL", 1)
+            Assert.Equal(2, master.GetMasterById(1, dtYear, "SQL").Tables("Master_info").Rows.Count)
+        End Using
+    End Sub
+
+    ' An approver typed in that does not exist is made there, through the Leave Approver master (admin may create it).
+    <Fact>
+    Public Sub Leave_entry_creates_an_approver_typed_in()
+        Dim strCon As String = LeaveDatabase(True)
+        ApplyGroup(dtYear)
+        Dim frm As New frmLevEntry("NEW", "Employee Leave Assignment", 1, LeaveEntryRow(1), "LEAVE", Date.Now, Date.Now, "", 0, "SQL")
+        Dialogs.Open(frm)
+        frm.ddl_ApprovedBy.Text = "Dean"
+        Dim captions As List(Of String) = Dialogs.Answer(Sub() frm.GetType().GetMethod("ddl_ApprovedBy_Leave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.ddl_ApprovedBy, EventArgs.Empty}),
+                                                         Function(f) Dialogs.Click(f, "frm_CommonMaster", "btn_Save"))
+        frm.Dispose()
+        Assert.Equal("Leave Approver Name Not Found", captions(0))
+        Assert.Equal(1, Query(strCon, "select * from emp_common_master where tag_type='LEAVE_APPROVAL' and name='Dean'").Rows.Count)
     End Sub
 
     <Fact>

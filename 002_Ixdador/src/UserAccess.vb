@@ -45,7 +45,8 @@ Public Class UserAccess
     End Sub
 
     Public Sub Check_Master_Restriction(ByVal intForm As Integer, ByVal intUserId As Integer)
-        blnMasterCreationDisable = dtRights.Select("formID=" & intForm & " and controlID=1 and value=0").Length > 0
+        ' User id 1 (admin) skips it, as the screens skip the other restrictions for that user.
+        blnMasterCreationDisable = intUserId <> 1 AndAlso dtRights.Select("formID=" & intForm & " and controlID=1 and value=0").Length > 0
     End Sub
 
     ''' <summary>The form_master form whose rights a list screen opened with strFrmTag takes (0: none).</summary>

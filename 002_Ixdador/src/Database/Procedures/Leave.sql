@@ -1,7 +1,8 @@
 -- Leave: a leave group's leaves are credited to its employees in emp_leave, one row per employee, leave and
 -- leave year (for_year, the year's first day); a leave entry (emp_leave_entry) lowers the balance there.
 -- The employees a leave group is applied to (GetMasterById LEAVEGROUP, frmLeaveProcess): the group's working
--- employees that have no leave entry yet, so that a balance already drawn on is never credited again.
+-- employees that have no leave entry yet (an on-duty entry, 1006, draws on no balance), so that a balance
+-- already drawn on is never credited again.
 CREATE PROCEDURE SP_EmpForLeaveGroup @Master_Id int
 AS
 BEGIN
@@ -17,7 +18,7 @@ BEGIN
         INNER JOIN emp_common_master d ON a.designation_id = d.id AND d.tag_type = 'DESIGNATION'
         INNER JOIN (SELECT DISTINCT id, name FROM category_master_tra) f ON a.category_id = f.id
     WHERE isnull(a.deleted, 0) = 0 AND convert(varchar(10), isnull(a.left_date, '01/01/1900'), 103) = '01/01/1900'
-        AND a.leave_group = @Master_Id AND a.employee_id NOT IN (SELECT employee_id FROM emp_leave_entry)
+        AND a.leave_group = @Master_Id AND a.employee_id NOT IN (SELECT employee_id FROM emp_leave_entry WHERE leave_id <> 1006)
     ORDER BY row_num
 END
 GO
