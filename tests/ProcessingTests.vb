@@ -307,6 +307,25 @@ Public Class ProcessingTests
         Assert.Equal(1006, days("1 09")("work_id"))
     End Sub
 
+    ' An employee on a roster works the shift the Scheduler gave him that day (emp_shift_schedule); the others, and he
+    ' on days off the roster, work their own.
+    <Fact>
+    Public Sub Processing_takes_the_roster_shift_of_the_day()
+        Dim strCon As String = PunchDatabase()
+        Run(strCon, "insert into shift_master (id,name,disp_name,shift_start,shift_end,shift_minute,expected_minute,totalbreak_no,shift_status) values (2,'Morning','Morning','1900-01-01 07:00','1900-01-01 15:00',480,480,0,'D')",
+            "insert into emp_shift_schedule (month_date,employee_id,roster_id,shift_id,curr_shift_id,pre_shift_id) values ('2024-03-04',1,1,2,2,2)")
+        For intId As Integer = 1 To 2
+            Punch(strCon, intId, "2024-03-04 07:20")
+            Punch(strCon, intId, "2024-03-04 15:00")
+        Next
+        Dim days As Dictionary(Of String, DataRow) = Process(#3/4/2024#, #3/5/2024#, 1, 2)
+
+        Assert.Equal({2, 20, 0}, {CInt(days("1 04")("shift_id")), CInt(days("1 04")("shift_late_minute")), CInt(days("1 04")("early_dep_minute"))})
+        ' Ravi is on General (10:00-18:30): not late, but gone 210 minutes early.
+        Assert.Equal({1, 0, 210}, {CInt(days("2 04")("shift_id")), CInt(days("2 04")("shift_late_minute")), CInt(days("2 04")("early_dep_minute"))})
+        Assert.Equal(1, days("1 05")("shift_id"))
+    End Sub
+
     ' The group's rules: a late allowance (12), half day for short work (8), half day after too many
     ' late days (10), a weekly off between absent days is absent (3), and a half-day leave.
     <Fact>
