@@ -51,6 +51,8 @@ Public Class StartPathTests
 
         Public Sub New(ByVal ParamArray arrOwn() As Form)
             Me.arrOwn = arrOwn
+            ' Windows that an earlier test left open are not this watch's dialogs.
+            lstSeen.AddRange(Application.OpenForms.Cast(Of Form)())
             AddHandler objTimer.Tick, Sub()
                                           For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                               If Array.IndexOf(arrOwn, frm) >= 0 OrElse Not frm.Visible OrElse lstSeen.Contains(frm) OrElse TypeOf frm Is MyProgress Then Continue For

@@ -47,9 +47,11 @@ Public Class StartTests
         Private ReadOnly objTimer As New Timer With {.Interval = 200}
 
         Public Sub New(ByVal ParamArray arrOwn() As Form)
+            ' Windows that an earlier test left open are not this watch's.
+            Dim lstBefore As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
             AddHandler objTimer.Tick, Sub()
                                           For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                              If Array.IndexOf(arrOwn, frm) < 0 AndAlso frm.Visible AndAlso Not OnForm(frm) Then
+                                              If Array.IndexOf(arrOwn, frm) < 0 AndAlso Not lstBefore.Contains(frm) AndAlso frm.Visible AndAlso Not OnForm(frm) Then
                                                   Captions.Add(frm.Text)
                                                   frm.Close()
                                               End If
