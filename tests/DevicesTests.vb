@@ -107,6 +107,24 @@ Public Class DeviceMasterTests
     End Sub
 
     <Fact>
+    Public Sub Delete_refuses_a_terminal_whose_punches_are_stored_and_deletes_one_without()
+        AddTerminalRow(1, 5006)
+        AddTerminalRow(2, 5007)
+        Exec("insert into Tran_DeviceAttRec (Punch_month, Emp_id, Card_Number, Att_PunchRecDate, Dev_Id, Punch_RawDate, Punch_Tag, comp_id) values ('2026-01-01', 1, '101', '2026-01-05 09:00', '1', '2026-01-05 09:00', 'Device', 1)")
+        Using frm As New Form()
+            Dim uc As New UserControlMain("DEVICE", "Device Configuration")
+            frm.Controls.Add(uc)
+            frm.Show()
+            Application.DoEvents()
+            uc.DgvMain.CurrentCell = uc.DgvMain("Dev_Name", 0)
+            Assert.Equal({"Delete not completed  "}, AnsweringYes(AddressOf uc.btn_Delete.PerformClick).ToArray())
+            uc.DgvMain.CurrentCell = uc.DgvMain("Dev_Name", 1)
+            AnsweringYes(AddressOf uc.btn_Delete.PerformClick)
+        End Using
+        Assert.Equal({"1"}, Rows("select Dev_Code from Device_info").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub A_terminal_past_the_licence_machine_count_is_refused()
         AddTerminalRow(1, 5006)
         Dim intValid As Integer = m_Variable.intValid_Machine
@@ -171,7 +189,7 @@ Public Class DeviceAdminTests
     End Sub
 
     <Fact>
-    Public Sub Device_admin_connects_and_sets_the_terminal_clock_and_company_name()
+    Public Sub Device_admin_connects_reads_and_sets_the_terminal_clock_and_sets_its_company_name()
         AddTerminalRow(1, 5005)
         AddTerminal(5005, {"clock.txt", "2020-01-01 08:00:00"}, {"info.txt", "CompanyName=Old Co"})
         Using frm As New frmDevAdmin("SQL")
@@ -179,6 +197,8 @@ Public Class DeviceAdminTests
             frm.cboDeviceName.SelectedIndex = 0
             Assert.Empty(ClosingMessageBoxes(AddressOf frm.btnConnect.PerformClick))
             Assert.Equal("Device connected successfully", frm.lblMessage.Text)
+            ClosingMessageBoxes(AddressOf frm.btnGetDevTime.PerformClick)
+            Assert.Equal("Current Day = Wednesday", frm.lblCurDay.Text)
             ClosingMessageBoxes(AddressOf frm.btnUpdateDevTime.PerformClick)
             frm.txtComp.Text = "Campus"
             ClosingMessageBoxes(AddressOf frm.btnSetCompany.PerformClick)

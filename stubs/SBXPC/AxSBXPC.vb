@@ -345,7 +345,7 @@ Namespace Global.AxSBXPCLib
             Return Done()
         End Function
 
-        ''' <summary>The terminal's clock; dwDayOfWeek counts from Sunday = 0.</summary>
+        ''' <summary>The terminal's clock; dwDayOfWeek counts from Sunday = 1.</summary>
         Public Function GetDeviceTime(ByVal dwMachineNumber As Integer, ByRef dwDay As Integer, ByRef dwMonth As Integer, ByRef dwYear As Integer, ByRef dwHour As Integer, ByRef dwMinute As Integer, ByRef dwSecond As Integer, ByRef dwDayOfWeek As Integer) As Boolean
             If Not Linked() Then Return False
             Dim dtClock As DateTime = objTerminal.Clock
@@ -355,7 +355,7 @@ Namespace Global.AxSBXPCLib
             dwHour = dtClock.Hour
             dwMinute = dtClock.Minute
             dwSecond = dtClock.Second
-            dwDayOfWeek = dtClock.DayOfWeek
+            dwDayOfWeek = dtClock.DayOfWeek + 1
             Return Done()
         End Function
 
