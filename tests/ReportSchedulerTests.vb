@@ -118,6 +118,10 @@ Public Class ReportSchedulerTests
         Assert.Equal({6, 10}, dt.AsEnumerable().Select(Function(r) CInt(r("report_id"))).ToArray())
         Assert.Equal(1, dt.Rows(0)("weekly"))
         Assert.Equal(0, dt.Rows(0)("daily"))
+        ' Its list shows the group once.
+        Using master As New TORMENEXCommonMaster(strCon, "REPORTCONFIGTRA", "SQL", 1)
+            Assert.Equal(1, master.GetMaster(0, "SQL").Tables("Master_info").Rows.Count)
+        End Using
 
         Dim frm2 = Shown(New frmReportScheduler("NEW", 0, Nothing, "SQL"))
         Tick(frm2.dgv_Report, "report_name", "Present")

@@ -118,7 +118,7 @@ Public Class frmReportScheduler
                         dt.Columns.Add(strCol, If(strCol = "name" Or strCol = "shortname" Or strCol = "filterby" Or strCol = "tag_type", GetType(String), GetType(Integer)))
                     Next
                     dt.Rows.Add(intGroupId, drGroup("name"), drGroup("shortname"), drReport("report_id"), If(ddl_Scheduler.SelectedIndex = 0, 1, 0), If(ddl_Scheduler.SelectedIndex = 1, 1, 0),
-                                If(ddl_Scheduler.SelectedIndex = 2, 1, 0), If(ddl_Scheduler.SelectedIndex = 3, 1, 0), Weekday(Date.Today), drReport("report_name"), drReport("caller_id"), "REPORT")
+                                If(ddl_Scheduler.SelectedIndex = 2, 1, 0), If(ddl_Scheduler.SelectedIndex = 3, 1, 0), Weekday(Date.Today), "", drReport("caller_id"), "REPORT")
                     objMaster.AddMaster(objDataSet, strDatabaseType)
                 Next
                 MessageBox.Show(ResultMessage(enmMessage), GetCaption(enmCaption), MessageBoxButtons.OK, MessageBoxIcon.Information)
