@@ -64,7 +64,14 @@ Public Class MasterTests
                                          ElseIf frm.GetType().Name = "DialogForm" AndAlso strFile IsNot Nothing AndAlso frm.Visible Then
                                              ' A file dialog: the file name goes into its editable combo, then Open or Save, again each
                                              ' second while it stays open; after 10 seconds Cancel, so the test fails rather than waits.
+                                             ' Mono's dialog opens on the folder it used last and refuses any name while that folder is
+                                             ' missing (a ~/Desktop never made), so its Personal place (home) is clicked first.
                                              intFileTicks += 1
+                                             If intFileTicks = 1 Then
+                                                 Dim ctlHome As Control = frm.Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)()).First(Function(c) c.Text = "Personal")
+                                                 frm.BeginInvoke(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctlHome, {EventArgs.Empty}))
+                                                 Continue For
+                                             End If
                                              Dim strName As String = strFile
                                              Dim cboName As ComboBox = frm.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                                              Dim btnOk As Button = frm.Controls.OfType(Of Button)().First(Function(c) If(intFileTicks < 200, c.Text = "Open" Or c.Text = "Save", c.Text = "Cancel"))
