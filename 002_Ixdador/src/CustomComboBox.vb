@@ -223,6 +223,19 @@ Public Class CustomComboBox
         MyBase.OnSelectedIndexChanged(e)
     End Sub
 
+    Private _EnterIndex As Integer = -1
+
+    ''' <summary>Return keeps the row chosen with the arrow keys (Mono's editable combo drops it).</summary>
+    Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then _EnterIndex = SelectedIndex
+        MyBase.OnKeyDown(e)
+    End Sub
+
+    Protected Overrides Sub OnKeyUp(ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter AndAlso _EnterIndex >= 0 AndAlso SelectedIndex < 0 AndAlso _EnterIndex < Items.Count AndAlso Text = GetItemText(Items(_EnterIndex)) Then SelectedIndex = _EnterIndex
+        MyBase.OnKeyUp(e)
+    End Sub
+
     Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
         If CharacterCasing = System.Windows.Forms.CharacterCasing.Upper Then
             e.KeyChar = Char.ToUpper(e.KeyChar)

@@ -447,6 +447,10 @@ Partial Public Class Time
         AutoReport_Mailer(Date.Now)
     End Sub
 
+    Private Sub Time_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Disposed
+        tmrReportScheduler.Dispose()
+    End Sub
+
     'do not delete this function 
     Private Sub MyFunction(ByVal strValue As Object)
         If strValue.ToString.ToUpper = "YES" Then
