@@ -188,17 +188,23 @@ Public Class MasterTests
     Public Sub Delete_removes_a_free_master_and_refuses_one_in_use()
         NewDatabase("insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (1,'Accounts','DEPARTMENT','','')",
                     "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (2,'Stores','DEPARTMENT','','')",
-                    "insert into employees (employee_id,employee_code,employee_fname,department_id) values (7,'7','Asha',1)")
+                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (3,'Library','DEPARTMENT','','')",
+                    "insert into employees (employee_id,employee_code,employee_fname,department_id) values (7,'7','Asha',1)",
+                    "insert into parent_detail (student_id,m_department) values (9,3)")
         Dim uc As UserControlMain = OpenList("DEPARTMENT")
 
         SelectRow(uc, "name", "Accounts")
         Dim captions As List(Of String) = Answering(AddressOf uc.btn_Delete.PerformClick)
         Assert.Equal({"Delete not completed  "}, captions.ToArray())
 
+        ' A department a student's parent works in is in use too.
+        SelectRow(uc, "name", "Library")
+        Assert.Equal({"Delete not completed  "}, Answering(AddressOf uc.btn_Delete.PerformClick).ToArray())
+
         SelectRow(uc, "name", "Stores")
         captions = Answering(AddressOf uc.btn_Delete.PerformClick)
         Assert.Equal({"Delete"}, captions.ToArray())
-        Assert.Equal({"Accounts"}, Listed(uc, "name"))
+        Assert.Equal({"Accounts", "Library"}, Listed(uc, "name"))
         Close(uc)
     End Sub
     <Fact>

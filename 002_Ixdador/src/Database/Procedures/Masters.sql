@@ -10,9 +10,11 @@ BEGIN
     DECLARE @used int
     SET @used = 0
     IF @strMasterTag = 'DEPARTMENT'
-        SELECT @used = count(*) FROM employees WHERE department_id = @Master_Id
+        SELECT @used = (SELECT count(*) FROM employees WHERE department_id = @Master_Id)
+            + (SELECT count(*) FROM parent_detail WHERE f_department = @Master_Id OR m_department = @Master_Id OR g_department = @Master_Id)
     ELSE IF @strMasterTag = 'DESIGNATION'
-        SELECT @used = count(*) FROM employees WHERE designation_id = @Master_Id
+        SELECT @used = (SELECT count(*) FROM employees WHERE designation_id = @Master_Id)
+            + (SELECT count(*) FROM parent_detail WHERE f_desigination = @Master_Id OR m_desigination = @Master_Id OR g_desigination = @Master_Id)
     ELSE IF @strMasterTag = 'GRADE'
         SELECT @used = count(*) FROM employees WHERE grade_id = @Master_Id
     ELSE IF @strMasterTag = 'BRANCH'
@@ -26,9 +28,13 @@ BEGIN
         SELECT @used = (SELECT count(*) FROM employees WHERE category_id = @Master_Id)
             + (SELECT count(*) FROM roster_master WHERE category_id = @Master_Id)
     ELSE IF @strMasterTag = 'SHIFTMASTER'
-        SELECT @used = count(*) FROM employees WHERE shift_id = @Master_Id
+        SELECT @used = (SELECT count(*) FROM employees WHERE shift_id = @Master_Id)
+            + (SELECT count(*) FROM student_master WHERE shift_id = @Master_Id)
+            + (SELECT count(*) FROM grp_master_assign WHERE master_id = @Master_Id AND tag_type = 'SHIFTGROUPDTL')
+            + (SELECT count(*) FROM roster_tra WHERE shift_id = @Master_Id)
     ELSE IF @strMasterTag = 'SHIFTGROUP'
         SELECT @used = (SELECT count(*) FROM employees WHERE shift_groupid = @Master_Id)
+            + (SELECT count(*) FROM student_master WHERE shift_groupid = @Master_Id)
             + (SELECT count(*) FROM roster_master WHERE shift_grp_id = @Master_Id)
     ELSE IF @strMasterTag = 'ROSTERMASTER'
         SELECT @used = count(*) FROM employees WHERE shift_roasterid = @Master_Id
@@ -40,7 +46,8 @@ BEGIN
     ELSE IF @strMasterTag = 'HOLIDAYMST'
         SELECT @used = count(*) FROM holidaygroup_master WHERE holiday_id = @Master_Id
     ELSE IF @strMasterTag = 'BLOODGROUP'
-        SELECT @used = count(*) FROM employees WHERE bloodgroup = @Master_Id
+        SELECT @used = (SELECT count(*) FROM employees WHERE bloodgroup = @Master_Id)
+            + (SELECT count(*) FROM student_master WHERE blood_group = CAST(@Master_Id AS nvarchar(20)))
     ELSE IF @strMasterTag = 'RELIGION'
         SELECT @used = (SELECT count(*) FROM employees WHERE religion = @Master_Id)
             + (SELECT count(*) FROM student_master WHERE religion = @Master_Id)
@@ -51,7 +58,8 @@ BEGIN
         SELECT @used = (SELECT count(*) FROM employees WHERE Social_Status = @Master_Id)
             + (SELECT count(*) FROM student_master WHERE social_status = @Master_Id)
     ELSE IF @strMasterTag = 'QUALIFICATION'
-        SELECT @used = count(*) FROM qualification WHERE class_id = @Master_Id
+        SELECT @used = (SELECT count(*) FROM qualification WHERE class_id = @Master_Id)
+            + (SELECT count(*) FROM parent_detail WHERE f_qualification = @Master_Id OR m_qualification = @Master_Id OR g_qualification = @Master_Id)
     ELSE IF @strMasterTag = 'OCCUPATION'
         SELECT @used = count(*) FROM parent_detail
             WHERE f_occupation = @Master_Id OR m_occupation = @Master_Id OR g_occupation = @Master_Id
@@ -64,6 +72,10 @@ BEGIN
         SELECT @used = (SELECT count(*) FROM country_state_city WHERE parent_id = @Master_Id)
             + (SELECT count(*) FROM branch_master WHERE country_id = @Master_Id OR state_id = @Master_Id OR city_id = @Master_Id)
             + (SELECT count(*) FROM school_master WHERE country_id = @Master_Id OR state_id = @Master_Id OR city_id = @Master_Id)
+            + (SELECT count(*) FROM employees WHERE res_country_id = @Master_Id OR res_state_id = @Master_Id OR res_city_id = @Master_Id
+                OR per_country_id = @Master_Id OR per_state_id = @Master_Id OR per_city_id = @Master_Id)
+            + (SELECT count(*) FROM parent_detail WHERE f_country = @Master_Id OR f_state = @Master_Id OR f_city = @Master_Id
+                OR m_country = @Master_Id OR m_state = @Master_Id OR m_city = @Master_Id OR g_country = @Master_Id OR g_state = @Master_Id OR g_city = @Master_Id)
     ELSE IF @strMasterTag = 'ROLE'
         SELECT @used = count(*) FROM role_user_relation WHERE roleid = @Master_Id
     ELSE IF @strMasterTag = 'STUCATEGORY'
