@@ -192,4 +192,72 @@ Public Class EmployeeMasterTests
         Assert.Equal(1, LeaveTests.Query(strCon, "select leave_group from employees").Rows(0)(0))
         Assert.Equal({CObj(20), 10.0, 10.0}, LeaveTests.Query(strCon, "select leave_id, opening, balance from emp_leave where employee_id=1 and leave_group=1").Rows(0).ItemArray)
     End Sub
+
+    ' A file dialog, once shown, given strFile and its Open clicked, again each second while it stays
+    ' open; after 10 seconds Cancel, so the test fails rather than waits.
+    Friend Shared Function Picking(ByVal strFile As String) As Func(Of Form, Boolean)
+        Dim intTicks As Integer
+        Return Function(f)
+                   If f.GetType().Name <> "DialogForm" OrElse Not f.Visible Then Return False
+                   intTicks += 1
+                   If intTicks Mod 20 <> 1 AndAlso intTicks < 200 Then Return False
+                   Dim cboName As ComboBox = f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                   Dim btnOk As Button = f.Controls.OfType(Of Button)().First(Function(c) c.Text = If(intTicks < 200, "Open", "Cancel"))
+                   f.BeginInvoke(Sub()
+                                     cboName.Text = strFile
+                                     btnOk.PerformClick()
+                                 End Sub)
+                   Return intTicks >= 200
+               End Function
+    End Function
+
+    ' A small picture file, and the link that asks for one clicked with it.
+    Friend Shared Function Photo() As String
+        Dim strFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "photo-" & Guid.NewGuid().ToString("N") & ".png")
+        Using bmp As New Bitmap(8, 8)
+            bmp.SetPixel(1, 1, Color.Red)
+            bmp.Save(strFile, Imaging.ImageFormat.Png)
+        End Using
+        Return strFile
+    End Function
+
+    Friend Shared Sub ClickLink(ByVal lnk As LinkLabel, ByVal strFile As String)
+        Assert.Empty(Dialogs.Answer(Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lnk, {New LinkLabelLinkClickedEventArgs(lnk.Links(0))}),
+                                    Picking(strFile)))
+    End Sub
+
+    <Fact>
+    Public Sub Photo_chosen_in_Modify_is_kept_in_tbl_image_and_shown_again()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"))
+        Dim strPhoto As String = Photo()
+        Dim frm As frm_EmployeeMaster = Form("MODIFY", 1)
+        Assert.Null(frm.pic_EmpImage.Image)
+        ClickLink(frm.LinkLbl_EMPImage, strPhoto)
+        Assert.NotNull(frm.pic_EmpImage.Image)
+        Assert.Equal({"Update", "Update"}, Dialogs.Answer(Sub() frm.btn_Save.PerformClick()).ToArray())
+        Assert.Equal(IO.File.ReadAllBytes(strPhoto), CType(LeaveTests.Query(strCon, "select img_data from tbl_image where emp_id=1 and img_tag='Employee_Photo'").Rows(0)(0), Byte()))
+        frm = Form("VIEW", 1)
+        Assert.NotNull(frm.pic_EmpImage.Image)
+        frm.Dispose()
+        IO.File.Delete(strPhoto)
+    End Sub
+
+    <Fact>
+    Public Sub Delete_from_the_list_marks_the_employee_deleted_after_the_warning_and_the_list_drops_it()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"), EmployeeSql(2, "Ravi", 1, "1900-01-01"))
+        Using frm As New Form()
+            Dim uc As New UserControlMain("EMPMST", "Employee Master")
+            frm.Controls.Add(uc)
+            Dialogs.Open(frm)
+            uc.DgvMain.CurrentCell = uc.DgvMain("Employee Name", 1)
+            uc.DgvMain.CurrentCell = uc.DgvMain("Employee Name", 0)
+            Assert.Equal("Asha Rao", uc.DgvMain.CurrentCell.Value.ToString)
+            Assert.Equal({"Do you wish to proceed", "Delete"}, Dialogs.Answer(Sub() uc.btn_Delete.PerformClick()).ToArray())
+            Assert.Equal(1, uc.DgvMain.RowCount)
+            Assert.Equal("Ravi Rao", uc.DgvMain("Employee Name", 0).Value.ToString)
+        End Using
+        Assert.Equal({CObj(1), 1}, LeaveTests.Query(strCon, "select employee_id, del_by from employees where deleted=1").Rows(0).ItemArray)
+    End Sub
 End Class

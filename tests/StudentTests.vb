@@ -407,6 +407,28 @@ Public Class StudentTests
     End Sub
 
     <Fact>
+    Public Sub Student_photo_chosen_in_Modify_is_kept_in_tbl_image_and_shown_in_View()
+        Dim strCon As String = StudentDatabase()
+        Assert.Equal({"Save: Do you want to save the record?", strSaved}, Click(NewStudent("301", "7001", "Asha").btn_Save).ToArray())
+        Dim intStudent As Integer = CInt(Query(strCon, "select student_id from student_master where admin_no='301'").Rows(0)(0))
+        Dim Selected = Function() As DataTable
+                           Using master As New TORMENEXCommonMaster(strCon, "STUDENTMST_SELECTED", "SQL", 1)
+                               Return master.GetMaster(intStudent, "SQL").Tables(0)
+                           End Using
+                       End Function
+        Dim strPhoto As String = EmployeeMasterTests.Photo()
+        Dim frm = Shown(New frmStudentMaster("MODIFY", Selected(), 0, "Asha", "SQL"))
+        Assert.Null(frm.pic_EmpImage.Image)
+        EmployeeMasterTests.ClickLink(frm.LinkLbl_EMPImage, strPhoto)
+        Assert.Equal({"Update: Do you want to update the record?", strSaved}, Click(frm.btn_Save).ToArray())
+        Assert.Equal(IO.File.ReadAllBytes(strPhoto), CType(Query(strCon, "select img_data from tbl_image where emp_id=" & intStudent & " and img_tag='Student_Photo'").Rows(0)(0), Byte()))
+        frm = Shown(New frmStudentMaster("VIEW", Selected(), 0, "Asha", "SQL"))
+        Assert.NotNull(frm.pic_EmpImage.Image)
+        frm.Close()
+        IO.File.Delete(strPhoto)
+    End Sub
+
+    <Fact>
     Public Sub Student_list_shows_struck_off_students_deletes_one_and_refuses_a_new_one_beyond_the_licence_count()
         Dim strCon As String = StudentDatabase()
         For Each strRow As String In {"90,'900','9000','Asha','N'", "91,'901','9001','Meena','Y'"}
