@@ -141,6 +141,7 @@ Public Class UserTests
         ' User Rights gives the role to ravi; admin's own row refuses the whole change.
         Dim frmRole = Shown(New frmAssignRoleToUser("SQL"))
         frmRole.ddl_RoleList.Text = "Clerk"
+        Assert.NotEqual(frmRole.dgvUser.DefaultCellStyle.BackColor, frmRole.dgvUser.DefaultCellStyle.ForeColor)
         For Each r As DataGridViewRow In frmRole.dgvUser.Rows
             r.Cells("chk").Value = 1
         Next

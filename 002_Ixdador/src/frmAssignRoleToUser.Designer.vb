@@ -49,7 +49,7 @@ Partial Class frmAssignRoleToUser
         Me.dgvUser.CellBackgroundColor = System.Drawing.Color.SeaShell
         Me.dgvUser.CellEditColorAfter = System.Drawing.Color.SeaShell
         Me.dgvUser.CellEditColorBegin = System.Drawing.Color.SeaShell
-        Me.dgvUser.CellForeColor = System.Drawing.Color.SeaShell
+        Me.dgvUser.CellForeColor = System.Drawing.Color.Black
         Me.dgvUser.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvUser.GridDateFormat = Nothing
         Me.dgvUser.Location = New System.Drawing.Point(1, 24)
