@@ -176,6 +176,15 @@ Namespace CustomGridView
             If Not CellEditColorAfter.IsEmpty Then Me(e.ColumnIndex, e.RowIndex).Style.BackColor = CellEditColorAfter
             MyBase.OnCellEndEdit(e)
         End Sub
+
+        ''' <summary>
+        ''' Raises CellEnter for the current cell when the grid takes the focus, as Windows does (Mono
+        ''' raises it only when the current cell changes): the lists take the record picked from it.
+        ''' </summary>
+        Protected Overrides Sub OnEnter(ByVal e As EventArgs)
+            MyBase.OnEnter(e)
+            If CurrentCell IsNot Nothing Then OnCellEnter(New DataGridViewCellEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex))
+        End Sub
     End Class
 
     ''' <summary>

@@ -208,6 +208,17 @@ Public Class MasterTests
         Close(uc)
     End Sub
     <Fact>
+    Public Sub Delete_checks_the_record_current_when_the_list_opens_once_the_list_is_clicked()
+        NewDatabase("insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (1,'Accounts','DEPARTMENT','','')",
+                    "insert into employees (employee_id,employee_code,employee_fname,department_id) values (7,'7','Asha',1)")
+        Dim uc As UserControlMain = OpenList("DEPARTMENT")
+        uc.txt_Search.Focus()
+        uc.DgvMain.Focus()
+        Assert.Equal({"Delete not completed  "}, Answering(AddressOf uc.btn_Delete.PerformClick).ToArray())
+        Close(uc)
+    End Sub
+
+    <Fact>
     Public Sub Country_state_and_city_are_added_each_under_its_parent()
         NewDatabase()
         Dim uc As UserControlMain = OpenList("COUNTRY")
