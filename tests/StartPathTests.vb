@@ -51,6 +51,8 @@ Public Class StartPathTests
 
         Public Sub New(ByVal ParamArray arrOwn() As Form)
             Me.arrOwn = arrOwn
+            ' Windows that an earlier test left open are not this watch's dialogs.
+            lstSeen.AddRange(Application.OpenForms.Cast(Of Form)())
             AddHandler objTimer.Tick, Sub()
                                           For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                               If Array.IndexOf(arrOwn, frm) >= 0 OrElse Not frm.Visible OrElse lstSeen.Contains(frm) OrElse TypeOf frm Is MyProgress Then Continue For
@@ -143,6 +145,7 @@ Public Class StartPathTests
             Assert.True(objTime.MenuIcon.ShowItemToolTips)
             For Each btn As ToolStripButton In objTime.MenuIcon.Items.OfType(Of ToolStripButton)()
                 Assert.True(btn.AutoToolTip)
+                Assert.NotEqual(objTime.MenuIcon.BackColor.ToArgb(), btn.BackColor.ToArgb())
                 Assert.NotEqual("", btn.Text)
             Next
         End Using
