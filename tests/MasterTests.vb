@@ -195,19 +195,36 @@ Public Class MasterTests
     Public Sub Delete_removes_a_free_master_and_refuses_one_in_use()
         NewDatabase("insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (1,'Accounts','DEPARTMENT','','')",
                     "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (2,'Stores','DEPARTMENT','','')",
-                    "insert into employees (employee_id,employee_code,employee_fname,department_id) values (7,'7','Asha',1)")
+                    "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (3,'Library','DEPARTMENT','','')",
+                    "insert into employees (employee_id,employee_code,employee_fname,department_id) values (7,'7','Asha',1)",
+                    "insert into parent_detail (student_id,m_department) values (9,3)")
         Dim uc As UserControlMain = OpenList("DEPARTMENT")
 
         SelectRow(uc, "name", "Accounts")
         Dim captions As List(Of String) = Answering(AddressOf uc.btn_Delete.PerformClick)
         Assert.Equal({"Delete not completed  "}, captions.ToArray())
 
+        ' A department a student's parent works in is in use too.
+        SelectRow(uc, "name", "Library")
+        Assert.Equal({"Delete not completed  "}, Answering(AddressOf uc.btn_Delete.PerformClick).ToArray())
+
         SelectRow(uc, "name", "Stores")
         captions = Answering(AddressOf uc.btn_Delete.PerformClick)
         Assert.Equal({"Delete"}, captions.ToArray())
-        Assert.Equal({"Accounts"}, Listed(uc, "name"))
+        Assert.Equal({"Accounts", "Library"}, Listed(uc, "name"))
         Close(uc)
     End Sub
+    <Fact>
+    Public Sub Delete_checks_the_record_current_when_the_list_opens_once_the_list_is_clicked()
+        NewDatabase("insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (1,'Accounts','DEPARTMENT','','')",
+                    "insert into employees (employee_id,employee_code,employee_fname,department_id) values (7,'7','Asha',1)")
+        Dim uc As UserControlMain = OpenList("DEPARTMENT")
+        uc.txt_Search.Focus()
+        uc.DgvMain.Focus()
+        Assert.Equal({"Delete not completed  "}, Answering(AddressOf uc.btn_Delete.PerformClick).ToArray())
+        Close(uc)
+    End Sub
+
     <Fact>
     Public Sub Country_state_and_city_are_added_each_under_its_parent()
         NewDatabase()
