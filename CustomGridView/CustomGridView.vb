@@ -318,6 +318,17 @@ Namespace CustomGridView
             picker.EditingControlValueChanged = False
         End Sub
 
+        ''' <summary>
+        ''' Takes the editor away once the edit ends, as Mono's own cells do through its grid's
+        ''' EditingControlInternal: left in place, it stayed over the cell, took the clicks and was
+        ''' handed the keys typed into the grid, and what it showed was never saved.
+        ''' </summary>
+        Public Overrides Sub DetachEditingControl()
+            MyBase.DetachEditingControl()
+            Dim prop As Reflection.PropertyInfo = GetType(DataGridView).GetProperty("EditingControlInternal", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If prop IsNot Nothing AndAlso DataGridView IsNot Nothing Then prop.SetValue(DataGridView, Nothing)
+        End Sub
+
         ''' <summary>The editor hands over its whole value (ISO form); text fields get it in the column's format.</summary>
         Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal style As DataGridViewCellStyle, ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
             Dim dtValue As Date
@@ -376,7 +387,14 @@ Namespace CustomGridView
             Return Not dataGridViewWantsInputKey
         End Function
 
+        ''' <summary>
+        ''' Takes the focus with the first part of the date selected, as on Windows: Mono's grid leaves
+        ''' the focus to the editing control, and its picker changes only a selected part, which else
+        ''' only a click on the picker selects.
+        ''' </summary>
         Public Sub PrepareEditingControlForEdit(ByVal selectAll As Boolean) Implements IDataGridViewEditingControl.PrepareEditingControlForEdit
+            Focus()
+            OnKeyDown(New KeyEventArgs(Keys.Right))
         End Sub
 
         Protected Overrides Sub OnValueChanged(ByVal e As EventArgs)

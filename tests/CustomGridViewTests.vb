@@ -81,4 +81,41 @@ Public Class CustomGridViewTests
             Assert.Equal("10:15", dgv("shift_start", 0).FormattedValue)
         End Using
     End Sub
+
+    ' Hands a key to the focused control as Mono's message loop does (PreProcessMessage, then
+    ' WndProc), with the character a digit key types.
+    Private Shared Sub PressKey(ByVal frm As Form, ByVal key As Keys)
+        Dim ctl As Control = frm
+        While Not ctl.Focused
+            ctl = ctl.Controls.Cast(Of Control)().First(Function(c) c.ContainsFocus)
+        End While
+        Dim wndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim msg As Message = Message.Create(ctl.Handle, &H100, New IntPtr(key), IntPtr.Zero)
+        If Not ctl.PreProcessMessage(msg) Then wndProc.Invoke(ctl, {msg})
+        If key >= Keys.D0 AndAlso key <= Keys.D9 Then wndProc.Invoke(ctl, {Message.Create(ctl.Handle, &H102, New IntPtr(AscW(ChrW(key))), IntPtr.Zero)})
+    End Sub
+
+    ' A punch time is corrected from the keyboard: F2, Right to the hour, digits and Up change it;
+    ' Enter commits it and takes the editor away.
+    <Fact>
+    Public Sub DatePickerCellTakesTypedKeys()
+        Using frm As New Form
+            Dim dgv As New Grid(New Container) With {.AllowUserToAddRows = False}
+            frm.Controls.Add(dgv)
+            Dim dt As DataTable = ShiftTable()
+            dt.Rows(0)("shift_start") = #3/6/2024 9:58:00 AM#
+            dgv.DataSource = dt
+            dgv.CreateDatePicker("shift_start", "Punch Time", 160, False, True, "dd/MM/yyyy HH:mm")
+            frm.Show()
+            dgv.CurrentCell = dgv("shift_start", 0)
+            dgv.Focus()
+
+            For Each key As Keys In {Keys.F2, Keys.Right, Keys.Right, Keys.Right, Keys.D1, Keys.D1, Keys.Up, Keys.Enter}
+                PressKey(frm, key)
+            Next
+
+            Assert.Equal(#3/6/2024 12:58:00 PM#, dt.Rows(0)("shift_start"))
+            Assert.False(dgv.Controls.OfType(Of DateTimePicker)().Any(Function(picker) picker.Visible))
+        End Using
+    End Sub
 End Class
