@@ -382,9 +382,9 @@ Public Class Reports2Tests
                     frm.ddl_FilterBy.SelectedIndex = 0
                     frm.dtp_From.Value = #3/1/2024#
                     frm.dtp_Till.Value = #3/31/2024#
-                    For Each row As DataGridViewRow In frm.dgv_Batch.Rows
-                        CType(row.DataBoundItem, DataRowView).Row("chk") = 1
-                    Next
+                    ' Ticked as a click does: the batch's row stays in edit when the Student tab opens.
+                    frm.dgv_Batch.CurrentCell = frm.dgv_Batch.Rows(0).Cells("chk")
+                    frm.dgv_Batch.CurrentCell.Value = 1
                     frm.TC_Filteration.SelectedIndex = 5
                     frm.rbtn_StudentWiseInOutPunch.Checked = True
                     frm.btn_Generate.PerformClick()

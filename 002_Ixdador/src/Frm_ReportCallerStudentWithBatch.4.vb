@@ -315,7 +315,9 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
 
             ' The filter is set on a copy because dgv_Batch is bound to Dt_batch. Changing
             ' Dt_batch.DefaultView.RowFilter would hide the unticked rows in the grid as well.
-            dtbatch = Dt_batch.Copy
+            ' A tick still in edit is committed first; ToTable reads it from the row being edited.
+            dgv_Batch.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            dtbatch = Dt_batch.DefaultView.ToTable
             ' This needs the grid's tick column to be backed by a chk column in Dt_batch. If the
             ' procedure result has no such column, this filter throws.
             dtbatch.DefaultView.RowFilter = "chk=1"
