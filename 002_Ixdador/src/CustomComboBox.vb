@@ -143,6 +143,7 @@ Public Class CustomComboBox
     Private _SourceDataTable As DataTable
     Private _Highlighted As Boolean
     Private WithEvents _MouseTimer As New System.Windows.Forms.Timer
+    Private _EnterIndex As Integer = -1
 
     Public Sub New()
         DrawMode = DrawMode.OwnerDrawFixed
@@ -223,8 +224,6 @@ Public Class CustomComboBox
         MyBase.OnSelectedIndexChanged(e)
     End Sub
 
-    Private _EnterIndex As Integer = -1
-
     ''' <summary>Return keeps the row chosen with the arrow keys (Mono's editable combo drops it).</summary>
     Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then _EnterIndex = SelectedIndex
@@ -232,7 +231,7 @@ Public Class CustomComboBox
     End Sub
 
     Protected Overrides Sub OnKeyUp(ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter AndAlso _EnterIndex >= 0 AndAlso SelectedIndex < 0 AndAlso _EnterIndex < Items.Count AndAlso Text = GetItemText(Items(_EnterIndex)) Then SelectedIndex = _EnterIndex
+        If e.KeyCode = Keys.Enter AndAlso _EnterIndex >= 0 AndAlso SelectedIndex < 0 AndAlso Text = GetItemText(Items(_EnterIndex)) Then SelectedIndex = _EnterIndex
         MyBase.OnKeyUp(e)
     End Sub
 
