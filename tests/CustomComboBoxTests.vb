@@ -43,4 +43,24 @@ Public Class CustomComboBoxTests
         Assert.Equal("Night", ddl.SelectedValue)
         Assert.Equal(9, Integer.Parse(ddl.SelectedItem.Col2))
     End Sub
+
+    ' A row chosen with the arrow keys in an editable combo stays chosen when Return is pressed.
+    <Fact>
+    Public Sub RowChosenWithTheKeysStaysAfterReturn()
+        Using frm As New Form
+            Dim ddl As New CustomComboBox With {.DropDownStyle = CustomComboBox.CustomDropDownStyle.DropDown}
+            ddl.Items.Clear()
+            ddl.LoadingType = CustomComboBox.CaricamentoCombo.Manuale
+            ddl.Items.AddRange(New MTGCComboBoxItem() {New MTGCComboBoxItem("Sales", "3", "", ""), New MTGCComboBoxItem("Stores", "4", "", "")})
+            frm.Controls.Add(ddl)
+            frm.Show()
+            ddl.Focus()
+
+            For Each key As Keys In {Keys.Down, Keys.Enter}
+                CustomGridViewTests.PressKey(frm, key)
+            Next
+
+            Assert.Equal("3", ddl.SelectedItem.Col2)
+        End Using
+    End Sub
 End Class

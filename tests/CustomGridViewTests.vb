@@ -83,8 +83,8 @@ Public Class CustomGridViewTests
     End Sub
 
     ' Hands a key to the focused control as Mono's message loop does (PreProcessMessage, then
-    ' WndProc), with the character a digit key types.
-    Private Shared Sub PressKey(ByVal frm As Form, ByVal key As Keys)
+    ' WndProc), with the character a digit or Return types, then the key's release.
+    Friend Shared Sub PressKey(ByVal frm As Form, ByVal key As Keys)
         Dim ctl As Control = frm
         While Not ctl.Focused
             ctl = ctl.Controls.Cast(Of Control)().First(Function(c) c.ContainsFocus)
@@ -92,7 +92,9 @@ Public Class CustomGridViewTests
         Dim wndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim msg As Message = Message.Create(ctl.Handle, &H100, New IntPtr(key), IntPtr.Zero)
         If Not ctl.PreProcessMessage(msg) Then wndProc.Invoke(ctl, {msg})
-        If key >= Keys.D0 AndAlso key <= Keys.D9 Then wndProc.Invoke(ctl, {Message.Create(ctl.Handle, &H102, New IntPtr(AscW(ChrW(key))), IntPtr.Zero)})
+        If ctl.IsDisposed Then Exit Sub
+        If (key >= Keys.D0 AndAlso key <= Keys.D9) OrElse key = Keys.Enter Then wndProc.Invoke(ctl, {Message.Create(ctl.Handle, &H102, New IntPtr(AscW(ChrW(key))), IntPtr.Zero)})
+        wndProc.Invoke(ctl, {Message.Create(ctl.Handle, &H101, New IntPtr(key), IntPtr.Zero)})
     End Sub
 
     ' A punch time is corrected from the keyboard: F2, Right to the hour, digits and Up change it;
