@@ -62,20 +62,13 @@ Public Class MasterTests
                                              captions.Add(frm.Text)
                                              frm.DialogResult = DialogResult.Yes
                                          ElseIf frm.GetType().Name = "DialogForm" AndAlso strFile IsNot Nothing AndAlso frm.Visible Then
-                                             ' A file dialog: the file name goes into its editable combo, then Open or Save, again each
-                                             ' second while it stays open; after 10 seconds Cancel, so the test fails rather than waits.
-                                             ' Mono's dialog opens on the folder it used last and refuses any name while that folder is
-                                             ' missing (a ~/Desktop never made), so its Personal place (home) is clicked first.
+                                             ' A file dialog, once shown: the file name goes into its editable combo, then Open or
+                                             ' Save; still open 10 seconds later, Cancel, so the test fails rather than waits.
                                              intFileTicks += 1
-                                             If intFileTicks = 1 Then
-                                                 Dim ctlHome As Control = frm.Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)()).First(Function(c) c.Text = "Personal")
-                                                 frm.BeginInvoke(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctlHome, {EventArgs.Empty}))
-                                                 Continue For
-                                             End If
                                              Dim strName As String = strFile
                                              Dim cboName As ComboBox = frm.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                                             Dim btnOk As Button = frm.Controls.OfType(Of Button)().First(Function(c) If(intFileTicks < 200, c.Text = "Open" Or c.Text = "Save", c.Text = "Cancel"))
-                                             If intFileTicks Mod 20 = 1 OrElse intFileTicks = 200 Then
+                                             Dim btnOk As Button = frm.Controls.OfType(Of Button)().First(Function(c) If(intFileTicks = 1, c.Text = "Open" Or c.Text = "Save", c.Text = "Cancel"))
+                                             If intFileTicks = 1 OrElse intFileTicks = 200 Then
                                                  frm.BeginInvoke(Sub()
                                                                      cboName.Text = strName
                                                                      btnOk.PerformClick()
@@ -214,6 +207,7 @@ Public Class MasterTests
         Assert.Equal({"Accounts", "Library"}, Listed(uc, "name"))
         Close(uc)
     End Sub
+
     <Fact>
     Public Sub Delete_checks_the_record_current_when_the_list_opens_once_the_list_is_clicked()
         NewDatabase("insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (1,'Accounts','DEPARTMENT','','')",
