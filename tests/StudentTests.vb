@@ -348,6 +348,32 @@ Public Class StudentTests
         Assert.Contains("15", cells)
         frmAssign.Close()
     End Sub
+
+    <Fact>
+    Public Sub Assign_subjects_stores_each_date_under_its_batch_and_subject_and_keeps_them_when_another_batch_goes()
+        Dim strCon As String = StudentDatabase()
+        Query(strCon, "exec sp_AddSubject 1,'English','ENG','Language','',0")
+        Query(strCon, "exec sp_AddSubject 2,'Mathematics','MATH','Language','',0")
+        Query(strCon, "exec sp_Insert_batchmaster 1,'B01','Morning','12/14/2026','12/15/2026','','12/14/2026 09:00','12/14/2026 11:00',1,0")
+        Query(strCon, "exec sp_Insert_batchmaster 2,'B02','Evening','12/14/2026','12/15/2026','','12/14/2026 17:00','12/14/2026 19:00',1,0")
+        Dim frmAssign = New frmAssignBatchSubjetcs("NEW", "Assign Subjects", 1, New DataTable, "SQL")
+        frmAssign.intBatchId = 1
+        frmAssign.dtStartDate = #12/14/2026#
+        frmAssign.dtEndDate = #12/15/2026#
+        Shown(frmAssign)
+        ClickCell(frmAssign.dgv_subject, "chk", 0)
+        ClickCell(frmAssign.dgv_subject, "chk", 1)
+        ClickCell(frmAssign.dgv_daySub, "chk", 0)
+        ClickCell(frmAssign.dgv_daySub, "chk", 1)
+        frmAssign.dgv_daySub("subject", 0).Value = "English"
+        frmAssign.dgv_daySub("subject", 1).Value = "Mathematics"
+        Click(frmAssign.btn_Save)
+        Using master As New TORMENEXCommonMaster(strCon, "BATCHMST", "SQL", 1)
+            master.DeleteMaster(2, Now.Date, 0, "SQL")
+        End Using
+        Dim dt As DataTable = Query(strCon, "select batch_id, sub_id from assign_batch_subject order by batch_date")
+        Assert.Equal({"1-1", "1-2"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "-" & r(1)).ToArray())
+    End Sub
     ' A new student's screen with the fields the program requires filled (school, branch and class as
     ' the combos first offer them).
     Private Shared Function NewStudent(ByVal strAdmission As String, ByVal strCard As String, ByVal strName As String) As frmStudentMaster

@@ -316,7 +316,7 @@ CREATE TABLE batch_master (id int NOT NULL PRIMARY KEY, batch_code nvarchar(30),
 GO
 CREATE TABLE subject_master (id int NOT NULL PRIMARY KEY, sub_name nvarchar(50), disp_name nvarchar(50), sub_type nvarchar(50), remarks nvarchar(50), chkdes int)
 GO
-CREATE TABLE assign_batch_subject (sno int NOT NULL, sub_id int, batch_id int, batch_date datetime, cdate datetime, cuser int, mdate datetime, muser int)
+CREATE TABLE assign_batch_subject (sno int NOT NULL, batch_id int, sub_id int, batch_date datetime, cdate datetime, cuser int, mdate datetime, muser int)
 GO
 -- The SMS and e-mail log that the home screen counts and lists and the log screen (UserControl_EmailSms) shows,
 -- with its grid's columns. userId is the employee_id or
