@@ -228,6 +228,19 @@ Public Class DeviceAdminTests
         Assert.Equal("1007" & vbTab & "3" & vbTab & "0" & vbTab & "-300 22 1 70000", File.ReadAllLines(TerminalFile(5005, "templates.txt"))(1))
         Assert.StartsWith("1007" & vbTab & vbTab & "1" & vbTab & vbTab & "1007", File.ReadAllLines(TerminalFile(5005, "users.txt"))(1))
     End Sub
+
+    <Fact>
+    Public Sub Upload_name_opens_with_only_the_terminal_s_users_to_tick_and_adds_none()
+        AddTerminal(5005, {"users.txt", "1007" & vbTab & "Old" & vbTab & "0" & vbTab & vbTab & "1007"})
+        Exec("insert into emp_common_master (id,name,tag_type) values (1,'Sales','department')", "insert into emp_common_master (id,name,tag_type) values (2,'Clerk','designation')",
+             "update employees set department_id=1,designation_id=2",
+             "insert into employees (employee_id,employee_code,employee_fname,employee_lname,comp_id,branch_id,department_id,designation_id,card_no) values (8,'E8','Ravi','Das',1,1,1,2,'1008')")
+        Using frm As New frmEmpUpDown("1", "NETWORK", "127.0.0.1", 5005, 0, 0, 0, "ONLINE", "Standard", "S-B300", "UPLOAD", "", "SQL")
+            frm.Show()
+            Assert.Equal({False, True}, frm.dgvDisp.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.ReadOnly).ToArray())
+        End Using
+        Assert.Equal({"1007" & vbTab & "Asha Rao" & vbTab & "0" & vbTab & vbTab & "1007" & vbTab & "1"}, File.ReadAllLines(TerminalFile(5005, "users.txt")).Skip(1).ToArray())
+    End Sub
 End Class
 
 ''' <summary>Backup and Utility: frmBackUpFingre on several ticked terminals.</summary>

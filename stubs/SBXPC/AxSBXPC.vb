@@ -254,14 +254,12 @@ Namespace Global.AxSBXPCLib
             Return Done()
         End Function
 
+        ''' <summary>Names a user the terminal holds; an enroll number it doesn't hold fails.</summary>
         Public Function SetUserName1(ByVal dwMachineNumber As Integer, ByVal dwEnrollNumber As Integer, ByVal lpszUserName As String) As Boolean
             If Not Linked() Then Return False
             Dim lstUsers As List(Of TerminalUser) = objTerminal.Users()
             Dim objUser As TerminalUser = User(lstUsers, dwEnrollNumber)
-            If objUser Is Nothing Then
-                objUser = New TerminalUser With {.EnrollNo = dwEnrollNumber.ToString(), .Password = "", .Card = "", .Enabled = True}
-                lstUsers.Add(objUser)
-            End If
+            If objUser Is Nothing Then Return Fail(ERR_INVALID_PARAM)
             objUser.Name = If(lpszUserName, "")
             objTerminal.SaveUsers(lstUsers)
             Return Done()
