@@ -2,7 +2,8 @@ Imports System.IO
 Imports Ixdador
 
 ''' <summary>
-''' The utilities on employees: Import Employee (frmImportEmp) and Bulk Update (frm_BulkUpdateEmp).
+''' The utilities on employees: Import Employee (frmImportEmp), Bulk Update (frm_BulkUpdateEmp) and the punch copy
+''' into tbl_espalier (frm_Espalier_DailyInOut).
 ''' </summary>
 <Collection("SqlServer")>
 Public Class EmployeeToolsTests
@@ -64,5 +65,36 @@ Public Class EmployeeToolsTests
         frm.Dispose()
         Assert.Equal({"Sales", "Accounts", "Sales"}, LeaveTests.Query(strCon, "select c.name from employees a inner join emp_common_master c on a.department_id=c.id order by a.employee_id") _
                      .AsEnumerable().Select(Function(r) r(0).ToString).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Espalier_copies_the_ticked_employees_punches_of_the_range_once()
+        Dim strCon As String = EmployeeMasterTests.MasterDatabase(fixture)
+        Dim Punch = Function(intId As Integer, strTime As String) "insert into Tran_DeviceAttRec (Punch_month,Emp_id,Card_Number,Att_PunchDownDate,Att_PunchRecDate,Punch_RawDate,Dev_Id,comp_id,tag_type) " &
+                                                                 "values ('2024-03-01'," & intId & ",'10" & intId & "','" & strTime & "','" & strTime & "','" & strTime & "','D1',1,'EMPLOYEE')"
+        LeaveTests.Exec(strCon, EmployeeMasterTests.EmployeeSql(1, "Asha", 1, "1900-01-01"), EmployeeMasterTests.EmployeeSql(2, "Ravi", 1, "1900-01-01"),
+                        Punch(1, "2024-03-04 09:00"), Punch(1, "2024-03-04 18:00"), Punch(1, "2024-04-02 09:00"), Punch(2, "2024-03-04 09:05"))
+        Dim frm As New frm_Espalier_DailyInOut("ESPALIER", "Espalier Daily In Out", "SQL")
+        Dialogs.Open(frm)
+        frm.dtp_From.Value = #3/10/2024#
+        frm.dtp_Till.Value = #3/5/2024#
+        Assert.Equal({"Invalid Period Selection"}, Dialogs.Answer(Sub() frm.btn_Generate.PerformClick()).ToArray())
+        frm.dtp_From.Value = #3/1/2024#
+        frm.dtp_Till.Value = #3/31/2024#
+        For intRow As Integer = 0 To frm.dgv_EmpList.RowCount - 1
+            frm.dgv_EmpList("chk", intRow).Value = 0
+        Next
+        Assert.Equal({"Require"}, Dialogs.Answer(Sub() frm.btn_Generate.PerformClick()).ToArray())
+        frm.dgv_EmpList("chk", frm.dgv_EmpList.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells("employee_id").Value) = 1).Index).Value = 1
+        For intSave As Integer = 1 To 2
+            Assert.Empty(Dialogs.Answer(Sub() frm.btn_Generate.PerformClick()))
+            Assert.Equal({"101", "101"}, frm.dgv_spalier.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("UserId").Value.ToString).ToArray())
+            Assert.True(frm.btn_Save.Enabled AndAlso Not frm.btn_Generate.Enabled AndAlso frm.btn_Exit.Text = "Cancel")
+            Assert.Equal({"Save"}, Dialogs.Answer(Sub() frm.btn_Save.PerformClick()).ToArray())
+            Assert.True(frm.btn_Generate.Enabled AndAlso Not frm.btn_Save.Enabled AndAlso frm.btn_Exit.Text = "Exit")
+        Next
+        frm.Dispose()
+        Assert.Equal({"101 04/03/2024 09:00", "101 04/03/2024 18:00"}, LeaveTests.Query(strCon, "select UserId, LogDate from tbl_espalier order by LogDate") _
+                     .AsEnumerable().Select(Function(r) r(0).ToString & " " & CDate(r(1)).ToString("dd/MM/yyyy HH:mm")).ToArray())
     End Sub
 End Class

@@ -313,6 +313,12 @@ Partial Public Class DalCommonMaster
                     InitializeCommand(strDbType)
                     AddParameter("@dt_start", SqlDbType.DateTime, 16, dt_Start)
                     AddParameter("@dt_end", SqlDbType.DateTime, 16, dt_End)
+                ElseIf strMasterTag.ToUpper = "ESPALIER" Then
+                    SQL = "exec mysp_espalier @strEmpId,@dt_Start,@dt_End"
+                    InitializeCommand(strDbType)
+                    AddParameter("@strEmpId", SqlDbType.VarChar, 8000, strEmpId)
+                    AddParameter("@dt_Start", SqlDbType.DateTime, 16, dt_Start)
+                    AddParameter("@dt_End", SqlDbType.DateTime, 16, dt_End)
                 End If
 
 

@@ -337,6 +337,81 @@ Public Class frm_Espalier_DailyInOut
         End Try
     End Sub
 
+    Private Sub btn_Generate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Generate.Click
+        Dim df As New MyProgress
+        Try
+            If Validation() = True Then Exit Sub
+            Get_EmployeeID_List()
+            ' Get_EmployeeID_List leaves "0" when no row is ticked.
+            If strEmpID = "0" Then
+                MessageBox.Show("Please Select Employee...", "Require", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End If
+
+            df.show_data("Please Wait ...Processing")
+            Using objTORMENEX As New BCLEFM.TORMENEXCommonMaster(G_ConString, "ESPALIER", strDbType, intGlobalUserID)
+                Dt_Spalier = objTORMENEX.Execute_StoredProcedure(strEmpID, dt_Startval, dt_Endval, 0, strDbType).Tables("Attendance_info")
+            End Using
+
+            dgv_spalier.DataSource = Nothing
+            dgv_spalier.GridDateFormat = "dd/MM/yyyy HH:mm:ss"
+            dgv_spalier.CreateTextBox("UserId", "User Id", 150, True, True)
+            dgv_spalier.CreateTextBox("LogDate", "Log Date", 200, True, True)
+            dgv_spalier.DataSource = Dt_Spalier
+            Lbl_TotRec.Text = "Total Record : " & dgv_spalier.RowCount
+            TC_Filteration.SelectedTab = tb_spalier
+            df.Dispose()
+
+            If dgv_spalier.Rows.Count = 0 Then
+                btn_Save.Enabled = False
+                MessageBox.Show("Punch not found for selected criteria ", "Information", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Else
+                btn_Save.Enabled = True
+                btn_Generate.Enabled = False
+                btn_Exit.Text = "Cancel"
+            End If
+        Catch ex As Exception
+            Call ShowErrorMessage(ex)
+        Finally
+            df.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Stages the generated punches in tmpEmpDaily_Punch and moves them into tbl_espalier through the
+    ''' EMP_ESPALIER delete, which replaces the rows of the same UserId and LogDate and drops the
+    ''' staging table, so that table is made anew here each time.
+    ''' </summary>
+    Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
+        Dim df As New MyProgress
+        Try
+            If Dt_Spalier.Rows.Count = 0 Then Exit Sub
+            df.show_data("Please Wait ...Saving")
+            strSql = "if exists (select * from sysobjects where name='tmpEmpDaily_Punch') begin drop table tmpEmpDaily_Punch end select * into tmpEmpDaily_Punch from tbl_espalier where 1=2"
+            Using objTORMENEXDevice As New BCLEFM.TORMENEXDevice(G_ConString, 0, strDbType)
+                If objTORMENEXDevice.BulkInsert_tran(Dt_Spalier, "tmpEmpDaily_Punch", strSql, strDbType) = False Then
+                    Throw New Exception("Error during Save Process !")
+                End If
+            End Using
+            Using objTORMENEX As New BCLEFM.TORMENEXCommonMaster(G_ConString, "EMP_ESPALIER", strDbType, intGlobalUserID)
+                objTORMENEX.DeleteMaster(0, , , strDbType)
+            End Using
+            df.Dispose()
+            MessageBox.Show(Dt_Spalier.Rows.Count & " Punch(es) Saved Successfully", "Save", MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+            ' Back to the state before Get Data.
+            dgv_spalier.DataSource = Nothing
+            Lbl_TotRec.Text = "Total"
+            btn_Generate.Enabled = True
+            btn_Save.Enabled = False
+            btn_Exit.Text = "Exit"
+        Catch ex As Exception
+            Call ShowErrorMessage(ex)
+        Finally
+            df.Dispose()
+        End Try
+    End Sub
+
     Sub New()
         ' This call is required by the Windows Form Designer.
         InitializeComponent()

@@ -80,6 +80,17 @@ BEGIN
     ORDER BY Att_PunchRecDate
 END
 GO
+-- Each punch of the employees listed in @strEmpId (ids separated by commas) in the range, as the card (UserId)
+-- and the time the terminal gave (LogDate), for frm_Espalier_DailyInOut, which copies them into tbl_espalier.
+CREATE PROCEDURE mysp_espalier @strEmpId varchar(8000), @dt_Start datetime, @dt_End datetime
+AS
+BEGIN
+    SELECT e.card_no AS UserId, p.Punch_RawDate AS LogDate
+    FROM employees e INNER JOIN Tran_DeviceAttRec p ON e.employee_id = p.Emp_id AND isnull(p.tag_type, 'EMPLOYEE') = 'EMPLOYEE'
+    WHERE ',' + @strEmpId + ',' LIKE '%,' + cast(e.employee_id AS varchar(20)) + ',%' AND p.Punch_RawDate BETWEEN @dt_Start AND @dt_End
+    ORDER BY e.card_no, p.Punch_RawDate
+END
+GO
 -- Removes repeated punches in the range for one employee (@intEmpId) or the employees of the selected-employee
 -- table @strEmpId: of punches at the same minute the first stays, and where the employee group applies rule 1
 -- (Duplicate Check Minute) a punch within that many minutes after the one before it goes too.
