@@ -178,6 +178,23 @@ Namespace CustomGridView
         End Sub
 
         ''' <summary>
+        ''' No cell of a hidden column is current, as on Windows: when the current cell's column goes,
+        ''' Mono leaves it on the column that comes to its place, and where that one is hidden (the
+        ''' lists' id, once their columns are made again, which they then searched on) the row's
+        ''' first shown cell becomes current.
+        ''' </summary>
+        Protected Overrides Sub OnColumnRemoved(ByVal e As DataGridViewColumnEventArgs)
+            MyBase.OnColumnRemoved(e)
+            If CurrentCell Is Nothing OrElse CurrentCell.ColumnIndex >= Columns.Count OrElse Columns(CurrentCell.ColumnIndex).Visible Then Exit Sub
+            Dim colShown As DataGridViewColumn = Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(col) col.Visible)
+            If colShown Is Nothing Then
+                SetCurrentCellAddressCore(-1, -1, True, False, False)
+            Else
+                SetCurrentCellAddressCore(colShown.Index, CurrentCell.RowIndex, True, False, False)
+            End If
+        End Sub
+
+        ''' <summary>
         ''' Raises CellEnter for the current cell when the grid takes the focus, as Windows does (Mono
         ''' raises it only when the current cell changes): the lists take the record picked from it.
         ''' </summary>
@@ -228,8 +245,8 @@ Namespace CustomGridView
     ''' A check box cell as Windows has it, for the 0/1 numbers and "True"/"False" texts the forms'
     ''' tables hold (chk, applied) as for Booleans: Mono's cell reads only Boolean and CheckState
     ''' values, and a click neither makes the cell dirty nor commits as it does there. Here a click
-    ''' sets the cell's value at once, then raises CurrentCellDirtyStateChanged, and the value is what
-    ''' a commit of the cell hands back.
+    ''' sets the cell's value at once and in the bound row, then raises CurrentCellDirtyStateChanged,
+    ''' and the value is what a commit of the cell hands back.
     ''' </summary>
     Friend Class NumberCheckBoxCell
         Inherits DataGridViewCheckBoxCell
@@ -263,6 +280,10 @@ Namespace CustomGridView
             Else
                 Value = If(blnChecked, 1, 0)
             End If
+            ' A click on the current cell begins the bound row's edit, which keeps the tick from the
+            ' table (Select("chk=1")) until another row is entered: the tick ends it.
+            Dim rowEdit As IEditableObject = TryCast(OwningRow.DataBoundItem, IEditableObject)
+            If rowEdit IsNot Nothing Then rowEdit.EndEdit()
             Dim grid As CustomGridView = TryCast(DataGridView, CustomGridView)
             If grid IsNot Nothing Then grid.RaiseCurrentCellDirtyStateChanged()
         End Sub

@@ -97,6 +97,15 @@ Public Class CustomGridViewTests
         wndProc.Invoke(ctl, {Message.Create(ctl.Handle, &H101, New IntPtr(key), IntPtr.Zero)})
     End Sub
 
+    ' Clicks the middle of a cell as Mono's message loop hands the grid a press and its release.
+    Friend Shared Sub ClickCell(ByVal dgv As DataGridView, ByVal intColumn As Integer, ByVal intRow As Integer)
+        Dim rect As Rectangle = dgv.GetCellDisplayRectangle(intColumn, intRow, False)
+        Dim lParam As New IntPtr(((rect.Y + rect.Height \ 2) << 16) Or (rect.X + rect.Width \ 2))
+        Dim wndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        wndProc.Invoke(dgv, {Message.Create(dgv.Handle, &H201, New IntPtr(1), lParam)})
+        wndProc.Invoke(dgv, {Message.Create(dgv.Handle, &H202, IntPtr.Zero, lParam)})
+    End Sub
+
     ' A punch time is corrected from the keyboard: F2, Right to the hour, digits and Up change it;
     ' Enter commits it and takes the editor away.
     <Fact>

@@ -53,4 +53,35 @@ Public Class UserControlMainTests
             Assert.Equal(3, dgv.RowCount)
         End Using
     End Sub
+
+    ' After New or Modify the list is refilled and the grid takes the focus, as its Refresh item
+    ' does: the search then runs on a shown column (Country Name), never on the hidden id.
+    <Fact>
+    Public Sub A_refilled_list_is_searched_by_name()
+        Dim strCon As String = fixture.NewDatabase()
+        Using cmd As New SqlCommand("insert into country_state_city (id,name,parent_id,tag_type) values (1,'India',0,'COUNTRY'); " &
+                                    "insert into country_state_city (id,name,parent_id,tag_type) values (2,'Nepal',0,'COUNTRY')", New SqlConnection(strCon))
+            cmd.Connection.Open()
+            cmd.ExecuteNonQuery()
+            cmd.Connection.Close()
+        End Using
+        m_Variable.G_ConString = strCon
+        m_Variable.blnSqlServer = True
+        m_Variable.intGlobalUserID = 1
+
+        Using frm As New Form()
+            Dim uc As New UserControlMain("COUNTRY", "Country")
+            frm.Controls.Add(uc)
+            frm.Show()
+            Application.DoEvents()
+            uc.txt_Search.Focus()
+            uc.RefreshToolStripMenuItem.PerformClick()
+            Application.DoEvents()
+
+            uc.txt_Search.Text = "Ne"
+            Assert.Equal("Search On Country Name", uc.lbl_Search.Text)
+            Assert.Equal(1, uc.DgvMain.RowCount)
+            Assert.Equal("Nepal", uc.DgvMain("name", 0).Value)
+        End Using
+    End Sub
 End Class

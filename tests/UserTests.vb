@@ -199,12 +199,11 @@ Public Class UserTests
                                                               frm.btn_Save.PerformClick()
                                                           End Sub).ToArray())
         frm.ddl_MasterType.SelectedIndex = 2
-        Dim row As DataGridViewRow = frm.dgv_Permission.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("name").Value.ToString = "Sales")
-        frm.dgv_Permission.CurrentCell = row.Cells("chk")
-        row.Cells("chk").Value = 1
+        ' One click ticks the box of the current row (the first, Accounts), and Save counts it.
+        CustomGridViewTests.ClickCell(frm.dgv_Permission, frm.dgv_Permission.Columns("chk").Index, 0)
         Assert.Equal({"Save", "Save"}, Answering(AddressOf frm.btn_Save.PerformClick).ToArray())
         Using objMaster As New TORMENEXCommonMaster(strCon, "DEPARTMENT", "SQL", 2)
-            Assert.Equal({"Sales"}, objMaster.GetMaster(0, "SQL").Tables("Master_info").AsEnumerable().Select(Function(r) r("name").ToString).ToArray())
+            Assert.Equal({"Accounts"}, objMaster.GetMaster(0, "SQL").Tables("Master_info").AsEnumerable().Select(Function(r) r("name").ToString).ToArray())
         End Using
         Using objMaster As New TORMENEXCommonMaster(strCon, "DEPARTMENT", "SQL", 1)
             Assert.Equal(2, objMaster.GetMaster(0, "SQL").Tables("Master_info").Rows.Count)
@@ -213,7 +212,7 @@ Public Class UserTests
         ' Modify shows the ticks again (spp_FillPermissionOnEditMode).
         Dim frmEdit = Shown(New frm_UserPemission("USERPERMISSION", "MODIFY", "", 2, Query(strCon, "select 2 as userid, 'ravi' as login_name"), "SQL"))
         frmEdit.ddl_MasterType.SelectedIndex = 2
-        Assert.Equal({"Sales"}, CType(frmEdit.dgv_Permission.DataSource, DataTable).Select("chk=1").Select(Function(r) r("name").ToString).ToArray())
+        Assert.Equal({"Accounts"}, CType(frmEdit.dgv_Permission.DataSource, DataTable).Select("chk=1").Select(Function(r) r("name").ToString).ToArray())
         frmEdit.Dispose()
     End Sub
 
