@@ -3,7 +3,7 @@ Imports System.Text.RegularExpressions
 
 ''' <summary>
 ''' A TextBox that keeps what the user types to the rule of its input type (letters, digits,
-''' numbers with a set precision, e-mail, a regular expression…), formats the text when focus
+''' numbers with a set precision, a regular expression…), formats the text when focus
 ''' leaves, colours itself on focus and when disabled, and raises OnVaidationError with a message
 ''' (also shown beside the box when ShowMessage is on) whenever input breaks the rule.
 ''' Several names of a setting stand for the same rule, as the forms spell them.
@@ -53,6 +53,9 @@ Public Class CustomTextBox
         KTB_IT_TEXT = 7
         LimitedToString = 7
         KTB_INPUTTYPES_SETTINGS_STRING_ONLY = 7
+        ' the forms give it to every box of a form (addresses, names, remarks) and check their
+        ' e-mail boxes themselves
+        KTB_INPUTTYPE_EMAIL = 7
         ' whole numbers, negative ones too
         [Integer] = 8
         Integers = 8
@@ -69,8 +72,6 @@ Public Class CustomTextBox
         PhoneNumber = 11
         KTB_INPUTTYPE_PHONENO = 11
         TelephoneNo_Region_CountryCode = 11
-        ' an e-mail address
-        KTB_INPUTTYPE_EMAIL = 12
         ' an address: letters, digits, spaces and the signs addresses use
         AddressString = 13
         ADDRESS = 13
@@ -194,7 +195,8 @@ Public Class CustomTextBox
                (InputType = KTB_INPUTTYPES_SETTINGS.CapsAllFirstString AndAlso (SelectionStart = 0 OrElse Text(SelectionStart - 1) = " "c)) Then
                 e.KeyChar = Char.ToUpper(e.KeyChar)
             End If
-            Dim strError As String = BrokenRule(Text.Remove(SelectionStart, SelectionLength).Insert(SelectionStart, e.KeyChar))
+            ' Mono's SelectionLength counts more than the characters selected across line breaks
+            Dim strError As String = BrokenRule(Text.Remove(SelectionStart, SelectedText.Length).Insert(SelectionStart, e.KeyChar))
             If strError IsNot Nothing Then
                 e.Handled = True
                 ReportError(strError)
@@ -212,7 +214,7 @@ Public Class CustomTextBox
     End Sub
 
     ''' <summary>
-    ''' Text the user changed is checked as a whole (pasted text, e-mail form, regular expression)
+    ''' Text the user changed is checked as a whole (pasted text, regular expression)
     ''' and formatted; an empty mandatory field is reported.
     ''' </summary>
     Protected Overrides Sub OnLeave(ByVal e As EventArgs)
@@ -220,9 +222,7 @@ Public Class CustomTextBox
         If Modified Then
             strError = BrokenRule(Text)
             If strError Is Nothing AndAlso Text <> "" Then
-                If InputType = KTB_INPUTTYPES_SETTINGS.KTB_INPUTTYPE_EMAIL AndAlso Not Regex.IsMatch(Text, "^[\w.+-]+@[\w-]+(\.[\w-]+)+$") Then
-                    strError = "Enter a valid e-mail address."
-                ElseIf InputType = KTB_INPUTTYPES_SETTINGS.RegularExpression AndAlso Not String.IsNullOrEmpty(RegularExpression) AndAlso Not Regex.IsMatch(Text, RegularExpression) Then
+                If InputType = KTB_INPUTTYPES_SETTINGS.RegularExpression AndAlso Not String.IsNullOrEmpty(RegularExpression) AndAlso Not Regex.IsMatch(Text, RegularExpression) Then
                     strError = If(String.IsNullOrEmpty(RegularExpressionErrorMessage), "The text is not in the expected form.", RegularExpressionErrorMessage)
                 End If
             End If
@@ -313,8 +313,6 @@ Public Class CustomTextBox
                 strWhat = "amounts" : Return "[\d.]"
             Case KTB_INPUTTYPES_SETTINGS.PhoneNumber
                 strWhat = "digits, spaces and + - ( )" : Return "[\d+() -]"
-            Case KTB_INPUTTYPES_SETTINGS.KTB_INPUTTYPE_EMAIL
-                strWhat = "letters, digits and @ . _ + -" : Return "[\p{L}\d@._+-]"
             Case KTB_INPUTTYPES_SETTINGS.AddressString
                 strWhat = "letters, digits, spaces and , . - / # ( ) & : ; ' @ _ +" : Return "[\p{L}\d ,./#()&:;'@_+-]"
             Case KTB_INPUTTYPES_SETTINGS.INPUT_TYPE_STRING_NONSPACE

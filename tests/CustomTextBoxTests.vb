@@ -57,25 +57,37 @@ Public Class CustomTextBoxTests
         Assert.Equal("12.34", box.Text)
     End Sub
 
-    ' The form of an e-mail address is checked as a whole when the user leaves the box.
+    ' Branch Master gives every box the e-mail type and checks its e-mail box itself: the type
+    ' takes ordinary text, spaces kept, and leaving the box reports nothing.
     <Fact>
-    Public Sub EmailBoxReportsAnIncompleteAddressWhenLeft()
+    Public Sub EmailTypeBoxTakesOrdinaryText()
         Dim box As New TypedBox With {.InputType = KTB.KTB_INPUTTYPES_SETTINGS.KTB_INPUTTYPE_EMAIL}
         Dim intErrors As Integer
         AddHandler box.OnVaidationError, Sub(msg) intErrors += 1
-        For Each c As Char In "office@school"
+        For Each c As Char In "Ring Road, #5"
             Assert.True(box.Type(c))
         Next
         box.Modified = True
-
         box.LeaveBox()
-        Assert.Equal(1, intErrors)
-        Assert.False(box.IsValidated)
 
-        box.Text = "office@school.in"
-        box.Modified = True
-        box.LeaveBox()
-        Assert.Equal(1, intErrors)
+        Assert.Equal("Ring Road, #5", box.Text)
+        Assert.Equal(0, intErrors)
         Assert.True(box.IsValidated)
+    End Sub
+
+    ' Select all (Ctrl+A) in a multiline box, then a letter typed replaces the whole text.
+    <Fact>
+    Public Sub LetterTypedOverTheWholeTextOfLinesReplacesIt()
+        Using frm As New Form
+            Dim box As New KTB(New Container) With {.Multiline = True, .Text = "Dear <Name>," & vbCrLf & "you were late" & vbCrLf & "today"}
+            frm.Controls.Add(box)
+            frm.Show()
+            box.Focus()
+            box.SelectAll()
+            Dim wndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            wndProc.Invoke(box, {Message.Create(box.Handle, &H102, New IntPtr(AscW("H"c)), IntPtr.Zero)})
+
+            Assert.Equal("H", box.Text)
+        End Using
     End Sub
 End Class
