@@ -141,6 +141,27 @@ Public Class ProcessingTests
         Assert.Equal({#3/6/2024 9:58:00 AM#, #3/6/2024 6:35:00 PM#}, dt.AsEnumerable().Select(Function(r) CDate(r(0))).ToArray())
     End Sub
 
+    ' F10 removes the chosen pair (not the last one shown), and Save leaves its punches out.
+    <Fact>
+    Public Sub Employee_wise_punch_F10_removes_the_chosen_punch_for_good()
+        Dim strCon As String = PunchDatabase()
+        For Each strTime As String In {"2024-03-06 09:00", "2024-03-06 13:00", "2024-03-06 14:00", "2024-03-06 18:30"}
+            Punch(strCon, 1, strTime)
+        Next
+        Dim frm As New frmPunch_Correction(1, "Asha", "MODIFY", #3/6/2024#, #3/6/2024#, "101", 1, 0, "PUNCH_CORRECTION", "SQL")
+        frm.Show()
+        Application.DoEvents()
+        frm.dgv_Attendance.Focus()
+        frm.dgv_Attendance.CurrentCell = frm.dgv_Attendance.Item("enter_time", 0)
+
+        WithDialogs(Sub() CustomGridViewTests.PressKey(frm, Keys.F10))
+        Assert.Equal({#3/6/2024 2:00:00 PM#}, frm.dgv_Attendance.Rows.Cast(Of DataGridViewRow).Select(Function(r) CDate(r.Cells("enter_time").Value)).ToArray())
+        Assert.Contains("Record Save", WithDialogs(Sub() frm.btn_Save.PerformClick()))
+
+        Dim dt As DataTable = Rows(strCon, "select Att_PunchRecDate from Tran_DeviceAttRec where Emp_id=1 order by Att_PunchRecDate")
+        Assert.Equal({#3/6/2024 2:00:00 PM#, #3/6/2024 6:30:00 PM#}, dt.AsEnumerable().Select(Function(r) CDate(r(0))).ToArray())
+    End Sub
+
     ' Calculate shows the processed days; Save writes the grid's days back and reports their number
     ' (BulkInsert_tran's Boolean was once read as the count, so success was reported as failure).
     <Fact>

@@ -72,19 +72,21 @@ Public Class PunchDownloadTests
         Assert.True(frm.IsDisposed)
     End Sub
 
-    ' A punch of an unknown card is kept with employee id 0.
+    ' A punch of an unknown card is kept with employee id 0 and no tag; a student's card gives the student.
     <Fact>
     Public Sub Punches_of_the_terminal_log_land_in_Tran_DeviceAttRec()
+        Exec("insert into student_master (student_id,Card_no,stu_Fname,branch_id) values (21,'2001','Mira',1)")
         AddDevice(5005, "Standard", "S-B5C")
-        AddTerminal(5005, {"log.txt", "1007" & vbTab & "2024-03-04 09:02:05" & vbTab & "1", "1007" & vbTab & "2024-03-04 17:31:00" & vbTab & "3", "9999" & vbTab & "2024-03-04 10:00:00"})
+        AddTerminal(5005, {"log.txt", "1007" & vbTab & "2024-03-04 09:02:05" & vbTab & "1", "1007" & vbTab & "2024-03-04 17:31:00" & vbTab & "3", "9999" & vbTab & "2024-03-04 10:00:00", "2001" & vbTab & "2024-03-04 12:00:00"})
 
         Download()
 
-        Dim dt As DataTable = Rows("select Emp_id,Card_Number,Punch_RawDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Dev_Verify,Punch_Tag,comp_id from Tran_DeviceAttRec order by Punch_RawDate")
-        Assert.Equal(3, dt.Rows.Count)
-        Assert.Equal({7, "1007", #3/4/2024 9:02:05 AM#, #3/4/2024 9:02:05 AM#, "1", "1", "IN", "Fp", "Device", 1}, dt.Rows(0).ItemArray)
-        Assert.Equal({0, "9999", "Fp", 0}, {dt.Rows(1)("Emp_id"), dt.Rows(1)("Card_Number"), dt.Rows(1)("Dev_Verify"), dt.Rows(1)("comp_id")})
-        Assert.Equal({7, #3/4/2024 5:31:00 PM#, "Card"}, {dt.Rows(2)("Emp_id"), dt.Rows(2)("Punch_RawDate"), dt.Rows(2)("Dev_Verify")})
+        Dim dt As DataTable = Rows("select Emp_id,Card_Number,Punch_RawDate,Att_PunchRecDate,Dev_Id,Dev_Location,Dev_Direction,Dev_Verify,Punch_Tag,comp_id,tag_type from Tran_DeviceAttRec order by Punch_RawDate")
+        Assert.Equal(4, dt.Rows.Count)
+        Assert.Equal({7, "1007", #3/4/2024 9:02:05 AM#, #3/4/2024 9:02:05 AM#, "1", "1", "IN", "Fp", "Device", 1, "EMPLOYEE"}, dt.Rows(0).ItemArray)
+        Assert.Equal({0, "9999", "Fp", 0, DBNull.Value}, {dt.Rows(1)("Emp_id"), dt.Rows(1)("Card_Number"), dt.Rows(1)("Dev_Verify"), dt.Rows(1)("comp_id"), dt.Rows(1)("tag_type")})
+        Assert.Equal({21, "STUDENT"}, {dt.Rows(2)("Emp_id"), dt.Rows(2)("tag_type")})
+        Assert.Equal({7, #3/4/2024 5:31:00 PM#, "Card"}, {dt.Rows(3)("Emp_id"), dt.Rows(3)("Punch_RawDate"), dt.Rows(3)("Dev_Verify")})
     End Sub
 
     <Fact>
@@ -94,6 +96,37 @@ Public Class PunchDownloadTests
         Download()
 
         Assert.Equal(0, Rows("select * from Tran_DeviceAttRec").Rows.Count)
+    End Sub
+End Class
+
+''' <summary>Import AGL Log (frmImportTxtNew) stores each punch with the person its card names.</summary>
+<Collection("SqlServer")>
+Public Class PunchTagTests
+    Inherits TerminalTestBase
+
+    Public Sub New(ByVal fixture As SqlServerFixture)
+        MyBase.New(fixture)
+    End Sub
+
+    <Fact>
+    Public Sub An_imported_punch_carries_the_tag_and_id_of_the_employee_or_student_of_its_card()
+        Exec("insert into student_master (student_id,Card_no,stu_Fname,branch_id) values (21,'2001','Mira',1)")
+        Dim strFile As String = Path.Combine(Path.GetTempPath(), "AGL-" & Guid.NewGuid().ToString("N") & ".txt")
+        File.WriteAllLines(strFile, {"No" & vbTab & "Mchn" & vbTab & "EnNo" & vbTab & "Name" & vbTab & "Mode" & vbTab & "IOMd" & vbTab & "DateTime",
+            "1" & vbTab & "1" & vbTab & "000001007" & vbTab & "Asha" & vbTab & "1" & vbTab & "0" & vbTab & "2024/03/04 09:02:05",
+            "2" & vbTab & "1" & vbTab & "000002001" & vbTab & "Mira" & vbTab & "3" & vbTab & "0" & vbTab & "2024/03/04 09:05:00",
+            "3" & vbTab & "1" & vbTab & "000009999" & vbTab & "-" & vbTab & "1" & vbTab & "0" & vbTab & "2024/03/04 09:10:00"})
+        Using frm As New frmImportTxtNew("SQL")
+            frm.Show()
+            frm.txt_FilePath.Text = strFile
+            Assert.Equal({"Import AGL Log"}, ClosingMessageBoxes(AddressOf frm.btn_Import.PerformClick).ToArray())
+        End Using
+        File.Delete(strFile)
+
+        Dim dt As DataTable = Rows("select Card_Number,tag_type,Emp_id from Tran_DeviceAttRec order by Punch_RawDate")
+        Assert.Equal({"1007", "EMPLOYEE", 7}, dt.Rows(0).ItemArray)
+        Assert.Equal({"2001", "STUDENT", 21}, dt.Rows(1).ItemArray)
+        Assert.Equal({"9999", DBNull.Value, 0}, dt.Rows(2).ItemArray)
     End Sub
 End Class
 

@@ -1069,6 +1069,8 @@ Public Class UserControl_Attendance
         Dim DV_sel As New DataTable
         Try
             If strFrmTag.ToUpper = "PUNCH" Then
+                dt_From = dtp_From.Value
+                dt_To = dtp_To.Value
                 Dim comp As New frmPunch_Correction(intEmployee_Id, strSelectedEmployee, "MODIFY", dt_From.Date, dt_To.Date, strCardNo, intCompany_Id, intReportType, "ATTENDANCE_PROCESS", strDbtype)
                 comp.ShowInTaskbar = False
                 comp.ShowDialog()

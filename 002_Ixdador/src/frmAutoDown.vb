@@ -589,7 +589,8 @@ Public Class frmAutoDown
                         ' A terminal keeps its log until it is cleared, so the next download reads
                         ' the same punches again: the copies just stored of a punch already there
                         ' (same card, device and time) are removed, and each punch is kept once.
-                        objDevice.DeleteBackup("delete from Tran_DeviceAttRec where Punch_Tag = 'Device' and exists (select 1 from Tran_DeviceAttRec b where b.Card_Number = Tran_DeviceAttRec.Card_Number and b.Dev_Id = Tran_DeviceAttRec.Dev_Id and b.Punch_RawDate = Tran_DeviceAttRec.Punch_RawDate and b.Att_PunchDownDate < Tran_DeviceAttRec.Att_PunchDownDate)", strDatabaseType)
+                        ' The rest take their tag_type and person by card, as Import AGL Log's do.
+                        objDevice.DeleteBackup("delete from Tran_DeviceAttRec where Punch_Tag = 'Device' and exists (select 1 from Tran_DeviceAttRec b where b.Card_Number = Tran_DeviceAttRec.Card_Number and b.Dev_Id = Tran_DeviceAttRec.Dev_Id and b.Punch_RawDate = Tran_DeviceAttRec.Punch_RawDate and b.Att_PunchDownDate < Tran_DeviceAttRec.Att_PunchDownDate) exec sp_TagDevicePunch", strDatabaseType)
                     Else
                     End If
                 End Using

@@ -714,7 +714,7 @@ Public Class frmPunch_Correction
                 ElseIf e.KeyCode = Windows.Forms.Keys.F10 And Me.dgv_Attendance.Rows.Count > 0 Then
                     ' Removal does not switch btn_Exit to Cancel or change btn_Save.
                     If MessageBox.Show("Do You Want to Remove Selected Punch", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                        Me.dgv_Attendance.Rows.RemoveAt(Me.dgv_Attendance.CurrentCell.RowIndex)
+                        CType(Me.dgv_Attendance.CurrentRow.DataBoundItem, DataRowView).Delete()
                         dgv_Attendance.Refresh()
                         Me.blnValChange = True
                     End If
@@ -790,7 +790,7 @@ Public Class frmPunch_Correction
                     Me.dgv_Attendance.Rows(Me.dgv_Attendance.CurrentRow.Index).DefaultCellStyle.BackColor = Color.LightBlue
                 ElseIf e.KeyCode = Windows.Forms.Keys.F10 And Me.dgv_Attendance.Rows.Count > 0 Then
                     If MessageBox.Show("Do You Want to Remove Selected Punch", "", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                        Me.dgv_Attendance.Rows.RemoveAt(Me.dgv_Attendance.CurrentCell.RowIndex)
+                        CType(Me.dgv_Attendance.CurrentRow.DataBoundItem, DataRowView).Delete()
                         dgv_Attendance.Refresh()
                         Me.blnValChange = True
                     End If
@@ -1346,7 +1346,7 @@ Public Class frmPunch_Correction
         Try
             If Me.dgv_Attendance.Rows.Count = 0 Then Exit Sub
             If MessageBox.Show("Do You Want to Remove Selected Punch", "Please Confirm", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                Me.dgv_Attendance.Rows.RemoveAt(Me.dgv_Attendance.CurrentCell.RowIndex)
+                CType(Me.dgv_Attendance.CurrentRow.DataBoundItem, DataRowView).Delete()
                 dgv_Attendance.Refresh()
                 Me.blnValChange = True
             End If

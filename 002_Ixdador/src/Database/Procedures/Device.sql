@@ -131,10 +131,23 @@ BEGIN
     SELECT @strCaption AS Caption
 END
 GO
+-- sp_TagDevicePunch gives the terminals' punches (Punch_Tag 'Device') that Punch Download (frmAutoDown)
+-- and Import AGL Log have stored without a tag_type the person their card names, as the readers want
+-- them: EMPLOYEE where the employee was found (Emp_id), else STUDENT and the student's id where a
+-- student has the card; a card that names nobody stays as stored (Emp_id 0, no tag).
+CREATE PROCEDURE sp_TagDevicePunch
+AS
+BEGIN
+    UPDATE Tran_DeviceAttRec SET tag_type = 'STUDENT', Emp_id = (SELECT max(s.student_id) FROM student_master s WHERE s.Card_no = Tran_DeviceAttRec.Card_Number)
+    WHERE tag_type IS NULL AND Punch_Tag = 'Device' AND Emp_id = 0
+        AND EXISTS (SELECT 1 FROM student_master s WHERE s.Card_no = Tran_DeviceAttRec.Card_Number)
+    UPDATE Tran_DeviceAttRec SET tag_type = 'EMPLOYEE' WHERE tag_type IS NULL AND Punch_Tag = 'Device' AND Emp_id <> 0
+END
+GO
 -- sp_ImportPunchFromText (PUNCH_FROM_TEXT) adds the loaded punches between @dt_Start and @dt_End to
 -- Tran_DeviceAttRec as frmAutoDown stores a downloaded one: the employee by card (0 when none),
--- the terminal's location and direction by its code, the verify mode's name. A punch already stored
--- (same card, terminal and time) is not stored again.
+-- the terminal's location and direction by its code, the verify mode's name, then the tag and the
+-- person by sp_TagDevicePunch. A punch already stored (same card, terminal and time) is not stored again.
 CREATE PROCEDURE sp_ImportPunchFromText @dt_Start datetime, @dt_End datetime
 AS
 BEGIN
@@ -148,6 +161,7 @@ BEGIN
         LEFT JOIN Device_info d ON d.Dev_Code = t.mchn AND d.tag_type = 'BIOMETRIC'
     WHERE t.punch_time BETWEEN @dt_Start AND @dt_End
         AND NOT EXISTS (SELECT 1 FROM Tran_DeviceAttRec a WHERE a.Card_Number = t.card_no AND a.Dev_Id = t.mchn AND a.Punch_RawDate = t.punch_time)
+    EXEC sp_TagDevicePunch
     DELETE FROM tmpTxtImport
 END
 GO

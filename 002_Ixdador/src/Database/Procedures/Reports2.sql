@@ -368,7 +368,7 @@ BEGIN
         convert(nvarchar(500), isnull(a.father_name, '')) AS [Father Name], convert(nvarchar(500), isnull(a.mother_name, '')) AS [Mother Name],
         convert(nvarchar(500), isnull(a.gender, '')) AS [Gender], convert(nvarchar(500), isnull(convert(varchar(10), a.birth_date, 103), '')) AS [Birth Date],
         convert(nvarchar(500), isnull(convert(varchar(10), a.admin_date, 103), '')) AS [Admission Date], convert(nvarchar(500), s.branch_name) AS [Branch],
-        convert(nvarchar(500), isnull(a.blood_group, '')) AS [Blood Group], convert(nvarchar(500), isnull(r.name, '')) AS [Religion],
+        convert(nvarchar(500), isnull(bg.name, '')) AS [Blood Group], convert(nvarchar(500), isnull(r.name, '')) AS [Religion],
         convert(nvarchar(500), isnull(n.name, '')) AS [Nationality], convert(nvarchar(500), isnull(ss.name, '')) AS [Social Status]
     INTO #SiInfo
     FROM #RptStu s INNER JOIN student_master a ON a.student_id = s.student_id
@@ -377,6 +377,7 @@ BEGIN
         LEFT OUTER JOIN emp_common_master r ON a.religion = r.id AND r.tag_type = 'RELIGION'
         LEFT OUTER JOIN emp_common_master n ON a.nationality = n.id AND n.tag_type = 'NATIONALITY'
         LEFT OUTER JOIN emp_common_master ss ON a.social_status = ss.id AND ss.tag_type = 'SOCIALSTATUS'
+        LEFT OUTER JOIN emp_common_master bg ON a.blood_group = CAST(bg.id AS nvarchar(20)) AND bg.tag_type = 'BLOODGROUP'
     CREATE TABLE #SiFinal (sno int, Field_Name nvarchar(100), Field_Value nvarchar(500), stu_id int, row_num nvarchar(50), Card_No nvarchar(50), School_Name nvarchar(100))
     EXEC ('insert into #SiFinal select 0, Field_Name, Field_Value, student_id, row_num, card_no, school_nm from #SiInfo '
         + 'unpivot (Field_Value for Field_Name in (' + @DispFields + ')) as unpvt')
