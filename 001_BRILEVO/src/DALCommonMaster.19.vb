@@ -7,6 +7,10 @@ Partial Public Class DalCommonMaster
     Public Function Delete_Allowance(ByVal intEmp_Id As Integer, ByVal strTag As String, Optional ByVal strDbType As String = "SQL") As Boolean
         Try
             If strDbType.Trim.ToUpper = "SQL" Then
+                SQL = "exec sp_Delete_Allowance @intEmp_Id,@strTag"
+                InitializeCommand(strDbType)
+                AddParameter("@intEmp_Id", SqlDbType.Int, 32, intEmp_Id)
+                AddParameter("@strTag", SqlDbType.NVarChar, 1, strTag)
             Else
                 SQL = "sp_Delete_Allowance"
                 InitializeCommand(strDbType)

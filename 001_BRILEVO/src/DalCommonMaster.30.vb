@@ -134,6 +134,21 @@ Partial Public Class DalCommonMaster
                                 "and not exists (select p.employee_id from emp_shift_schedule p where p.employee_id=a.employee_id " & _
                                 "and p.month_date between b.start_date and b.end_date) order by row_num"
                         End If
+                    Case "EMP_Q"
+                        ' The qualifications of employee intEmpId (frm_EmployeeMaster's Qualification page).
+                        SQL = "select isnull(b.name,'') as class_name, a.class_id, isnull(a.college_name,'') as college_name, isnull(a.marks_obtained,0) as marks_obtained, " & _
+                            "isnull(a.grade_obtained,'') as grade_obtained, isnull(a.passing_year,'') as passing_year, a.employee_id, a.sno from qualification a " & _
+                            "inner join emp_common_master b on a.class_id=b.id and b.tag_type='QUALIFICATION' where a.employee_id=@intEmpId order by a.sno"
+                    Case "EMP_E"
+                        SQL = "select isnull(previous_company,'') as previous_company, isnull(designation,'') as designation, isnull(total_exp,0) as total_exp, " & _
+                            "isnull(annual_salary,0) as annual_salary, isnull(reason_resign,'') as reason_resign, employee_id, sno from experience where employee_id=@intEmpId order by sno"
+                    Case "FILL_EMPALW", "FILL_EMPDED"
+                        ' Every earning (E) or deduction (D) head of allowance_master at nought for employee intEmpId,
+                        ' from the first of the month before this one.
+                        SQL = "select dateadd(month, datediff(month, 0, getdate()) - 1, 0) as month_date, @intEmpId as employee_id, a.id as alw_id, " & _
+                            "ltrim(rtrim(a.name)) as alw_name, ltrim(rtrim(a.tag_type)) as alw_nature, ltrim(rtrim(isnull(a.calculation_base,''))) as calc_type, " & _
+                            "cast(0 as float) as alw_amount, cast(0 as float) as alw_value from allowance_master a " & _
+                            "where ltrim(rtrim(a.tag_type))=case @tag_type when 'FILL_EMPALW' then 'E' else 'D' end order by a.disp_pos"
                     Case "CATEGORY_PROCESS"
                         SQL = "select distinct employee_id from employees where category_id=@intEmpId"
                     Case "LEAVEGROUP_PROCESS"

@@ -230,3 +230,69 @@ BEGIN
     SELECT img_data FROM tbl_image WHERE emp_id = @intMasterId AND img_tag = @strTag_Type
 END
 GO
+-- Takes away the employee's earnings (@strTag E) or deductions (D) of emp_allowance_tra, before the
+-- employee master saves them again (DalCommonMaster.Delete_Allowance).
+CREATE PROCEDURE sp_Delete_Allowance @intEmp_Id int, @strTag nvarchar(1)
+AS
+BEGIN
+    DELETE FROM emp_allowance_tra WHERE employee_id = @intEmp_Id AND alw_nature = @strTag
+END
+GO
+-- The employee master's Leave Detail and Shift Detail calendars, laid out as SP_Calender_Batch's: the month
+-- of @start_date, a row per week, a column per day from Monday; each cell is the day of the month, followed
+-- by -text where a row of the caller's #CalSpan (date_from, date_till, txt) covers that day.
+CREATE PROCEDURE SP_Calender_Month @start_date datetime
+AS
+BEGIN
+    DECLARE @day datetime, @last datetime, @week int, @wd int, @txt nvarchar(100)
+    CREATE TABLE #cal (week_no int, Monday nvarchar(100), Tuesday nvarchar(100), Wednesday nvarchar(100), Thursday nvarchar(100),
+        Friday nvarchar(100), Saturday nvarchar(100), Sunday nvarchar(100))
+    SET @day = dateadd(day, 1 - day(@start_date), cast(convert(varchar(10), @start_date, 101) as datetime))
+    SET @last = dateadd(day, -1, dateadd(month, 1, @day))
+    SET @week = 0
+    WHILE @day <= @last
+    BEGIN
+        SET @wd = datediff(day, '19000101', @day) % 7
+        IF @wd = 0 OR day(@day) = 1
+        BEGIN
+            SET @week = @week + 1
+            INSERT INTO #cal (week_no, Monday, Tuesday, Wednesday, Thursday, Friday, Saturday, Sunday) VALUES (@week, '', '', '', '', '', '', '')
+        END
+        SET @txt = cast(day(@day) as varchar(2))
+        SELECT @txt = @txt + '-' + max(txt) FROM #CalSpan WHERE @day BETWEEN date_from AND date_till HAVING count(*) > 0
+        UPDATE #cal SET Monday=CASE WHEN @wd=0 THEN @txt ELSE Monday END, Tuesday=CASE WHEN @wd=1 THEN @txt ELSE Tuesday END,
+            Wednesday=CASE WHEN @wd=2 THEN @txt ELSE Wednesday END, Thursday=CASE WHEN @wd=3 THEN @txt ELSE Thursday END,
+            Friday=CASE WHEN @wd=4 THEN @txt ELSE Friday END, Saturday=CASE WHEN @wd=5 THEN @txt ELSE Saturday END,
+            Sunday=CASE WHEN @wd=6 THEN @txt ELSE Sunday END
+        WHERE week_no=@week
+        SET @day = dateadd(day, 1, @day)
+    END
+    SELECT Monday, Tuesday, Wednesday, Thursday, Friday, Saturday, Sunday FROM #cal ORDER BY week_no
+END
+GO
+-- The month's leaves and on-duty days of employee @intEmp_Id (emp_leave_entry), each day by its leave type's
+-- short name (GetGridCalender LEAVE_CALENDER).
+CREATE PROCEDURE SP_Calender_Leave @start_date datetime, @end_date datetime, @intEmp_Id int
+AS
+BEGIN
+    CREATE TABLE #CalSpan (date_from datetime, date_till datetime, txt nvarchar(100))
+    INSERT INTO #CalSpan (date_from, date_till, txt)
+        SELECT cast(convert(varchar(10), l.leave_from, 101) as datetime), l.leave_till, isnull(c.disp_name, '')
+        FROM emp_leave_entry l LEFT OUTER JOIN emp_common_master c ON c.id = l.leave_id
+        WHERE l.employee_id = @intEmp_Id AND l.leave_from <= @end_date AND l.leave_till >= @start_date
+    EXEC SP_Calender_Month @start_date
+END
+GO
+-- The month's scheduled shifts of employee @intEmp_Id (emp_shift_schedule), each day by its shift's short
+-- name (GetGridCalender SHIFT_CALENDER).
+CREATE PROCEDURE SP_Calender_Shift @start_date datetime, @end_date datetime, @intEmp_Id int
+AS
+BEGIN
+    CREATE TABLE #CalSpan (date_from datetime, date_till datetime, txt nvarchar(100))
+    INSERT INTO #CalSpan (date_from, date_till, txt)
+        SELECT s.month_date, s.month_date, isnull(nullif(h.disp_name, ''), isnull(h.name, ''))
+        FROM emp_shift_schedule s LEFT OUTER JOIN shift_master h ON h.id = s.shift_id
+        WHERE s.employee_id = @intEmp_Id AND s.month_date BETWEEN @start_date AND @end_date
+    EXEC SP_Calender_Month @start_date
+END
+GO
