@@ -18,6 +18,7 @@ Partial Public Class frm_EmployeeMaster
     Dim Dt_EmpGroup As DataTable                                                 'Employee groups with their weekly offs
     Dim Dt_CSC As DataTable                                                      'Countries, states and cities
     Dim Dt_LeaveGroup As DataTable                                               'Leave groups with their first month
+    Dim Dt_Qualification As DataTable                                            'The qualifications a row may name
     Dim strFile As String = ""
     Dim OpenFileDialog1 As New OpenFileDialog()
 
@@ -71,8 +72,18 @@ Partial Public Class frm_EmployeeMaster
                     chk_DateDetails.Enabled = True
                     chk_GroupDtl.Enabled = True
                     btn_SaveLeave.Enabled = strCallType.ToUpper = "ASSIGN"
+                    For Each btn As Button In New Button() {btn_NewQ, btn_ModifyQ, btn_RemoveQ, btn_SaveQ, btn_NewE, btn_ModifyE, btn_RemoveE, btn_SaveE,
+                                                            btn_AlwModify, btn_AlwSave, btn_DedModify, btnDedSave, btn_Roster}
+                        btn.Enabled = False
+                    Next
                 End If
                 Fill_LeaveDetail()
+                Fill_Qualification()
+                Fill_Experience()
+                Fill_Allowance(dgv_Earning, "FILL_EMPALW", False)
+                Fill_Allowance(dgv_Deduction, "FILL_EMPDED", False)
+                Fill_Calender(dgv_LeaveCalender, "LEAVE_CALENDER", dtp_CalenderMonth.Value)
+                Fill_Calender(dgv_ShiftCalender, "SHIFT_CALENDER", dtp_ShiftMonth.Value)
                 If strCallType.ToUpper = "ASSIGN" Then
                     chk_AllTabs.Checked = True
                     tc_EmpDetails.SelectedTab = tb_Leave
@@ -533,6 +544,297 @@ Partial Public Class frm_EmployeeMaster
                 objMaster.DML_Punch(intMaxEmpId.ToString, dtStart, dtStart.AddYears(1).AddDays(-1), strDatabaseType, Get_Id(ddl_LeaveGroup))
             End Using
             Fill_LeaveDetail()
+            MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+#End Region
+
+#Region "Qualification and experience"
+    ''' <summary>
+    ''' The employee's qualifications (EMP_Q) or previous jobs (EMP_E), read-only until New or Modify.
+    ''' </summary>
+    Private Sub Fill_Rows(ByVal dgv As CustomGridView.CustomGridView.CustomGridView, ByVal strTag As String)
+        Using objMaster As New TORMENEXCommonMaster(G_ConString, strTag, strDatabaseType, intGlobalUserID)
+            dgv.DataSource = objMaster.GetMaster(intMaxEmpId, strDatabaseType).Tables("Master_info")
+        End Using
+        dgv.AllowUserToAddRows = False
+        dgv.ReadOnly = True
+    End Sub
+
+    Private Sub Fill_Qualification()
+        Fill_Rows(dgv_Qualification, "EMP_Q")
+        Using objMaster As New TORMENEXCommonMaster(G_ConString, "QUALIFICATION", strDatabaseType, intGlobalUserID)
+            Dt_Qualification = objMaster.GetMaster(0, strDatabaseType).Tables("Master_info")
+        End Using
+        dgv_Qualification.CreateCombo("class_name", "Qualification", New ArrayList(Dt_Qualification.Rows.Cast(Of DataRow).Select(Function(dr) dr("name")).ToArray), 150, False, True)
+        dgv_Qualification.CreateTextBox("college_name", "College/University", 220, False, True)
+        dgv_Qualification.CreateTextBox("marks_obtained", "Marks", 70, False, True)
+        dgv_Qualification.CreateTextBox("grade_obtained", "Grade", 70, False, True)
+        dgv_Qualification.CreateTextBox("passing_year", "Passing Year", 90, False, True)
+    End Sub
+
+    Private Sub Fill_Experience()
+        Fill_Rows(dgv_Experience, "EMP_E")
+        dgv_Experience.CreateTextBox("previous_company", "Previous Company", 180, False, True)
+        dgv_Experience.CreateTextBox("designation", "Designation", 130, False, True)
+        dgv_Experience.CreateTextBox("total_exp", "Experience (Years)", 110, False, True)
+        dgv_Experience.CreateTextBox("annual_salary", "Annual Salary", 100, False, True)
+        dgv_Experience.CreateTextBox("reason_resign", "Reason of Leaving", 180, False, True)
+    End Sub
+
+    ''' <summary>
+    ''' A blank row of the employee at the end, to be typed in.
+    ''' </summary>
+    Private Sub New_Row(ByVal dgv As CustomGridView.CustomGridView.CustomGridView)
+        Dim dt As DataTable = CType(dgv.DataSource, DataTable)
+        Dim dr As DataRow = dt.NewRow
+        dr("employee_id") = intMaxEmpId
+        dt.Rows.Add(dr)
+        dgv.ReadOnly = False
+        dgv.CurrentCell = dgv(0, dgv.RowCount - 1)
+    End Sub
+
+    ''' <summary>
+    ''' The current row goes; a saved one (with its sno) is deleted through strTag's DeleteMaster once confirmed.
+    ''' </summary>
+    Private Sub Remove_Row(ByVal dgv As CustomGridView.CustomGridView.CustomGridView, ByVal strTag As String)
+        Try
+            If dgv.CurrentRow Is Nothing Then Exit Sub
+            Dim dr As DataRow = CType(dgv.CurrentRow.DataBoundItem, DataRowView).Row
+            If Not IsDBNull(dr("sno")) Then
+                If MessageBox.Show(ConfirmationMessage(MessageBoxMessage.Delete), GetCaption(Caption.Delete), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+                Using objMaster As New TORMENEXCommonMaster(G_ConString, strTag, strDatabaseType, intGlobalUserID)
+                    objMaster.DeleteMaster(CInt(dr("sno")), Nothing, 0, strDatabaseType)
+                End Using
+                MessageBox.Show(ResultMessage(MessageBoxMessage.Delete), GetCaption(Caption.Delete), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+            dr.Table.Rows.Remove(dr)
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' New rows are added (strTag's AddMaster) and changed ones updated by their sno (UpdateMaster); each
+    ''' needs a strRequired.
+    ''' </summary>
+    Private Function Save_Rows(ByVal dgv As CustomGridView.CustomGridView.CustomGridView, ByVal strTag As String, ByVal strRequired As String) As Boolean
+        Try
+            End_Edit(dgv)
+            Dim dtRows As DataTable = CType(dgv.DataSource, DataTable).GetChanges(DataRowState.Added Or DataRowState.Modified)
+            If dtRows Is Nothing Then Return False
+            Dim strField As String = dgv.Columns(strRequired).HeaderText
+            For Each dr As DataRow In dtRows.Rows
+                If dr(strRequired).ToString.Trim = "" Then
+                    MessageBox.Show("Please enter " & strField & " !", strField & " is Required", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return False
+                End If
+            Next
+            If MessageBox.Show(ConfirmationMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Return False
+            Using objMaster As New TORMENEXCommonMaster(G_ConString, strTag, strDatabaseType, intGlobalUserID)
+                For Each dr As DataRow In dtRows.Rows
+                    Dim dsRow As DataSet = objMaster.GetNewMasterDS()
+                    dsRow.Tables("Master_info").ImportRow(dr)
+                    If dr.RowState = DataRowState.Added Then
+                        objMaster.AddMaster(dsRow, strDatabaseType)
+                    Else
+                        objMaster.UpdateMaster(dsRow, strDatabaseType)
+                    End If
+                Next
+            End Using
+            MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return True
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The cell and the row being edited reach the grid's table.
+    ''' </summary>
+    Private Sub End_Edit(ByVal dgv As CustomGridView.CustomGridView.CustomGridView)
+        dgv.EndEdit()
+        dgv.BindingContext(dgv.DataSource).EndCurrentEdit()
+    End Sub
+
+    Private Sub btn_NewQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_NewQ.Click
+        New_Row(dgv_Qualification)
+    End Sub
+
+    Private Sub btn_ModifyQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ModifyQ.Click
+        dgv_Qualification.ReadOnly = False
+    End Sub
+
+    Private Sub btn_RemoveQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_RemoveQ.Click
+        Remove_Row(dgv_Qualification, "EMP_Q")
+    End Sub
+
+    Private Sub btn_SaveQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SaveQ.Click
+        ' Each row keeps the id of the qualification it names.
+        End_Edit(dgv_Qualification)
+        For Each dr As DataRow In CType(dgv_Qualification.DataSource, DataTable).Select("", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)
+            Dim drClass() As DataRow = Dt_Qualification.Select("name='" & dr("class_name").ToString.Replace("'", "''") & "'")
+            If drClass.Length > 0 Then dr("class_id") = drClass(0)("id")
+        Next
+        If Save_Rows(dgv_Qualification, "EMP_Q", "class_name") Then Fill_Qualification()
+    End Sub
+
+    Private Sub btn_NewE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_NewE.Click
+        New_Row(dgv_Experience)
+    End Sub
+
+    Private Sub btn_ModifyE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ModifyE.Click
+        dgv_Experience.ReadOnly = False
+    End Sub
+
+    Private Sub btn_RemoveE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_RemoveE.Click
+        Remove_Row(dgv_Experience, "EMP_E")
+    End Sub
+
+    Private Sub btn_SaveE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SaveE.Click
+        If Save_Rows(dgv_Experience, "EMP_E", "previous_company") Then Fill_Experience()
+    End Sub
+#End Region
+
+#Region "Allowance and deduction"
+    ''' <summary>
+    ''' The employee's monthly earnings (FILL_EMPALW) or deductions (FILL_EMPDED) kept in emp_allowance_tra;
+    ''' Modify lists every such head of allowance_master with the amount kept, to be entered.
+    ''' </summary>
+    Private Sub Fill_Allowance(ByVal dgv As CustomGridView.CustomGridView.CustomGridView, ByVal strTag As String, ByVal blnModify As Boolean)
+        Dim dt As DataTable
+        Using objMaster As New TORMENEXCommonMaster(G_ConString, strTag, strDatabaseType, intGlobalUserID)
+            dt = objMaster.GetMasterById(intMaxEmpId, Nothing, strDatabaseType).Tables("Master_info")
+            If blnModify Then
+                Dim dtSaved As DataTable = dt
+                dt = objMaster.GetMaster(intMaxEmpId, strDatabaseType).Tables("Master_info")
+                For Each dr As DataRow In dt.Rows
+                    For Each drSaved As DataRow In dtSaved.Select("alw_id=" & dr("alw_id").ToString)
+                        dr("alw_amount") = drSaved("alw_amount")
+                    Next
+                Next
+            End If
+        End Using
+        dgv.DataSource = dt
+        dgv.CreateTextBox("alw_name", "Head", 200, True, True)
+        dgv.CreateTextBox("alw_amount", "Amount", 120, Not blnModify, True)
+    End Sub
+
+    ''' <summary>
+    ''' The amounts of the grid become the employee's earnings or deductions (strNature E or D) in
+    ''' emp_allowance_tra, which the salary reports pay; a head at nought is left out.
+    ''' </summary>
+    Private Sub Save_Allowance(ByVal dgv As CustomGridView.CustomGridView.CustomGridView, ByVal strTag As String, ByVal strNature As String)
+        Try
+            End_Edit(dgv)
+            If MessageBox.Show(ConfirmationMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+            Dim dsAlw As DataSet
+            Using objMaster As New TORMENEXCommonMaster(G_ConString, "ERNDED", strDatabaseType, intGlobalUserID)
+                dsAlw = objMaster.GetNewMasterDS()
+                objMaster.Delete_Allowance(intMaxEmpId, strNature, strDatabaseType)
+            End Using
+            For Each dr As DataRow In CType(dgv.DataSource, DataTable).Select("alw_amount<>0")
+                dr("alw_value") = dr("alw_amount")
+                dsAlw.Tables("Master_info").Rows.Add(dr.ItemArray)
+            Next
+            Using objDevice As New TORMENEXDevice(G_ConString, 0, strDatabaseType)
+                If Not objDevice.BulkInsert_tran(dsAlw.Tables("Master_info"), "emp_allowance_tra", "", strDatabaseType) Then Throw New Exception("Error during Save Process !")
+            End Using
+            Fill_Allowance(dgv, strTag, False)
+            MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    Private Sub btn_AlwModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_AlwModify.Click
+        Fill_Allowance(dgv_Earning, "FILL_EMPALW", True)
+    End Sub
+
+    Private Sub btn_AlwSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_AlwSave.Click
+        Save_Allowance(dgv_Earning, "FILL_EMPALW", "E")
+    End Sub
+
+    Private Sub btn_DedModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_DedModify.Click
+        Fill_Allowance(dgv_Deduction, "FILL_EMPDED", True)
+    End Sub
+
+    Private Sub btnDedSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDedSave.Click
+        Save_Allowance(dgv_Deduction, "FILL_EMPDED", "D")
+    End Sub
+#End Region
+
+#Region "Calendars"
+    ''' <summary>
+    ''' The month of dtMonth as frmAssignBatchSubjetcs shows a batch's: GetGridCalender strTag gives a row per
+    ''' week, a column per day from Monday, and a day with a leave or shift reads day-name and is marked.
+    ''' </summary>
+    Private Sub Fill_Calender(ByVal dgv As CustomGridView.CustomGridView.CustomGridView, ByVal strTag As String, ByVal dtMonth As Date)
+        Try
+            Dim dtStart As New Date(dtMonth.Year, dtMonth.Month, 1)
+            Using objMaster As New TORMENEXCommonMaster(G_ConString, strTag, strDatabaseType, intGlobalUserID)
+                dgv.DataSource = objMaster.GetGridCalender(dtStart, dtStart.AddMonths(1).AddDays(-1), intMaxEmpId, strDatabaseType).Tables("GridCalender")
+            End Using
+            For Each strDay As String In {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"}
+                dgv.CreateTextBox(strDay, strDay, 103, True, True)
+                dgv.Columns(strDay).SortMode = DataGridViewColumnSortMode.NotSortable
+            Next
+            For Each row As DataGridViewRow In dgv.Rows
+                For Each cell As DataGridViewCell In row.Cells
+                    If cell.Value.ToString.Contains("-") Then cell.Style.BackColor = Color.LightGreen
+                Next
+            Next
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    Private Sub dtp_CalenderMonth_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtp_CalenderMonth.ValueChanged
+        Fill_Calender(dgv_LeaveCalender, "LEAVE_CALENDER", dtp_CalenderMonth.Value)
+    End Sub
+
+    Private Sub btn_PreMonth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_PreMonth.Click
+        dtp_CalenderMonth.Value = dtp_CalenderMonth.Value.AddMonths(-1)
+    End Sub
+
+    Private Sub btn_NextMonth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_NextMonth.Click
+        dtp_CalenderMonth.Value = dtp_CalenderMonth.Value.AddMonths(1)
+    End Sub
+
+    Private Sub dtp_ShiftMonth_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtp_ShiftMonth.ValueChanged
+        Fill_Calender(dgv_ShiftCalender, "SHIFT_CALENDER", dtp_ShiftMonth.Value)
+    End Sub
+
+    Private Sub btn_ShiftMonthPre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ShiftMonthPre.Click
+        dtp_ShiftMonth.Value = dtp_ShiftMonth.Value.AddMonths(-1)
+    End Sub
+
+    Private Sub btn_ShiftMonthNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ShiftMonthNext.Click
+        dtp_ShiftMonth.Value = dtp_ShiftMonth.Value.AddMonths(1)
+    End Sub
+
+    ''' <summary>
+    ''' Puts the employee on the roster chosen in Shift Roster, as the Shift Scheduler does, unless he has a
+    ''' schedule on some day of its dates already.
+    ''' </summary>
+    Private Sub btn_Roster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Roster.Click
+        Try
+            If IsInvalidField(ddl_ShiftRoster, ep, "Please select Shift Roster !", "Shift Roster is Required") = False Then Exit Sub
+            If MessageBox.Show(ConfirmationMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+            Dim dtEmp As New DataTable
+            dtEmp.Columns.Add("employee_id", GetType(Integer))
+            dtEmp.Rows.Add(intMaxEmpId)
+            CraeteStaticBulk_EmpTable(dtEmp, strDatabaseType)
+            Using objMaster As New TORMENEXCommonMaster(G_ConString, "", strDatabaseType, intGlobalUserID)
+                If objMaster.CheckRosterAssignment(CInt(Get_Id(ddl_ShiftRoster)), strstaticTable, strDatabaseType).Rows.Count > 0 Then
+                    MessageBox.Show("Shift Already Assigned for this dates", "Shift Roster", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    Exit Sub
+                End If
+                objMaster.RosterAssignment(CInt(Get_Id(ddl_ShiftRoster)), strstaticTable, strDatabaseType)
+            End Using
+            Fill_Calender(dgv_ShiftCalender, "SHIFT_CALENDER", dtp_ShiftMonth.Value)
             MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             ShowErrorMessage(ex)
