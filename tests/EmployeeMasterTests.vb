@@ -54,6 +54,14 @@ Public Class EmployeeMasterTests
         Return CType(frm.GetType().GetProperty(strName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(frm), Control)
     End Function
 
+    ' The form with "Show All Tabs" ticked and tbPage in front, whose buttons then take a click.
+    Private Shared Function Page(ByVal strCall As String, ByVal intEmp As Integer, ByVal strPage As String) As frm_EmployeeMaster
+        Dim frm As frm_EmployeeMaster = Form(strCall, intEmp)
+        frm.chk_AllTabs.Checked = True
+        frm.tc_EmpDetails.SelectedTab = frm.tc_EmpDetails.TabPages(strPage)
+        Return frm
+    End Function
+
     Private Shared Function Form(ByVal strCall As String, ByVal intEmp As Integer) As frm_EmployeeMaster
         Dim dt As New DataTable
         If intEmp > 0 Then
@@ -259,5 +267,117 @@ Public Class EmployeeMasterTests
             Assert.Equal("Ravi Rao", uc.DgvMain("Employee Name", 0).Value.ToString)
         End Using
         Assert.Equal({CObj(1), 1}, LeaveTests.Query(strCon, "select employee_id, del_by from employees where deleted=1").Rows(0).ItemArray)
+    End Sub
+
+    <Fact>
+    Public Sub Qualifications_and_experience_are_added_kept_and_removed()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"),
+                        "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (11,'B.Com','QUALIFICATION','B.Com','')",
+                        "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (12,'M.Com','QUALIFICATION','M.Com','')")
+        Dim frm As frm_EmployeeMaster = Page("MODIFY", 1, "tb_QualificationNExperience")
+        For Each arrRow As Object() In {New Object() {"B.Com", "Delhi University"}, New Object() {"M.Com", "Pune University"}}
+            frm.btn_NewQ.PerformClick()
+            frm.dgv_Qualification.CurrentCell.Value = arrRow(0)
+            frm.dgv_Qualification("college_name", frm.dgv_Qualification.CurrentRow.Index).Value = arrRow(1)
+        Next
+        frm.btn_NewQ.PerformClick()
+        Assert.Equal({"Qualification is Required"}, Dialogs.Answer(Sub() frm.btn_SaveQ.PerformClick()).ToArray())
+        Assert.Empty(Dialogs.Answer(Sub() frm.btn_RemoveQ.PerformClick()))
+        Assert.Equal({"Save", "Save"}, Dialogs.Answer(Sub() frm.btn_SaveQ.PerformClick()).ToArray())
+        For Each arrRow As Object() In {New Object() {"Infosys", 2.5}, New Object() {"Wipro", 1}}
+            frm.btn_NewE.PerformClick()
+            frm.dgv_Experience.CurrentCell.Value = arrRow(0)
+            frm.dgv_Experience("total_exp", frm.dgv_Experience.CurrentRow.Index).Value = arrRow(1)
+        Next
+        Assert.Equal({"Save", "Save"}, Dialogs.Answer(Sub() frm.btn_SaveE.PerformClick()).ToArray())
+        frm.Dispose()
+
+        frm = Page("MODIFY", 1, "tb_QualificationNExperience")
+        Assert.Equal({"B.Com", "M.Com"}, frm.dgv_Qualification.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("class_name").FormattedValue.ToString).ToArray())
+        Assert.Equal(2.5, CDbl(frm.dgv_Experience("total_exp", 0).Value))
+        frm.dgv_Experience.CurrentCell = frm.dgv_Experience("previous_company", 1)
+        frm.dgv_Experience.CurrentCell = frm.dgv_Experience("previous_company", 0)
+        Assert.Equal({"Delete", "Delete"}, Dialogs.Answer(Sub() frm.btn_RemoveE.PerformClick()).ToArray())
+        Assert.Equal("Wipro", frm.dgv_Experience("previous_company", 0).Value.ToString)
+        frm.Dispose()
+        Assert.Equal({CObj(11), "Delhi University"}, LeaveTests.Query(strCon, "select class_id, college_name from qualification where employee_id=1 order by sno").Rows(0).ItemArray)
+        Assert.Equal("Wipro", LeaveTests.Query(strCon, "select previous_company from experience").Rows.Cast(Of DataRow)().Single()(0))
+    End Sub
+
+    <Fact>
+    Public Sub Earnings_and_deductions_entered_in_Modify_are_kept_as_the_monthly_rates()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"),
+                        "insert into allowance_master (id,disp_pos,name,tag_type,calculation_base) values (1,1,'Basic','E','Month')",
+                        "insert into allowance_master (id,disp_pos,name,tag_type,calculation_base) values (2,2,'Hra','E','Month')",
+                        "insert into allowance_master (id,disp_pos,name,tag_type,calculation_base) values (6,6,'Advance','D','Month')")
+        Dim frm As frm_EmployeeMaster = Page("MODIFY", 1, "tb_AlwDed")
+        Assert.Equal(0, frm.dgv_Earning.RowCount)
+        frm.btn_AlwModify.PerformClick()
+        Assert.Equal({"Basic", "Hra"}, frm.dgv_Earning.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("alw_name").Value.ToString).ToArray())
+        frm.dgv_Earning("alw_amount", 0).Value = 30000
+        Assert.Equal({"Save", "Save"}, Dialogs.Answer(Sub() frm.btn_AlwSave.PerformClick()).ToArray())
+        frm.btn_DedModify.PerformClick()
+        frm.dgv_Deduction("alw_amount", 0).Value = 500
+        Assert.Equal({"Save", "Save"}, Dialogs.Answer(Sub() frm.btnDedSave.PerformClick()).ToArray())
+        frm.Dispose()
+
+        frm = Page("MODIFY", 1, "tb_AlwDed")
+        Assert.Equal(1, frm.dgv_Earning.RowCount)
+        frm.btn_AlwModify.PerformClick()
+        Assert.Equal({30000.0, 0.0}, frm.dgv_Earning.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CDbl(r.Cells("alw_amount").Value)).ToArray())
+        frm.Dispose()
+        Dim dtMonth As Date = New Date(Date.Today.Year, Date.Today.Month, 1).AddMonths(-1)
+        Dim dtRates As DataTable = LeaveTests.Query(strCon, "select month_date, employee_id, alw_id, alw_name, alw_nature, alw_amount from emp_allowance_tra order by alw_id")
+        Assert.Equal({CObj(dtMonth), 1, 1, "Basic", "E", 30000.0}, dtRates.Rows(0).ItemArray)
+        Assert.Equal({CObj(dtMonth), 1, 6, "Advance", "D", 500.0}, dtRates.Rows(1).ItemArray)
+        Assert.Equal(2, dtRates.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Leave_calendar_shows_the_leaves_month_by_month()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"),
+                        "insert into emp_leave_entry (id,employee_id,leave_group,leave_id,leave_from,leave_till,leave_status,taken,is_approved) values (1,1,1,20,'2024-03-04','2024-03-05','Full Day',2,'A')",
+                        "insert into emp_leave_entry (id,employee_id,leave_group,leave_id,leave_from,leave_till,leave_status,taken,is_approved) values (2,1,1,20,'2024-04-02','2024-04-02','Full Day',1,'A')")
+        Dim frm As frm_EmployeeMaster = Page("VIEW", 1, "tb_Leave")
+        Dim Marked = Function() frm.dgv_LeaveCalender.Rows.Cast(Of DataGridViewRow)().SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)()).
+                         Select(Function(c) c.Value.ToString).Where(Function(s) s.Contains("-")).ToArray()
+        frm.dtp_CalenderMonth.Value = #3/15/2024#
+        Assert.Equal("4-Casual Leave", frm.dgv_LeaveCalender("Monday", 1).Value)
+        Assert.Equal({"4-Casual Leave", "5-Casual Leave"}, Marked())
+        frm.btn_NextMonth.PerformClick()
+        Assert.Equal("2-Casual Leave", frm.dgv_LeaveCalender("Tuesday", 0).Value)
+        Assert.Single(Marked())
+        frm.btn_PreMonth.PerformClick()
+        frm.btn_PreMonth.PerformClick()
+        Assert.Empty(Marked())
+        Assert.Equal("1", frm.dgv_LeaveCalender("Thursday", 0).Value)
+        frm.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Apply_Roster_puts_the_employee_on_the_roster_and_the_calendar_shows_its_shifts()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"),
+                        "insert into roster_master (id,name,category_id,shift_grp_id,pattern_type,start_date,end_date) values (1,'March',1,5,'Daily','2024-03-01','2024-03-02')",
+                        "insert into roster_tra (shift_id,roster_id,month_date,day_status,work_status) values (1,1,'2024-03-01',0,'Full Day')",
+                        "insert into roster_tra (shift_id,roster_id,month_date,day_status,work_status) values (1,1,'2024-03-02',0,'Full Day')")
+        Dim frm As frm_EmployeeMaster = Page("MODIFY", 1, "tb_Shift")
+        frm.dtp_ShiftMonth.Value = #3/1/2024#
+        Assert.Equal("1", frm.dgv_ShiftCalender("Friday", 0).Value)
+        Assert.Equal({"Shift Roster is Required"}, Dialogs.Answer(Sub() frm.btn_Roster.PerformClick()).ToArray())
+        frm.ddl_ShiftRoster.SelectedValue = "March"
+        Assert.Equal({"Save", "Save"}, Dialogs.Answer(Sub() frm.btn_Roster.PerformClick()).ToArray())
+        Assert.Equal({"1-GEN", "2-GEN"}, {frm.dgv_ShiftCalender("Friday", 0).Value, frm.dgv_ShiftCalender("Saturday", 0).Value})
+        Assert.Equal({"Save", "Shift Roster"}, Dialogs.Answer(Sub() frm.btn_Roster.PerformClick()).ToArray())
+        frm.btn_ShiftMonthNext.PerformClick()
+        Assert.Equal("1", frm.dgv_ShiftCalender("Monday", 0).Value)
+        frm.btn_ShiftMonthPre.PerformClick()
+        Assert.Equal("1-GEN", frm.dgv_ShiftCalender("Friday", 0).Value)
+        frm.Dispose()
+        Assert.Equal(2, LeaveTests.Query(strCon, "select * from emp_shift_schedule where employee_id=1 and roster_id=1 and shift_id=1").Rows.Count)
+        Assert.Equal(1, LeaveTests.Query(strCon, "select shift_roasterid from employees").Rows(0)(0))
     End Sub
 End Class
