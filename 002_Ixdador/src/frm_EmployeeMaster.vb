@@ -781,14 +781,13 @@ Partial Public Class frm_EmployeeMaster
                 dgv.CreateTextBox(strDay, strDay, 103, True, True)
                 dgv.Columns(strDay).SortMode = DataGridViewColumnSortMode.NotSortable
             Next
-            For Each row As DataGridViewRow In dgv.Rows
-                For Each cell As DataGridViewCell In row.Cells
-                    If cell.Value.ToString.Contains("-") Then cell.Style.BackColor = Color.LightGreen
-                Next
-            Next
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
+    End Sub
+
+    Private Sub Calender_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgv_LeaveCalender.CellFormatting, dgv_ShiftCalender.CellFormatting
+        If e.Value IsNot Nothing AndAlso e.Value.ToString.Contains("-") Then e.CellStyle.BackColor = Color.LightGreen
     End Sub
 
     Private Sub dtp_CalenderMonth_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtp_CalenderMonth.ValueChanged
