@@ -10,8 +10,8 @@ Imports Ixdador
 ''' made from the program's scripts: employees E1 Asha and E2 Ravi of group Staff (Sunday off, break
 ''' deducted) on the General shift (10:00-18:30, 30 minutes' break), holiday 8 March, March 2024 processed.
 ''' E1: 4th on time, 5th 20 minutes late, 6th absent, 7th casual leave. E2: 4th an hour over, 5th half an
-''' hour early, 6th one punch, 7th on duty. E1 has 12 casual leaves for 2024, rates Basic 31000 and Advance 500
-''' for March, and the Morning shift on the 12th by roster.
+''' hour early, 6th one punch, 7th on duty. E1 has 12 casual leaves for 2024, rates Basic 31000 for March and Advance 500
+''' from February (saved apart), and the Morning shift on the 12th by roster.
 ''' </summary>
 <Collection("SqlServer")>
 Public Class ReportTests
@@ -107,7 +107,7 @@ Public Class ReportTests
             "insert into emp_leave_entry (id,employee_id,leave_group,leave_id,leave_from,leave_till,leave_status,taken,is_approved,reason) values (2,2,1,1006,'2024-03-07','2024-03-07','Full Day',1,'A','Client visit')",
             "insert into emp_leave (employee_id,leave_group,leave_id,opening,balance,carry_forward,for_year) values (1,1,20,12,12,0,'2024-01-01')",
             "insert into emp_allowance_tra (month_date,employee_id,alw_id,alw_name,alw_nature,calc_type,alw_amount,alw_value) values ('2024-03-01',1,1,'Basic','E','Month',31000,0)",
-            "insert into emp_allowance_tra (month_date,employee_id,alw_id,alw_name,alw_nature,calc_type,alw_amount,alw_value) values ('2024-03-01',1,6,'Advance','D','Month',500,0)",
+            "insert into emp_allowance_tra (month_date,employee_id,alw_id,alw_name,alw_nature,calc_type,alw_amount,alw_value) values ('2024-02-01',1,6,'Advance','D','Month',500,0)",
             "insert into emp_shift_schedule (month_date,employee_id,roster_id,shift_id,curr_shift_id,pre_shift_id) values ('2024-03-12',1,0,2,2,0)")
         Dim dt As New DataTable
         dt.Columns.Add("employee_id", GetType(Integer))

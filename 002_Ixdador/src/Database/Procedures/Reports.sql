@@ -290,8 +290,8 @@ BEGIN
 END
 GO
 -- The salary of the month @intYear-@intMonth of the employees of #RptEmp into #RptPay: each allowance
--- (alw_nature E) and deduction (D) of the employee's latest rates in emp_allowance_tra up to that month
--- (alw_amount the monthly rate). An allowance is paid for the paid days of the processed month (emp_working_tra
+-- (alw_nature E) and deduction (D) of the employee's latest rates of its nature in emp_allowance_tra up to
+-- that month (alw_amount the monthly rate; the employee master saves earnings and deductions apart). An allowance is paid for the paid days of the processed month (emp_working_tra
 -- tot_att_days) out of the days of the month; a deduction is taken whole.
 CREATE PROCEDURE MySP_SalaryPaid @intYear int, @intMonth int
 AS
@@ -299,16 +299,16 @@ BEGIN
     DECLARE @dMonth datetime, @intDays int
     SET @dMonth = cast(cast(@intYear AS varchar(4)) + right('0' + cast(@intMonth AS varchar(2)), 2) + '01' AS datetime)
     SET @intDays = datediff(day, @dMonth, dateadd(month, 1, @dMonth))
-    SELECT a.employee_id, max(a.month_date) AS rate_month INTO #RateMonth
+    SELECT a.employee_id, a.alw_nature, max(a.month_date) AS rate_month INTO #RateMonth
         FROM emp_allowance_tra a INNER JOIN #RptEmp e ON e.employee_id = a.employee_id
         WHERE a.month_date < dateadd(month, 1, @dMonth)
-        GROUP BY a.employee_id
+        GROUP BY a.employee_id, a.alw_nature
     INSERT INTO #RptPay SELECT @dMonth AS month_date, a.employee_id, a.alw_id, a.alw_name, a.alw_nature, isnull(a.alw_amount, 0) AS rate,
         CASE WHEN a.alw_nature = 'D' THEN isnull(a.alw_amount, 0)
             ELSE round(isnull(a.alw_amount, 0) * isnull(w.tot_att_days, 0) / @intDays, 2) END AS paid,
         isnull(w.tot_att_days, 0) AS days
     FROM emp_allowance_tra a
-        INNER JOIN #RateMonth r ON r.employee_id = a.employee_id AND r.rate_month = a.month_date
+        INNER JOIN #RateMonth r ON r.employee_id = a.employee_id AND r.alw_nature = a.alw_nature AND r.rate_month = a.month_date
         LEFT OUTER JOIN emp_working_tra w ON w.employee_id = a.employee_id AND month(w.month_date) = @intMonth AND year(w.month_date) = @intYear
 END
 GO
