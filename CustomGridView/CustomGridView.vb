@@ -129,7 +129,7 @@ Namespace CustomGridView
                     da.Fill(dtItems)
                 End Using
             End If
-            Dim col As New DataGridViewComboBoxColumn With {.DataSource = dtItems, .DisplayMember = "display_field", .ValueMember = "value_field"}
+            Dim col As New DataGridViewComboBoxColumn With {.CellTemplate = New ListComboBoxCell, .DataSource = dtItems, .DisplayMember = "display_field", .ValueMember = "value_field"}
             AddColumn(col, strName, strHeader, intWidth, blnReadOnly, blnVisible)
         End Sub
 
@@ -293,6 +293,45 @@ Namespace CustomGridView
             If ThreeState Then Return If(IsChecked(Value), CheckState.Checked, CheckState.Unchecked)
             Return IsChecked(Value)
         End Function
+    End Class
+
+    ''' <summary>
+    ''' A combo cell of a CreateCombo list read from a table, as Windows has it: it shows the display
+    ''' member of the row whose value member it holds, and a name picked stores that row's value
+    ''' member (Mono's cell shows and stores the text as it stands).
+    ''' </summary>
+    Friend Class ListComboBoxCell
+        Inherits DataGridViewComboBoxCell
+
+        ' The strTo field of the list's first row whose strFrom field reads as value does.
+        Private Function Lookup(ByVal value As Object, ByVal strFrom As String, ByVal strTo As String) As Object
+            Dim dtItems As DataTable = TryCast(DataSource, DataTable)
+            If dtItems Is Nothing OrElse value Is Nothing Then Return Nothing
+            For Each dr As DataRow In dtItems.Rows
+                If dr(strFrom).ToString() = value.ToString() Then Return dr(strTo)
+            Next
+            Return Nothing
+        End Function
+
+        Protected Overrides Function GetFormattedValue(ByVal value As Object, ByVal rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, ByVal valueTypeConverter As TypeConverter,
+                                                       ByVal formattedValueTypeConverter As TypeConverter, ByVal context As DataGridViewDataErrorContexts) As Object
+            Dim display As Object = Lookup(value, ValueMember, DisplayMember)
+            If display IsNot Nothing Then Return display.ToString()
+            Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+        End Function
+
+        Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
+            Dim value As Object = Lookup(formattedValue, DisplayMember, ValueMember)
+            If value IsNot Nothing Then Return value
+            Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+        End Function
+
+        ''' <summary>The list opens on the name the cell shows (Mono's stays where it was, and the edit's end stores it).</summary>
+        Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal style As DataGridViewCellStyle)
+            MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, style)
+            Dim combo As ComboBox = CType(DataGridView.EditingControl, ComboBox)
+            combo.SelectedIndex = combo.FindStringExact(CStr(initialFormattedValue))
+        End Sub
     End Class
 
     Friend Class DatePickerCell

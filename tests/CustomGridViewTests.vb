@@ -5,7 +5,13 @@ Imports Grid = CustomGridView.CustomGridView.CustomGridView
 ''' The maker's grid shows a bound table through the columns the forms create, in the order of
 ''' the Create… calls.
 ''' </summary>
+<Collection("SqlServer")>
 Public Class CustomGridViewTests
+    Private ReadOnly fixture As SqlServerFixture
+
+    Public Sub New(ByVal fixture As SqlServerFixture)
+        Me.fixture = fixture
+    End Sub
 
     Private Shared Function ShiftTable() As DataTable
         Dim dt As New DataTable
@@ -53,6 +59,38 @@ Public Class CustomGridViewTests
             Assert.Equal(3, dgv.Columns.Count)
             Assert.Equal(2, dgv.Columns("shift_name").Index)
             Assert.Equal("Morning", dgv(2, 0).Value)
+        End Using
+    End Sub
+
+    ' Work Status of a processed day (frmPunch_Correction) lists emp_common_master's names: the cell
+    ' shows the name of its id, the list opens on it, and a name picked stores its id.
+    <Fact>
+    Public Sub TableComboShowsTheNameAndStoresTheId()
+        Dim strCon As String = fixture.NewDatabase()
+        Using con As New SqlClient.SqlConnection(strCon), cmd As New SqlClient.SqlCommand("insert into emp_common_master (id,name,tag_type,disp_name) values (20,'Casual Leave','LEAVETYPE','CL')" & vbLf &
+                                                                                         "insert into emp_common_master (id,name,tag_type,disp_name) values (1005,'Present','DAYSTATUS','P')", con)
+            con.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        Using frm As New Form
+            Dim dgv As New Grid(New Container) With {.AllowUserToAddRows = False}
+            frm.Controls.Add(dgv)
+            Dim dt As New DataTable
+            dt.Columns.Add("work_id", GetType(Integer))
+            dt.Rows.Add(20)
+            dgv.DataSource = dt
+            dgv.CreateCombo("work_id", "Work Status", "emp_common_master", "disp_name", "id", strCon, "  where tag_type='leavetype' or  tag_type='daystatus' order by id desc", 100, False, True, "S")
+            frm.Show()
+            Assert.Equal("CL", dgv("work_id", 0).FormattedValue)
+
+            Dim combo As ComboBox = Nothing
+            AddHandler dgv.EditingControlShowing, Sub(sender, e) combo = CType(e.Control, ComboBox)
+            dgv.CurrentCell = dgv("work_id", 0)
+            Assert.True(dgv.BeginEdit(True))
+            Assert.Equal("CL", combo.Text)
+            combo.SelectedIndex = combo.FindStringExact("P")
+            dgv.EndEdit()
+            Assert.Equal(1005, dt.Rows(0)("work_id"))
         End Using
     End Sub
 
