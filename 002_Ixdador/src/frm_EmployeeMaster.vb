@@ -73,9 +73,11 @@ Partial Public Class frm_EmployeeMaster
                     chk_GroupDtl.Enabled = True
                     btn_SaveLeave.Enabled = strCallType.ToUpper = "ASSIGN"
                     For Each btn As Button In New Button() {btn_NewQ, btn_ModifyQ, btn_RemoveQ, btn_SaveQ, btn_NewE, btn_ModifyE, btn_RemoveE, btn_SaveE,
-                                                            btn_AlwModify, btn_AlwSave, btn_DedModify, btnDedSave, btn_Roster}
+                                                            btn_AlwModify, btn_AlwSave, btn_DedModify, btnDedSave, btn_Roster, btn_ModifyLeave}
                         btn.Enabled = False
                     Next
+                    dgv_LeaveCalender.ContextMenuStrip = Nothing
+                    dgv_ShiftCalender.ContextMenuStrip = Nothing
                 End If
                 Fill_LeaveDetail()
                 Fill_Qualification()
@@ -134,7 +136,10 @@ Partial Public Class frm_EmployeeMaster
         If blnNew And ddl_EmpGroup.Items.Count > 0 Then ddl_EmpGroup.SelectedIndex = 0
         Fill_Combo(ddl_ShiftGroup, "SHIFTGROUP", "name", True)
         Fill_Combo(ddl_HolidayGroup, "HOLIDAYGROUP", "group_name", True)
-        Fill_Combo(ddl_ShiftEmp, "SHIFTMASTER", "name", True)
+        ' Change Shift of the Shift Detail calendar offers the same shifts.
+        For Each dr As DataRow In Fill_Combo(ddl_ShiftEmp, "SHIFTMASTER", "name", True).Rows
+            ToolStripMenuItem1.DropDownItems.Add(dr("name").ToString, Nothing, AddressOf ChangeShift_Click).Tag = dr("id")
+        Next
         Fill_Combo(ddl_ShiftRoster, "ROSTERMASTER", "name")
         Dt_LeaveGroup = Fill_Combo(ddl_LeaveGroup, "SELECT_LEAVEGROUP", "group_name", True)
         Fill_Combo(ddl_Blood_Grp, "BLOODGROUP", "name")
@@ -534,10 +539,45 @@ Partial Public Class frm_EmployeeMaster
     End Sub
 
     ''' <summary>
-    ''' Gives the employee the chosen leave group and credits its leaves for the year applicable from.
+    ''' The employee's leaves of his current leave year (FILL_EMP_LEAVE_MODIFY), their openings open to change.
+    ''' </summary>
+    Private Sub btn_ModifyLeave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ModifyLeave.Click
+        Using objMaster As New TORMENEXCommonMaster(G_ConString, "FILL_EMP_LEAVE_MODIFY", strDatabaseType, intGlobalUserID)
+            dgv_LeaveDetail.DataSource = objMaster.GetMasterById(intMaxEmpId, Nothing, strDatabaseType).Tables("Master_info")
+        End Using
+        dgv_LeaveDetail.Columns("opening").ReadOnly = False
+    End Sub
+
+    ''' <summary>
+    ''' After Modify, the leaves listed are written again (EMP_LEAVE) for their leave year, each balance its
+    ''' opening less what was taken.
+    ''' </summary>
+    Private Sub Save_LeaveOpening()
+        End_Edit(dgv_LeaveDetail)
+        If MessageBox.Show(ConfirmationMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+        Dim dt As DataTable = CType(dgv_LeaveDetail.DataSource, DataTable)
+        Using objMaster As New TORMENEXCommonMaster(G_ConString, "EMP_LEAVE", strDatabaseType, intGlobalUserID)
+            If dt.Rows.Count > 0 Then objMaster.DeleteMaster(intMaxEmpId, Nothing, CDate(dt.Rows(0)("for_year")).Year, strDatabaseType)
+            For Each dr As DataRow In dt.Rows
+                Dim dsLeave As DataSet = objMaster.GetNewMasterDS()
+                dsLeave.Tables("Master_info").Rows.Add(intMaxEmpId, dr("leave_id"), dr("opening"), dr("opening") - dr("taken"), dr("carry_forward"), dr("for_year"), dr("leave_group"))
+                objMaster.AddMaster(dsLeave, strDatabaseType)
+            Next
+        End Using
+        Fill_LeaveDetail()
+        MessageBox.Show(ResultMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the openings changed after Modify, where it listed some; else gives the employee the chosen leave
+    ''' group and credits its leaves for the year applicable from.
     ''' </summary>
     Private Sub btn_SaveLeave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SaveLeave.Click
         Try
+            If Not dgv_LeaveDetail.Columns("opening").ReadOnly AndAlso dgv_LeaveDetail.RowCount > 0 Then
+                Save_LeaveOpening()
+                Exit Sub
+            End If
             If IsInvalidField(ddl_LeaveGroup, ep, "Please select Leave Group !", "Leave Group is Required") = False Then Exit Sub
             Dim dtStart As New Date(dtp_ForYear.Value.Year, dtp_ForYear.Value.Month, 1)
             Using objMaster As New TORMENEXCommonMaster(G_ConString, "LEAVEGROUP", strDatabaseType, intGlobalUserID)
@@ -800,6 +840,75 @@ Partial Public Class frm_EmployeeMaster
 
     Private Sub btn_NextMonth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_NextMonth.Click
         dtp_CalenderMonth.Value = dtp_CalenderMonth.Value.AddMonths(1)
+    End Sub
+
+    ''' <summary>
+    ''' The day of dtMonth's month in the calendar's current cell, or Nothing where the cell holds no day.
+    ''' </summary>
+    Private Function Calender_Day(ByVal dgv As CustomGridView.CustomGridView.CustomGridView, ByVal dtMonth As Date) As Date
+        If dgv.CurrentCell Is Nothing OrElse Val(dgv.CurrentCell.Value & "") = 0 Then Return Nothing
+        Return New Date(dtMonth.Year, dtMonth.Month, CInt(Val(dgv.CurrentCell.Value & "")))
+    End Function
+
+    ''' <summary>
+    ''' Leave Entry for the employee, strEntry LEAVEFROM_EMP or ONDUTYFROM_EMP a new entry from the day chosen,
+    ''' LEAVE_DELETE or OD_DELETE his entries, one deleted by its right-click; then his leaves and the calendar again.
+    ''' </summary>
+    Private Sub Leave_Entry(ByVal strEntry As String)
+        Try
+            Dim dtDay As Date = Calender_Day(dgv_LeaveCalender, dtp_CalenderMonth.Value)
+            If dtDay = Nothing Then Exit Sub
+            Dim objLeave As New frmLevEntry(IIf(strEntry.EndsWith("_DELETE"), "MODIFY", "NEW"), IIf(strEntry.StartsWith("LEAVE"), "Employee Leave Assignment", "Employee OD Assignment"),
+                                            intMaxEmpId, Nothing, strEntry, dtDay, dtDay, strEmployeeName, Val(Get_Id(ddl_LeaveGroup).ToString), strDatabaseType)
+            objLeave.ShowInTaskbar = False
+            objLeave.ShowDialog()
+            Fill_LeaveDetail()
+            Fill_Calender(dgv_LeaveCalender, "LEAVE_CALENDER", dtp_CalenderMonth.Value)
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    Private Sub AssignShiftToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AssignShiftToolStripMenuItem.Click
+        Leave_Entry("LEAVEFROM_EMP")
+    End Sub
+
+    Private Sub AssignOnDutyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AssignOnDutyToolStripMenuItem.Click
+        Leave_Entry("ONDUTYFROM_EMP")
+    End Sub
+
+    Private Sub DeleteShiftToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteShiftToolStripMenuItem.Click
+        Leave_Entry("LEAVE_DELETE")
+    End Sub
+
+    Private Sub DeleteODToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteODToolStripMenuItem.Click
+        Leave_Entry("OD_DELETE")
+    End Sub
+
+    ''' <summary>
+    ''' The shift clicked under Change Shift becomes the employee's shift on the day chosen, a day of his schedule:
+    ''' SHIFT_SCHEDULE_UPDATE in each roster he is on that month (ROSTER_SCHEDULE), the one holding the day.
+    ''' </summary>
+    Private Sub ChangeShift_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Dim dtDay As Date = Calender_Day(dgv_ShiftCalender, dtp_ShiftMonth.Value)
+            If dtDay = Nothing OrElse Not dgv_ShiftCalender.CurrentCell.Value.ToString.Contains("-") Then Exit Sub
+            Dim dtRoster As DataTable
+            Using objMaster As New TORMENEXCommonMaster(G_ConString, "ROSTER_SCHEDULE", strDatabaseType, intGlobalUserID)
+                dtRoster = objMaster.GetMasterById(intMaxEmpId, dtDay, strDatabaseType).Tables("Master_info")
+            End Using
+            Using objMaster As New TORMENEXCommonMaster(G_ConString, "SHIFT_SCHEDULE_UPDATE", strDatabaseType, intGlobalUserID)
+                For Each dr As DataRow In dtRoster.Rows
+                    Dim dsShift As DataSet = objMaster.GetNewMasterDS()
+                    dsShift.Tables("Master_info").Rows.Add(intMaxEmpId, dr("roster_id"), CType(sender, ToolStripItem).Tag, dtDay, dtDay)
+                    objMaster.UpdateMaster(dsShift, strDatabaseType)
+                Next
+            End Using
+            Fill_Calender(dgv_ShiftCalender, "SHIFT_CALENDER", dtp_ShiftMonth.Value)
+            MessageBox.Show(ResultMessage(MessageBoxMessage.Update), GetCaption(Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
     End Sub
 
     Private Sub dtp_ShiftMonth_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtp_ShiftMonth.ValueChanged

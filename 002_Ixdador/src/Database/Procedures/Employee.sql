@@ -283,16 +283,33 @@ BEGIN
     EXEC SP_Calender_Month @start_date
 END
 GO
--- The month's scheduled shifts of employee @intEmp_Id (emp_shift_schedule), each day by its shift's short
--- name (GetGridCalender SHIFT_CALENDER).
+-- The month's scheduled shifts of employee @intEmp_Id (emp_shift_schedule), each day by its current shift's
+-- short name (GetGridCalender SHIFT_CALENDER); Change Shift sets that one.
 CREATE PROCEDURE SP_Calender_Shift @start_date datetime, @end_date datetime, @intEmp_Id int
 AS
 BEGIN
     CREATE TABLE #CalSpan (date_from datetime, date_till datetime, txt nvarchar(100))
     INSERT INTO #CalSpan (date_from, date_till, txt)
         SELECT s.month_date, s.month_date, isnull(nullif(h.disp_name, ''), isnull(h.name, ''))
-        FROM emp_shift_schedule s LEFT OUTER JOIN shift_master h ON h.id = s.shift_id
+        FROM emp_shift_schedule s LEFT OUTER JOIN shift_master h ON h.id = s.curr_shift_id
         WHERE s.employee_id = @intEmp_Id AND s.month_date BETWEEN @start_date AND @end_date
     EXEC SP_Calender_Month @start_date
+END
+GO
+-- The employee master's Leave Detail Modify (GetMasterById FILL_EMP_LEAVE_MODIFY): employee @Master_Id's
+-- leaves of his current leave year, as sp_Get_All_Leave_Summary finds it, with what Save writes back to
+-- emp_leave (EMP_LEAVE).
+CREATE PROCEDURE SP_AssignLeave_Modify @Master_Id int
+AS
+BEGIN
+    DECLARE @dtYear datetime
+    SELECT @dtYear = max(for_year) FROM emp_leave WHERE employee_id = @Master_Id AND for_year <= getdate()
+    IF @dtYear IS NULL SELECT @dtYear = min(for_year) FROM emp_leave WHERE employee_id = @Master_Id
+    SELECT c.disp_name AS leave_type, l.leave_id, l.leave_group, l.opening, l.opening - l.balance AS taken, l.balance,
+        l.carry_forward, l.for_year,
+        convert(varchar(10), l.for_year, 103) + ' - ' + convert(varchar(10), dateadd(day, -1, dateadd(year, 1, l.for_year)), 103) AS for_period
+    FROM emp_leave l INNER JOIN emp_common_master c ON l.leave_id = c.id
+    WHERE l.employee_id = @Master_Id AND l.for_year = @dtYear
+    ORDER BY c.disp_name
 END
 GO

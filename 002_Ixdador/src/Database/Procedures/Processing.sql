@@ -137,10 +137,11 @@ BEGIN
 END
 GO
 -- Processes every day from @dt_Start to @dt_End of the employees in @strEmpId into FinalDay_Attendance and
--- returns those days. A day's shift is the employee's roster shift of that day (emp_shift_schedule), else his
--- shift. The punches of a day are those of its date; for a night shift (shift_status N, or an end before the
--- start) those from the start less the hours of rule 17 to the end plus the hours of rule 18 of his employee
--- group (category_master_tra, applied rules only). The first punch is the in time and the last the out time;
+-- returns those days. A day's shift is the employee's current shift of that day in his schedule
+-- (emp_shift_schedule.curr_shift_id, which Change Shift sets), else his shift. The punches of a day are those
+-- of its date; for a night shift (shift_status N, or an end before the start) those from the start less the
+-- hours of rule 17 to the end plus the hours of rule 18 of his employee group (category_master_tra, applied
+-- rules only). The first punch is the in time and the last the out time;
 -- a single punch (or, under rule 2, an odd count) is a missed out punch. Under company rule 2 (Separate In-Out
 -- Machine, company_rules_tra.applied) the in time is the first punch on a device whose direction is not OUT
 -- and the out time the last on one whose direction is not IN.
@@ -199,10 +200,10 @@ BEGIN
             isnull(e.shift_groupid, 0), isnull(e.shift_id, 0), isnull(e.join_date, '1900-01-01'), isnull(e.left_date, '1900-01-01'), 0, 0, 0, 0, 0,
             0, 0, 0, 0, 0, 'Full Day', 0, 0, 0, '', ''
         FROM #Emp x INNER JOIN employees e ON e.employee_id = x.emp_id CROSS JOIN #Dates t
-    UPDATE #Day SET shift_id = (SELECT max(s.shift_id) FROM emp_shift_schedule s WHERE s.employee_id = #Day.emp_id
-            AND convert(varchar(10), s.month_date, 112) = convert(varchar(10), #Day.att_date, 112) AND s.shift_id > 0)
+    UPDATE #Day SET shift_id = (SELECT max(s.curr_shift_id) FROM emp_shift_schedule s WHERE s.employee_id = #Day.emp_id
+            AND convert(varchar(10), s.month_date, 112) = convert(varchar(10), #Day.att_date, 112) AND s.curr_shift_id > 0)
         WHERE EXISTS (SELECT 1 FROM emp_shift_schedule s WHERE s.employee_id = #Day.emp_id
-            AND convert(varchar(10), s.month_date, 112) = convert(varchar(10), #Day.att_date, 112) AND s.shift_id > 0)
+            AND convert(varchar(10), s.month_date, 112) = convert(varchar(10), #Day.att_date, 112) AND s.curr_shift_id > 0)
     -- Shift times on the day: the clock times of shift_master placed on the date, the end on the next day for a night shift.
     UPDATE #Day SET
         shift_start = (SELECT dateadd(minute, datepart(hour, s.shift_start) * 60 + datepart(minute, s.shift_start), #Day.att_date) FROM shift_master s WHERE s.id = #Day.shift_id),

@@ -891,8 +891,8 @@ BEGIN
     EXEC sp_Leave_Detail @dtFrom, @dtTo, '1006', @strEmpId, 'A'
 END
 GO
--- Caller 10: each employee's shift on each day of the range: his roster's shift of the day (emp_shift_schedule),
--- else his own shift; Curr_Shift is his own shift.
+-- Caller 10: each employee's shift on each day of the range: his current shift of the day in his schedule
+-- (emp_shift_schedule), else his own shift; Curr_Shift is his own shift.
 CREATE PROCEDURE MySP_EmpShiftSchedule @strEmpId varchar(8000), @dtFrom datetime, @dtTo datetime
 AS
 BEGIN
@@ -910,8 +910,8 @@ BEGIN
         INSERT INTO #Dates VALUES (@d)
         SET @d = dateadd(day, 1, @d)
     END
-    SELECT e.employee_id, t.att_date, isnull((SELECT max(s.shift_id) FROM emp_shift_schedule s WHERE s.employee_id = e.employee_id
-            AND convert(varchar(10), s.month_date, 112) = convert(varchar(10), t.att_date, 112) AND s.shift_id > 0), e.shift_id) AS shift_id
+    SELECT e.employee_id, t.att_date, isnull((SELECT max(s.curr_shift_id) FROM emp_shift_schedule s WHERE s.employee_id = e.employee_id
+            AND convert(varchar(10), s.month_date, 112) = convert(varchar(10), t.att_date, 112) AND s.curr_shift_id > 0), e.shift_id) AS shift_id
         INTO #Shift FROM #RptEmp e CROSS JOIN #Dates t
     SELECT year(x.att_date) AS ShiftYear, month(x.att_date) AS ShiftMonth, datename(month, x.att_date) AS month_name, day(x.att_date) AS month_day,
         datename(weekday, x.att_date) AS week_name, x.att_date AS month_date, e.employee_id, x.shift_id, isnull(s.name, '') AS ShiftName,
