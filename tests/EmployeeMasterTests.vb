@@ -342,6 +342,7 @@ Public Class EmployeeMasterTests
                         "insert into emp_leave_entry (id,employee_id,leave_group,leave_id,leave_from,leave_till,leave_status,taken,is_approved) values (1,1,1,20,'2024-03-04','2024-03-05','Full Day',2,'A')",
                         "insert into emp_leave_entry (id,employee_id,leave_group,leave_id,leave_from,leave_till,leave_status,taken,is_approved) values (2,1,1,20,'2024-04-02','2024-04-02','Full Day',1,'A')")
         Dim frm As frm_EmployeeMaster = Page("VIEW", 1, "tb_Leave")
+        Assert.Null(frm.dgv_LeaveCalender.ContextMenuStrip)
         Dim Marked = Function() frm.dgv_LeaveCalender.Rows.Cast(Of DataGridViewRow)().SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)()).
                          Select(Function(c) c.Value.ToString).Where(Function(s) s.Contains("-")).ToArray()
         frm.dtp_CalenderMonth.Value = #3/15/2024#
@@ -355,6 +356,67 @@ Public Class EmployeeMasterTests
         Assert.Empty(Marked())
         Assert.Equal("1", frm.dgv_LeaveCalender("Thursday", 0).Value)
         frm.Dispose()
+    End Sub
+
+    ' Leave Entry opened by a right-click on a day, its Save clicked, or its first entry of the year deleted.
+    Private Shared Function LeaveEntry(ByVal blnDelete As Boolean) As Func(Of Form, Boolean)
+        Return Function(f)
+                   If Not blnDelete Then Return Dialogs.Click(f, "frmLevEntry", "btn_Save")
+                   If f.Name <> "frmLevEntry" OrElse Not f.Visible Then Return False
+                   Dim lev As frmLevEntry = CType(f, frmLevEntry)
+                   f.BeginInvoke(New Action(Sub()
+                                                lev.ddl_month.SelectedValue = "All"
+                                                lev.dgv_LeaveTaken.CurrentCell = lev.dgv_LeaveTaken("leave_from", 0)
+                                                lev.DeleteToolStripMenuItem.PerformClick()
+                                                f.Close()
+                                            End Sub))
+                   Return True
+               End Function
+    End Function
+
+    <Fact>
+    Public Sub Leave_calendars_right_click_assigns_and_deletes_a_leave_or_on_duty_on_the_day_through_Leave_Entry()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"),
+                        "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (30,'Principal','LEAVE_APPROVAL','Principal','')",
+                        "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (1006,'On Duty','DAYSTATUS','OD','')")
+        Dim frm As frm_EmployeeMaster = Page("MODIFY", 1, "tb_Leave")
+        Assert.Equal({"Save"}, Dialogs.Answer(Sub() frm.btn_SaveLeave.PerformClick()).ToArray())
+        frm.dtp_CalenderMonth.Value = New Date(Date.Today.Year, 1, 1)
+        Dim dgv As CustomGridView.CustomGridView.CustomGridView = frm.dgv_LeaveCalender
+        Dim strMonday As String = dgv("Monday", 1).Value.ToString
+        dgv.CurrentCell = dgv("Monday", 1)
+        Assert.Equal({"Save", "Save"}, Dialogs.Answer(Sub() frm.AssignShiftToolStripMenuItem.PerformClick(), LeaveEntry(False)).ToArray())
+        dgv.CurrentCell = dgv("Tuesday", 1)
+        Assert.Equal({"Save", "Save"}, Dialogs.Answer(Sub() frm.AssignOnDutyToolStripMenuItem.PerformClick(), LeaveEntry(False)).ToArray())
+        Assert.Equal({strMonday & "-Casual Leave", (CInt(strMonday) + 1) & "-OD"}, {dgv("Monday", 1).Value, dgv("Tuesday", 1).Value})
+        Assert.Equal(9.0, CDbl(frm.dgv_LeaveDetail("balance", 0).Value))
+        dgv.CurrentCell = dgv("Monday", 1)
+        Assert.Equal({"Delete Selected Record"}, Dialogs.Answer(Sub() frm.DeleteShiftToolStripMenuItem.PerformClick(), LeaveEntry(True)).ToArray())
+        Assert.Equal(10.0, CDbl(frm.dgv_LeaveDetail("balance", 0).Value))
+        dgv.CurrentCell = dgv("Tuesday", 1)
+        Assert.Equal({"Delete Selected Record"}, Dialogs.Answer(Sub() frm.DeleteODToolStripMenuItem.PerformClick(), LeaveEntry(True)).ToArray())
+        Assert.Equal({strMonday, CStr(CInt(strMonday) + 1)}, {dgv("Monday", 1).Value, dgv("Tuesday", 1).Value})
+        frm.Dispose()
+        Assert.Equal(0, LeaveTests.Query(strCon, "select * from emp_leave_entry").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Leave_Details_Modify_changes_the_openings_and_Save_keeps_them_less_what_was_taken()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"))
+        Dim frm As frm_EmployeeMaster = Page("MODIFY", 1, "tb_Leave")
+        Assert.Equal({"Save"}, Dialogs.Answer(Sub() frm.btn_SaveLeave.PerformClick()).ToArray())
+        LeaveTests.Exec(strCon, "update emp_leave set balance=8")
+        frm.btn_ModifyLeave.PerformClick()
+        frm.dgv_LeaveDetail.CurrentCell = frm.dgv_LeaveDetail("opening", 0)
+        Assert.True(frm.dgv_LeaveDetail.BeginEdit(True))
+        frm.dgv_LeaveDetail.EditingControl.Text = "12"
+        Assert.Equal({"Save", "Save"}, Dialogs.Answer(Sub() frm.btn_SaveLeave.PerformClick()).ToArray())
+        Assert.Equal({10.0, 2.0}, {CDbl(frm.dgv_LeaveDetail("balance", 0).Value), CDbl(frm.dgv_LeaveDetail("taken", 0).Value)})
+        Assert.True(frm.dgv_LeaveDetail.Columns("opening").ReadOnly)
+        frm.Dispose()
+        Assert.Equal({CObj(1), 20, 12.0, 10.0, New Date(Date.Today.Year, 1, 1)}, LeaveTests.Query(strCon, "select leave_group, leave_id, opening, balance, for_year from emp_leave").Rows.Cast(Of DataRow)().Single().ItemArray)
     End Sub
 
     <Fact>
@@ -379,5 +441,32 @@ Public Class EmployeeMasterTests
         frm.Dispose()
         Assert.Equal(2, LeaveTests.Query(strCon, "select * from emp_shift_schedule where employee_id=1 and roster_id=1 and shift_id=1").Rows.Count)
         Assert.Equal(1, LeaveTests.Query(strCon, "select shift_roasterid from employees").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub Change_Shift_puts_the_shift_picked_on_the_day_of_the_employees_schedule()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"),
+                        "insert into shift_master (id,name,disp_name) values (2,'Night','NGT')",
+                        "insert into roster_master (id,name,category_id,shift_grp_id,pattern_type,start_date,end_date) values (1,'March',1,5,'Daily','2024-03-01','2024-03-02')",
+                        "insert into emp_shift_schedule (month_date,employee_id,roster_id,shift_id,curr_shift_id,pre_shift_id) values ('2024-03-01',1,1,1,1,1)",
+                        "insert into emp_shift_schedule (month_date,employee_id,roster_id,shift_id,curr_shift_id,pre_shift_id) values ('2024-03-02',1,1,1,1,1)")
+        Dim frm As frm_EmployeeMaster = Page("MODIFY", 1, "tb_Shift")
+        frm.dtp_ShiftMonth.Value = #3/1/2024#
+        frm.dgv_ShiftCalender.CurrentCell = frm.dgv_ShiftCalender("Saturday", 0)
+        Dim Night As ToolStripItem = frm.ToolStripMenuItem1.DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "Night")
+        Assert.Equal({"Update"}, Dialogs.Answer(Sub() Night.PerformClick()).ToArray())
+        Assert.Equal({"1-GEN", "2-NGT"}, {frm.dgv_ShiftCalender("Friday", 0).Value, frm.dgv_ShiftCalender("Saturday", 0).Value})
+        frm.Dispose()
+        Assert.Equal({CObj(1), 2}, LeaveTests.Query(strCon, "select curr_shift_id from emp_shift_schedule order by month_date").Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
+        ' Processing gives him that shift on that day.
+        Dim dtEmp As New DataTable
+        dtEmp.Columns.Add("employee_id", GetType(Integer))
+        dtEmp.Rows.Add(1)
+        ModGeneral.CraeteStaticBulk_EmpTable(dtEmp, "SQL")
+        Using master As New TORMENEXCommonMaster(strCon, "ATTENDANCE_PROCESS_ALL", "SQL", 1)
+            Dim dtDays As DataTable = master.Execute_StoredProcedure(m_Variable.strstaticTable, #3/1/2024#, #3/2/2024#, 0, "SQL", 0, "").Tables("Attendance_info")
+            Assert.Equal({1, 2}, dtDays.Select("", "Att_month").Select(Function(r) CInt(r("shift_id"))).ToArray())
+        End Using
     End Sub
 End Class
