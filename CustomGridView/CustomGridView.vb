@@ -25,6 +25,12 @@ Namespace CustomGridView
             container.Add(Me)
             AutoGenerateColumns = False
             RowTemplate = New TemplateRow
+            ' Mono brings the current cell into view counting hidden columns' widths, so a cell of the last
+            ' column seemed cut off where all columns fit, and the grid scrolled over its hidden horizontal
+            ' bar's unused range past its first column (Assign Subjects' day grid lost Select once another
+            ' day's Subject cell was clicked). As on Windows, nothing scrolls while the bar is hidden.
+            HorizontalScrollBar.Maximum = 0
+            AddHandler HorizontalScrollBar.VisibleChanged, Sub() If Visible AndAlso Not HorizontalScrollBar.Visible Then HorizontalScrollBar.Maximum = 0
         End Sub
 
         ''' <summary>The columns, found by name without regard to case as the forms look them up.</summary>

@@ -429,4 +429,18 @@ Public Class Reports2Tests
         Assert.Equal("A", Cell(lines, "Dt_Batch_Report", "Field_Value", "A1", "Section"))
         Assert.Equal("4", Cell(lines, "Dt_Batch_Report", "sno", "A1", "Class"))
     End Sub
+
+    ' Card No is the first print option, locked and left ticked when all fields are cleared: the report
+    ' prints it as each student's heading (Card_No), so Generate drops it from the field lines.
+    <Fact>
+    Public Sub Student_information_keeps_card_no_ticked_when_all_fields_are_cleared()
+        ReportDatabase()
+        Using frm As New frm_ReportcallerStudentInfo("STUDENTINFO", "Student Information", 39, "SQL")
+            frm.Show()
+            Application.DoEvents()
+            frm.chk_AllField.Checked = False
+            Dim ticked = From r As DataGridViewRow In frm.dgv_PrintOption.Rows Where CInt(r.Cells("chk").Value) = 1 Select CStr(r.Cells("field_name").Value)
+            Assert.Equal({frm.txt_DispFields.Text}, ticked.ToArray())
+        End Using
+    End Sub
 End Class

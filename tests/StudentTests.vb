@@ -374,6 +374,22 @@ Public Class StudentTests
         Dim dt As DataTable = Query(strCon, "select batch_id, sub_id from assign_batch_subject order by batch_date")
         Assert.Equal({"1-1", "1-2"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "-" & r(1)).ToArray())
     End Sub
+
+    ' A click on another day's Subject cell keeps the day grid's Select column in view, so that day's
+    ' box is ticked by a click on it.
+    <Fact>
+    Public Sub Assign_subjects_ticks_a_day_after_its_subject_cell_was_clicked()
+        Dim strCon As String = StudentDatabase()
+        Query(strCon, "exec sp_AddSubject 1,'English','ENG','Language','',0")
+        Dim frmAssign = New frmAssignBatchSubjetcs("NEW", "Assign Subjects", 1, New DataTable, "SQL")
+        frmAssign.dtStartDate = #12/14/2026#
+        frmAssign.dtEndDate = #12/15/2026#
+        Dim dgv As DataGridView = Shown(frmAssign).dgv_daySub
+        ClickCell(frmAssign.dgv_subject, "chk", 0)
+        CustomGridViewTests.ClickCell(dgv, dgv.Columns("subject").Index, 1)
+        CustomGridViewTests.ClickCell(dgv, dgv.Columns("chk").Index, 1)
+        Assert.Equal(1, CInt(dgv("chk", 1).Value))
+    End Sub
     ' A new student's screen with the fields the program requires filled (school, branch and class as
     ' the combos first offer them).
     Private Shared Function NewStudent(ByVal strAdmission As String, ByVal strCard As String, ByVal strName As String) As frmStudentMaster

@@ -319,7 +319,7 @@ Partial Public Class DalCommonMaster
                             "union select 0, 'Bank A/C No', 32 union select 0, 'Bank Name', 33 union select 0, 'Branch Name', 34 union select 0, 'IFSC Code', 35 " & _
                             "union select 0, 'Emergency No', 38 union select 0, 'Spouse Name', 39 union select 0, 'Shift Name', 46 order by disp_pos"
                     Case "PRINTOPTION"
-                        SQL = "select 0 as chk, 'Admission No' as field_name, 1 as disp_pos union select 0, 'Card No', 2 union select 0, 'Enrollment No', 3 " & _
+                        SQL = "select 0 as chk, 'Card No' as field_name, 1 as disp_pos union select 0, 'Admission No', 2 union select 0, 'Enrollment No', 3 " & _
                             "union select 0, 'Student Name', 4 union select 0, 'Class', 5 union select 0, 'Section', 6 union select 0, 'Father Name', 7 " & _
                             "union select 0, 'Mother Name', 8 union select 0, 'Gender', 9 union select 0, 'Birth Date', 10 union select 0, 'Admission Date', 11 " & _
                             "union select 0, 'Branch', 12 union select 0, 'Blood Group', 13 union select 0, 'Religion', 14 union select 0, 'Nationality', 15 " & _
