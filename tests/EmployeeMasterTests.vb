@@ -276,7 +276,7 @@ Public Class EmployeeMasterTests
                         "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (11,'B.Com','QUALIFICATION','B.Com','')",
                         "insert into emp_common_master (id,name,tag_type,disp_name,remarks) values (12,'M.Com','QUALIFICATION','M.Com','')")
         Dim frm As frm_EmployeeMaster = Page("MODIFY", 1, "tb_QualificationNExperience")
-        For Each arrRow As Object() In {New Object() {"B.Com", "Delhi University"}, New Object() {"M.Com", "Pune University"}}
+        For Each arrRow As Object() In {New Object() {11, "Delhi University"}, New Object() {12, "Pune University"}}
             frm.btn_NewQ.PerformClick()
             frm.dgv_Qualification.CurrentCell.Value = arrRow(0)
             frm.dgv_Qualification("college_name", frm.dgv_Qualification.CurrentRow.Index).Value = arrRow(1)
@@ -294,7 +294,7 @@ Public Class EmployeeMasterTests
         frm.Dispose()
 
         frm = Page("MODIFY", 1, "tb_QualificationNExperience")
-        Assert.Equal({"B.Com", "M.Com"}, frm.dgv_Qualification.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("class_name").FormattedValue.ToString).ToArray())
+        Assert.Equal({"B.Com", "M.Com"}, frm.dgv_Qualification.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("class_id").FormattedValue.ToString).ToArray())
         Assert.Equal(2.5, CDbl(frm.dgv_Experience("total_exp", 0).Value))
         frm.dgv_Experience.CurrentCell = frm.dgv_Experience("previous_company", 1)
         frm.dgv_Experience.CurrentCell = frm.dgv_Experience("previous_company", 0)

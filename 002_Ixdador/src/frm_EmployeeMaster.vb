@@ -18,7 +18,6 @@ Partial Public Class frm_EmployeeMaster
     Dim Dt_EmpGroup As DataTable                                                 'Employee groups with their weekly offs
     Dim Dt_CSC As DataTable                                                      'Countries, states and cities
     Dim Dt_LeaveGroup As DataTable                                               'Leave groups with their first month
-    Dim Dt_Qualification As DataTable                                            'The qualifications a row may name
     Dim strFile As String = ""
     Dim OpenFileDialog1 As New OpenFileDialog()
 
@@ -605,10 +604,7 @@ Partial Public Class frm_EmployeeMaster
 
     Private Sub Fill_Qualification()
         Fill_Rows(dgv_Qualification, "EMP_Q")
-        Using objMaster As New TORMENEXCommonMaster(G_ConString, "QUALIFICATION", strDatabaseType, intGlobalUserID)
-            Dt_Qualification = objMaster.GetMaster(0, strDatabaseType).Tables("Master_info")
-        End Using
-        dgv_Qualification.CreateCombo("class_name", "Qualification", New ArrayList(Dt_Qualification.Rows.Cast(Of DataRow).Select(Function(dr) dr("name")).ToArray), 150, False, True)
+        dgv_Qualification.CreateCombo("class_id", "Qualification", "emp_common_master", "name", "id", G_ConString, " where tag_type='QUALIFICATION' order by name", 150, False, True, strDatabaseType.Substring(0, 1))
         dgv_Qualification.CreateTextBox("college_name", "College/University", 220, False, True)
         dgv_Qualification.CreateTextBox("marks_obtained", "Marks", 70, False, True)
         dgv_Qualification.CreateTextBox("grade_obtained", "Grade", 70, False, True)
@@ -712,13 +708,7 @@ Partial Public Class frm_EmployeeMaster
     End Sub
 
     Private Sub btn_SaveQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SaveQ.Click
-        ' Each row keeps the id of the qualification it names.
-        End_Edit(dgv_Qualification)
-        For Each dr As DataRow In CType(dgv_Qualification.DataSource, DataTable).Select("", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)
-            Dim drClass() As DataRow = Dt_Qualification.Select("name='" & dr("class_name").ToString.Replace("'", "''") & "'")
-            If drClass.Length > 0 Then dr("class_id") = drClass(0)("id")
-        Next
-        If Save_Rows(dgv_Qualification, "EMP_Q", "class_name") Then Fill_Qualification()
+        If Save_Rows(dgv_Qualification, "EMP_Q", "class_id") Then Fill_Qualification()
     End Sub
 
     Private Sub btn_NewE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_NewE.Click
