@@ -399,12 +399,9 @@ Public Class frm_Espalier_DailyInOut
             df.Dispose()
             MessageBox.Show(Dt_Spalier.Rows.Count & " Punch(es) Saved Successfully", "Save", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-            ' Back to the state before Get Data.
-            dgv_spalier.DataSource = Nothing
+            ' Back to the state before Get Data, as Cancel does.
             Lbl_TotRec.Text = "Total"
-            btn_Generate.Enabled = True
-            btn_Save.Enabled = False
-            btn_Exit.Text = "Exit"
+            btn_Exit_Click(btn_Exit, EventArgs.Empty)
         Catch ex As Exception
             Call ShowErrorMessage(ex)
         Finally

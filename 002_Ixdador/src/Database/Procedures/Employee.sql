@@ -238,7 +238,7 @@ BEGIN
     DELETE FROM emp_allowance_tra WHERE employee_id = @intEmp_Id AND alw_nature = @strTag
 END
 GO
--- The employee master's Leave Detail and Shift Detail calendars, laid out as SP_Calender_Batch's: the month
+-- The calendars of the employee master's Leave Detail and Shift Detail and of a batch's subjects: the month
 -- of @start_date, a row per week, a column per day from Monday; each cell is the day of the month, followed
 -- by -text where a row of the caller's #CalSpan (date_from, date_till, txt) covers that day.
 CREATE PROCEDURE SP_Calender_Month @start_date datetime

@@ -357,37 +357,17 @@ BEGIN
     WHERE [date] >= @dt_Start AND [date] <= @dt_End ORDER BY [date]
 END
 GO
--- The month of @start_date as a calendar, a row per week, a column per day from Monday: each cell is
--- the day of the month, followed by -subject where the batch has one that day.
+-- The month of @start_date as a calendar (SP_Calender_Month): each cell is the day of the month, followed by
+-- -subject where the batch has one that day.
 CREATE PROCEDURE SP_Calender_Batch
     @start_date datetime, @end_date datetime, @intEmp_Id int
 AS
 BEGIN
-    DECLARE @day datetime, @last datetime, @week int, @wd int, @txt nvarchar(100)
-    CREATE TABLE #cal (week_no int, Monday nvarchar(100), Tuesday nvarchar(100), Wednesday nvarchar(100), Thursday nvarchar(100),
-        Friday nvarchar(100), Saturday nvarchar(100), Sunday nvarchar(100))
-    SET @day = dateadd(day, 1 - day(@start_date), cast(convert(varchar(10), @start_date, 101) as datetime))
-    SET @last = dateadd(day, -1, dateadd(month, 1, @day))
-    SET @week = 0
-    WHILE @day <= @last
-    BEGIN
-        SET @wd = datediff(day, '19000101', @day) % 7
-        IF @wd = 0 OR day(@day) = 1
-        BEGIN
-            SET @week = @week + 1
-            INSERT INTO #cal (week_no, Monday, Tuesday, Wednesday, Thursday, Friday, Saturday, Sunday) VALUES (@week, '', '', '', '', '', '', '')
-        END
-        SET @txt = cast(day(@day) as varchar(2))
-        SELECT @txt = @txt + '-' + max(isnull(s.disp_name, s.sub_name)) FROM assign_batch_subject a INNER JOIN subject_master s ON a.sub_id=s.id
-            WHERE a.batch_id=@intEmp_Id AND a.batch_date=@day HAVING count(*) > 0
-        UPDATE #cal SET Monday=CASE WHEN @wd=0 THEN @txt ELSE Monday END, Tuesday=CASE WHEN @wd=1 THEN @txt ELSE Tuesday END,
-            Wednesday=CASE WHEN @wd=2 THEN @txt ELSE Wednesday END, Thursday=CASE WHEN @wd=3 THEN @txt ELSE Thursday END,
-            Friday=CASE WHEN @wd=4 THEN @txt ELSE Friday END, Saturday=CASE WHEN @wd=5 THEN @txt ELSE Saturday END,
-            Sunday=CASE WHEN @wd=6 THEN @txt ELSE Sunday END
-        WHERE week_no=@week
-        SET @day = dateadd(day, 1, @day)
-    END
-    SELECT Monday, Tuesday, Wednesday, Thursday, Friday, Saturday, Sunday FROM #cal ORDER BY week_no
+    CREATE TABLE #CalSpan (date_from datetime, date_till datetime, txt nvarchar(100))
+    INSERT INTO #CalSpan (date_from, date_till, txt)
+        SELECT a.batch_date, a.batch_date, isnull(s.disp_name, s.sub_name) FROM assign_batch_subject a INNER JOIN subject_master s ON a.sub_id=s.id
+        WHERE a.batch_id=@intEmp_Id
+    EXEC SP_Calender_Month @start_date
 END
 GO
 -- The student import (frm_ImportStudent): each row names its school, session, class, section (under
