@@ -276,6 +276,46 @@ Public Class BackupUtilityTests
     End Sub
 End Class
 
+''' <summary>Backup and Utility: a face terminal's faces, loaded as frmBackUpFingre loads them, reach tbl_FaceBackup.</summary>
+<Collection("SqlServer")>
+Public Class FaceBackupTests
+    Inherits DeviceTestBase
+
+    Public Sub New(ByVal fixture As SqlServerFixture)
+        MyBase.New(fixture)
+    End Sub
+
+    ''' <summary>One backup run as frmBackUpFingre makes it: rows shaped by CreatefaceTable, then the procedure.</summary>
+    Private Sub BackUp(ByVal ParamArray arrFaces()() As String)
+        Dim dt As New DataTable
+        dt.Columns.Add("Dev_Id", GetType(String))
+        dt.Columns.Add("Card_No", GetType(String))
+        dt.Columns.Add("Face_Data", GetType(String))
+        dt.Columns.Add("Backup_Date", GetType(DateTime))
+        For Each arrFace In arrFaces
+            dt.Rows.Add(arrFace(0), arrFace(1), arrFace(2), DateTime.Now)
+        Next
+        Exec("delete from Temp_tbl_FaceBackup")
+        Using objDev As New BCLEFM.TORMENEXDevice(strCon, 0, "SQL")
+            Assert.Equal(arrFaces.Length, objDev.BulkRecordInsert(dt, "Temp_tbl_FaceBackup", "SQL"))
+            objDev.DeleteBackup("exec sp_InsertDeviceBackUP", "SQL")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_second_backup_of_a_card_replaces_its_face()
+        BackUp({"4", "1007", "FACE-A"}, {"4", "2002", "FACE-B"}, {"5", "1007", "FACE-C"})
+        BackUp({"4", "1007", "FACE-A2"})
+        Dim dt As DataTable
+        Using objDev As New BCLEFM.TORMENEXDevice(strCon, 0, "SQL")
+            dt = objDev.ExecuteProcedure("exec sp_GetEmployeeForRestoreByDevIDandDate '4','restoreface'", "SQL")
+        End Using
+        Assert.Equal({"1007|FACE-A2|Asha Rao", "2002|FACE-B| "}, dt.Rows.Cast(Of DataRow).Select(Function(r) r("card_no") & "|" & r("Face_Data") & "|" & r("name")).ToArray())
+        Assert.Equal({2, 3, 4}, Rows("select id from tbl_FaceBackup order by id").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+        Assert.Equal(0, Rows("select * from Temp_tbl_FaceBackup").Rows.Count)
+    End Sub
+End Class
+
 ''' <summary>Restore and Utility: frm_BackupRestorePunch copies a terminal's backup onto another.</summary>
 <Collection("SqlServer")>
 Public Class RestoreUtilityTests

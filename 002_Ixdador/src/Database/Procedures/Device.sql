@@ -39,7 +39,9 @@ END
 GO
 -- The device backup's procedure: sp_InsertDeviceBackUP (no parameters) takes the users, cards and
 -- templates frmBackUpFingre / frmEmpUpDown have just bulk-loaded into Temp_Mst_DevBackup into
--- Mst_DevBackup, replacing the earlier copy of each device's enrollment, and empties the load table.
+-- Mst_DevBackup, replacing the earlier copy of each device's enrollment, and the faces loaded into
+-- Temp_tbl_FaceBackup into tbl_FaceBackup (a new copy replaces the terminal's earlier one of that
+-- card; id is no identity, so each row takes the next free id), and empties both load tables.
 CREATE PROCEDURE sp_InsertDeviceBackUP
 AS
 BEGIN
@@ -47,6 +49,11 @@ BEGIN
         AND t.Enroll_No = Mst_DevBackup.Enroll_No AND t.Finger_No = Mst_DevBackup.Finger_No)
     INSERT INTO Mst_DevBackup SELECT * FROM Temp_Mst_DevBackup
     DELETE FROM Temp_Mst_DevBackup
+    DELETE FROM tbl_FaceBackup WHERE EXISTS (SELECT 1 FROM Temp_tbl_FaceBackup t WHERE t.Dev_Code = tbl_FaceBackup.Dev_Code AND t.Card_No = tbl_FaceBackup.Card_No)
+    INSERT INTO tbl_FaceBackup (id, Dev_Code, Card_No, Face_Data, Backup_Date)
+        SELECT (SELECT ISNULL(MAX(id), 0) FROM tbl_FaceBackup) + ROW_NUMBER() OVER (ORDER BY Dev_Code, Card_No), Dev_Code, Card_No, Face_Data, Backup_Date
+        FROM Temp_tbl_FaceBackup
+    DELETE FROM Temp_tbl_FaceBackup
 END
 GO
 -- Restore and Utility (frm_BackupRestorePunch): sp_GetToDevice lists the biometric terminals a
