@@ -12,9 +12,8 @@ Partial Public Class DalCommonMaster
         Dim sdt_Start As String
         Dim sdt_End As String
         Try
-            ' The date goes through text and back to a Date, so this expects dt_Start to carry no
-            ' time part.
-            dt_Start = dt_Start & " 00:00:00"
+            ' Any time part of dt_Start is dropped, so the start is midnight of that day.
+            dt_Start = dt_Start.Date
             ' Stretches the end day to 23:59:00. For example, 31 Mar 00:00 becomes 31 Mar 23:59.
             dt_End = dt_End.AddHours(23)
             dt_End = dt_End.AddMinutes(59)
