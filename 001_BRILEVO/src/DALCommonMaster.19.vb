@@ -90,10 +90,15 @@ Partial Public Class DalCommonMaster
                 SQL = "exec [sp_GetImageAll] @strTag_Type"
                 InitializeCommand(strDbType)
                 AddParameter("@strTag_Type", SqlDbType.VarChar, 20, strTag_Type)
-            Else
-                SQL = "exec [sp_GetImageAll] :strTag_Type"
+            ElseIf strDbType.Trim.ToUpper = "ACCESS" Then
+                SQL = "SELECT * FROM tbl_Image WHERE img_tag=?"
                 InitializeCommand(strDbType)
-                AddParameter(":strTag_Type", OracleDbType.Varchar2, 20, strTag_Type, ParameterDirection.Input)
+                AddParameter("@strTag_Type", OleDb.OleDbType.VarChar, 20, strTag_Type)
+            Else
+                SQL = "sp_GetImageAll"
+                InitializeCommand(strDbType)
+                AddParameter("strTag_Type", OracleDbType.Varchar2, 20, strTag_Type, ParameterDirection.Input)
+                AddParameter("strCur", OracleDbType.RefCursor, ParameterDirection.Output)
             End If
             FillDataSet(GetImage_All, "Image", strDbType)
         Catch ex As Exception
