@@ -555,7 +555,7 @@ Partial Public Class DalCommonMaster
                     AddParameter("@m_mobile", SqlDbType.NVarChar, 50, Master.Tables("Master_info").Rows(0)("MMobileNO"))
                     AddParameter("@m_email", SqlDbType.NVarChar, 100, Master.Tables("Master_info").Rows(0)("MEmail"))
                     'gardian info
-                    AddParameter("@g_Qualification", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0)("FQualification"))
+                    AddParameter("@g_Qualification", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0)("GQualification"))
                     AddParameter("@g_Occupation", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0)("GOccuption"))
                     AddParameter("@g_Department", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0)("GDepartment"))
                     AddParameter("@g_Desigination", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0)("GDesignation"))
