@@ -24,7 +24,7 @@ Partial Public Class DalCommonMaster
                 ElseIf strMasterTag.ToUpper = "ASSIGN_BATCH_CLASS" Then
                     ' This procedure takes the employee id first and both dates as MM/dd/yyyy text
                     ' written into the statement, unlike the placeholder calls above.
-                    SQL = "exec [sp_getclasssession] " & intEmp_Id & ",'" & start_date.ToString("MM/dd/yyyy") & "','" & end_date.ToString("MM/dd/yyyy") & "'"
+                    SQL = "exec [sp_getclasssession] " & intEmp_Id & ",'" & start_date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "','" & end_date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "'"
                 End If
 
                 InitializeCommand(strDbType)
@@ -42,6 +42,8 @@ Partial Public Class DalCommonMaster
                     Return DalModuleFunction.GetCalender_Fun(DalModuleFunction.strConstring, strMasterTag, start_date, end_date, strDbType, intEmp_Id)
                 ElseIf strMasterTag.ToUpper = "ROSTER_DETAILS" Then
                     Return DalModuleFunction.GetCalender_Fun(DalModuleFunction.strConstring, strMasterTag, start_date, end_date, strDbType, intEmp_Id)
+                Else
+                    Return ds
                 End If
             Else
                 If strMasterTag.ToUpper = "LEAVE_CALENDER" Then
