@@ -98,7 +98,7 @@ Partial Public Class DalCommonMaster
                 ' itself.
                 SQL = "select * from scheduler_master where type=@MasterName and id =@Master_Id"
             ElseIf strMasterTag.ToUpper = "REPORTGROUPMAIN" Then
-                SQL = "select trim(a.name) as name from ReportGroupMain a where a.id<>@Master_Id and a.name=@MasterName"
+                SQL = "select trim(a.name) as name from ReportGroupMain a where a.name=@MasterName and a.id<>@Master_Id"
             ElseIf strMasterTag.ToUpper = "REPORTCONFIGTRA" Then
                 SQL = "select distinct  trim(a.name) as name from Report_Group_Tra a where a.name=@MasterName and a.report_groupid<>@Master_Id  "
             ElseIf strMasterTag.ToUpper = "REPORTGROUPEMP" Then
@@ -169,7 +169,9 @@ Partial Public Class DalCommonMaster
             ' OleDb binds parameters by position, not by name, so they are added in the order the
             ' placeholders appear: @MasterName, @Master_Id, then @PARENT_ID or @Date_App. A new
             ' query with both values must keep that order.
-            AddParameter("@MasterName", OleDb.OleDbType.Char, 100, MasterName)
+            If strMasterTag.ToUpper <> "COMPMST_DEL" And strMasterTag.ToUpper <> "ROSTER_EXIST" And strMasterTag.ToUpper <> "DEFAULT_SHIFT" And strMasterTag.ToUpper <> "ROSTER_SCHEDULE_EXIST" And strMasterTag.ToUpper <> "SHIFTGROUP_USED" And strMasterTag.ToUpper <> "USERPERMISSION" Then
+                AddParameter("@MasterName", OleDb.OleDbType.Char, 100, MasterName)
+            End If
             AddParameter("@Master_Id", OleDb.OleDbType.Integer, 32, Master_Id)
             If strMasterTag.ToUpper = "CITY" Then
                 AddParameter("@PARENT_ID", OleDb.OleDbType.Integer, 32, intParentId)
@@ -269,6 +271,7 @@ Partial Public Class DalCommonMaster
                 If MasterName.ToUpper = "REAL_TIME" Then
                     SQL = "select distinct fieldname as ""Field Name"" from tbl_TemplateField_Master" & _
                             " where fieldname in ('Employee Name','Employee Code','Card No.','Branch','Department','Designation','Punch Time')"
+                    blnAddPara = False
                 Else
                     ' Unlike the Access query, this also keeps only rows with sno above Master_Id.
                     ' Passing 0 does not narrow the list unless sno can be 0 or less.
@@ -335,9 +338,11 @@ Partial Public Class DalCommonMaster
                     AddParameter(":Date_App", OracleDbType.Date, 16, Date_App, ParameterDirection.Input)
                 End If
             End If
-            ' Always added, since every query in this method that uses parameters contains
+            ' Added for every query in this method that uses parameters, since each contains
             ' :Master_Id.
-            AddParameter(":Master_Id", OracleDbType.Int32, 32, Master_Id, ParameterDirection.Input)
+            If Not (strMasterTag.ToUpper = "FIELDTYPE" And MasterName.ToUpper = "REAL_TIME") Then
+                AddParameter(":Master_Id", OracleDbType.Int32, 32, Master_Id, ParameterDirection.Input)
+            End If
             If strMasterTag.ToUpper = "CITY" Then
                 AddParameter(":PARENT_ID", OracleDbType.Int32, 32, intParentId, ParameterDirection.Input)
             End If
