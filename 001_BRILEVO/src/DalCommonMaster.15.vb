@@ -21,7 +21,7 @@ Partial Public Class DalCommonMaster
                     SQL = "Select * from employees where employee_id=@Master_Id"
 
                 ElseIf strMasterTag.ToUpper = "SHIFTGROUPDTL" Then
-                    If Dt_Applicable_Month.Date = "01/01/1900" Then
+                    If Dt_Applicable_Month.Date = "01/01/1900" OrElse Dt_Applicable_Month = #12:00:00 AM# Then
                         ' The join filters sit in ON, not WHERE, so every shift is listed and chk
                         ' is 1 only for shifts assigned to this group. Moving them to WHERE would
                         ' drop the unassigned shifts.
