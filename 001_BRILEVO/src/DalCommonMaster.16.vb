@@ -4,8 +4,8 @@ Partial Public Class DalCommonMaster
 #Region "Access ModeIn/Oracle /postGre"
 
     ''' <summary>
-    ''' The default is DateTime.MinValue, not the 1900-01-01 value tested below. So a call without a
-    ''' month takes the month-filtered shift group branch.
+    ''' The default is DateTime.MinValue, not the 1900-01-01 value tested below. It is replaced by
+    ''' 1900-01-01 before the SQL text is built.
     ''' </summary>
     Private Sub GetMasterById_Access(ByVal Master_Id As Integer, Optional ByVal Dt_Applicable_Month As DateTime = #12:00:00 AM#, Optional ByVal strDbType As String = "ACCESS")
         Try
@@ -14,6 +14,10 @@ Partial Public Class DalCommonMaster
             Dim strfromdate1 As String
             Dim strtodate1 As String
 
+
+            If Dt_Applicable_Month = Nothing Then
+                Dt_Applicable_Month = CDate("01/01/1900")
+            End If
 
             ' If no tag matches, SQL is not reassigned and keeps whatever text it already held.
             If strMasterTag.ToUpper = "EMPMST" Then ' CASE TO GET DETAILS IN EMPLOYEE MASTER 
@@ -38,10 +42,10 @@ Partial Public Class DalCommonMaster
 
             ElseIf strMasterTag.ToUpper = "LEAVE_GROUP_ID" = True Then
 
-                ' The group filter sits in the ON clause, so every row of emp_common_master is
-                ' still returned. chk marks rows that belong to the group. Missing colours fall
+                ' The group filter sits in the ON clause, so every leave type row of
+                ' emp_common_master is still returned. chk marks rows that belong to the group. Missing colours fall
                 ' back to white background and black text.
-                SQL = "select iif( isnull(b.id),0,b.id) as id, iif(isnull(a.id),0,a.id) as leave_id,iif( isnull(b.id),0,1) as chk,iif( isnull(a.disp_name),'',trim(a.disp_name)) as leave_type,iif(isnull(b.total_alwd),0,b.total_alwd) as total_alwd,iif(isnull(b.negative_alwd),'',trim(b.negative_alwd)) as negative_alwd,iif(isnull(b.carry_forward_alwd),'',trim(b.carry_forward_alwd)) as carry_forward_alwd, iif(isnull(b.max_carry_forward),0,b.max_carry_forward)  as max_carry_forward, 'Choose' as back_color,'Choose' as fore_color, iif(isnull(b.leave_back_color),'#FFFFFF',b.leave_back_color) as leave_back_color, iif( isnull(b.leave_fore_color),'#000000',b.leave_fore_color) as leave_fore_color from emp_common_master a left  join leavegroup_master b on (a.id=b.leave_id and b.id=@Master_id and a.tag_type='LEAVETYPE')"
+                SQL = "select iif( isnull(b.id),0,b.id) as id, iif(isnull(a.id),0,a.id) as leave_id,iif( isnull(b.id),0,1) as chk,iif( isnull(a.disp_name),'',trim(a.disp_name)) as leave_type,iif(isnull(b.total_alwd),0,b.total_alwd) as total_alwd,iif(isnull(b.negative_alwd),'',trim(b.negative_alwd)) as negative_alwd,iif(isnull(b.carry_forward_alwd),'',trim(b.carry_forward_alwd)) as carry_forward_alwd, iif(isnull(b.max_carry_forward),0,b.max_carry_forward)  as max_carry_forward, 'Choose' as back_color,'Choose' as fore_color, iif(isnull(b.leave_back_color),'#FFFFFF',b.leave_back_color) as leave_back_color, iif( isnull(b.leave_fore_color),'#000000',b.leave_fore_color) as leave_fore_color from emp_common_master a left  join leavegroup_master b on (a.id=b.leave_id and b.id=@Master_id) where a.tag_type='LEAVETYPE'"
 
             ElseIf strMasterTag.ToUpper = "HOLIDAY_GROUP_ID" = True Then
 
@@ -154,8 +158,8 @@ Partial Public Class DalCommonMaster
             End If
 
 
-            ' This runs after the SQL text is built. Only the bound @Dt_Applicable_Month value
-            ' sees the substitution, while literals already written above keep the passed date.
+            ' The same substitution is also made before the SQL text is built, so literals
+            ' written above and the bound @Dt_Applicable_Month value agree.
             If Dt_Applicable_Month = Nothing Then
                 Dt_Applicable_Month = CDate("01/01/1900")
             End If
