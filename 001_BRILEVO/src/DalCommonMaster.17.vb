@@ -13,7 +13,7 @@ Partial Public Class DalCommonMaster : Inherits DALBase
             ElseIf strMasterTag.ToUpper = "SHIFTGROUPDTL" Then
                 ' The 1900 marker means no month was given, so the join matches assignments from
                 ' any month.
-                If Dt_Applicable_Month.Date = "01/01/1900" Then
+                If Dt_Applicable_Month.Date = "01/01/1900" Or Dt_Applicable_Month = Date.MinValue Then
                     SQL = "select distinct case " & _
                             " when NVL(master_id,0)=0 then 0 " & _
                             " else 1 end as chk, id,NVL(grp_id,0) as grp_id,name,a.disp_name,to_char(shift_start,'HH24:mi') as start_time," & _
@@ -211,10 +211,10 @@ Partial Public Class DalCommonMaster : Inherits DALBase
             ' The stored-procedure tags bind their own parameters in their branches, so they must
             ' stay in this list. A new procedure tag left out of it would also get :Master_Id
             ' here.
-            InitializeCommand(strDbType)
             If strMasterTag.ToUpper = "EMP_LEAVE_DTL" Or strMasterTag.ToUpper = "LEAVE_ENTRY_GROUP" Or strMasterTag.ToUpper = "FILL_EMP_LEAVE_ADD" Or strMasterTag.ToUpper = "FILL_EMP_LEAVE_MODIFY" Or strMasterTag.ToUpper = "LEAVEGROUP" Then
 
             Else
+                InitializeCommand(strDbType)
                 AddParameter(":Master_Id", OracleDbType.Int32, 32, Master_Id, ParameterDirection.Input)
             End If
 
