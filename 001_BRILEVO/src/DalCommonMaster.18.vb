@@ -116,7 +116,7 @@ Partial Public Class DalCommonMaster
                         SQL = "delete  holidaygroup_master  from  holidaygroup_master a  inner join  holiday_master b on a.holiday_id =b.id and YEAR (b.date)=" & strParaChar & "Master_Id2  where a.id=" & strParaChar & "Master_Id"
                     Else
                         ' Access needs the DELETE table.* form to delete from a joined table.
-                        SQL = "DELETE holidaygroup_master.* FROM holidaygroup_master INNER JOIN holiday_master  ON (holidaygroup_master.holiday_id = holiday_master.id  and YEAR (holiday_master.holiday_date)=" & strParaChar & "Master_Id2   )  where holidaygroup_master.id=" & strParaChar & "Master_Id"
+                        SQL = "DELETE holidaygroup_master.* FROM holidaygroup_master INNER JOIN holiday_master  ON (holidaygroup_master.holiday_id = holiday_master.id)  where holidaygroup_master.id=" & strParaChar & "Master_Id and YEAR (holiday_master.holiday_date)=" & strParaChar & "Master_Id2"
                     End If
                 ElseIf strMasterTag.ToUpper = "CATEGORY" Then
                     If strDbType.ToUpper = "ACCESS" Then
@@ -203,9 +203,9 @@ Partial Public Class DalCommonMaster
                 ElseIf strMasterTag.ToUpper = "SMSCONFIQ" Then
                     SQL = "delete from tbl_SmsSetup where id=" & strParaChar & "Master_Id"
                 ElseIf strMasterTag.ToUpper = "SMSAPI" Then
-                    ' This comparison is exact, with no Trim or ToUpper, so only the literal
+                    ' This comparison is trimmed and case-insensitive, so any form of
                     ' "ACCESS" takes the split-statement path here.
-                    If strDbType = "ACCESS" Then
+                    If strDbType.Trim.ToUpper = "ACCESS" Then
                         ReDim Delete_AnswerGroup(1)
                         Delete_AnswerGroup(0) = "delete from tbl_smsapi_tran where mst_id= " & Master_Id.ToString() & ""
                         Delete_AnswerGroup(1) = "delete from tbl_sms_api where id= " & Master_Id.ToString() & ""
@@ -217,7 +217,7 @@ Partial Public Class DalCommonMaster
 
 
                 ElseIf strMasterTag.ToUpper = "REPORTTEMPLATE" Then
-                    If strDbType = "ACCESS" Then
+                    If strDbType.Trim.ToUpper = "ACCESS" Then
                         ReDim Delete_AnswerGroup(1)
                         Delete_AnswerGroup(0) = "delete from tbl_ReportTemplateTransaction where template_id= " & Master_Id.ToString() & ""
                         Delete_AnswerGroup(1) = "delete from tbl_ReportTemplate where template_id= " & Master_Id.ToString() & ""
@@ -376,10 +376,10 @@ Partial Public Class DalCommonMaster
                     AddParameter("@Master_Id2", OleDbType.Integer, 32, Master_Id2)
                 End If
 
-                ' STU_WO_II, STUCATEGORY and BATCHSUB are not listed here, so their date
-                ' placeholder gets no value on Access.
+                ' The date is bound for the same tags as on SQL Server.
                 If strMasterTag.ToUpper = "SHIFTGROUP" Or strMasterTag.ToUpper = "SHIFTGROUPDTL" Or strMasterTag.ToUpper = _
-                  "WO_II" Or strMasterTag.ToUpper = "CATEGORY" Then
+                  "WO_II" Or strMasterTag.ToUpper = "CATEGORY" Or strMasterTag.ToUpper = "STU_WO_II" Or strMasterTag.ToUpper = _
+                  "STUCATEGORY" Or strMasterTag.ToUpper = "BATCHSUB" Then
                     AddParameter("@Dt_Applicable_Month", OleDbType.Date, 32, Dt_Applicable_Month)
                 End If
             Else
