@@ -84,7 +84,7 @@ Partial Public Class DalCommonMaster
                 AddParameter("@report_groupid", OracleDbType.Int32, 32, intReportID, ParameterDirection.Input)
 
 
-                AddParameter("@withdate", OracleDbType.Date, 16, strWithDate, ParameterDirection.Input)
+                AddParameter("@withdate", OracleDbType.Date, 16, dtApplyFrom.Date, ParameterDirection.Input)
 
 
 
