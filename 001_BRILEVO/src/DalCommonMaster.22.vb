@@ -83,7 +83,7 @@ Partial Public Class DalCommonMaster
                             InitializeCommand(strDbType)
 
                         Case "BRANCH"
-                            SQL = "select [a.id] as id,iif(isnull([a.name]),' ',trim([a.name])) as name  from branch_master a  inner join user_app_permission c on (c.master_id = a.id and c.userid = " + intGlobalUserID.ToString + " and c.master_tag='branch')"
+                            SQL = "select a.id as id,iif(isnull(a.name),' ',trim(a.name)) as name  from branch_master a  inner join user_app_permission c on (c.master_id = a.id and c.userid = " + intGlobalUserID.ToString + " and c.master_tag='branch')"
                             InitializeCommand(strDbType)
 
                         Case "DEPARTMENT"
@@ -336,7 +336,8 @@ Partial Public Class DalCommonMaster
 
                 Catch ex As Exception
                     Return False
-
+                Finally
+                    CType(Reader, OleDbDataReader).Close()
                 End Try
             End Using
 
@@ -376,6 +377,7 @@ Partial Public Class DalCommonMaster
                     ds_ExlData.Tables.Add(tblFilterEmp)
                 Else
                     pErrorMsg = "No records found in selected Excel."
+                    oleDbConnection.Close()
                     Return False
                 End If
 
@@ -388,8 +390,11 @@ Partial Public Class DalCommonMaster
             oleDbConnection.Close()
             Return True
         Catch ex As Exception
+            oleDbConnection.Close()
             If ex.Message.Contains("The Microsoft Office Access database engine cannot open or write to the file") Then
                 pErrorMsg = "Selected excel file is already open..."
+            Else
+                pErrorMsg = ex.Message
             End If
             Return False
         End Try
