@@ -150,10 +150,9 @@ Partial Public Class DalCommonMaster
                 strEmpCode = odt_chkdata.Item(1).ToString()
                 strEmpLeaveCode = odt_chkdata.Item(2).ToString()
                 ' Only the first 10 characters are kept, which drops any time part after a date
-                ' written as dd/MM/yyyy. A value shorter than 10 characters throws outside the
-                ' inner Try. That ends the whole run through the outer Catch.
-                strFromDate = odt_chkdata.Item(3).ToString().Substring(0, 10)
-                strToDate = odt_chkdata.Item(4).ToString().Substring(0, 10)
+                ' written as dd/MM/yyyy. A value shorter than 10 characters is kept whole.
+                strFromDate = Microsoft.VisualBasic.Left(odt_chkdata.Item(3).ToString(), 10)
+                strToDate = Microsoft.VisualBasic.Left(odt_chkdata.Item(4).ToString(), 10)
                 strLeaveDurType = odt_chkdata.Item(5).ToString()
                 strApprover = odt_chkdata.Item(6).ToString()
                 strISODCompOff = odt_chkdata.Item(7).ToString()
@@ -212,8 +211,8 @@ Partial Public Class DalCommonMaster
                     End If
                     dDays = 0.25
                 End If
-                ' Lookup failures are caught and ignored. The row still goes to the final
-                ' validation call with whatever IDs were set before the failure.
+                ' Lookup failures are caught and recorded against the row. The row then skips the
+                ' final validation call.
                 Try
                     ' A new table keeps Fill from adding to the previous row's results.
                     dt_CheckEmp = New DataTable
@@ -415,10 +414,18 @@ Partial Public Class DalCommonMaster
                         End If
                     End If
                 Catch ex As Exception
-
+                    blnAllOK = False
+                    pErrorMessage = ex.Message
+                    If dt_IncorrectRecords.Rows(i_pickOnce).Item("Errors").ToString = "" Then
+                        dt_IncorrectRecords.Rows(i_pickOnce).Item("Errors") = pErrorMessage
+                    ElseIf dt_IncorrectRecords.Rows(i_pickOnce).Item("Errors").ToString.Contains(pErrorMessage) = False Then
+                        dt_IncorrectRecords.Rows(i_pickOnce).Item("Errors") &= ", " & pErrorMessage
+                    End If
+                    i_pickOnce += 1
+                    Continue For
                 End Try
 
-                ' This call runs for every row whose employee was found, even if earlier checks
+                ' This call runs for every row whose employee was found and whose lookups completed, even if earlier checks
                 ' already failed. i_recCount is passed as the prospective ID. After a False
                 ' result, the message and column read back are recorded with the same
                 ' de-duplication.
@@ -452,6 +459,15 @@ Partial Public Class DalCommonMaster
             ' not checked.
             pErrorMessage = ex.Message
             blnAllOK = False
+            If pstrDatabaseType IsNot Nothing Then
+                If pstrDatabaseType.Trim().ToUpper = "SQL" Then
+                    Connection.Close()
+                ElseIf pstrDatabaseType.Trim().ToUpper = "ACCESS" Then
+                    AccessConnection.Close()
+                Else
+                    OraConnection.Close()
+                End If
+            End If
         End Try
         Return blnAllOK
     End Function
