@@ -80,7 +80,7 @@ Partial Public Class DalCommonMaster
                 ' bloodgroup is bound as a 32-bit integer here, although "BLOODGROUP" is also a
                 ' tag handled by the common-master branch below.
                 AddParameter(":bloodgroup", OracleDbType.Int32, 32, Master.Tables("Master_info").Rows(0)("bloodgroup"), ParameterDirection.Input)
-                AddParameter(":physical_status", OracleDbType.NVarchar2, 30, Master.Tables("Master_info").Rows(0)("extension_no"), ParameterDirection.Input)
+                AddParameter(":physical_status", OracleDbType.NVarchar2, 30, Master.Tables("Master_info").Rows(0)("physical_status"), ParameterDirection.Input)
                 AddParameter(":extension_no", OracleDbType.NVarchar2, 20, Master.Tables("Master_info").Rows(0)("extension_no"), ParameterDirection.Input)
                 AddParameter(":login_name", OracleDbType.NVarchar2, 50, Master.Tables("Master_info").Rows(0)("login_name"), ParameterDirection.Input)
                 AddParameter(":login_password", OracleDbType.NVarchar2, 50, Master.Tables("Master_info").Rows(0)("login_password"), ParameterDirection.Input)
