@@ -19,14 +19,13 @@ Partial Public Class DalCommonMaster
                 SQL = "Select Max(employee_id) as MaxID from employees"
             ElseIf strMasterTag.ToUpper = "DEPARTMENT" Or strMasterTag.ToUpper = "DESIGNATION" Or strMasterTag.ToUpper = "GRADE" Or strMasterTag.ToUpper = "QUALIFICATION" Or strMasterTag.ToUpper = "BLOODGROUP" Or strMasterTag.ToUpper = "RELIGION" Or strMasterTag.ToUpper = "NATIONALITY" Or strMasterTag.ToUpper = "SOCIALSTATUS" Or strMasterTag.ToUpper = "SHIFTGROUP" Or strMasterTag.ToUpper = "LEAVETYPE" Or strMasterTag.ToUpper = "LEAVE_APPROVAL" Or strMasterTag.ToUpper = "ROLE" Or strMasterTag.ToUpper = "REPORTGROUPMASTER" Or strMasterTag.ToUpper = "OCCUPATION" Or strMasterTag.ToUpper = "OCCUPATION" Then
                 If strDbType.ToUpper = "ACCESS" Then
-                    ' Access has no CASE expression, so Switch gives the same mapping for a
-                    ' maximum of 1000 or below.
-                    SQL = "Select switch(max(id)=1000,1100,max(id)<1000,max(id)) as MaxID from emp_common_master where id<=1000 or id>=1100"
+                    ' Access has no CASE expression, so Switch gives the same mapping.
+                    SQL = "Select switch(max(id)=1000,1100,True,max(id)) as MaxID from emp_common_master where id<=1000 or id>=1100"
                 Else
                     ' Ids 1001 to 1099 are skipped and a maximum of exactly 1000 is reported as
                     ' 1100. For example, a maximum of 1000 returns 1101 and a maximum of 999
                     ' returns 1000.
-                    SQL = "Select MaxID=case when max(id)=1000 then 1100 else max(id) end from emp_common_master where id<=1000 or id>=1100"
+                    SQL = "Select case when max(id)=1000 then 1100 else max(id) end as MaxID from emp_common_master where id<=1000 or id>=1100"
                 End If
             ElseIf strMasterTag.ToUpper = "BRANCH" Then
                 SQL = "Select max(id) as MaxID from branch_master "
@@ -80,7 +79,7 @@ Partial Public Class DalCommonMaster
                 If strDbType.ToUpper = "ACCESS" Then
                     ' Access has no COUNT(DISTINCT ...), so this branch is written differently for
                     ' it.
-                    SQL = "select distinctrow count(report_groupid) as MaxID from Report_Group_Tra"
+                    SQL = "select count(*) as MaxID from (select distinct report_groupid from Report_Group_Tra where report_groupid is not null) as t"
                 Else
                     SQL = "select count(distinct report_groupid) as MaxID from Report_Group_Tra"
                 End If
@@ -156,11 +155,11 @@ Partial Public Class DalCommonMaster
                 SQL = "Select max(enroll_no) as MaxID from student_master where class_id=" & intCurrent_User.ToString & " "
             ElseIf strMasterTag.ToUpper = "CLASS_SENIORITY" Then
                 ' On an empty table this returns 0 + 1 = 1.
-                SQL = "select isnull(max(seniority),0) as MaxID from class_master"
+                SQL = "select max(seniority) as MaxID from class_master"
             ElseIf strMasterTag.ToUpper = "CLASS_MST" Then
-                SQL = "select isnull(max(id),0) as MaxID from class_master"
+                SQL = "select max(id) as MaxID from class_master"
             ElseIf strMasterTag.ToUpper = "SESSION_MST" Then
-                SQL = "select isnull(max(id),0) as MaxID from session_master"
+                SQL = "select max(id) as MaxID from session_master"
             ElseIf strMasterTag.ToUpper = "BATCHMST" Then
                 SQL = "Select max(id) as MaxID from batch_master "
             ElseIf strMasterTag.ToUpper = "BATCHSUB" Then
