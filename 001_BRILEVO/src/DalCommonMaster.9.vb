@@ -43,12 +43,12 @@ Partial Public Class DalCommonMaster
             dt_Start = dt_Start.AddMinutes(0)
             dt_Start = dt_Start.AddSeconds(0)
 
-            ' A midnight dt_End becomes 23:59:00 of the same day, so the range covers whole days.
+            ' A midnight dt_End becomes 23:59:59.997 of the same day, so the range covers whole days.
             ' A dt_End that already carries a time is pushed later by the same amount. The bound
-            ' stops at 23:59:00, not at the last instant of the day.
+            ' stops at 23:59:59.997, the last instant a SQL Server datetime can hold in the day.
             dt_End = dt_End.AddHours(23)
             dt_End = dt_End.AddMinutes(59)
-            dt_End = dt_End.AddSeconds(0)
+            dt_End = dt_End.AddSeconds(59).AddMilliseconds(997)
 
             ' Only "SQL" and "ACCESS" are matched, in any case. Every other value falls through to
             ' the Oracle branch, including a misspelt one. A Nothing value throws here and is
@@ -264,15 +264,9 @@ Partial Public Class DalCommonMaster
                     AddParameter("@dt_End", SqlDbType.DateTime, 16, dt_End)
                     AddParameter("@session_id", SqlDbType.Int, 32, intSessionId)
                 ElseIf strMasterTag.ToUpper = "STU_ATTENDANCE" Then
-                    ' This call writes both dates into the SQL text instead of passing them as
-                    ' parameters. In a .NET custom format, "/" and ":" become the current
-                    ' culture's date and time separators. The server then reads the literal by its
-                    ' own date-order setting, so month 3 day 4, sent as '03/04/...', reads as the
-                    ' 3rd of April under a day-first setting. The @dt_Start and @dt_End parameters
-                    ' below are bound to the batch, but the text does not refer to them.
-                    SQL = "exec [SP_Stu_Attendance_Matrix] @strEmpId, " & _
-                          "'" & dt_Start.ToString("MM/dd/yyyy HH:mm:ss") & "'," & _
-                          "'" & dt_End.ToString("MM/dd/yyyy HH:mm:ss") & "'"
+                    ' This call passes both dates as typed parameters, so neither the client
+                    ' culture nor the server's date-order setting changes how they are read.
+                    SQL = "exec [SP_Stu_Attendance_Matrix] @strEmpId, @dt_Start, @dt_End"
                     InitializeCommand(strDbType)
                     AddParameter("@strEmpId", SqlDbType.VarChar, 8000, strEmpId)
                     AddParameter("@dt_Start", SqlDbType.DateTime, 16, dt_Start)
@@ -527,7 +521,7 @@ Partial Public Class DalCommonMaster
 
                     ' Oracle dates go out as unpadded day-month-year text with no time part: day 5
                     ' of month 3 gives "5-3-" followed by the year. Because the time is dropped,
-                    ' the 23:59 added to dt_End above never reaches these procedures.
+                    ' the time added to dt_End above never reaches these procedures.
                     strmonth1 = dt_Start.Day.ToString & "-" & dt_Start.Month.ToString & "-" & dt_Start.Year.ToString & ""
                     start_date1 = strmonth1
 
