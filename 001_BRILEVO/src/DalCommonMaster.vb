@@ -451,14 +451,14 @@ Partial Public Class DalCommonMaster
                     ' @employee_id, @leave_id and @leave_group, so the entry and its deduction
                     ' must always be changed together. Nothing in this text wraps the two
                     ' statements in a transaction. The update matches every emp_leave row for that
-                    ' employee, leave and group, whatever its for_year. If no row matches, the
+                    ' employee, leave and group whose leave year (for_year to a year later) holds leave_from. If no row matches, the
                     ' entry is still inserted and no balance changes. No lower bound is applied: a
                     ' balance of 1 with 1.5 taken becomes -0.5, and a NULL balance stays NULL.
                     SQL = "insert into emp_leave_entry (id,employee_id,leave_group,leave_id,leave_from,leave_till,leave_status,taken,is_approved, approval_id," & _
                                                                     "reason,remarks,start_time,end_time) values (@id,@employee_id,@leave_group,@leave_id,@leave_from,@leave_till,@leave_status,@taken,@is_approved, @approval_id," & _
                                                                     "@reason,@remarks,@start_time,@end_time)" & _
                                     " update emp_leave set balance=(balance-@taken)" & _
-                                    " where employee_id=@employee_id and leave_id=@leave_id and leave_group=@leave_group"
+                                    " where employee_id=@employee_id and leave_id=@leave_id and leave_group=@leave_group and for_year<=@leave_from and dateadd(year,1,for_year)>@leave_from"
 
                     InitializeCommand(strDbType)
                     AddParameter("@id", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0).Item("id"))
@@ -491,13 +491,13 @@ Partial Public Class DalCommonMaster
                     ' This copies every roster_tra row of @roster_id into the employee's schedule
                     ' in a single statement, so the ROSTERDETAILS rows for that roster must
                     ' already exist; if there are none, nothing is inserted. Converting month_date
-                    ' to text with style 101 (month/day/year) and casting it back drops the time
+                    ' to text with style 112 (yyyymmdd) and casting it back drops the time
                     ' of day, so a month_date at 14:30 is stored as midnight of the same day. The
-                    ' cast back reads the text under the session's date format, so this step
-                    ' relies on that format being month-day-year. The roster's shift_id is written
+                    ' cast back reads that unseparated form the same way under any session date
+                    ' format. The roster's shift_id is written
                     ' to shift_id, curr_shift_id and pre_shift_id alike, so all three start out
                     ' equal.
-                    SQL = "insert into emp_shift_schedule (month_date,employee_id,roster_id,shift_id,curr_shift_id,pre_shift_id) select cast(convert(varchar(10),month_date,101) as datetime) as month_date,@employee_id, roster_id,shift_id, shift_id as curr_shift_id,shift_id from roster_tra where roster_id=@roster_id"
+                    SQL = "insert into emp_shift_schedule (month_date,employee_id,roster_id,shift_id,curr_shift_id,pre_shift_id) select cast(convert(varchar(8),month_date,112) as datetime) as month_date,@employee_id, roster_id,shift_id, shift_id as curr_shift_id,shift_id from roster_tra where roster_id=@roster_id"
                     InitializeCommand(strDbType)
                     AddParameter("@employee_id", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0).Item("employee_id"))
                     AddParameter("@roster_id", SqlDbType.Int, 32, Master.Tables("Master_info").Rows(0).Item("roster_id"))
