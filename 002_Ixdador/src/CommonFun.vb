@@ -8,7 +8,7 @@ Friend Class CommonFun
     ' 判定是否成功
     Public Shared Function isCmdExecSuccess(resultStr As String) As Boolean
         Dim firstPos As Integer = resultStr.IndexOf("success")
-        If firstPos > 0 Then
+        If firstPos >= 0 Then
             Return True
         End If
         Return False
@@ -115,7 +115,7 @@ Friend Class CommonFun
     End Function
 
     Public Shared Function isValidIPPort(strIPPort As String) As Boolean
-        If Regex.IsMatch(strIPPort, "[0-9]{1,6}") Then
+        If Regex.IsMatch(strIPPort, "^[0-9]{1,6}$") Then
             ' Accepts 1025 to 65534, because both bounds are exclusive and &HFFFF is 65535.
             If Integer.Parse(strIPPort) > 1024 AndAlso Integer.Parse(strIPPort) < &HFFFF Then
                 Return True
@@ -132,7 +132,7 @@ Friend Class CommonFun
         If strPwd = "" Then
             Return True
         End If
-        If Regex.IsMatch(strPwd, "[0-9]{1,8}") Then
+        If Regex.IsMatch(strPwd, "^[0-9]{1,8}$") Then
             Return True
         End If
 
