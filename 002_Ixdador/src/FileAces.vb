@@ -65,7 +65,7 @@ Friend Class FileAces
         Dim fs As New FileStream(strFullName, FileMode.Create)
         Dim sw As New StreamWriter(fs)
 
-        sw.Write(pImageData, nImageSize)
+        sw.Write(pImageData)
 
         sw.Flush()
         sw.Close()
