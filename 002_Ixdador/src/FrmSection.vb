@@ -152,7 +152,9 @@ Public Class FrmSection
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As PaintEventArgs)
         Dim c As Control = DirectCast(sender, Control)
         If c.Name = Me.Name Then
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         System.GC.Collect()
     End Sub
@@ -282,7 +284,7 @@ Public Class FrmSection
     ''' </summary>
     Private Sub dgv_Semester_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgv_Semester.CellMouseClick
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            If dgv_Semester.Rows.Count = 0 Or e.RowIndex < 0 Then Exit Sub
+            If dgv_Semester.Rows.Count = 0 Or e.RowIndex < 0 Or e.ColumnIndex < 0 Then Exit Sub
             dgv_Semester.Rows(e.RowIndex).Selected = True
             intIndex = e.RowIndex
             dgv_Semester.CurrentCell = dgv_Semester.Rows(e.RowIndex).Cells(e.ColumnIndex)
@@ -367,6 +369,7 @@ Public Class FrmSection
                 End Using
             Next
         Catch ex As Exception
+            AddClassSection = False
             ShowErrorMessage(ex)
         End Try
     End Function
@@ -448,14 +451,17 @@ Public Class FrmSection
         Try
             If dgv_Semester.Columns(dgv_Semester.CurrentCell.ColumnIndex).HeaderText = "Section Name" Then
                 TxtBox = CType(e.Control, TextBox)
+                RemoveHandler TxtBox.KeyPress, AddressOf TextBox_KeyPress
                 AddHandler TxtBox.KeyPress, AddressOf TextBox_KeyPress
                 TxtBox.MaxLength = 50
             ElseIf dgv_Semester.Columns(dgv_Semester.CurrentCell.ColumnIndex).HeaderText = "Order No" Then
                 TxtBox = CType(e.Control, TextBox)
+                RemoveHandler TxtBox.KeyPress, AddressOf TextBox_KeyPress
                 AddHandler TxtBox.KeyPress, AddressOf TextBox_KeyPress
                 TxtBox.MaxLength = 6
             ElseIf dgv_Semester.Columns(dgv_Semester.CurrentCell.ColumnIndex).HeaderText = "Total Student" Then
                 TxtBox = CType(e.Control, TextBox)
+                RemoveHandler TxtBox.KeyPress, AddressOf TextBox_KeyPress
                 AddHandler TxtBox.KeyPress, AddressOf TextBox_KeyPress
                 TxtBox.MaxLength = 6
             End If
