@@ -494,8 +494,9 @@ Public Class Frm_ReportCallerStudent
                 Parameter3 = strSubHeader + vbCr + "On Dated  : " + dtp_From.Text.Trim
 
             End If
-            Dim frmRepwiz As New frmReportsViewer(Caller, output, dt_Startval, dt_Endval, "", "", Parameter1, Parameter2, Parameter3, Parameter4, Parameter5, Nothing, strFilterBy, strDbType)
-            frmRepwiz.ShowDialog()
+            Using frmRepwiz As New frmReportsViewer(Caller, output, dt_Startval, dt_Endval, "", "", Parameter1, Parameter2, Parameter3, Parameter4, Parameter5, Nothing, strFilterBy, strDbType)
+                frmRepwiz.ShowDialog()
+            End Using
 
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -528,7 +529,9 @@ Public Class Frm_ReportCallerStudent
         If FormMother.Name = Me.Name Then
             ' The form has no border style, so a one-pixel blue frame is drawn instead. Width - 1
             ' and Height - 1 keep the right and bottom edges inside the client area.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using BorderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(BorderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
@@ -624,8 +627,8 @@ Public Class Frm_ReportCallerStudent
         If RCheckBox IsNot Nothing Then
             ' A DBNull cell counts as unchecked.
             Dim IsChecked As Integer = CInt(IIf(IsDBNull(RCheckBox.Value), 0, RCheckBox.Value))
-            If IsChecked <> 0 AndAlso TotalCheckedCheckBoxes < TotalCheckBoxes Then
-                TotalCheckedCheckBoxes += 1
+            If IsChecked <> 0 Then
+                If TotalCheckedCheckBoxes < TotalCheckBoxes Then TotalCheckedCheckBoxes += 1
             Else
                 If TotalCheckedCheckBoxes > 0 Then
                     TotalCheckedCheckBoxes -= 1
@@ -775,6 +778,16 @@ Public Class Frm_ReportCallerStudent
             ' Rebinding to the filtered view lets the grid and the count label reflect the same
             ' rows.
             dgv_Student.DataSource = Dt_student.DefaultView
+            TotalCheckBoxes = dgv_Student.RowCount
+            TotalCheckedCheckBoxes = 0
+            For Each Row As DataGridViewRow In dgv_Student.Rows
+                If CInt(IIf(IsDBNull(Row.Cells("chk").Value), 0, Row.Cells("chk").Value)) <> 0 Then
+                    TotalCheckedCheckBoxes += 1
+                End If
+            Next
+            If HeaderCheckBox IsNot Nothing Then
+                HeaderCheckBox.Checked = (TotalCheckedCheckBoxes = TotalCheckBoxes)
+            End If
 #End Region
         Catch ex As Exception
             ShowErrorMessage(ex)
