@@ -4,13 +4,18 @@ Imports BCLEFM
 Partial Public Class Frm_ReportCallerStudentWithBatch
     Inherits System.Windows.Forms.Form
 
+    Private strFieldNmBranch As String = String.Empty
+    Private strFieldNmClass As String = String.Empty
+    Private strFieldNmStudent As String = String.Empty
+    Private strFieldNmBatch As String = String.Empty
+
 #Region "Filter"
 
 #Region "Branch"
 
     Private Sub txt_SearchBranch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_SearchBranch.TextChanged
         Try
-            Search_Master_TextChanged(dt_Branch, dgv_Branch, strFieldNm, txt_SearchBranch, Dt_Searchbranch)
+            Search_Master_TextChanged(dt_Branch, dgv_Branch, strFieldNmBranch, txt_SearchBranch, Dt_Searchbranch)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -23,8 +28,9 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
             ' changes do not trigger searches or filters.
             If blnLoad = True Then Exit Sub
             ' strFieldNm is shared by every grid. Each search box filters on the column most
-            ' recently entered in any grid, not only its own.
+            ' recently entered in its own grid, kept in a field per grid.
             strFieldNm = dgv_Branch.Columns(e.ColumnIndex).Name
+            strFieldNmBranch = strFieldNm
             Lbl_SearchBranch.Text = "Search " & dgv_Branch.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -75,7 +81,7 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
     End Sub
     Private Sub txt_Searchclass_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Searchclass.TextChanged
         Try
-            Search_Master_TextChanged(Dt_class, dgv_Class, strFieldNm, txt_Searchclass, Dt_Searchclass)
+            Search_Master_TextChanged(Dt_class, dgv_Class, strFieldNmClass, txt_Searchclass, Dt_Searchclass)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -87,6 +93,7 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
             If blnLoad = True Then Exit Sub
 
             strFieldNm = dgv_Class.Columns(e.ColumnIndex).Name
+            strFieldNmClass = strFieldNm
             Lbl_Searchclass.Text = "Search " & dgv_Class.Columns(e.ColumnIndex).HeaderText
 
         Catch ex As Exception
@@ -189,7 +196,7 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
     End Sub
     Private Sub txt_SearchStudent_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_SearchStudent.TextChanged
         Try
-            Search_Master_TextChanged(Dt_student, dgv_Student, strFieldNm, txt_SearchStudent, Dt_SearchStudent)
+            Search_Master_TextChanged(Dt_student, dgv_Student, strFieldNmStudent, txt_SearchStudent, Dt_SearchStudent)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -198,6 +205,7 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
         Try
             If blnLoad = True Then Exit Sub
             strFieldNm = dgv_Student.Columns(e.ColumnIndex).Name
+            strFieldNmStudent = strFieldNm
             Lbl_SearchStudent.Text = "Search " & dgv_Student.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -254,10 +262,10 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
 
                 Catch ex As Exception
 
-                    ' A failed call only shows the message and does not stop the method. Dt_batch
-                    ' keeps its earlier table, or stays Nothing on the first load, and then the
-                    ' later Dt_batch calls throw into the outer handler.
+                    ' A failed call shows the message and stops the method, so the grid is not
+                    ' rebound to an earlier or missing table.
                     MessageBox.Show(ex.Message.ToString)
+                    Exit Sub
                 End Try
             End Using
             ' Clearing the source first makes the grid drop the old binding. Rebinding then
@@ -415,6 +423,7 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
         Try
             If blnLoad = True Then Exit Sub
             strFieldNm = dgv_Batch.Columns(e.ColumnIndex).Name
+            strFieldNmBatch = strFieldNm
             lblSearchbatch.Text = "Search " & dgv_Batch.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -422,7 +431,7 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
     End Sub
     Private Sub txt_SearchBatch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_SearchBatch.TextChanged
         Try
-            Search_Master_TextChanged(Dt_batch, dgv_Batch, strFieldNm, txt_SearchBatch, Dt_Searchbatch)
+            Search_Master_TextChanged(Dt_batch, dgv_Batch, strFieldNmBatch, txt_SearchBatch, Dt_Searchbatch)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
