@@ -73,7 +73,9 @@ Public Class Frm_SMSEmail_List
         c = sender
         If c.Name = Me.Name Then
             ' One pixel less so the line falls inside the form.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
@@ -121,18 +123,30 @@ Public Class Frm_SMSEmail_List
             ' widens the list again. Convert makes numeric columns match with Like, the trailing %
             ' makes it a prefix match, and quotes become spaces so the expression stays valid:
             ' typing ab on Name gives Convert([name],'System.String') Like 'ab%'.
-            dt_filterRecord.DefaultView.RowFilter = "Convert([" & strFieldName & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ") & "%'"
+            dt_filterRecord.DefaultView.RowFilter = "Convert([" & strFieldName & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%'"
             Dt_Record = dt_filterRecord.DefaultView.ToTable
         Else
             Dt_Record = dt_EmpStu_SMSEmail.Copy
         End If
         dgv_Main.DataSource = Dt_Record
+        lbl_TotalRecord.Text = dgv_Main.RowCount
+        lbl_TotalRecord.Refresh()
         ' An empty result has no row 0 to select.
         If dgv_Main.RowCount - 1 < 0 Then Exit Sub
         dgv_Main.CurrentCell = dgv_Main(vCurCellId, 0)
-        lbl_TotalRecord.Text = dgv_Main.RowCount
-        lbl_TotalRecord.Refresh()
     End Sub
+
+    Private Function EscapeLikeValue(ByVal value As String) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each ch As Char In value
+            If ch = "*"c OrElse ch = "%"c OrElse ch = "["c OrElse ch = "]"c Then
+                sb.Append("[").Append(ch).Append("]")
+            Else
+                sb.Append(ch)
+            End If
+        Next
+        Return sb.ToString()
+    End Function
 
     Private Sub dgv_Main_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_Main.CellEnter
         Try
