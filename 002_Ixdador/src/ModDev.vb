@@ -56,8 +56,9 @@ Module ModDev
     Public Function CheckPortOpen(ByVal hostname As String, ByVal portnum As Integer) As Boolean
         Dim IPs() As System.Net.IPAddress = System.Net.Dns.GetHostAddresses(hostname)
         Dim IP As System.Net.IPAddress = IPs(0)
+        Dim socket As System.Net.Sockets.Socket = Nothing
         Try
-            Dim socket As New System.Net.Sockets.Socket(System.Net.Sockets.AddressFamily.InterNetwork, System.Net.Sockets.SocketType.Stream, System.Net.Sockets.ProtocolType.Tcp)
+            socket = New System.Net.Sockets.Socket(System.Net.Sockets.AddressFamily.InterNetwork, System.Net.Sockets.SocketType.Stream, System.Net.Sockets.ProtocolType.Tcp)
             socket.Connect(IP, portnum)
             If socket.Connected Then
                 socket.Close()
@@ -65,6 +66,7 @@ Module ModDev
                 Return True
             End If
         Catch ex As System.Net.Sockets.SocketException
+            If socket IsNot Nothing Then socket.Close()
 
             If ex.ErrorCode = 10061 Then
                 Return False
@@ -271,7 +273,10 @@ Module ModDev
         ' A result of 0 means the terminal could not be disabled, and the function ends returning
         ' Nothing.
         intError = AxSBXPC.EnableDevice(m_nDeviceIndex, 0)
-        If intError = 0 Then Exit Function
+        If intError = 0 Then
+            gch.Free()
+            Exit Function
+        End If
 
         ' The control returns COM True (-1) on success, so the tests below compare against -1, not
         ' 1.
@@ -280,6 +285,7 @@ Module ModDev
             AxSBXPC.GetLastError(ErrCode)
             AxSBXPC.EnableDevice(m_nDeviceIndex, -1)
             AxSBXPC.Disconnect()
+            gch.Free()
             Exit Function
         End If
 
@@ -442,14 +448,15 @@ Module ModDev
     End Function
 
     ''' <summary>
-    ''' Same scan as Backup_Employee, but the buffer holds only 354-word templates. There is no
+    ''' Same scan as Backup_Employee, but only 354-word templates are encoded. There is no
     ''' index 17 case and no tag_type, and names come from GetDeviceEmployee.
     ''' </summary>
     Public Function Backup_Employee_FaceFinger(ByVal AxSBXPC As AxSBXPCLib.AxSBXPC, ByVal dbEnrollTble As DataTable, ByVal intDevId As Integer, Optional ByVal strCloudId As String = "", Optional ByVal blnCloud As Boolean = False, Optional ByVal strDbType As String = "SQL") As DataTable
         On Error Resume Next
         Dim pOffset As IntPtr
-        ' 355 words and 1771 bytes cover 354 × 5 = 1770 encoded bytes.
-        Dim data() As Int32 = New Int32(354) {}
+        ' The word buffer takes up to 6917 words, as in Backup_Employee; 1771 bytes cover 354 × 5 =
+        ' 1770 encoded bytes.
+        Dim data() As Int32 = New Int32(6917) {}
         Dim fingerdatainfo() As Byte = New Byte(1770) {}
 
         Dim flg_start As Boolean = False
@@ -679,6 +686,7 @@ Module ModDev
                 Dim pOffset As IntPtr = gch.AddrOfPinnedObject()
 
                 intError = AxSBXPC.SetEnrollData1(m_nDeviceIndex, nMC_No, fingerno, p_nPrivilege, pOffset.ToInt32, dwPassword)
+                gch.Free()
                 'To upload the restored data into Device              
                 If (intError <> -1) Then  'To upload the given data in device 
                     blnCancel = False
@@ -741,6 +749,7 @@ Module ModDev
         Application.DoEvents()
         intError = AxSBXPC.EnableDevice(m_nDeviceIndex, 0)
         If intError = 0 Then
+            gch.Free()
             Exit Function
         End If
 
@@ -749,6 +758,7 @@ Module ModDev
             AxSBXPC.GetLastError(nuser)
             AxSBXPC.EnableDevice(m_nDeviceIndex, -1)
             AxSBXPC.Disconnect()
+            gch.Free()
             Exit Function
         End If
 
@@ -785,6 +795,7 @@ Module ModDev
                         AxSBXPC.EnableDevice(m_nDeviceIndex, -1)
                         AxSBXPC.Disconnect()
                         blnCancel = False
+                        gch.Free()
                         Exit Function
                     End If
                 Else
@@ -810,6 +821,8 @@ Module ModDev
                         empcode = "0"
                         intDeviceId = nDeviceID
                         Name = "NA"
+                        Location = Nothing
+                        Device_Admin = Nothing
 
                     End If
 
@@ -940,7 +953,7 @@ Module ModDev
             wDayOfWeek = CByte(dDateTime.DayOfWeek)
             nRet = H_Bio.CmdSetDeviceTime(nYear, nMonth, nDay, wDayOfWeek, nHour, nMin, nSec)
             H_Bio.CloseCom()
-            nRet = True
+            nRet = (nRet = 0)
         Else
             nRet = False
         End If
@@ -1194,8 +1207,8 @@ Module ModDev
                     ' branch leaves incount unchanged, so the row that ended a group is read again
                     ' on the next pass and opens the new group.
                     If fcount = Convert.ToUInt16(nEnrollNumber) And Not incount = dbEnrollTble.Rows.Count Then
-                        NUM_PWD = 0
-                        intCardno = 0
+                        If iFinger = 10 Then NUM_PWD = 0
+                        If iFinger = 11 Then intCardno = 0
                         If iFinger = 10 Then
                             If nPassword <> 0 Then
                                 NUM_PWD = nPassword
@@ -1237,7 +1250,7 @@ Module ModDev
                         UserInfo.sUserInfo.cValidTime = New Byte(2) {}
                         UserInfo.sUserInfo.MbIndex = New UInt16(4) {}
                         UserInfo.sUserInfo.wUserID = fcount                       'UserID or EnrollNum
-                        UserInfo.sUserInfo.sUserType = CByte(intPrivate)          'Priority: Common User(0)/Admin 1~3
+                        UserInfo.sUserInfo.sUserType = CByte(dbEnrollTble.Rows(incount - 1).Item("Privilige"))          'Priority: Common User(0)/Admin 1~3
                         UserInfo.sUserInfo.cVerifyType = CByte(intPrivate)        'VerifyStyle: Card-only(1)/Fp-only(4)/CardOrFp(5)
                         Try
                             UserInfo.dwCardID = intCardno                         'CardNum
@@ -1284,6 +1297,8 @@ Module ModDev
                         NUM_FINGER = getfingerfromsql.Count
 
                         PasswordVerifyMode = 0
+                        NUM_CARD = 0
+                        VERIFY_MODE = 0
                         If UserInfo.dwPws > 0 Then
                             PasswordVerifyMode = 1
                             VERIFY_MODE = 2
@@ -1330,11 +1345,13 @@ Module ModDev
             End If
             System.Windows.Forms.Cursor.Current = Cursors.Default
             H_Bio.CloseCom()
+            Return Dt_Emp_Failed
 
         Catch ex As Exception
+            H_Bio.CloseCom()
 
             MsgBox(ex.Message.ToString)
-            Exit Function
+            Return Dt_Emp_Failed
         End Try
     End Function
     ''' <summary>
@@ -1437,6 +1454,7 @@ Module ModDev
                     If EnrollNo < 65535 And EnrollNo > 0 Then
                         ret = H_Bio.CmdGetUserInfo(userinfo, EnrollNo)
                         If ret <> 0 Then Continue For
+                        Location = Nothing
 
                         If userinfo.dwCardID <> 0 Then
                             dsEnrolls.Tables(0).DefaultView.RowFilter = "CardNo='" & EnrollNo & "'"
