@@ -25,14 +25,15 @@ Partial Module ModMain
 
             For rCnt = 0 To AryQry.Count - 1
                 Qry = AryQry(rCnt)
-                ' Each statement gets its own connection. A failure is only shown, the loop goes
-                ' on, and True is still returned.
+                ' Each statement gets its own connection. A failure is shown, the remaining
+                ' statements are skipped, and False is returned.
                 Dim Bcon As New TORMENEXCreateDatabase(G_ConString, "ORACLE")
 
                 Try
                     Bcon.ExecuteQry(Qry, "ORACLE")
                 Catch ex As Exception
                     MessageBox.Show(ex.Message.ToString)
+                    Return False
                 Finally
                     If IsNothing(Bcon) = False Then Bcon.Dispose()
                 End Try
