@@ -35,13 +35,13 @@ Partial Module ModMain
             Qry = Qry & " delete school_master where len(school_nm) <= 0;"
             ' Uses the same trim and substring expression as the insert, so an imported name finds
             ' the row that was made from it.
-            Qry = Qry & " update tmpImport set comp_id=a.id from school_master a,tmpImport b where LTRIM(RTRIM(substring(b.comp_nm,0,100)))= a.school_nm;"
+            Qry = Qry & " update tmpImport set comp_id=a.id from school_master a,tmpImport b where LTRIM(RTRIM(substring(ltrim(rtrim((REPLACE(REPLACE(b.comp_nm,CHAR(10),''),CHAR(13),'')))),0,100)))= a.school_nm;"
 
             Qry = Qry & " IF OBJECT_ID('tempdb..#Loc') IS NOT NULL DROP TABLE #Loc;"
             Qry = Qry & " select distinct ltrim(rtrim((REPLACE(REPLACE(Location,CHAR(10),''),CHAR(13),'')))) Location into #Loc from tmpImport where Location IS NOT NULL;"
             Qry = Qry & " insert into branch_master(id,[name]) select (select isnull(max(id),0) from branch_master) + ROW_NUMBER() OVER(ORDER BY [Location]) AS ID,LTRIM(RTRIM(substring(Location,0,100))) from #Loc WHERE LTRIM(RTRIM(substring(Location,0,100))) <> '0' and LTRIM(RTRIM(substring(Location,0,100))) NOT IN (select [name] from branch_master);"
             Qry = Qry & " delete branch_master where len(name) <= 0;"
-            Qry = Qry & " update tmpImport set loc_id=a.id from branch_master a,tmpImport b where LTRIM(RTRIM(substring(b.location,0,100))) = a.name;"
+            Qry = Qry & " update tmpImport set loc_id=a.id from branch_master a,tmpImport b where LTRIM(RTRIM(substring(ltrim(rtrim((REPLACE(REPLACE(b.location,CHAR(10),''),CHAR(13),'')))),0,100))) = a.name;"
 
             Qry = Qry & " IF OBJECT_ID('tempdb..#Dept') IS NOT NULL DROP TABLE #Dept;"
             Qry = Qry & " select distinct ltrim(rtrim((REPLACE(REPLACE(Dept,CHAR(10),''),CHAR(13),'')))) Dept into #Dept from tmpImport where Dept IS NOT NULL;"
@@ -53,19 +53,19 @@ Partial Module ModMain
             Qry = Qry & " delete emp_common_master where tag_type='DEPARTMENT' and len(name) <= 0;"
             ' The tag_type filter stops a designation or grade with the same name from matching a
             ' department row.
-            Qry = Qry & " update tmpImport set Dept_id=a.id from emp_common_master a,tmpImport b where LTRIM(RTRIM(substring(b.dept,0,100))) = a.name and tag_type='DEPARTMENT';"
+            Qry = Qry & " update tmpImport set Dept_id=a.id from emp_common_master a,tmpImport b where LTRIM(RTRIM(substring(ltrim(rtrim((REPLACE(REPLACE(b.dept,CHAR(10),''),CHAR(13),'')))),0,100))) = a.name and tag_type='DEPARTMENT';"
 
             Qry = Qry & " IF OBJECT_ID('tempdb..#Desig') IS NOT NULL DROP TABLE #Desig;"
             Qry = Qry & " select distinct ltrim(rtrim((REPLACE(REPLACE(Desig,CHAR(10),''),CHAR(13),'')))) Desig into #Desig from tmpImport where Desig IS NOT NULL;"
             Qry = Qry & " insert into emp_common_master(id,[name],tag_type) select (select isnull(max(id),0) from emp_common_master where id<1000) + ROW_NUMBER() OVER(ORDER BY desig) AS ID,LTRIM(RTRIM(substring([desig],0,100))),'DESIGNATION' from #Desig WHERE LTRIM(RTRIM(substring([desig],0,100))) <> '0' and LTRIM(RTRIM(substring([desig],0,100))) NOT IN (select [name] from emp_common_master where tag_type='DESIGNATION');"
             Qry = Qry & " delete emp_common_master where tag_type='DESIGNATION' and len(name) <= 0;"
-            Qry = Qry & " update tmpImport set Desig_id=a.id from emp_common_master a,tmpImport b where LTRIM(RTRIM(substring(b.desig,0,100))) = a.name and tag_type='DESIGNATION';"
+            Qry = Qry & " update tmpImport set Desig_id=a.id from emp_common_master a,tmpImport b where LTRIM(RTRIM(substring(ltrim(rtrim((REPLACE(REPLACE(b.desig,CHAR(10),''),CHAR(13),'')))),0,100))) = a.name and tag_type='DESIGNATION';"
 
             Qry = Qry & " IF OBJECT_ID('tempdb..#Grade') IS NOT NULL DROP TABLE #Grade;"
             Qry = Qry & " select distinct ltrim(rtrim((REPLACE(REPLACE(Grade,CHAR(10),''),CHAR(13),'')))) Grade into #Grade from tmpImport where Grade IS NOT NULL;"
             Qry = Qry & " insert into emp_common_master(id,[name],tag_type) select (select isnull(max(id),0) from emp_common_master where id<1000) + ROW_NUMBER() OVER(ORDER BY Grade) AS ID,LTRIM(RTRIM(substring([Grade],0,100))),'GRADE' from #Grade WHERE LTRIM(RTRIM(substring([Grade],0,100))) <> '0' and LTRIM(RTRIM(substring([Grade],0,100))) NOT IN (select [name] from emp_common_master where tag_type='GRADE');"
             Qry = Qry & " delete emp_common_master where tag_type='GRADE' and len(name) <= 0;"
-            Qry = Qry & " update tmpImport set Grade_id=a.id from emp_common_master a,tmpImport b where LTRIM(RTRIM(substring(b.Grade,0,100))) = a.name and tag_type='GRADE';"
+            Qry = Qry & " update tmpImport set Grade_id=a.id from emp_common_master a,tmpImport b where LTRIM(RTRIM(substring(ltrim(rtrim((REPLACE(REPLACE(b.Grade,CHAR(10),''),CHAR(13),'')))),0,100))) = a.name and tag_type='GRADE';"
 
             Qry = Qry & " IF OBJECT_ID('tempdb..#DupEmp') IS NOT NULL DROP TABLE #DupEmp;"
             ' #DupEmp takes its columns from tmpImport, so every later "insert ... select *"
