@@ -28,7 +28,9 @@ Partial Module ModMain
 
             ' The transaction covers every insert up to the COMMIT in the error check further
             ' down. The copy statements appended after that COMMIT are not part of it.
-            strQry = strQry & " BEGIN TRANSACTION "
+            ' XACT_ABORT makes any failing insert roll back the whole transaction and end the
+            ' procedure.
+            strQry = strQry & " SET XACT_ABORT ON BEGIN TRANSACTION "
 
 
             ' Country, state and city are 0 here, which is neither the -1 'Select' row nor any
@@ -169,9 +171,9 @@ Partial Module ModMain
             ' 10:00 to 18:30 is 8 h 30 min = 510 minutes, stored as both shift_minute and
             ' expected_minute; change the times and these numbers together. The start uses a colon
             ' before the milliseconds and the end a dot; with 000 both read the same. apply_month
-            ' is today with the time removed by the style-101 round trip. That string is
-            ' mm/dd/yyyy, so casting it back assumes a month-first date format on the connection.
-            strQry = strQry & "insert into shift_master(id,name,disp_name,shift_start,shift_end,shift_minute,expected_minute,totalbreak_no,apply_month,shift_status) values(1,'General','General','1900-01-01 10:00:00:000','1900-01-01 18:30:00.000',510,510,1,cast(convert(varchar(10),getdate(),101) as datetime),'D')"
+            ' is today with the time removed by the style-112 round trip. That string is
+            ' yyyymmdd, which casts back the same under any date format on the connection.
+            strQry = strQry & "insert into shift_master(id,name,disp_name,shift_start,shift_end,shift_minute,expected_minute,totalbreak_no,apply_month,shift_status) values(1,'General','General','1900-01-01 10:00:00:000','1900-01-01 18:30:00.000',510,510,1,cast(convert(varchar(8),getdate(),112) as datetime),'D')"
 
             ' Break 13:00–13:30 is 30 minutes and belongs to shift id 1. totalbreak_no on that
             ' shift is 1, matching this single break row.
