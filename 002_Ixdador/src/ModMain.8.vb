@@ -14,7 +14,7 @@ Partial Module ModMain
         Dim strCnn As String
         strCnn = "Data Source=" & G_strServerNm & ";Initial Catalog=" & G_strDatabaseNm & ";;Persist Security Info=False;User ID=" & G_strDbUserNm & ";;Password=" & G_strDbPassword & ";"
         G_ConString = strCnn.ToCharArray
-        Dim cnn As New OleDb.OleDbConnection(G_ConString)
+        Dim cnn As New OleDb.OleDbConnection("Provider=SQLOLEDB;" & G_ConString)
         Try
             cnn.Open()
             Return True
@@ -22,6 +22,7 @@ Partial Module ModMain
             ' Any failure returns False without a message.
             Return False
         Finally
+            cnn.Close()
         End Try
     End Function
 
@@ -230,7 +231,9 @@ Partial Module ModMain
                     imf = objintr.GetImage(emp_id, tag_type, strDbtype).Tables("Image").Rows(0).Item(0)
                     Using mymem As New System.IO.MemoryStream(imf, 0, imf.Length)
                         mymem.Write(imf, 0, imf.Length)
-                        Return System.Drawing.Image.FromStream(mymem, True)
+                        Using img As System.Drawing.Image = System.Drawing.Image.FromStream(mymem, True)
+                            Return New System.Drawing.Bitmap(img)
+                        End Using
                     End Using
 
                 End If
