@@ -362,9 +362,9 @@ Partial Public Class StudentUserControlMain
                         Str_Class = ""
                     Else
                         ' Class is matched on its displayed name, not on intClassId. Single quotes
-                        ' become spaces so the name cannot close the string literal early, e.g.
-                        ' 5'A gives class='5 A'.
-                        Str_Class = " and class='" & ddl_Class.Text.Trim.Replace("'", " ") & "'"
+                        ' are doubled so the name cannot close the string literal early, e.g.
+                        ' 5'A gives class='5''A'.
+                        Str_Class = " and class='" & ddl_Class.Text.Trim.Replace("'", "''") & "'"
                     End If
                     ' Section also treats "Select" as no filter, and its value is tested against
                     ' the id column.
