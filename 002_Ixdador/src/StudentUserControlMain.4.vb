@@ -194,6 +194,7 @@ Partial Public Class StudentUserControlMain
 
     ''' <summary>
     ''' The selected student's record, with the columns frmStudentMaster fills its fields from.
+    ''' On failure the error is shown and Dt_Filter_Record keeps its columns but no rows.
     ''' </summary>
     Private Sub Fill_SelectedStudent(ByVal intStuId As Integer)
         Try
@@ -201,6 +202,7 @@ Partial Public Class StudentUserControlMain
                 Dt_Filter_Record = objMaster.GetMaster(intStuId, strDbtype).Tables(0)
             End Using
         Catch ex As Exception
+            Dt_Filter_Record = Dt_Filter_Record.Clone()
             ShowErrorMessage(ex)
         End Try
     End Sub
@@ -285,6 +287,7 @@ Partial Public Class StudentUserControlMain
 
             ElseIf strFrmTag.ToUpper = "STUDENTMST" Then
                 Fill_SelectedStudent(intMaster_Id)
+                If Dt_Filter_Record.Rows.Count = 0 Then Exit Sub
                 Dim objfrmEmployeeMaster As New frmStudentMaster("MODIFY", Dt_Filter_Record, 0, strEmpName, strDbtype)
                 objfrmEmployeeMaster.ShowInTaskbar = False
                 objfrmEmployeeMaster.ShowDialog()
@@ -319,6 +322,7 @@ Partial Public Class StudentUserControlMain
             ElseIf strFrmTag.ToUpper = "STUDENTMST" Then
 
                 Fill_SelectedStudent(intMaster_Id)
+                If Dt_Filter_Record.Rows.Count = 0 Then Exit Sub
                 Dim objfrmEmployeeMaster As New frmStudentMaster("VIEW", Dt_Filter_Record, 0, strEmpName, strDbtype)
                 objfrmEmployeeMaster.ShowInTaskbar = False
                 objfrmEmployeeMaster.ShowDialog()
