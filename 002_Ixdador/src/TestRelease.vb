@@ -28,9 +28,10 @@ Partial Public Class TestRelease
                     Exit Sub
                 End If
             Catch ex As Exception
-                ' Unlike a False result, an exception is only reported, and execution continues
-                ' with the next release's block.
+                ' As with a False result, an exception is reported and every later release is
+                ' skipped.
                 ShowErrorMessage(ex)
+                Exit Sub
             End Try
         End If
         If 8 > intRel Then
@@ -46,6 +47,7 @@ Partial Public Class TestRelease
                 End If
             Catch ex As Exception
                 ShowErrorMessage(ex)
+                Exit Sub
             End Try
         End If
         If 9 > intRel Then
@@ -61,6 +63,7 @@ Partial Public Class TestRelease
                 End If
             Catch ex As Exception
                 ShowErrorMessage(ex)
+                Exit Sub
             End Try
         End If
         If 10 > intRel Then
@@ -76,6 +79,7 @@ Partial Public Class TestRelease
                 End If
             Catch ex As Exception
                 ShowErrorMessage(ex)
+                Exit Sub
             End Try
         End If
         If 11 > intRel Then
@@ -91,6 +95,7 @@ Partial Public Class TestRelease
                 End If
             Catch ex As Exception
                 ShowErrorMessage(ex)
+                Exit Sub
             End Try
         End If
         If 12 > intRel Then
@@ -106,6 +111,7 @@ Partial Public Class TestRelease
                 End If
             Catch ex As Exception
                 ShowErrorMessage(ex)
+                Exit Sub
             End Try
         End If
 
