@@ -152,6 +152,8 @@ Partial Public Class Time
         objDBconfig.ShowDialog()
     End Sub
     Private Sub BackupUtiltiy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupUtility.Click, BackUpDB.Click
+        Dim strPrevDatabaseNm As String = G_strDatabaseNm
+        Dim strPrevConString As String = G_ConString
         Try
             ' Backup and restore refuse to run in client mode. BACKUP and RESTORE open their paths
             ' on the SQL Server machine, so a folder picked in this dialog names the same place
@@ -263,6 +265,7 @@ Partial Public Class Time
             ' from an earlier run.
             Me.Cursor = Cursors.Default
             If df IsNot Nothing Then df.Dispose()
+            If G_strDatabaseNm = "master" Then G_strDatabaseNm = strPrevDatabaseNm : G_ConString = strPrevConString
         End Try
     End Sub
 
@@ -331,6 +334,7 @@ Partial Public Class Time
             ' G_strDatabaseNm is set to master before the connection check. A session that is
             ' itself using the target database would block its own RESTORE, and Kill_ConDb spares
             ' only its own spid.
+            Dim strPrevDatabaseNm As String = G_strDatabaseNm
             G_strDatabaseNm = "master"
             'check sql server is connection
             If CheckSqlDatabaseConnection() Then
@@ -402,6 +406,8 @@ Partial Public Class Time
                 Else
                     Me.Cursor = Cursors.Default
                     df.Dispose()
+                    G_strDatabaseNm = strPrevDatabaseNm
+                    CheckSqlDatabaseConnection()
                     MessageBox.Show("Could not Restore Database...!", "Canceled by User")
                     Exit Sub
                 End If
