@@ -46,19 +46,19 @@ Partial Public Class UserControlMain
                     If intMaster_Filter1_Id = 0 And ddl_Location.Text.ToUpper = "ALL" Then
                         strLoc = ""
                     Else
-                        ' Single quotes become spaces so the text cannot close the filter's string
-                        ' literal, so "O'Neil" is matched as "O Neil".
-                        strLoc = " and branch='" & ddl_Location.Text.Trim.Replace("'", " ") & "'"
+                        ' Single quotes are doubled so the text cannot close the filter's string
+                        ' literal, so "O'Neil" is matched as "O'Neil".
+                        strLoc = " and branch='" & ddl_Location.Text.Trim.Replace("'", "''") & "'"
                     End If
                     If intMaster_Filter2_Id = 0 And ddl_Department.Text.ToUpper = "ALL" Then
                         strDepart = ""
                     Else
-                        strDepart = " and department='" & ddl_Department.Text.Trim.Replace("'", " ") & "'"
+                        strDepart = " and department='" & ddl_Department.Text.Trim.Replace("'", "''") & "'"
                     End If
                     If intEmp_category_Id = 0 And ddl_EmpGroup.Text.ToUpper = "ALL" Then
                         strEmpcategory = ""
                     Else
-                        strEmpcategory = " and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", " ") & "'"
+                        strEmpcategory = " and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "'"
                     End If
                     If strFrmTag.ToUpper = "LEAVE_ENTRY" Then
                         ' Any other Show text, empty included, lists unassigned rows.
