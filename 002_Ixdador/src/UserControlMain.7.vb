@@ -67,7 +67,7 @@ Partial Public Class UserControlMain
                     If strDevStatus.ToUpper = "ONLINE" Then
                         ' Each device gets its own SDK form, which is disposed once its row is
                         ' colored.
-                        Dim obj As New frmDeviceSdk
+                        Using obj As New frmDeviceSdk
                         obj.AxSBXPC.DotNET()
                         obj.AxSBXPC.Disconnect()
                         ' Brand is matched without case, but the product must match exactly.
@@ -215,7 +215,7 @@ Partial Public Class UserControlMain
                                 End If
                             End If
                         End If
-                        obj.Dispose()
+                        End Using
                     Else
                         DgvMain.Rows(i).DefaultCellStyle.BackColor = Color.Yellow
                         DgvMain.Rows(i).DefaultCellStyle.ForeColor = Color.Black
