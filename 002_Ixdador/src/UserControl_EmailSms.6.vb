@@ -39,7 +39,7 @@ Partial Public Class UserControl_EmailSms
                     ' and numeric columns can be searched too. Apostrophes become spaces so the
                     ' quoted literal stays closed.
                     Dt_filter_AttendenceLog.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & _
-                                                               Replace(txt_Search.Text.Trim, "'", " ") & "%' "
+                                                               EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%' "
 
                     Dt_studRecord = Dt_FilterStudent.DefaultView.ToTable
                 Else
@@ -60,12 +60,12 @@ Partial Public Class UserControl_EmailSms
                     ' the staff table.
                     If ddl_SelectUser.Text = "Student" Then
                         Dt_FilterStudent.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & _
-                                                                Replace(txt_Search.Text.Trim, "'", " ") & "%' " & w_Strwhere
+                                                                EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%' " & w_Strwhere
 
                         Dt_studRecord = Dt_FilterStudent.DefaultView.ToTable
                     Else
                         Dt_filterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & _
-                                                                Replace(txt_Search.Text.Trim, "'", " ") & "%' " & w_Strwhere
+                                                                EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%' " & w_Strwhere
 
                         Dt_empRecord = Dt_filterEmployee.DefaultView.ToTable
                     End If
@@ -112,12 +112,12 @@ Partial Public Class UserControl_EmailSms
 
                     If ddl_SelectUser.Text = "Student" Then
                         Dt_FilterStudent.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & _
-                                                                Replace(txt_Search.Text.Trim, "'", " ") & "%' " & w_Strwhere
+                                                                EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%' " & w_Strwhere
 
                         Dt_studRecord = Dt_FilterStudent.DefaultView.ToTable
                     Else
                         Dt_filterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & _
-                                                                Replace(txt_Search.Text.Trim, "'", " ") & "%' " & w_Strwhere
+                                                                EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%' " & w_Strwhere
 
                         Dt_empRecord = Dt_filterEmployee.DefaultView.ToTable
                     End If
@@ -144,6 +144,18 @@ Partial Public Class UserControl_EmailSms
             ShowErrorMessage(ex)
         End Try
     End Sub
+
+    Private Function EscapeLikeValue(ByVal value As String) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In value
+            If c = "*"c OrElse c = "%"c OrElse c = "["c OrElse c = "]"c Then
+                sb.Append("[").Append(c).Append("]")
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString()
+    End Function
 
 #End Region
 
