@@ -94,6 +94,9 @@ Public Class frmAbout
 
         ' Pixels outside the path are neither drawn nor clickable; the region is rebuilt on every
         ' paint.
+        Dim oldRegion As Region = Me.Region
         Me.Region = New Region(graphicpath)
+        If oldRegion IsNot Nothing Then oldRegion.Dispose()
+        graphicpath.Dispose()
     End Sub
 End Class
