@@ -6,7 +6,7 @@ Public Class frmActivateOffline
     Private strValidStatus As String
     Private strLicpath As String
     Private blnWindowState As Boolean
-    Public Declare Function SendMessage Lib "user32.dll" ( _
+    Public Declare Auto Function SendMessage Lib "user32.dll" ( _
                                   ByVal hWnd As IntPtr, _
                                   ByVal Msg As Integer, _
                                   ByVal wParam As Integer, _
@@ -112,18 +112,20 @@ Public Class frmActivateOffline
         Dim ctrl As Control
         ctrl = CType(sender, Control)
         If ctrl.Name = Me.Name Then
-            e.Graphics.DrawRectangle(New Pen(Color.Gray), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using penBorder As New Pen(Color.Gray)
+                e.Graphics.DrawRectangle(penBorder, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
 
     Private Sub Invalidate(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Not blnWindowState Then
-            Me.Invalidate(sender, e)
+            MyBase.Invalidate()
         End If
     End Sub
 
-    Private Sub pnl_Header_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lbl_Header.MouseMove, MyBase.MouseMove
+    Private Sub pnl_Header_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lbl_Header.MouseDown, MyBase.MouseDown
         ReleaseCapture()
         Call SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
     End Sub
