@@ -143,7 +143,7 @@ Public Class frmAppSettings
         If ctrl.Name = Me.Name Then
             ' Width - 1 and Height - 1 keep the right and bottom edges inside the form; at 630 x
             ' 350 it spans 0..629 and 0..349.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Width - 1, Height - 1))
+            e.Graphics.DrawRectangle(Pens.Blue, New Rectangle(0, 0, Width - 1, Height - 1))
         End If
         System.GC.Collect()
     End Sub
@@ -170,9 +170,10 @@ Public Class frmAppSettings
     End Sub
 
     Private Sub btn_VideoHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_VideoHelp.Click
-        Dim ObjVideoPlayer As New frmVideo("APPCONFIG")
-        ObjVideoPlayer.ShowInTaskbar = True
-        ObjVideoPlayer.ShowDialog()
+        Using ObjVideoPlayer As New frmVideo("APPCONFIG")
+            ObjVideoPlayer.ShowInTaskbar = True
+            ObjVideoPlayer.ShowDialog()
+        End Using
     End Sub
 
     Private Sub Timer_VidoHelp_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_VidoHelp.Tick
