@@ -150,6 +150,7 @@ Public Class frmAssignBatchSubjetcs
             AddHandler MyBase.Resize, AddressOf Invalidate
             blnLoad = False
         Catch ex As Exception
+            ShowErrorMessage(ex)
 
         End Try
     End Sub
@@ -188,7 +189,7 @@ Public Class frmAssignBatchSubjetcs
 
     Private Sub dgv_subject_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv_subject.CurrentCellChanged
         If blnLoad Then Exit Sub
-        If TypeOf dgv_subject.CurrentCell Is DataGridViewCheckBoxCell Then
+        If TypeOf dgv_subject.CurrentCell Is DataGridViewCheckBoxCell AndAlso dgv_subject.IsCurrentCellDirty Then
             ' Commits the checkbox click at once so the cell's Value is current before Fill_Array
             ' reads it.
             dgv_subject.CommitEdit(DataGridViewDataErrorContexts.Commit)
@@ -617,7 +618,9 @@ Public Class frmAssignBatchSubjetcs
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim oCorner As Control = sender
         If oCorner.Name = Me.Name Then
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
