@@ -61,10 +61,10 @@ Public Class frmAutoDown
                 Dt_Device = objDevice.GetDevice(strDatabaseType, "BIOMETRIC").Tables("Device")
             End Using
 
-            ' A blank or non-numeric port, password, COM port, baud rate or location id throws in
-            ' CInt, and this method's Catch then ends the loop, so the devices after that row are
-            ' not read. Errors raised inside Download_Punch are caught there and do not stop the
-            ' loop.
+            ' A blank port, password, COM port or baud rate is read as 0. A non-numeric one, or a
+            ' blank or non-numeric location id, throws in CInt, and this method's Catch then ends
+            ' the loop, so the devices after that row are not read. Errors raised inside
+            ' Download_Punch are caught there and do not stop the loop.
             For k As Integer = 0 To Dt_Device.Rows.Count - 1
                 strDevCode = Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_Code").ToString()
                 strDevLocation = Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_Location").ToString()
@@ -72,10 +72,10 @@ Public Class frmAutoDown
                 strDevCate = Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_Type").ToString()
                 strConnType = Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_ConType").ToString()
                 strIpAddress = Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_Ip").ToString()
-                intPortNum = CInt(Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_PortNum").ToString())
-                intPassword = CInt(Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_Pwd").ToString())
-                intCommPort = CInt(Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_ComPort").ToString())
-                intbaudRate = CInt(Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_BaudRate").ToString())
+                intPortNum = ToIntOrZero(Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_PortNum").ToString())
+                intPassword = ToIntOrZero(Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_Pwd").ToString())
+                intCommPort = ToIntOrZero(Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_ComPort").ToString())
+                intbaudRate = ToIntOrZero(Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_BaudRate").ToString())
                 intDevLocation = CInt(Dt_Device.DefaultView.ToTable.Rows(k).Item("Dev_location_id"))
                 Call Download_Punch()
             Next
@@ -84,6 +84,11 @@ Public Class frmAutoDown
             MessageBox.Show(ex.Message.ToString())
         End Try
     End Sub
+
+    Private Function ToIntOrZero(ByVal strValue As String) As Integer
+        If strValue Is Nothing OrElse strValue.Trim().Length = 0 Then Return 0
+        Return CInt(strValue)
+    End Function
 #End Region
 
 #Region "Fill_grid "
@@ -349,8 +354,11 @@ Public Class frmAutoDown
     ''' and appends the rows to Ds_GridRec. A new SDK form is created for every device.
     ''' </summary>
     Private Sub Download_Punch()
+        Dim frmSdk As frmDeviceSdk = Nothing
+        Dim blnDisabled As Boolean = False
+        m_BlnMachineOpenStat = False
         Try
-            Dim frmSdk As New frmDeviceSdk()
+            frmSdk = New frmDeviceSdk()
             frmSdk.AxSBXPC.DotNET()
             Dim strDate As String = String.Empty
             vMaxLogCnt = gMaxLow
@@ -391,6 +399,7 @@ Public Class frmAutoDown
             Me.Cursor = Cursors.WaitCursor
             ' The device is switched off for the read and switched back on after the loop.
             m_blnRet = frmSdk.AxSBXPC.EnableDevice(m_IntMachineNumber, False)
+            blnDisabled = m_blnRet
             If (Not (m_blnRet)) Then
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -548,7 +557,9 @@ Public Class frmAutoDown
             Ds_GridRec.AcceptChanges()
 
             frmSdk.AxSBXPC.EnableDevice(m_IntMachineNumber, True)
+            blnDisabled = False
             frmSdk.AxSBXPC.Disconnect()
+            m_BlnMachineOpenStat = False
             Me.Cursor = Cursors.Default
             Application.DoEvents()
             If pbDisp.Value < 100 Then
@@ -556,6 +567,15 @@ Public Class frmAutoDown
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If frmSdk IsNot Nothing Then
+                If m_BlnMachineOpenStat Then
+                    If blnDisabled Then frmSdk.AxSBXPC.EnableDevice(m_IntMachineNumber, True)
+                    frmSdk.AxSBXPC.Disconnect()
+                    m_BlnMachineOpenStat = False
+                End If
+                frmSdk.Dispose()
+            End If
         End Try
     End Sub
 #End Region
