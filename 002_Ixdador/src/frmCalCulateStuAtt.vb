@@ -32,7 +32,7 @@ Public Class frmCalCulateStuAtt
 
     'To Move Form
     Public Declare Function ReleaseCapture Lib "user32" () As Boolean
-    Public Declare Function SendMessage Lib "user32" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    Public Declare Auto Function SendMessage Lib "user32" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Public Const WM_NCLBUTTONDOWN As Integer = &HA1
     Public Const HT_CAPTION As Integer = &H2
 
@@ -97,10 +97,11 @@ Public Class frmCalCulateStuAtt
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim ctr As Control = CType(sender, Control)
         If ctr.Name = Me.Name Then
-            Dim bordPen As New Pen(Color.Blue)
-            ' Width and height are reduced by 1 because a 1-pixel pen draws one pixel past the
-            ' rectangle size, so the right and bottom edges would be clipped.
-            e.Graphics.DrawRectangle(bordPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using bordPen As New Pen(Color.Blue)
+                ' Width and height are reduced by 1 because a 1-pixel pen draws one pixel past the
+                ' rectangle size, so the right and bottom edges would be clipped.
+                e.Graphics.DrawRectangle(bordPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
