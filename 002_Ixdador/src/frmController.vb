@@ -234,7 +234,9 @@ Public Class frmController
             End Using
         Catch ex As Exception
             ShowErrorMessage(ex)
-            Call Transaction_log(intMaxDevId, strMode, strBtnName, Name.ToString, "Failed", ex.Message.ToString, objDataSet.Tables("Device"), Nothing, Nothing, "SQL")
+            If objDataSet IsNot Nothing Then
+                Call Transaction_log(intMaxDevId, strMode, strBtnName, Name.ToString, "Failed", ex.Message.ToString, objDataSet.Tables("Device"), Nothing, Nothing, strDatabaseType)
+            End If
         End Try
     End Function
 
@@ -314,7 +316,9 @@ Public Class frmController
             End Using
         Catch ex As Exception
             ShowErrorMessage(ex)
-            Call Transaction_log(intMaxDevId, strMode, strBtnName, Name.ToString, "Failed", ex.Message.ToString, objDataSet.Tables("Device"), Dt_Selected_Record, Nothing, strDatabaseType)
+            If objDataSet IsNot Nothing Then
+                Call Transaction_log(intMaxDevId, strMode, strBtnName, Name.ToString, "Failed", ex.Message.ToString, objDataSet.Tables("Device"), Dt_Selected_Record, Nothing, strDatabaseType)
+            End If
         End Try
     End Function
     Public Sub New()
@@ -365,7 +369,9 @@ Public Class frmController
         If thisControl.Name = Me.Name Then
             ' DrawRectangle covers width + 1 pixels, so one is subtracted to keep the edge
             ' visible. A 534-wide form is drawn from x 0 to 533.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         System.GC.Collect()
     End Sub
