@@ -16,7 +16,9 @@ Public Class frmDeleteAllTran
         If thisform.Name = Me.Name Then
             ' DrawRectangle covers width+1 by height+1 pixels, so subtracting 1 keeps the right
             ' and bottom edges visible.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
