@@ -37,6 +37,7 @@ Partial Public Class frmDevAdmin
         Dim intFPManagerCnt, intFPUserCnt, intFPRecordCnt, intPasswordCnt, intLogCnt, intTotalLogCnt, intCardCnt As Integer
         Dim intMaxManager, intDevId, intDateSprate, intVerityMode, iErrorCode As Integer, arr(0) As Integer
         Dim dotNet As frmDeviceSdk, dotNetFace As frmDeviceSdk
+        Dim blnConnected, blnDisabled As Boolean
 
         ' Only the information tab stays visible, even when the read fails or the device is
         ' offline.
@@ -58,9 +59,11 @@ Partial Public Class frmDevAdmin
                         dotNet.Dispose()
                         df.Dispose() : Return False
                     ElseIf result = True Then
+                        blnConnected = True
                         ' Integer.Parse throws FormatException when strDevCode is not numeric. The
                         ' Catch then shows the error and returns False.
                         bStatus = dotNet.AxSBXPC.EnableDevice(Integer.Parse(strDevCode), 0)
+                        blnDisabled = bStatus
                         If Not bStatus Then
                             lblMessage.Text = strDevCode : df.Dispose()
                             If strBrand.ToUpper = "FACE" Then
@@ -206,7 +209,9 @@ Partial Public Class frmDevAdmin
                         dotNetFace.Dispose()
                         df.Dispose() : Return False
                     ElseIf result = True Then
+                        blnConnected = True
                         bStatus = dotNetFace.AxSBXPC.EnableDevice(ModDev.intDeviceCode, 0)
+                        blnDisabled = bStatus
                         If Not bStatus Then
                             lblMessage.Text = strDevCode : df.Dispose()
                             If strBrand.ToUpper = "FACE" Then
@@ -333,6 +338,13 @@ Partial Public Class frmDevAdmin
                 MessageBox.Show("Offline device could not perform operation...!", "Device is offline.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
+            If df IsNot Nothing Then df.Dispose()
+            Dim sdk As frmDeviceSdk = If(dotNetFace IsNot Nothing, dotNetFace, dotNet)
+            If sdk IsNot Nothing AndAlso Not sdk.IsDisposed Then
+                If blnDisabled Then sdk.AxSBXPC.EnableDevice(If(sdk Is dotNetFace, ModDev.intDeviceCode, Integer.Parse(strDevCode)), -1)
+                If blnConnected Then sdk.AxSBXPC.Disconnect()
+                sdk.Dispose()
+            End If
             ModGeneral.ShowErrorMessage(ex) : Return False
         End Try
     End Function
