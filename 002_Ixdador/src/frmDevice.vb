@@ -202,7 +202,7 @@ Public Class frmDevice
             End Using
         Catch ex As Exception
             ShowErrorMessage(ex)
-            Call Transaction_log(intMaxDevId, strMode, strBtnName, Me.Name.ToString(), "Failed", ex.Message.ToString(), objDataSet.Tables("Device"), Nothing, Nothing, "SQL")
+            Call Transaction_log(intMaxDevId, strMode, strBtnName, Me.Name.ToString(), "Failed", ex.Message.ToString(), objDataSet.Tables("Device"), Nothing, Nothing, strDatabaseType)
         End Try
     End Function
     Public Function IsAlreadyExistDeviceName(ByVal DeviceNm As String, ByVal Dev_Id As Int32) As Boolean
@@ -363,7 +363,7 @@ Public Class frmDevice
                 txtIp.Text = Trim(Dt_Selected_Record.Rows(0)("Dev_Ip"))
                 txtPass.Text = Trim(Dt_Selected_Record.Rows(0)("Dev_Pwd"))
                 ' A null Product is shown as S-B100.
-                cbo_product.Text = IIf(IsDBNull(Dt_Selected_Record.Rows(0)("Product")), "S-B100", Trim(Dt_Selected_Record.Rows(0)("Product")))
+                cbo_product.Text = If(IsDBNull(Dt_Selected_Record.Rows(0)("Product")), "S-B100", Trim(Dt_Selected_Record.Rows(0)("Product")))
                 ' Choosing the model refills the connection types with none chosen, so the
                 ' connection type is set after it. Its change handler only clears the fields the
                 ' type does not use and fills empty ones with defaults.
@@ -473,7 +473,9 @@ Public Class frmDevice
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As PaintEventArgs) 'Draw border on Form
         Dim ctl As Control = DirectCast(sender, Control)
         If ctl.Name = Me.Name Then
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
@@ -635,7 +637,7 @@ Public Class frmDevice
             With Dt_Boud.Rows
                 ' A 0 entry lets a baud rate be chosen that matches the 0 stored for blank values.
                 .Add("0")
-                .Add("6900")
+                .Add("9600")
                 .Add("19200")
                 .Add("38400")
                 .Add("57600")
