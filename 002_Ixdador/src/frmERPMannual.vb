@@ -104,6 +104,7 @@ Public Class frmERPMannual
 
             '-------------- connection string ---------------------------
             GetConnection()
+            If Me.IsDisposed Then Exit Sub
 
             '-------------- Fill Employee Grid---------------------------
             Fill_GridEmployee()
@@ -444,7 +445,9 @@ Public Class frmERPMannual
         If cntrl.Name = Me.Name Then
             ' DrawRectangle covers width + 1 pixels, so on a 754-px-wide form the width of 753
             ' keeps the right edge inside the form.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
 
         GC.Collect()
