@@ -570,6 +570,10 @@ Public Class frmEmpUpDown
 
 
         If strOpTag = "BACKUP" Then
+            If dsEnrolls Is Nothing Then
+                MessageBox.Show("Could not connect to device...!", ModGeneral.GetCaption(m_Variable.Caption.Require), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
             dsEnrolls.Tables(0).AcceptChanges()
 
             dtTemp.Clear()
@@ -630,6 +634,7 @@ Public Class frmEmpUpDown
                 Exit Sub
             End If
             If MessageBox.Show("Are you sure you want to restore Fingerprint ?", "Confirm", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+                Dim blnRestored As Boolean = False
 
                 dsEnrolls.Tables(0).AcceptChanges()
                 dtTemp.Clear()
@@ -650,6 +655,7 @@ Public Class frmEmpUpDown
                         dbEnrollTble = New Data.DataTable
                         dbEnrollTble = dsEnrolls.Tables(0)
                         dtError = Restore_Employee(frmdevsdk.AxSBXPC, CInt(strDevCode), Dt_Temp.DefaultView.Table, dtError, False)
+                        blnRestored = (dtError IsNot Nothing AndAlso dtError.Rows.Count = 0)
                         frmdevsdk.AxSBXPC.Disconnect()
 
                     End If
@@ -666,6 +672,7 @@ Public Class frmEmpUpDown
                         dbEnrollTble = New Data.DataTable
                         dbEnrollTble = dsEnrolls.Tables(0)
                         dtError = Restore_Employee(frmdevsdk.AxSBXPC, ModDev.intDeviceCode, Dt_Temp.DefaultView.Table, dtError, True)
+                        blnRestored = (dtError IsNot Nothing AndAlso dtError.Rows.Count = 0)
                         frmdevsdk.AxSBXPC.Disconnect()
 
                     End If
@@ -683,7 +690,11 @@ Public Class frmEmpUpDown
                     End If
 
                 End If
-                MessageBox.Show("Selected Fingerprint Restore Successfully...!", "Record Save", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If blnRestored Then
+                    MessageBox.Show("Selected Fingerprint Restore Successfully...!", "Record Save", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Else
+                    MessageBox.Show("Selected Fingerprint could not be restored.", "Restore", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                End If
                 Me.Close()
             End If
         ElseIf strOpTag = "DELETE" Then
@@ -848,7 +859,7 @@ Public Class frmEmpUpDown
         For row = 0 To dbEnrollTble.Rows.Count - 1
 
             intCardNo = dbEnrollTble.Rows(row).Item("CardNo")
-            strEmpName = dbEnrollTble.Rows(row).Item("Employee Name")
+            strEmpName = dbEnrollTble.Rows(row).Item("Employee Name").ToString()
             vres = AxSBXPC.SetUserName1(mMachineNumber, intCardNo, strEmpName)
 
             If vres = True Then
@@ -931,9 +942,12 @@ Public Class frmEmpUpDown
             Exit Sub
         End If
     End Sub
+    Private Sub dgvDisp_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles dgvDisp.DataBindingComplete
+        If strOpTag = "UPLOAD" AndAlso Not blnLoad Then ResetRow_Status()
+    End Sub
     ''' <summary>
-    ''' A null status is read as "0" and leaves the row editable. Any other value makes the row
-    ''' read-only and grey.
+    ''' A null or False status leaves the row editable. Any other value makes the row read-only
+    ''' and grey.
     ''' </summary>
     Private Sub ResetRow_Status()
 
@@ -945,7 +959,7 @@ Public Class frmEmpUpDown
             For i = 0 To dgvDisp.Rows.Count - 1
 
                 strStatus = IIf(IsDBNull(dgvDisp("status", i).Value), "0", dgvDisp("status", i).Value)
-                If strStatus = "0" Then
+                If strStatus = "0" Or strStatus = "False" Then
                     dgvDisp.Rows(i).ReadOnly = False
                 Else
                     dgvDisp.Rows(i).ReadOnly = True
@@ -1016,7 +1030,7 @@ Public Class frmEmpUpDown
                         dgvDisp.Rows(intCount).DefaultCellStyle.BackColor = Color.Silver
                     End If
                 Next
-                frmdevsdk.AxSBXPC.EnableDevice(strCode, -1)
+                frmdevsdk.AxSBXPC.EnableDevice(mMachineNumber, -1)
                 frmdevsdk.AxSBXPC.Disconnect()
                 frmdevsdk.Dispose()
                 Exit Sub
@@ -1209,6 +1223,10 @@ continuefor:
             ModGeneral.ShowErrorMessage(ex)
             frmdevsdk.AxSBXPC.Disconnect()
             frmdevsdk.Dispose()
+        Finally
+            If gHandleEnrollData.IsAllocated Then
+                gHandleEnrollData.Free()
+            End If
         End Try
     End Sub
     ''' <summary>
@@ -1253,8 +1271,11 @@ continuefor:
             ' cleared again before returning.
             Ds_Permission.Tables(0).DefaultView.RowFilter = "Sel=1"
             For i As Integer = 0 To Dt_Temp.Rows.Count - 1
+                vres = False
+                Err.Clear()
                 vEnrollNumber = Dt_Temp.Rows(i).Item("Emp_Card")
                 vFingerNumber = Dt_Temp.Rows(i).Item("Finger_No")
+                If Err.Number <> 0 Then Continue For
                 ' vEnrollBrush carries the machine number into the third argument of
                 ' ModifyPrivilege.
                 vres = frmdevsdk.AxSBXPC.ModifyPrivilege(mMachineNumber, vEnrollNumber, vEnrollBrush, vFingerNumber, intAdmin)
