@@ -119,8 +119,8 @@ Public Class frmGraphViewer
                 Next
                 ChartShow2.Repaint = True
             ElseIf strQuery.ToUpper = "WORKING_STATUS" Then
-                Chartshow.Visible = True
-                ChartShow2.Visible = True
+                Chartshow.Visible = False
+                chartshow3.Visible = True
                 ChartShow2.Visible = False
                 ''attandance chart used to be here now to be replaced with today_present 
                 chartshow3.Location = New System.Drawing.Point(4, 78)
@@ -237,13 +237,14 @@ Public Class frmGraphViewer
                                       "ISNULL(( select count(a.student_id) from student_master a " &
                                       " inner join  Student_Attendance b on a.student_id=b.stu_id" &
                                       " inner join emp_common_master c on b.work_id =c.id and c.tag_type = 'LEAVETYPE' " &
+                                      " and convert(varchar(10),b.Att_month ,103)=convert(varchar(10),GETDATE() ,103) " &
                                       strFilter_school & "),0) as Student ," &
                                       "ISNULL((select count(distinct a.employee_id) " &
                                       " from employees a inner join #LeaveOD b on a.employee_id=b.employee_id and b.leave_id<>1006 " &
                                       strFilter & "),0) as Employee; " &
                                       " insert into #work_status select 'On Duty' as objName, ISNULL((select count(student_id)" &
                                       " from student_master a  inner join Student_Attendance b on a.student_id= b.stu_id " &
-                                      " where b.work_id =1006 " & strFilter_school & "),0) Student," &
+                                      " where b.work_id =1006 and convert(varchar(10),b.Att_month ,103)=convert(varchar(10),GETDATE() ,103) " & strFilter_school & "),0) Student," &
                                       " isnull((select count(distinct a.employee_id) from employees a inner join #LeaveOD b on a.employee_id=b.employee_id" &
                                       " and b.leave_id=1006 " & strFilter & "),0) Employee ;" &
                                       " insert into #work_status select 'WOH' as objname," &
@@ -458,8 +459,10 @@ Public Class frmGraphViewer
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As PaintEventArgs)
         Dim c As Control = CType(sender, Control)
         If c.Name = Me.Name Then
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, _
-                 Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, _
+                     Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
