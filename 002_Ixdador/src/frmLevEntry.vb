@@ -660,6 +660,7 @@ Public Class frmLevEntry
             End If
 
         Catch ex As Exception
+            blnNegativeBalance = True
             ShowErrorMessage(ex)
         End Try
     End Sub
@@ -896,6 +897,7 @@ Public Class frmLevEntry
 
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
         Try
+            If dgv_LeaveTaken.Rows.Count = 0 Then Exit Sub
             If MessageBox.Show("Are you sure to delete selected record", "Delete Selected Record", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 Using Master As New BCLEFM.TORMENEXCommonMaster(G_ConString, "LEAVE_ENTRY", _strDbType, 1)
                     ' Deletes the entry whose id was last set by entering a grid row.
@@ -975,7 +977,9 @@ Public Class frmLevEntry
         Dim CurrentForm As Windows.Forms.Control = CType(sender, Control)
         If CurrentForm.Name = Me.Name Then
             ' The form has no border of its own, so one is drawn on each paint.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, (Me.Width - 1), (Me.Height - 1)))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, (Me.Width - 1), (Me.Height - 1)))
+            End Using
         End If
         GC.Collect()
     End Sub
@@ -1024,7 +1028,7 @@ Public Class frmLevEntry
         Dim objUserAccess As UserAccess
         Dim objMaster As frm_CommonMaster
         Try
-            rowArray = Dt_ApprovalCombo.Select("name='" & ddl_ApprovedBy.Text.Trim.Replace("'", " ") & "'")
+            rowArray = Dt_ApprovalCombo.Select("name='" & ddl_ApprovedBy.Text.Trim.Replace("'", "''") & "'")
             If rowArray.Length = 0 And ddl_ApprovedBy.Text.Trim <> "" Then
                 CntlID = 7
                 objUserAccess = New UserAccess(CntlID, intGlobalUserID, _strDbType)
