@@ -104,7 +104,7 @@ Public Class frmPopSetup
         If key.Name = Me.Name Then
             ' Width - 1 and Height - 1 keep the right and bottom edges inside the form; a width of
             ' 578 draws from 0 to 577.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            e.Graphics.DrawRectangle(Pens.Blue, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
         End If
         GC.Collect()
     End Sub
