@@ -1104,6 +1104,7 @@ Public Class frmReportsViewer
             ' Condition4 is read again by btnExport_Click. The value FORM12_SUMMARY sends case 6
             ' through the viewer's own export, so this assignment has to stay in step with the
             ' list there.
+            Dim rdOld As ReportDocument = rd
             Condition4 = "FORM12_SUMMARY"
             rd = New rpt_Form_Summary12
             Me.Cursor = Cursors.WaitCursor
@@ -1115,6 +1116,10 @@ Public Class frmReportsViewer
             rd.SetParameterValue(2, Condition3)
             rd.SetParameterValue(3, strCompName)
             crReports.ReportSource = rd
+            If rdOld IsNot Nothing Then
+                rdOld.Close()
+                rdOld.Dispose()
+            End If
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -1127,6 +1132,7 @@ Public Class frmReportsViewer
             ' FORM12_DTL is not in case 6's ExportReport list in btnExport_Click. After this
             ' button is pressed, export goes through Export_Custom and writes the detail report
             ' held in rd.
+            Dim rdOld As ReportDocument = rd
             Condition4 = "FORM12_DTL"
             rd = New rpt_Form_Detail12
             Me.Cursor = Cursors.WaitCursor
@@ -1138,6 +1144,10 @@ Public Class frmReportsViewer
             rd.SetParameterValue(2, Condition3)
             rd.SetParameterValue(3, strCompName)
             crReports.ReportSource = rd
+            If rdOld IsNot Nothing Then
+                rdOld.Close()
+                rdOld.Dispose()
+            End If
   
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -1241,8 +1251,8 @@ Public Class frmReportsViewer
                 Exit Sub
             End If
             FilePath = saveFileDialog1.FileName
-            ' FilterIndex counts the Filter entries from 1, so the mapping 1 Excel, 2 PDF, 3 Word, 4 CSV
-            ' must change if the Filter entries are reordered.
+            ' FilterIndex counts the Filter entries from 1, so the mapping 1 Excel, 2 PDF, 3 Word, 4 CSV,
+            ' 5 Text must change if the Filter entries are reordered.
             If saveFileDialog1.FilterIndex = 1 Then
                 crExportOptions.ExportFormatType = ExportFormatType.Excel
                 ExportCrystolReport(FilePath, crformatTypeExcel, crExportOptions)
@@ -1256,6 +1266,8 @@ Public Class frmReportsViewer
                 crExportOptions.ExportFormatType = ExportFormatType.CharacterSeparatedValues
                 ExportCrystolReport(FilePath, New CharacterSeparatedValuesFormatOptions, crExportOptions)
             ElseIf saveFileDialog1.FilterIndex = 5 Then
+                crExportOptions.ExportFormatType = ExportFormatType.Text
+                ExportCrystolReport(FilePath, New TextFormatOptions, crExportOptions)
             End If
             ' Exports rd using the ExportOptions that ExportCrystolReport wrote into it. If no
             ' report was built, rd is Nothing and the Catch below reports the error.
@@ -1289,9 +1301,9 @@ Public Class frmReportsViewer
                 .FormatOptions = Format
             End With
         Catch ex As Exception
-            ' The error is shown and not rethrown, so Export_Custom still goes on to call
-            ' rd.Export.
-            ShowErrorMessage(ex)
+            ' The error is passed on to Export_Custom, whose Catch shows it, so rd.Export is
+            ' not called.
+            Throw
         End Try
 
     End Sub

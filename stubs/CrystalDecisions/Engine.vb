@@ -74,6 +74,8 @@ Namespace CrystalReports.Engine
                 Case ExportFormatType.CharacterSeparatedValues
                     ' The tab-separated lines with each cell quoted and the cells separated by commas.
                     File.WriteAllLines(objDisk.DiskFileName, TextLines(False).Select(Function(l) String.Join(",", l.Split(ControlChars.Tab).Select(Function(c) """" & c.Replace("""", """""") & """").ToArray())), Encoding.UTF8)
+                Case ExportFormatType.Text
+                    File.WriteAllLines(objDisk.DiskFileName, TextLines(True), Encoding.UTF8)
             End Select
         End Sub
 

@@ -7,6 +7,7 @@ Namespace [Shared]
         PortableDocFormat
         WordForWindows
         CharacterSeparatedValues
+        Text
     End Enum
 
     Public Enum ExportDestinationType
@@ -43,6 +44,10 @@ Namespace [Shared]
     End Class
 
     Public Class CharacterSeparatedValuesFormatOptions
+        Implements ExportFormatOptions
+    End Class
+
+    Public Class TextFormatOptions
         Implements ExportFormatOptions
     End Class
 
