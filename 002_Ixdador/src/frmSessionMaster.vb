@@ -269,6 +269,7 @@ Public Class frmSessionMaster
                 Return objCommonMaster.GetMaxMasterID(strDatabaseType)
             Catch ex As Exception
                 MessageBox.Show(ex.Message.ToString)
+                Throw
             End Try
         End Using
 
@@ -374,7 +375,9 @@ Public Class frmSessionMaster
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As PaintEventArgs)
         Dim control As Control = DirectCast(sender, Control)
         If control.Name = Me.Name Then
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
