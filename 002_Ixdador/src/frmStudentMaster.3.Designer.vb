@@ -206,7 +206,7 @@ Partial Class frmStudentMaster
         Me.txt_Mobile.DisabledBackColor = System.Drawing.Color.White
         Me.txt_Mobile.DisabledForeColor = System.Drawing.Color.Black
         Me.txt_Mobile.EnterFocusColor = System.Drawing.Color.Empty
-        Me.txt_Mobile.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.AlphabeticWithSpace_BothCase
+        Me.txt_Mobile.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.AllNumbers_NoNegative_NoDot
         Me.txt_Mobile.IsValidated = False
         Me.txt_Mobile.LeaveFocusColor = System.Drawing.Color.Empty
         CType(Me.txt_Mobile, System.Windows.Forms.Control).Location = New System.Drawing.Point(103, 81)
