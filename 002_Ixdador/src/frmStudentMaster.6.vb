@@ -18,7 +18,7 @@ Partial Public Class frmStudentMaster
             ' The session ID is only updated when the combo has text. An empty session combo
             ' leaves intsessionId unchanged, and unmatched text sets it to 0.
             If ddl_session.Text.Length > 0 Then
-                dtRowArray = dt_session.Select("session_name='" & ddl_session.Text.Trim & "'")
+                dtRowArray = dt_session.Select("session_name='" & ddl_session.Text.Trim.Replace("'", "''") & "'")
                 If dtRowArray.Length > 0 Then
                     intsessionId = dtRowArray(0).Item("id")
                 Else
@@ -27,7 +27,7 @@ Partial Public Class frmStudentMaster
             End If
             ' From here on, the lookups run in order and any exception jumps to the Catch, so
             ' every ID after the failing lookup keeps its previous value.
-            dtRowArray = Dt_Branch.Select("name='" & ddl_Branch.Text.Trim & "'")
+            dtRowArray = Dt_Branch.Select("name='" & ddl_Branch.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 ' Val turns the id into a number, for example Val("42") gives 42. A value with no
                 ' leading digits becomes 0 instead of raising an error.
@@ -37,65 +37,65 @@ Partial Public Class frmStudentMaster
                 ' lookups below without an Else keep the ID from the previous selection instead.
                 intBranchId = 1
             End If
-            dtRowArray = Dt_SchoolName.Select("school_nm='" & ddl_School.Text.Trim & "'")
+            dtRowArray = Dt_SchoolName.Select("school_nm='" & ddl_School.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intSchoolId = Val(dtRowArray(0).Item("id"))
             Else
                 intSchoolId = 1
             End If
-            dtRowArray = Dt_Class.Select("class_name='" & ddl_Class.Text.Trim & "'")
+            dtRowArray = Dt_Class.Select("class_name='" & ddl_Class.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intClassId = Val(dtRowArray(0).Item("id"))
             Else
                 intClassId = 1
             End If
 
-            dtRowArray = Dt_EmpGroup.Select("name='" & ddl_StuGroup.Text.Trim & "'")
+            dtRowArray = Dt_EmpGroup.Select("name='" & ddl_StuGroup.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intCategoryId = Val(dtRowArray(0).Item("id"))
             End If
 
-            dtRowArray = Dt_Religion.Select("name='" & ddl_Reglion.Text.Trim & "'")
+            dtRowArray = Dt_Religion.Select("name='" & ddl_Reglion.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intReligion_Id = Val(dtRowArray(0).Item("id"))
             End If
 
-            dtRowArray = Dt_Social_Status.Select("name='" & ddlSocial.Text.Trim & "'")
+            dtRowArray = Dt_Social_Status.Select("name='" & ddlSocial.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intSocStatus_Id = Val(dtRowArray(0).Item("id"))
             End If
 
-            dtRowArray = Dt_Nationality.Select("name='" & ddlNationality.Text.Trim & "'")
+            dtRowArray = Dt_Nationality.Select("name='" & ddlNationality.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intNationality_Id = Val(dtRowArray(0).Item("id"))
             End If
 
-            dtRowArray = Dt_BloodGrp.Select("name='" & ddl_BloodGroup.Text.Trim & "'")
+            dtRowArray = Dt_BloodGrp.Select("name='" & ddl_BloodGroup.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intBloodGrp_Id = Val(dtRowArray(0).Item("id"))
             End If
 
 
-            dtRowArray = Dt_HolidayGroup.Select("group_name='" & ddl_HolidayGroup.Text.Trim & "'")
+            dtRowArray = Dt_HolidayGroup.Select("group_name='" & ddl_HolidayGroup.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intHolidayGroup = Val(dtRowArray(0).Item("id"))
             End If
 
-            dtRowArray = Dt_ShiftGroup.Select("name='" & ddl_ShiftGroup.Text.Trim & "'")
+            dtRowArray = Dt_ShiftGroup.Select("name='" & ddl_ShiftGroup.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intShiftGroup = Val(dtRowArray(0).Item("id"))
             End If
 
-            dtRowArray = Dt_ShiftMst.Select("name='" & ddl_ShiftEmp.Text.Trim & "'")
+            dtRowArray = Dt_ShiftMst.Select("name='" & ddl_ShiftEmp.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intShiftID = Val(dtRowArray(0).Item("id"))
             End If
-            dtRowArray = Dt_Department.Select("name='" & ddlFDepartment.Text.Trim & "'")
+            dtRowArray = Dt_Department.Select("name='" & ddlFDepartment.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intFDeparment = Val(dtRowArray(0).Item("id"))
             End If
 
-            dtRowArray = dt_designation.Select("name='" & ddlFDesignatin.Text.Trim & "'")
+            dtRowArray = dt_designation.Select("name='" & ddlFDesignatin.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intFDesignation = Val(dtRowArray(0).Item("id"))
             End If
@@ -104,7 +104,7 @@ Partial Public Class frmStudentMaster
             ' and country IDs keep their old values when their list is empty or the name is not
             ' found.
             If Dt_FState_Per.Rows.Count > 0 Then
-                dtRowArray = Dt_FState_Per.Select("name='" & ddlFstate.Text.Trim & "'")
+                dtRowArray = Dt_FState_Per.Select("name='" & ddlFstate.Text.Trim.Replace("'", "''") & "'")
                 If dtRowArray.Length > 0 Then
                     intFstate = Val(dtRowArray(0).Item("id"))
                 End If
@@ -113,39 +113,39 @@ Partial Public Class frmStudentMaster
             End If
 
             If Dt_FCity_Per.Rows.Count > 0 Then
-                dtRowArray = Dt_FCity_Per.Select("name='" & ddlFcity.Text.Trim & "'")
+                dtRowArray = Dt_FCity_Per.Select("name='" & ddlFcity.Text.Trim.Replace("'", "''") & "'")
                 If dtRowArray.Length > 0 Then
                     intFcity = Val(dtRowArray(0).Item("id"))
                 End If
             End If
 
             If Dt_FCountry_Per.Rows.Count > 0 Then
-                dtRowArray = Dt_FCountry_Per.Select("name='" & ddlFCountry.Text.Trim & "'")
+                dtRowArray = Dt_FCountry_Per.Select("name='" & ddlFCountry.Text.Trim.Replace("'", "''") & "'")
                 If dtRowArray.Length > 0 Then
                     intFCountry = Val(dtRowArray(0).Item("id"))
                 End If
             End If
             ' Qualification and occupation IDs are assigned without Val, so the id column value is
             ' converted directly to Integer. These lookups fall back to 0 when no row matches.
-            dtRowArray = Dt_Qualification.Select("name='" & ddlFQualification.Text.Trim & "'")
+            dtRowArray = Dt_Qualification.Select("name='" & ddlFQualification.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intFQualification = dtRowArray(0).Item("id")
             Else
                 intFQualification = 0
             End If
 
-            dtRowArray = Dt_Department.Select("name='" & ddlMdepartment.Text.Trim & "'")
+            dtRowArray = Dt_Department.Select("name='" & ddlMdepartment.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intMDeparment = Val(dtRowArray(0).Item("id"))
             End If
 
-            dtRowArray = dt_designation.Select("name='" & ddlMdesignation.Text.Trim & "'")
+            dtRowArray = dt_designation.Select("name='" & ddlMdesignation.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intMDesignation = Val(dtRowArray(0).Item("id"))
             End If
 
             If Dt_MState_Per.Rows.Count > 0 Then
-                dtRowArray = Dt_MState_Per.Select("name='" & DDlMstate.Text.Trim & "'")
+                dtRowArray = Dt_MState_Per.Select("name='" & DDlMstate.Text.Trim.Replace("'", "''") & "'")
                 If dtRowArray.Length > 0 Then
                     intMstate = Val(dtRowArray(0).Item("id"))
                 End If
@@ -153,7 +153,7 @@ Partial Public Class frmStudentMaster
 
 
             If Dt_MCountry_Per.Rows.Count > 0 Then
-                dtRowArray = Dt_MCountry_Per.Select("name='" & ddlMcountry.Text.Trim & "'")
+                dtRowArray = Dt_MCountry_Per.Select("name='" & ddlMcountry.Text.Trim.Replace("'", "''") & "'")
                 If dtRowArray.Length > 0 Then
                     intMCountry = Val(dtRowArray(0).Item("id"))
                 End If
@@ -161,32 +161,32 @@ Partial Public Class frmStudentMaster
 
 
             If Dt_MCity_Per.Rows.Count > 0 Then
-                dtRowArray = Dt_MCity_Per.Select("name='" & ddlMcity.Text.Trim & "'")
+                dtRowArray = Dt_MCity_Per.Select("name='" & ddlMcity.Text.Trim.Replace("'", "''") & "'")
                 If dtRowArray.Length > 0 Then
                     intMcity = Val(dtRowArray(0).Item("id"))
                 End If
             End If
 
-            dtRowArray = Dt_Qualification.Select("name='" & ddlMqualification.Text.Trim & "'")
+            dtRowArray = Dt_Qualification.Select("name='" & ddlMqualification.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intMQualification = dtRowArray(0).Item("id")
             Else
                 intMQualification = 0
             End If
 
-            dtRowArray = Dt_Department.Select("name='" & ddlGdepartment.Text.Trim & "'")
+            dtRowArray = Dt_Department.Select("name='" & ddlGdepartment.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intGDeparment = Val(dtRowArray(0).Item("id"))
             End If
 
-            dtRowArray = dt_designation.Select("name='" & ddlGDesignation.Text.Trim & "'")
+            dtRowArray = dt_designation.Select("name='" & ddlGDesignation.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intGDesignation = Val(dtRowArray(0).Item("id"))
             End If
 
 
             If Dt_GState_Per.Rows.Count > 0 Then
-                dtRowArray = Dt_GState_Per.Select("name='" & ddlGstate.Text.Trim & "'")
+                dtRowArray = Dt_GState_Per.Select("name='" & ddlGstate.Text.Trim.Replace("'", "''") & "'")
                 If dtRowArray.Length > 0 Then
                     intGstate = Val(dtRowArray(0).Item("id"))
                 End If
@@ -194,7 +194,7 @@ Partial Public Class frmStudentMaster
 
 
             If Dt_GCountry_Per.Rows.Count > 0 Then
-                dtRowArray = Dt_GCountry_Per.Select("name='" & ddlGCountry.Text.Trim & "'")
+                dtRowArray = Dt_GCountry_Per.Select("name='" & ddlGCountry.Text.Trim.Replace("'", "''") & "'")
                 If dtRowArray.Length > 0 Then
                     intGCountry = Val(dtRowArray(0).Item("id"))
                 End If
@@ -203,34 +203,34 @@ Partial Public Class frmStudentMaster
 
 
             If Dt_GCity_Per.Rows.Count > 0 Then
-                dtRowArray = Dt_GCity_Per.Select("name='" & ddlGcity.Text.Trim & "'")
+                dtRowArray = Dt_GCity_Per.Select("name='" & ddlGcity.Text.Trim.Replace("'", "''") & "'")
                 If dtRowArray.Length > 0 Then
                     intGcity = Val(dtRowArray(0).Item("id"))
                 End If
             End If
 
-            dtRowArray = Dt_Qualification.Select("name='" & ddlGQualifiction.Text.Trim & "'")
+            dtRowArray = Dt_Qualification.Select("name='" & ddlGQualifiction.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intGQualification = dtRowArray(0).Item("id")
             Else
                 intGQualification = 0
             End If
 
-            dtRowArray = Dt_occupation.Select("name='" & ddlFOccupation.Text.Trim & "'")
+            dtRowArray = Dt_occupation.Select("name='" & ddlFOccupation.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intFOccuption = dtRowArray(0).Item("id")
             Else
                 intFOccuption = 0
             End If
 
-            dtRowArray = Dt_occupation.Select("name='" & ddlMOccupation.Text.Trim & "'")
+            dtRowArray = Dt_occupation.Select("name='" & ddlMOccupation.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intMOccuption = dtRowArray(0).Item("id")
             Else
                 intMOccuption = 0
             End If
 
-            dtRowArray = Dt_occupation.Select("name='" & ddlGoccuption.Text.Trim & "'")
+            dtRowArray = Dt_occupation.Select("name='" & ddlGoccuption.Text.Trim.Replace("'", "''") & "'")
             If dtRowArray.Length > 0 Then
                 intGOccuption = dtRowArray(0).Item("id")
             Else
