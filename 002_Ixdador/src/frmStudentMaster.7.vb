@@ -61,7 +61,7 @@ Partial Public Class frmStudentMaster
     ''' <summary>
     ''' Fills the department lists the same way. The fetch runs before any list is cleared, so a
     ''' failed fetch leaves all three lists with their earlier contents. An error ends the method
-    ''' without a message.
+    ''' with a message to the user.
     ''' </summary>
     Private Sub fill_Department()
         Try
@@ -100,12 +100,13 @@ Partial Public Class frmStudentMaster
             End If
 
         Catch x As Exception
+            ShowErrorMessage(x)
 
         End Try
     End Sub
 
     ''' <summary>
-    ''' Fills the qualification lists the same way. A failure ends the method without a message and
+    ''' Fills the qualification lists the same way. A failure ends the method with a message and
     ''' leaves the remaining lists untouched.
     ''' </summary>
     Private Sub fill_QUALIFICATION()
@@ -144,12 +145,13 @@ Partial Public Class frmStudentMaster
             End If
 
         Catch x As Exception
+            ShowErrorMessage(x)
 
         End Try
     End Sub
 
     ''' <summary>
-    ''' Fills the designation lists the same way. A failure ends the method without a message and
+    ''' Fills the designation lists the same way. A failure ends the method with a message and
     ''' leaves the remaining lists untouched.
     ''' </summary>
     Private Sub Fill_Degination()
@@ -188,6 +190,7 @@ Partial Public Class frmStudentMaster
             End If
 
         Catch x As Exception
+            ShowErrorMessage(x)
 
         End Try
 
