@@ -255,7 +255,7 @@ Partial Public Class frmStudentMaster
     End Function
     ''' <summary>
     ''' Returns the value from GetMaxMasterID. If that call throws, the message is shown and the
-    ''' function falls through to return 0.
+    ''' exception is raised again to the caller.
     ''' </summary>
     Public Function LoadMaxStuID() As Integer
         Using TORMENEX_Mast As New TORMENEXCommonMaster(G_ConString, "STU_MST", strDatabaseType, 1)
@@ -263,6 +263,7 @@ Partial Public Class frmStudentMaster
                 Return TORMENEX_Mast.GetMaxMasterID(strDatabaseType)
             Catch ex As Exception
                 MessageBox.Show(ex.Message.ToString)
+                Throw
             End Try
         End Using
     End Function
@@ -277,6 +278,7 @@ Partial Public Class frmStudentMaster
             If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' The picture is cleared first, so a refused or unreadable file leaves the box
                 ' empty.
+                If pic_EmpImage.Image IsNot Nothing Then pic_EmpImage.Image.Dispose()
                 pic_EmpImage.Image = Nothing
                 Dim fs As New System.IO.FileInfo(OpenFileDialog1.FileName)
                 Dim fileSize As Long
@@ -307,6 +309,7 @@ Partial Public Class frmStudentMaster
             If pic_EmpImage.Image Is Nothing Then Exit Sub
 
             If MessageBox.Show("Do you want to remove Student's photo ?", "Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                pic_EmpImage.Image.Dispose()
                 pic_EmpImage.Image = Nothing
                 ' The path is emptied together with the picture, so a removed photo is not saved.
                 strFile = ""
