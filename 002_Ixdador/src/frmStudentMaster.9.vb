@@ -8,14 +8,15 @@ Partial Public Class frmStudentMaster
             ' DrawRectangle covers width + 1 pixels, so 1 is taken off to keep the right and
             ' bottom edges visible.
             Dim newRect As Rectangle = New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
-            Dim newPen As Pen = New Pen(Color.Blue)
-            e.Graphics.DrawRectangle(newPen, newRect)
+            Using newPen As Pen = New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(newPen, newRect)
+            End Using
         End If
         GC.Collect()
     End Sub
 
     Private Sub Invalidate(ByVal sender As Object, ByVal e As System.EventArgs)
-        Me.Invalidate(sender, e)
+        MyBase.Invalidate()
     End Sub
     Private Sub lbl_Header_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_Header.MouseDown
         ' While the wizard is on, the form cannot be dragged.
