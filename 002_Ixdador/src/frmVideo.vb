@@ -15,7 +15,9 @@ Public Class frmVideo
             ' With FormBorderStyle None, the form draws its own 1-pixel frame. Width - 1 and
             ' Height - 1 keep the right and bottom edges inside the client area: a 1000x600 form
             ' is framed from 0,0 to 999,599.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using objPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(objPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         System.GC.Collect()
     End Sub
@@ -651,6 +653,7 @@ Public Class frmVideo
             Else
                 Me.WindowState = FormWindowState.Normal
             End If
+            blnWindowStatus = False
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -660,6 +663,7 @@ Public Class frmVideo
         Try
             blnWindowStatus = True
             Me.WindowState = FormWindowState.Minimized
+            blnWindowStatus = False
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
