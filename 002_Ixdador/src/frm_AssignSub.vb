@@ -119,7 +119,7 @@ Public Class frm_AssignSub
         Dim c As Control = sender
         ' Width - 1 and Height - 1 keep the right and bottom edges inside the form, e.g. 371 wide
         ' draws to x = 370.
-        If c.Name = Me.Name Then e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+        If c.Name = Me.Name Then e.Graphics.DrawRectangle(Pens.Blue, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
         GC.Collect()
     End Sub
     Private Sub Invalidate(ByVal sender As Object, ByVal e As System.EventArgs)
