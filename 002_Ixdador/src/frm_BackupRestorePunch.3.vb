@@ -147,7 +147,7 @@ Partial Public Class frm_BackupRestorePunch
                 dgv_ToDevice.CreateTextBox("server_ip", "server_ip", 0S, True, False)
                 dgv_ToDevice.CreateTextBox("UniqueId", "Unique Id", 100S, True, True)
 
-                dgv_Device.AlternatingRowsDefaultCellStyle.BackColor = Color.Bisque
+                dgv_ToDevice.AlternatingRowsDefaultCellStyle.BackColor = Color.Bisque
                 ' Freezing keeps the checkbox column in place during horizontal scrolling. It must
                 ' follow CreateCheckBox, which adds the "chk" column.
                 dgv_ToDevice.Columns("chk").Frozen = True
@@ -240,6 +240,7 @@ Partial Public Class frm_BackupRestorePunch
             ' one extra pixel. On a 400-pixel-wide form the right edge is drawn at x = 399.
             Dim r As New System.Drawing.Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
             g.DrawRectangle(p, r)
+            p.Dispose()
         End If
         GC.Collect()
     End Sub
