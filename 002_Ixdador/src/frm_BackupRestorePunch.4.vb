@@ -174,8 +174,10 @@ Partial Public Class frm_BackupRestorePunch
                                     End If
                                 Else
                                     Dim frm As New frmDeviceSdk
+                                    Dim connect As Boolean = False
+                                    Try
                                     frm.AxSBXPC.DotNET()
-                                    Dim connect As Boolean = Connect_SecurEye(frm.AxSBXPC, strDevCode, _
+                                    connect = Connect_SecurEye(frm.AxSBXPC, strDevCode, _
                                                   strIpAddress, strCommunication, intPortNum, _
                                                  intPassword, intCommPort, intbaudRate, strBrand)
                                     If connect = False Then
@@ -220,9 +222,14 @@ Partial Public Class frm_BackupRestorePunch
                                             frm.AxSBXPC.Disconnect()
                                         End If
                                     End If
+                                    Catch
+                                        If connect Then frm.AxSBXPC.Disconnect()
+                                        Throw
                                     ' The SDK form is disposed after every device, connected or
                                     ' not, so each device gets a fresh control.
-                                    frm.Dispose()
+                                    Finally
+                                        frm.Dispose()
+                                    End Try
                                 End If
                             ElseIf strBrand = "Cloud" Then
                                 Dim frm As New frmDeviceSdk
@@ -289,7 +296,7 @@ Partial Public Class frm_BackupRestorePunch
                                 ElseIf strProduct.ToUpper = "S-F1K".ToUpper Or strProduct.ToUpper = "S-F2K".ToUpper Then
                                     Dim connect As Boolean = Connect_hanvon(strIpAddress, intPortNum, intPassword)
                                     If connect = False Then
-                                        Continue For
+                                        GoTo nextCount
                                     ElseIf connect = blnConnect Then
                                         If rdRestore.Checked = True Then
                                             Dt_Emp_Failed = Restore_HanvonFace(strDevCode, strIpAddress, _
@@ -422,7 +429,14 @@ nextCount:
         For index = 0 To Ds_Permission.Tables(0).Rows.Count - 1
             ' card_no must convert to Integer because it is the enroll number sent to the
             ' terminal.
+            Err.Clear()
             intEnrollNumber = CInt(Ds_Permission.Tables(0).Rows(index)("card_no"))
+            If Err.Number <> 0 Then
+                Dim drBad As DataRow = Dt_Emp_Failed.NewRow
+                drBad.ItemArray = Ds_Permission.Tables(0).Rows(index).ItemArray
+                Dt_Emp_Failed.Rows.Add(drBad)
+                Continue For
+            End If
             intDeviceVal = 0
             blnEnableDevice = AxSBXPC.ModifyPrivilege(intDevCode, intEnrollNumber, _
                                                    intDevCode, intDeviceVal, intAdmin) 'to set Administrator right in device
@@ -463,8 +477,15 @@ nextCount:
         AxSBXPC.EnableDevice(intDevCode, 0)
         Dim pin2, desc1, result As String
         For index As Integer = 0 To dsEnrolls.Tables(0).Rows.Count - 1
+            Err.Clear()
             pin2 = CStr(dsEnrolls.Tables(0).Rows(index)("card_no"))
             desc1 = dsEnrolls.Tables(0).Rows(index)("name")
+            If Err.Number <> 0 Then
+                Dim drBad As DataRow = Dt_Emp_Failed.NewRow
+                drBad.ItemArray = dsEnrolls.Tables(0).Rows(index).ItemArray
+                Dt_Emp_Failed.Rows.Add(drBad)
+                Continue For
+            End If
             ' The SDK result is turned into text and back into a Boolean. A name that is not
             ' accepted adds that employee's row to the failed list.
             result = CStr(AxSBXPC.SetUserName1(intDevCode, pin2, desc1))
