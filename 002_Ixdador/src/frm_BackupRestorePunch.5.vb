@@ -10,8 +10,8 @@ Partial Public Class frm_BackupRestorePunch
             dgv_backup_failed.AutoGenerateColumns = False
             dgv_backup_failed.DataSource = Nothing
 
-            ' The empty check is on Dt_Emp, while the grid is bound to Dt_Emp_Failed.
-            If Dt_Emp.Rows.Count = 0 Then
+            ' The empty check is on Dt_Emp_Failed, the table the grid is bound to.
+            If Dt_Emp_Failed.Rows.Count = 0 Then
                 MsgBox("There is no backup for selected device and date")
                 Exit Sub
             End If
@@ -64,9 +64,8 @@ Partial Public Class frm_BackupRestorePunch
     End Sub
 
     Private Sub Backup_Employee()
-        ' From here on, a statement that fails does not stop the routine. Execution goes on with
-        ' the next line, so the reads below can continue with values left from an earlier record.
-        On Error Resume Next
+        ' A statement that fails ends the routine and the error goes to the caller, after the
+        ' Finally block below has released the pinned buffer and the SDK form.
 
         Dim pEnrollData As IntPtr
 
@@ -87,8 +86,10 @@ Partial Public Class frm_BackupRestorePunch
         Dim strFunctionName As String
 
         strFunctionName = ""
+        Try
         ' gTemplngEnrollData is pinned so that its address stays fixed while GetEnrollData1 writes
-        ' the template into it through pEnrollData. It is released only at the end of the loop.
+        ' the template into it through pEnrollData. It is released after the loop, or in the
+        ' Finally block when the routine ends early.
         EnrollDataHolder = GCHandle.Alloc(gTemplngEnrollData, GCHandleType.Pinned)
         pEnrollData = EnrollDataHolder.AddrOfPinnedObject()
         frmSDK = New frmDeviceSdk
@@ -149,7 +150,7 @@ Partial Public Class frm_BackupRestorePunch
             ' Records with finger number 50 or higher are skipped and never stored in dtEnroll.
             If intFingerNumber >= 50 Then Continue Do
             ' A failed read is retried for as long as the user answers Yes. No leaves this loop
-            ' and the record is still added below. Cancel leaves it and is handled next.
+            ' and the record is skipped below. Cancel leaves it and is handled next.
             Do While Not (intFingerNumber >= 50)
                 If frmSDK.AxSBXPC.GetEnrollData1(mMachineNumber, intEnroll_No, intFingerNumber, intPrivilege, pEnrollData.ToInt32, glngEnrollPData) = False Then
                     bErrorFlag = False
@@ -174,6 +175,7 @@ Partial Public Class frm_BackupRestorePunch
                 gGetState = False
                 Exit Sub
             End If
+            If bErrorFlag = False AndAlso result = MsgBoxResult.No Then GoTo cont
 
             ' A row that has the same enroll number, machine number and finger number is not added
             ' again. The progress label is still updated through cont.
@@ -259,6 +261,10 @@ cont:
 
         frmSDK.AxSBXPC.EnableDevice(mMachineNumber, -1)
         lblMessage.Text = "File Name"
+        Finally
+            If EnrollDataHolder.IsAllocated Then EnrollDataHolder.Free()
+            If frmSDK IsNot Nothing Then frmSDK.Dispose()
+        End Try
     End Sub
 
     Private Sub chk_All_ToDevice_CheckedChanged(sender As Object, e As EventArgs) Handles chk_All_ToDevice.CheckedChanged
@@ -384,6 +390,7 @@ cont:
 
         Dim bEnable As Boolean = False
         Dim bFlag As Boolean = False
+        Dim bAllDone As Boolean = True
         Dim intEnrollNo As Integer
         Dim intFPno As Integer
         Dim intPrivilage As Integer
@@ -396,6 +403,7 @@ cont:
 
             axCZKEM1.EnableDevice(intMchNo, False)
             For Each drCur In dbEnrollTble.Rows
+                bFlag = True
 
                 ' Parsing and then formatting drops leading zeros, so "00123" is sent as "123". A
                 ' value that is not numeric throws here, and this routine has no handler.
@@ -429,15 +437,20 @@ cont:
                     ' not name the user.
                     bFlag = axCZKEM1.SetStrCardNumber(strTemp)
                 End If
+                If bFlag = False Then bAllDone = False
             Next
         End If
 
         ' This runs even when the table is empty, so the clock is always refreshed and enabled
-        ' again and the message is always shown.
+        ' again and a message is always shown.
         axCZKEM1.RefreshData(intMchNo)
         axCZKEM1.EnableDevice(intMchNo, True)
         Me.Cursor = System.Windows.Forms.Cursors.Default
-        MsgBox("Successfully Upload User templates", MsgBoxStyle.Information, "Success")
+        If bAllDone Then
+            MsgBox("Successfully Upload User templates", MsgBoxStyle.Information, "Success")
+        Else
+            MsgBox("Some user templates could not be uploaded", MsgBoxStyle.Exclamation, "Upload")
+        End If
     End Sub
     Private Sub dgv_ToDevice_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_ToDevice.CellValueChanged
         Try
