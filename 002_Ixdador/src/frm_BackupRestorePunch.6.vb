@@ -5,12 +5,14 @@ Partial Public Class frm_BackupRestorePunch
 
 #Region " Variables Decalaration "
 
+    Private strEmpFieldNm As String
+
 #End Region
 
 #Region " Event Handling for Grid & Searching Concept "
 
     Private Sub dgv_Employee_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_Employee.CellEnter
-        strFieldNm = dgv_Employee.Columns(e.ColumnIndex).Name
+        strEmpFieldNm = dgv_Employee.Columns(e.ColumnIndex).Name
         lbl_Search.Text = "Search On " & dgv_Employee.Columns(e.ColumnIndex).HeaderText
     End Sub
 
@@ -54,13 +56,13 @@ Partial Public Class frm_BackupRestorePunch
                 ' The checked radio decides which table is bound to dgv_Employee, the device
                 ' permission table or Dt_Emp, so the filter goes to that one.
                 If rdDeleteDeviceAdmin.Checked = True Then
-                    ' The column comes from strFieldNm, which the CellEnter handlers of all three
-                    ' grids overwrite, so the last cell entered in any grid picks it. Convert to
+                    ' The column comes from strEmpFieldNm, which only the employee grid's
+                    ' CellEnter handler sets. Convert to
                     ' String lets numeric columns match by prefix, so "10" matches 10, 105 and
                     ' 1000. Quotes become spaces so typed text cannot end the filter literal.
-                    Ds_Permission.Tables(0).DefaultView.RowFilter = " Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ") & "%'  "
+                    Ds_Permission.Tables(0).DefaultView.RowFilter = " Convert([" & strEmpFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%'  "
                 Else
-                    Dt_Emp.DefaultView.RowFilter = " Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ") & "%'  "
+                    Dt_Emp.DefaultView.RowFilter = " Convert([" & strEmpFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%'  "
                 End If
             Else
                 If rdDeleteDeviceAdmin.Checked = True Then
@@ -224,7 +226,7 @@ Partial Public Class frm_BackupRestorePunch
                                 ' is one device, since only one may be checked.
                                 Grid_Permission()
                                 Fill_PermissionGrid()
-                                Dim frmSdk As New frmDeviceSdk
+                                Using frmSdk As New frmDeviceSdk
                                 frmSdk.AxSBXPC.DotNET()
                                 Dim resultConnect As Boolean = Connect_SecurEye(frmSdk.AxSBXPC, strDevCode, strIpAddress, strCommunication, intPortNum, intPassword, intCommPort, intbaudRate, strBrand)
                                 If resultConnect = False Then
@@ -232,7 +234,7 @@ Partial Public Class frm_BackupRestorePunch
                                     Me.lblStatus.Refresh()
                                     ' Red means the connection failed, green means users were
                                     ' read, and yellow means the device status was not ONLINE.
-                                    dgv_ToDevice.Rows(intcnt).DefaultCellStyle.BackColor = Color.Red
+                                    SetToDeviceRowColor(Dt_Perm.Rows(intcnt), Color.Red)
                                     Me.dgv_ToDevice.Refresh()
                                     MyProgress.Value += 1
                                     Continue For
@@ -243,18 +245,18 @@ Partial Public Class frm_BackupRestorePunch
                                     ' are skipped.
                                     Ds_Permission = Get_permission(frmSdk.AxSBXPC, dgv_Employee, dsEnrolls, Ds_Permission, Integer.Parse(strDevCode), "", False)
 
-                                    dgv_ToDevice.Rows(intcnt).DefaultCellStyle.BackColor = Color.Green
+                                    SetToDeviceRowColor(Dt_Perm.Rows(intcnt), Color.Green)
                                     Me.dgv_ToDevice.Refresh()
                                     ' The device is disconnected right after its users are read,
                                     ' before the next row is tried.
                                     frmSdk.AxSBXPC.Disconnect()
                                 End If
 
-                                frmSdk.Dispose()
+                                End Using
                             ElseIf strBrand = "Cloud" Then
                                 Grid_Permission()
                                 Fill_PermissionGrid()
-                                Dim frmSdk As New frmDeviceSdk
+                                Using frmSdk As New frmDeviceSdk
                                 frmSdk.AxSBXPC.DotNET()
                                 ' Cloud devices connect by UniqueId, where the other brands
                                 ' connect by device code.
@@ -262,7 +264,7 @@ Partial Public Class frm_BackupRestorePunch
                                 If resultConnect = False Then
                                     lblStatus.Text = "Device ID :" & strDevCode & ", Location : " & strDevLocation & " ,with IP Address :" & strIpAddress & " is not connected"
                                     Me.lblStatus.Refresh()
-                                    dgv_ToDevice.Rows(intcnt).DefaultCellStyle.BackColor = Color.Red
+                                    SetToDeviceRowColor(Dt_Perm.Rows(intcnt), Color.Red)
                                     Me.dgv_ToDevice.Refresh()
                                     MyProgress.Value += 1
                                     Continue For
@@ -271,17 +273,17 @@ Partial Public Class frm_BackupRestorePunch
                                     ' to True, instead of as a parsed number.
                                     Ds_Permission = Get_permission(frmSdk.AxSBXPC, dgv_Employee, dsEnrolls, Ds_Permission, intDeviceCode, strDevCode, True)
 
-                                    dgv_ToDevice.Rows(intcnt).DefaultCellStyle.BackColor = Color.Green
+                                    SetToDeviceRowColor(Dt_Perm.Rows(intcnt), Color.Green)
                                     Me.dgv_ToDevice.Refresh()
 
                                     frmSdk.AxSBXPC.Disconnect()
                                 End If
-                                frmSdk.Dispose()
+                                End Using
                             ElseIf strBrand = "Face" And strCommunication = "NETWORK" Then
 
                             End If
                         Else
-                            dgv_ToDevice.Rows(intcnt).DefaultCellStyle.BackColor = Color.Yellow
+                            SetToDeviceRowColor(Dt_Perm.Rows(intcnt), Color.Yellow)
                         End If
                     End If
                     MyProgress.Value += 1
@@ -294,9 +296,12 @@ Partial Public Class frm_BackupRestorePunch
             btn_Save.Enabled = True
         Catch ex As Exception
             ShowErrorMessage(ex)
+            HideWorking()
+            MyProgress.Visible = False
+            Return False
         End Try
-        ' Validation exits leave through Exit Function and return the default False. A finished
-        ' loop or a caught exception returns True.
+        ' Validation exits leave through Exit Function and return the default False, as does a
+        ' caught exception. A finished loop returns True.
         Return True
     End Function
 
@@ -386,7 +391,7 @@ Partial Public Class frm_BackupRestorePunch
 
             If txt_backupdev.Text.Trim.Length > 0 Then
                 ' The same prefix filter is applied to the backup device table.
-                Dt_Device.DefaultView.RowFilter = " Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_backupdev.Text.Trim, "'", " ") & "%'  "
+                Dt_Device.DefaultView.RowFilter = " Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_backupdev.Text.Trim, "'", " ")) & "%'  "
             Else
                 Dt_Device.DefaultView.RowFilter = ""
             End If
@@ -440,7 +445,7 @@ Partial Public Class frm_BackupRestorePunch
 
             If txt_restoredev.Text.Trim.Length > 0 Then
                 ' The same prefix filter is applied to the restore device table.
-                Dt_ToDevice.DefaultView.RowFilter = " Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_restoredev.Text.Trim, "'", " ") & "%'  "
+                Dt_ToDevice.DefaultView.RowFilter = " Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_restoredev.Text.Trim, "'", " ")) & "%'  "
             Else
                 Dt_ToDevice.DefaultView.RowFilter = ""
             End If
@@ -454,5 +459,27 @@ Partial Public Class frm_BackupRestorePunch
     Private Sub txt_clearEmp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_clearEmp.Click
         txt_Search.Text = String.Empty
 
+    End Sub
+
+    Private Function EscapeLikeValue(ByVal strValue As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In strValue
+            If c = "["c Or c = "]"c Or c = "*"c Or c = "%"c Then
+                sb.Append("[").Append(c).Append("]")
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString
+    End Function
+
+    Private Sub SetToDeviceRowColor(ByVal dr As DataRow, ByVal clr As Color)
+        For Each gr As DataGridViewRow In dgv_ToDevice.Rows
+            Dim drv As DataRowView = TryCast(gr.DataBoundItem, DataRowView)
+            If drv IsNot Nothing AndAlso drv.Row Is dr Then
+                gr.DefaultCellStyle.BackColor = clr
+                Exit For
+            End If
+        Next
     End Sub
 End Class
