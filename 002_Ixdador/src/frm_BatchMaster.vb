@@ -132,8 +132,8 @@ Public Shared Function ReleaseCapture() As Boolean
                 Dim dtrNewRow As DataRow
                 dtrNewRow = objDataSet.Tables("Master_info").NewRow
                 ' The id is fetched again just before the row is built, so the value read in Load
-                ' is not the one saved. If the fetch fails, LoadMaxBatchID returns 0.
-                intMaxbatchId = LoadMaxBatchID()
+                ' is not the one saved. If the fetch fails, the Catch below shows the error and no row is added.
+                intMaxbatchId = objTormenexCmnMastr.GetMaxMasterID(strDatabaseType)
                 dtrNewRow.Item("Id") = intMaxbatchId
                 dtrNewRow.Item("Batch_Code") = Trim(txt_BatchCode.Text)
                 dtrNewRow.Item("Batch_Name") = Trim(txt_BatchName.Text)
@@ -228,7 +228,7 @@ Public Shared Function ReleaseCapture() As Boolean
         ' Whole days from start to end. A negative value means the end date is before the start,
         ' and a same-day batch gives 0 and passes. Example: start 10/05, end 09/05 gives -1 and is
         ' rejected.
-        Dim iStartDate As Integer = CInt(DateDiff(DateInterval.Day, dtpFrom.Value, dtpend_date.Value))
+        Dim iStartDate As Integer = CInt(DateDiff(DateInterval.Day, dtpFrom.Value.Date, dtpend_date.Value.Date))
         If iStartDate < 0 Then
             MessageBox.Show("Please check...End Date should be greater than start Date", "Invalid date selection", MessageBoxButtons.OK, MessageBoxIcon.Error)
             dtpend_date.Focus()
@@ -277,7 +277,9 @@ EXIT_PATH:
         If pnl.Name = Me.Name Then
             ' Width - 1 and Height - 1 keep the rectangle inside the client area, so all four
             ' edges show.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Width - 1, Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Width - 1, Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
