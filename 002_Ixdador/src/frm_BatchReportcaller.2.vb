@@ -376,7 +376,9 @@ Partial Public Class frm_BatchReportcaller
         If ctControl.Name = Me.Name Then
             ' Width - 1 and Height - 1 keep the right and bottom edges of the 1-pixel rectangle
             ' inside the form. The name check limits drawing to the form itself.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
