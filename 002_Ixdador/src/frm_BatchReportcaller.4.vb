@@ -7,6 +7,9 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class frm_BatchReportcaller
     Inherits System.Windows.Forms.Form
 
+    Private strFieldNmBatch As String = String.Empty
+    Private strFieldNmSubject As String = String.Empty
+
 #Region "ComboBox Events"
 
     ''' <summary>
@@ -59,6 +62,7 @@ Partial Public Class frm_BatchReportcaller
             If blnLoad = True Then Exit Sub
             ' The column of the cell just entered becomes the column the search box filters on.
             strFieldNm = dgv_Batch.Columns(e.ColumnIndex).Name
+            strFieldNmBatch = strFieldNm
             lbl_searchbatch.Text = "Search " + dgv_Batch.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -119,9 +123,9 @@ Partial Public Class frm_BatchReportcaller
     ''' </summary>
     Private Sub txt_SearchBatch_TextChanged(sender As Object, e As System.EventArgs) Handles txt_SearchBatch.TextChanged
         Try
-            ' strFieldNm is shared by the batch and subject grids and holds the column of
-            ' whichever grid cell was entered last.
-            Search_Master_TextChanged(Dt_Batch, dgv_Batch, strFieldNm, txt_SearchBatch, Dt_SearchBatch)
+            ' strFieldNm is shared by every grid of the form, so the column last entered in
+            ' the batch grid is kept apart in strFieldNmBatch.
+            Search_Master_TextChanged(Dt_Batch, dgv_Batch, strFieldNmBatch, txt_SearchBatch, Dt_SearchBatch)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -160,6 +164,7 @@ Partial Public Class frm_BatchReportcaller
         Try
             If blnLoad = True Then Exit Sub
             strFieldNm = dgv_Subject.Columns(e.ColumnIndex).Name
+            strFieldNmSubject = strFieldNm
             lbl_Searchsubject.Text = "Search " + dgv_Subject.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -215,9 +220,8 @@ Partial Public Class frm_BatchReportcaller
     ''' </summary>
     Private Sub txt_SerachSubject_TextChanged(sender As Object, e As System.EventArgs) Handles txt_SerachSubject.TextChanged
         Try
-            ' strFieldNm is shared by the batch and subject grids and holds the column of
-            ' whichever grid cell was entered last.
-            Search_Master_TextChanged(Dt_Subject, dgv_Subject, strFieldNm, txt_SerachSubject, Dt_SearchSubject)
+            ' The column last entered in the subject grid, kept apart from the shared strFieldNm.
+            Search_Master_TextChanged(Dt_Subject, dgv_Subject, strFieldNmSubject, txt_SerachSubject, Dt_SearchSubject)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -366,8 +370,9 @@ Partial Public Class frm_BatchReportcaller
             End If
 
             ' The viewer is modal, so this form waits until the report is closed.
-            Dim Frm As New frmReportsViewer(Caller, strChildXML, dt_Startval, dt_Endval, "", "", Parameter1, Parameter2, Parameter3, Parameter4, Parameter5, Nothing, strFilterBy, strDbType)
-            Frm.ShowDialog()
+            Using Frm As New frmReportsViewer(Caller, strChildXML, dt_Startval, dt_Endval, "", "", Parameter1, Parameter2, Parameter3, Parameter4, Parameter5, Nothing, strFilterBy, strDbType)
+                Frm.ShowDialog()
+            End Using
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
