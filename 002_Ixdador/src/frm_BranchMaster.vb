@@ -116,6 +116,7 @@ Public Class frm_BranchMaster
                 txt_Suffix.Text = CStr(Dt_SelectedMaster.Rows(0).Item("suffix").ToString)
                 txt_padChar.Text = CStr(Dt_SelectedMaster.Rows(0).Item("pad_char").ToString)
                 txt_NumericWidth.Text = CStr(Dt_SelectedMaster.Rows(0).Item("numeric_width").ToString)
+                txt_StartingNo.Text = CStr(Dt_SelectedMaster.Rows(0).Item("start_no").ToString)
 
                 ' The stored country, state and city id values are put into the combo text exactly
                 ' as read.
@@ -271,7 +272,7 @@ Public Class frm_BranchMaster
 
                 ' The id is fetched again just before the insert and replaces the one fetched at
                 ' load.
-                intBranchId = LoadMaxEmpID()
+                intBranchId = objTORMENEX.GetMaxMasterID(strDatabaseType)
                 objrow.Item("id") = intBranchId
                 objrow.Item("name") = Trim(txt_Branch.Text.Trim())
                 objrow.Item("addressL1") = Trim(txt_Add1.Text.Trim())
@@ -389,9 +390,9 @@ Public Class frm_BranchMaster
     Private Sub Get_Master_Id()
         Try
             Dim drCSC() As DataRow
-            ' Each lookup matches on name alone across all tag types, and the first matching row
+            ' Each lookup matches on name, tag type and parent, and the first matching row
             ' wins.
-            drCSC = Dt_CountryStateCity.Select("name='" & ddl_Country.Text.Trim.Replace("'", "''") & "'")
+            drCSC = Dt_CountryStateCity.Select("name='" & ddl_Country.Text.Trim.Replace("'", "''") & "' and tag_type='COUNTRY'")
             If drCSC.Length > 0 Then
                 ' The id string is converted to Integer on assignment; a non-numeric id throws
                 ' into the Catch.
@@ -405,14 +406,14 @@ Public Class frm_BranchMaster
                 Exit Sub
             End If
 
-            drCSC = Dt_CountryStateCity.Select("name='" & ddl_State.Text.Trim.Replace("'", "''") & "'")
+            drCSC = Dt_CountryStateCity.Select("name='" & ddl_State.Text.Trim.Replace("'", "''") & "' and tag_type='STATE' and parent_id=" & intCountryId.ToString & "")
             If drCSC.Length > 0 Then
                 intStateId = Val(drCSC(0).Item("id"))
             Else
                 intStateId = -1
             End If
 
-            drCSC = Dt_CountryStateCity.Select("name='" & ddl_City.Text.Trim.Replace("'", "''") & "'")
+            drCSC = Dt_CountryStateCity.Select("name='" & ddl_City.Text.Trim.Replace("'", "''") & "' and tag_type='CITY' and parent_id=" & intStateId.ToString & "")
             If drCSC.Length > 0 Then
                 intCityId = Val(drCSC(0).Item("id"))
             Else
@@ -486,7 +487,9 @@ Public Class frm_BranchMaster
         If c.Name = Me.Name Then
             ' Width - 1 and Height - 1 keep the right and bottom edges of the outline inside the
             ' form; a rectangle of the full width would draw one pixel past the edge.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
