@@ -415,13 +415,13 @@ Public Class frm_ClassMaster
         Try
             Dim strquery As String
             Dim intMaxId As Integer
-            ' Period ids follow the master id. On MODIFY they start at intClassID + 1, so class 40
-            ' with three periods gives ids 41, 42 and 43. On NEW, LoadMaxClassID is called again
-            ' after the master insert.
+            ' New period ids start at the next free id from LoadMaxClassID. On NEW it is called
+            ' after the master insert, so the ids follow the master id. On MODIFY a stored period
+            ' keeps its own id, so the sections under it stay with it.
             If blnNew Then
                 intMaxId = LoadMaxClassID()
             Else
-                intMaxId = intClassID + 1
+                intMaxId = LoadMaxClassID()
             End If
 
             If Me.dgv_Semester.Rows.Count > 0 Then
@@ -429,7 +429,11 @@ Public Class frm_ClassMaster
                     Dim objDataRow As DataRow
                     objDataRow = objDataSet.Tables("Master_info").NewRow
 
-                    objDataRow("id") = intMaxId
+                    If dgv_Semester.Columns.Contains("id") AndAlso Val(dgv_Semester.Item("id", i).Value & "") > 0 Then
+                        objDataRow("id") = Val(dgv_Semester.Item("id", i).Value & "")
+                    Else
+                        objDataRow("id") = intMaxId
+                    End If
                     objDataRow("class_name") = txt_classname.Text
                     objDataRow("disp_name") = dgv_Semester.Item("disp_name", i).Value.ToString().Trim
                     objDataRow("section_name") = ""
@@ -736,6 +740,7 @@ Public Class frm_ClassMaster
             ' cells get digit-only input.
             If dgv_Semester.CurrentCell.ColumnIndex = 2 Or dgv_Semester.CurrentCell.ColumnIndex = 11 Then
                 TxtBox = CType(e.Control, TextBox)
+                RemoveHandler TxtBox.KeyPress, AddressOf TextBox_KeyPress
                 AddHandler TxtBox.KeyPress, AddressOf TextBox_KeyPress
             End If
         Catch ex As Exception
