@@ -298,7 +298,7 @@ Public Class frm_CommonMaster
         If cc.Name = Me.Name Then
             ' Width-1 and Height-1 keep the 1-pixel frame inside the form. At 395x169 it spans
             ' (0,0) to (394,168).
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, _
+            e.Graphics.DrawRectangle(Pens.Blue, New Rectangle(0, 0, _
             Me.Width - 1, Me.Height - 1))
         End If
         System.GC.Collect()
