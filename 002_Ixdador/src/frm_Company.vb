@@ -153,7 +153,7 @@ Public Class frm_Company
             Next
 
         Catch ex As Exception
-            MsgBox(ex.Message)
+            Throw
         End Try
 
     End Sub
@@ -219,7 +219,7 @@ Public Class frm_Company
             Add_CompRules()
 
         Catch ex As Exception
-            MsgBox(ex.Message)
+            Throw
         End Try
 
     End Sub
@@ -230,7 +230,15 @@ Public Class frm_Company
         If ddl_UserId.Visible = True Then
             Get_User_Id()
         Else
-            intUserID = 1
+            ' While the user field is hidden, the stored owner is kept; user ID 1 is used only if
+            ' it cannot be found.
+            If Dt_User.Rows.Count = 0 Then
+                Using objUsr As TORMENEXCommonMaster = New TORMENEXCommonMaster(G_ConString, "USER", strDatabaseType, 1)
+                    Dt_User = objUsr.GetMaster(0, strDatabaseType).Tables("Master_info")
+                End Using
+            End If
+            Get_User_Id()
+            If intUserID = 0 Then intUserID = 1
         End If
         Using objMst As TORMENEXCommonMaster = New TORMENEXCommonMaster(G_ConString, "COMPMST", strDatabaseType, 1)
 
@@ -290,14 +298,15 @@ Public Class frm_Company
             comparr = New MTGCComboBoxItem() {New MTGCComboBoxItem("Yes", "", "", ""), _
                                               New MTGCComboBoxItem("No", "", "", "")}
 
+            Dim strTag As String = ddl_IsVisible.Text.Trim
             ddl_IsVisible.SelectedIndex = -1
             ddl_IsVisible.Items.Clear()
 
             ddl_IsVisible.LoadingType = CustomComboBox.CaricamentoCombo.Manuale
             ddl_IsVisible.Items.AddRange(comparr)
-            ' The first item is "Yes", and it is selected whether or not the record had a
-            ' different comp_tag.
-            ddl_IsVisible.SelectedIndex = 0
+            ' The first item is "Yes"; it is selected unless the current value was "No", which is
+            ' kept.
+            If strTag = "No" Then ddl_IsVisible.SelectedIndex = 1 Else ddl_IsVisible.SelectedIndex = 0
             If blnNew = True And ddl_IsVisible.Items.Count > 0 Then ddl_IsVisible.SelectedIndex = 0
             '========================================================
 
@@ -609,8 +618,8 @@ Public Class frm_Company
                 ddl_UserId.Visible = True
                 ddl_IsVisible.Enabled = True
                 ddl_UserId.Enabled = True
-                ' The combos are reloaded every time the fields are shown, which replaces any
-                ' value loaded by Fill_Data.
+                ' The combos are reloaded every time the fields are shown, which replaces the
+                ' user loaded by Fill_Data; the visibility value is kept.
                 Fill_Combo()
                 blnVisible = True
             Else
@@ -631,7 +640,9 @@ Public Class frm_Company
             OpenFileDialog1.Filter = "Image Files|*.gif;*.jpg;*.jpeg;*.bmp;*.wmf;*.png"
 
             If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                Dim oldImage As Image = pic_CompLogo.Image
                 pic_CompLogo.Image = Nothing
+                If oldImage IsNot Nothing Then oldImage.Dispose()
                 ' Image.FromFile keeps the file open for as long as the image is in use.
                 pic_CompLogo.Image = Image.FromFile(OpenFileDialog1.FileName)
                 strFile = OpenFileDialog1.FileName
