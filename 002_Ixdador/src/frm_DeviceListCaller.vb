@@ -600,7 +600,9 @@ Public Class frm_DeviceListCaller
         Dim Ctl As Control
         Ctl = CType(sender, Control)
         If Ctl.Name = Me.Name Then
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using oPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(oPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
