@@ -115,7 +115,9 @@ Public Class frm_EmpStuAttDetail
         If c.Name = Me.Name Then
             ' One is subtracted so the right and bottom lines stay inside the client area; at 690
             ' wide they are drawn at x 0 to 689.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
