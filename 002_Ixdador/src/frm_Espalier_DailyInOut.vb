@@ -198,7 +198,9 @@ Public Class frm_Espalier_DailyInOut
         If Ctl.Name = Me.Name Then
             ' Width - 1 and Height - 1 keep the rectangle's right and bottom edges inside the
             ' form.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using objPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(objPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
