@@ -107,11 +107,17 @@ Public Class frm_ImportStudent
                     ' The CSV is read from a copy in the startup folder. A same-named earlier copy
                     ' is removed first because File.Copy without overwrite throws if the target
                     ' exists.
-                    If File.Exists(strFilepath & Path.GetFileName(strFileNm)) Then
-                        File.Delete(strFilepath & Path.GetFileName(strFileNm))
+                    If Not String.Equals(Path.GetFullPath(strFileNm), Path.GetFullPath(strFilepath & Path.GetFileName(strFileNm)), StringComparison.OrdinalIgnoreCase) Then
+                        If File.Exists(strFilepath & Path.GetFileName(strFileNm)) Then
+                            File.Delete(strFilepath & Path.GetFileName(strFileNm))
+                        End If
+                        File.Copy(strFileNm, strFilepath & Path.GetFileName(strFileNm))
                     End If
-                    File.Copy(strFileNm, strFilepath & Path.GetFileName(strFileNm))
                     Call Get_Record(strFilepath, Path.GetFileName(strFileNm))
+                    If DtDistinct_Result Is Nothing Then
+                        btnOperation.Text = "&Browse"
+                        Exit Sub
+                    End If
                     Call Fill_Grid()
                     Call Fill_Duplicategrid()
                 End If
@@ -154,7 +160,7 @@ Public Class frm_ImportStudent
                     Next
                     Call Fill_Duplicategrid()
                 Else
-                    MessageBox.Show("Total:" & DtDistinct_Result.Rows.Count & " record imported successfully", "Import Completed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Total:" & DtDistinct_Result.Rows.Count & " record imported successfully", "Import Completed", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     btnOperation.Enabled = False
                 End If
             End If
@@ -454,7 +460,7 @@ Public Class frm_ImportStudent
         ' The form has no border, so one is drawn here. Width - 1 and Height - 1 keep the right
         ' and bottom edges inside the form; on a 1006-pixel-wide form the right edge is at x =
         ' 1005.
-        If pnl.Name = Me.Name Then e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+        If pnl.Name = Me.Name Then e.Graphics.DrawRectangle(Pens.Blue, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
         GC.Collect()
     End Sub
     Private Sub Invalidate(ByVal sender As Object, ByVal e As EventArgs)
@@ -541,7 +547,7 @@ Public Class frm_ImportStudent
             If File.Exists(_FilePath) Then
                 File.Delete(_FilePath)
             End If
-            IO.File.WriteAllText(_FilePath, strHeader)
+            IO.File.WriteAllText(_FilePath, strHeader.TrimEnd(","c))
             MessageBox.Show("Template has been downloaded", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
             txtPath.Text = ""
             btnOperation.Text = "&Browse"
