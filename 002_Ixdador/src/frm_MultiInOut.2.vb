@@ -105,7 +105,9 @@ ByVal e As System.Windows.Forms.MouseEventArgs)
         If cntrl.Name = Me.Name Then
             ' DrawRectangle covers width + 1 pixels, so Width - 1 keeps the right and bottom edges
             ' visible.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
