@@ -77,6 +77,7 @@ Partial Public Class frm_MultiInOut
                         dt_Startval = dtp_From.Value
                         dt_Endval = dtp_From.Value
                     ElseIf ddl_FilterBy.Text.Trim.ToUpper = "PERIOD WISE" Then
+                        If Validation() Then Exit Sub
                         dt_Startval = dtp_From.Value
                         dt_Endval = dtp_Till.Value
                     Else
