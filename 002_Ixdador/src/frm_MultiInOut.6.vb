@@ -1,14 +1,16 @@
 Partial Public Class frm_MultiInOut
     Inherits System.Windows.Forms.Form
 
+    Private strBranchFieldNm As String
+
 
 #Region " Search Control "
 
     Private Sub txt_SearchBranch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_SearchBranch.TextChanged
         Try
-            ' strFieldNm is shared by every grid on the form. It holds the column last entered in
-            ' whichever grid was entered most recently, so the search runs on that column.
-            Search_Master_TextChanged(Dt_Branch, dgv_Branch, strFieldNm, txt_SearchBranch, Dt_SearchBranch)
+            ' strBranchFieldNm holds the column last entered in the branch grid, so the search runs
+            ' on that column. Until a branch cell is entered, the shared strFieldNm is used.
+            Search_Master_TextChanged(Dt_Branch, dgv_Branch, If(strBranchFieldNm, strFieldNm), txt_SearchBranch, Dt_SearchBranch)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -19,6 +21,7 @@ Partial Public Class frm_MultiInOut
             ' strFieldNm and the label from being set by binding.
             If blnLoad = True Then Exit Sub
             strFieldNm = dgv_Branch.Columns(e.ColumnIndex).Name
+            strBranchFieldNm = strFieldNm
             Lbl_SearchBranch.Text = "Search " & dgv_Branch.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -243,6 +246,7 @@ Partial Public Class frm_MultiInOut
             Else
                 ' With no fields listed there is nothing to remove, so the list stays empty.
                 If txt_DispFields.Text.Trim.Length = 0 Then txt_DispFields.Text = txt_DispFields.Text.Replace(strFld, "") : Exit Sub
+                If txt_DispFields.Text.Trim = strFld Then txt_DispFields.Text = "" : Exit Sub
                 If strFld.ToUpper = "BRANCH" And txt_DispFields.Text.EndsWith(strFld) Then
                     ' Eight characters are ", " plus the six letters of "Branch". For example,
                     ' "Code, Branch" (12 characters) becomes "Code". The cut uses the trimmed
@@ -252,6 +256,7 @@ Partial Public Class frm_MultiInOut
                     ' When the field is last in the list, its leading ", " is removed with it.
                     txt_DispFields.Text = txt_DispFields.Text.Replace(", " & strFld, "")
                 Else
+                    If txt_DispFields.Text.StartsWith(strFld & ", ") Then txt_DispFields.Text = txt_DispFields.Text.Substring(strFld.Length + 2) : Exit Sub
                     ' A field in the middle loses one separator. For example, unchecking Name in
                     ' "Code, Name, Grade" gives "Code, Grade".
                     txt_DispFields.Text = txt_DispFields.Text.Replace(", " & strFld & ", ", ", ")
