@@ -80,6 +80,7 @@ Partial Public Class frm_ReportCaller
             Dim rect As Rectangle = New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
 
             graphics.DrawRectangle(GBorder, rect)
+            GBorder.Dispose()
         End If
 
         GC.Collect()
