@@ -323,6 +323,18 @@ Partial Public Class frm_ReportCaller
         End Try
     End Sub
 
+    Private Sub dgv_Grade_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv_Grade.CurrentCellDirtyStateChanged
+        Try
+            If blnLoad = True Then Exit Sub
+            If TypeOf (dgv_Grade.CurrentCell) Is DataGridViewCheckBoxCell Then
+                dgv_Grade.CommitEdit(DataGridViewDataErrorContexts.Commit)
+                Filter_EmployeeList()
+            End If
+        Catch ex As Exception
+            ShowErrorMessage(ex)
+        End Try
+    End Sub
+
     Private Sub dgv_ShiftGroup_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_ShiftGroup.CellValueChanged
         Try
             If blnLoad = True Then Exit Sub
