@@ -774,7 +774,7 @@ Public Class frm_RosterAssign
                     Try
                         dt = BCLcommon.CheckRosterAssignment(iShift, strTableName, strDatabaseType)
                     Catch ex As Exception
-
+                        Throw
                     End Try
 
                     ' A non-empty result means these employees already hold a roster for the
@@ -835,13 +835,16 @@ Public Class frm_RosterAssign
 
         ' Moving the current cell off the tick column ends any pending tick edit before the rows
         ' are read.
-        dgv_EmployeeDetails.CurrentCell = dgv_EmployeeDetails.Item(2, 0)
+        If dgv_EmployeeDetails.RowCount > 0 Then
+            dgv_EmployeeDetails.CurrentCell = dgv_EmployeeDetails.Item(2, 0)
+        End If
         dgv_EmployeeDetails.Focus()
         Dim Msg As MsgBoxResult
         Msg = MessageBox.Show("Do you want to delete?", "Please Confirm...", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If Msg = MsgBoxResult.Yes Then
 
             ' The roster id is taken from Col4, the id field.
+            If ddl_Shift.SelectedItem Is Nothing Then Exit Sub
             Dim iShif As Integer = Integer.Parse(ddl_Shift.SelectedItem.Col4)
 
             If dgv_EmployeeDetails.RowCount > 0 Then
@@ -852,10 +855,10 @@ Public Class frm_RosterAssign
             Dim dt_chk As New DataTable
             Dim dt_Employee As New DataTable
 
-            ' The same steps as in btn_Save_Click turn the ticked rows into a table of employee
-            ' ids.
+            ' Steps like those in btn_Save_Click turn the ticked rows shown in the grid into a
+            ' table of employee ids.
             dt_Employees.AcceptChanges()
-            dt_Employee = dt_Employees.Copy
+            dt_Employee = dt_Employees.DefaultView.ToTable()
             Dim split() As String = "chk,employee_id".Split(",")
 
             dt_Employee.DefaultView.RowFilter = "chk=1 or chk=true"
@@ -943,9 +946,10 @@ Public Class frm_RosterAssign
     End Sub
 
     Private Sub btn_VideoHelp_Click(sender As Object, e As EventArgs) Handles btn_VideoHelp.Click
-        Dim obj As New frmVideo("ROSTERSCHEDULER")
-        obj.ShowInTaskbar = True
-        obj.ShowDialog()
+        Using obj As New frmVideo("ROSTERSCHEDULER")
+            obj.ShowInTaskbar = True
+            obj.ShowDialog()
+        End Using
     End Sub
 
     Private Sub Timer_VidoHelp_Tick(sender As Object, e As EventArgs) Handles Timer_VidoHelp.Tick
