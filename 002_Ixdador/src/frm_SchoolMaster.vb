@@ -94,10 +94,10 @@ Public Class frm_SchoolMaster
                 Me.txt_Principle.Text = IIf(IsDBNull(Dt_SelectedMaster.Rows(0)("principle_nm")), "", Dt_SelectedMaster.Rows(0)("principle_nm"))
                 Me.txt_Board_University.Text = IIf(IsDBNull(Dt_SelectedMaster.Rows(0)("board_nm")), "", Dt_SelectedMaster.Rows(0)("board_nm"))
                 Me.txt_Afilt_Code.Text = IIf(IsDBNull(Dt_SelectedMaster.Rows(0)("reg_no")), "", Dt_SelectedMaster.Rows(0)("reg_no"))
-                Me.dtp_Afl_Date.Value = IIf(IsDBNull(Dt_SelectedMaster.Rows(0)("afl_validity")), "", Dt_SelectedMaster.Rows(0)("afl_validity"))
+                Me.dtp_Afl_Date.Value = IIf(IsDBNull(Dt_SelectedMaster.Rows(0)("afl_validity")), Me.dtp_Afl_Date.Value, Dt_SelectedMaster.Rows(0)("afl_validity"))
                 Me.ddl_category.Text = IIf(IsDBNull(Dt_SelectedMaster.Rows(0)("school_category")), "", Dt_SelectedMaster.Rows(0)("school_category"))
                 Me.txt_Certificate.Text = IIf(IsDBNull(Dt_SelectedMaster.Rows(0)("title")), "", Dt_SelectedMaster.Rows(0)("title"))
-                Me.dtp_EstbYear.Value = Convert.ToDateTime(Dt_SelectedMaster.Rows(0)("establish_date"))
+                Me.dtp_EstbYear.Value = If(IsDBNull(Dt_SelectedMaster.Rows(0)("establish_date")), Me.dtp_EstbYear.Value, Convert.ToDateTime(Dt_SelectedMaster.Rows(0)("establish_date")))
                 Me.txt_email.Text = IIf(IsDBNull(Dt_SelectedMaster.Rows(0)("email_id")), "", Dt_SelectedMaster.Rows(0)("email_id"))
                 ' The logo is decoded only when the column holds a non-empty byte array. Otherwise
                 ' the picture box stays blank.
@@ -139,11 +139,13 @@ Public Class frm_SchoolMaster
                  {New MTGCComboBoxItem("Primary", "", "", ""), _
                   New MTGCComboBoxItem("Secondary", "", "", ""), _
                   New MTGCComboBoxItem("Sr.Secondary", "", "", "")}
+            Dim strCategory As String = ddl_category.Text
             ddl_category.SelectedIndex = -1
             ddl_category.Items.Clear()
             ddl_category.LoadingType = CustomComboBox.CaricamentoCombo.Manuale
             ddl_category.Items.AddRange(list)
             ddl_category.SelectedIndex = 0
+            If blnEdit AndAlso strCategory.Trim.Length > 0 Then ddl_category.Text = strCategory
             Fill_stateRes_Combo()
             Fill_CityRes_Combo()
 
@@ -211,7 +213,8 @@ Public Class frm_SchoolMaster
 
 
             ' Each level is looked up only when the level above resolved to a non-zero ID. A
-            ' failed match leaves the earlier ID in place rather than resetting it to 0.
+            ' failed country or state match leaves the earlier ID in place; a failed city match
+            ' resets the city ID to 0.
             dr = Dt_CountryStateCity.Select("name='" & Me.ddl_Country.Text.Trim.Replace("'", "''") & "' and tag_type='COUNTRY'")
             If dr.Length > 0 Then
                 intCountryID = Val(dr(0)("id"))
@@ -227,6 +230,8 @@ Public Class frm_SchoolMaster
                     dr = Dt_CountryStateCity.Select("name='" & Me.ddl_City.Text.Trim.Replace("'", "''") & "' and parent_id=" & intStateID.ToString & "")
                     If dr.Length > 0 Then
                         intCityID = Val(dr(0)("id"))
+                    Else
+                        intCityID = 0
                     End If
                 End If
             End If
@@ -332,8 +337,8 @@ Public Class frm_SchoolMaster
 
     End Sub
     ''' <summary>
-    ''' If fetching the ID throws, the message is shown and the function returns the Integer default
-    ''' 0.
+    ''' If fetching the ID throws, the message is shown and the exception is passed on to the
+    ''' caller.
     ''' </summary>
     Function LoadMaxDriverID() As Integer
         Using objCommon As New BCLEFM.TORMENEXCommonMaster(m_Variable.G_ConString, "SCHOOLMST", strDatabaseType, 1)
@@ -341,6 +346,7 @@ Public Class frm_SchoolMaster
                 Return objCommon.GetMaxMasterID(strDatabaseType)
             Catch ex As Exception
                 MessageBox.Show(ex.Message.ToString)
+                Throw
             End Try
         End Using
     End Function
@@ -506,7 +512,9 @@ Public Class frm_SchoolMaster
 
                 ' The picture is cleared before the size check, so a rejected file leaves the box
                 ' empty while strFile keeps any earlier choice.
+                Dim oldImage As Image = Me.pic_SchoolLogo.Image
                 Me.pic_SchoolLogo.Image = Nothing
+                If oldImage IsNot Nothing Then oldImage.Dispose()
                 Dim fi As New System.IO.FileInfo(OpenFileDialog1.FileName)
                 ' Dividing with / gives a Double, which is rounded when stored as Long. 10,700
                 ' bytes is 10.45 KB, rounds to 10 and is accepted. 10,800 bytes is 10.55 KB,
@@ -516,7 +524,9 @@ Public Class frm_SchoolMaster
                     MessageBox.Show("Image size should be less than 10 KB", "Size Is Too Large", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit Sub
                 End If
-                pic_SchoolLogo.Image = Image.FromFile(OpenFileDialog1.FileName)
+                Using imgFile As Image = Image.FromFile(OpenFileDialog1.FileName)
+                    pic_SchoolLogo.Image = New Bitmap(imgFile)
+                End Using
                 ' strFile is set only after the image loads. Save uses a non-empty strFile to
                 ' upload the logo.
                 strFile = OpenFileDialog1.FileName
