@@ -373,8 +373,9 @@ Public Class frm_StudentGroupMaster
             blnApplied = False
             For i = 0 To dgv_RulesList.Rows.Count - 1
                 blnApplied = IIf(IsDBNull(dgv_RulesList.Item("applied", i).Value), 0, dgv_RulesList.Item("applied", i).Value.ToString.Trim)
+                intRuleId = IIf(IsDBNull(dgv_RulesList.Item("rule_id", i).Value), 0, dgv_RulesList.Item("rule_id", i).Value.ToString.Trim)
 
-                If intRuleId = 1 Then
+                If intRuleId = 1 And blnApplied Then
                     If IIf(IsDBNull(dgv_RulesList.Item("time_value", i).Value), 0, dgv_RulesList.Item("time_value", i).Value.ToString.Trim) = 0 Then
                         MessageBox.Show("Please Enter Numeric Value....for Rule No :  " & intRuleId, "Require", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         dgv_RulesList.Item("deduct_value", i).Selected = True
@@ -412,7 +413,7 @@ Public Class frm_StudentGroupMaster
                     ' The id is read again after the user confirms, so the group is saved under
                     ' the id current at save time, not the one shown at load.
                     intCate_ID = LoadMaxID()
-                    If AddCategoryMaster() Then
+                    If intCate_ID <> 0 AndAlso AddCategoryMaster() Then
                         AddCategoryMaster_Tra()
                         Add_WeeklyOff_II()
                         MessageBox.Show(ResultMessage(m_Variable.MessageBoxMessage.Save), GetCaption(m_Variable.Caption.Save), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -667,12 +668,14 @@ Public Class frm_StudentGroupMaster
                     BCLmodule.DeleteMaster(intCate_ID.ToString, date_Applicable, 0, strDatabaseType)
                 End Using
             End If
-            AddCategoryMaster()
+            If Not AddCategoryMaster() Then
+                Throw New Exception("Update Student Group Failed")
+            End If
             AddCategoryMaster_Tra()
             Add_WeeklyOff_II()
 
         Catch ex As Exception
-            ShowErrorMessage(ex)
+            Throw
         End Try
     End Sub
 #End Region
@@ -826,6 +829,7 @@ Public Class frm_StudentGroupMaster
             Pen = New Pen(Color.Blue)
             rec = New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
             e.Graphics.DrawRectangle(Pen, rec)
+            Pen.Dispose()
         End If
 
         GC.Collect()
