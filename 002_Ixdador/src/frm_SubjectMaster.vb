@@ -229,15 +229,14 @@ Public Class frm_SubjectMaster
         End Try
     End Function
     ''' <summary>
-    ''' If the lookup fails, the message is shown and 0 is returned, since Nothing becomes 0 for an
-    ''' Integer.
+    ''' If the lookup fails, the exception is passed on to the caller, which shows the message.
     ''' </summary>
     Public Function LoadMaxSubjectID() As Integer
         Using BCLCM As New BCLEFM.TORMENEXCommonMaster(G_ConString, "SUBJECTMST", strDatabaseType, 1)
             Try
                 Return BCLCM.GetMaxMasterID(strDatabaseType)
             Catch ex As Exception
-                MessageBox.Show(ex.Message.ToString)
+                Throw
             End Try
             Return Nothing
         End Using
