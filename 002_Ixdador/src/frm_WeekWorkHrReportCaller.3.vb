@@ -12,11 +12,12 @@ Partial Public Class frm_WeekWorkHrReportCaller
         ' the form itself.
         If (Control.Name = Me.Name) Then
             Dim gr As Graphics = e.Graphics
-            Dim borderPen As New Pen(Color.Blue)
+            Using borderPen As New Pen(Color.Blue)
             ' Width and height are reduced by 1 so the right and bottom edges fall inside the
             ' drawable area.
             Dim borderRect As New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
             gr.DrawRectangle(borderPen, borderRect)
+            End Using
         End If
         ' Collects garbage on every paint of the form.
         GC.Collect()
