@@ -237,6 +237,7 @@ Partial Public Class frm_WeekWorkHrReportCaller
     ''' </summary>
     Private Sub btn_Generate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Generate.Click
         Try
+            strErrorMsg = ""
             df = New MyProgress()
             Dim Dt_ReportData As New DataTable, Dt_TempData As New DataTable
             ' Filtering a copy keeps the grid's own DefaultView filter unchanged.
@@ -347,12 +348,13 @@ Partial Public Class frm_WeekWorkHrReportCaller
                 strErrorMsg = "Outlook 2007 not configured"
             End If
         Catch ex As Exception
+            strErrorMsg = ex.Message
             df.Close()
             df.Dispose()
             ShowErrorMessage(ex)
         Finally
             ' This runs on every exit, including the early Exit Sub paths. In those cases the log
-            ' receives whatever strErrorMsg last held.
+            ' receives the empty strErrorMsg set at the start of this run.
             ExportErrorLog(strErrorMsg)
         End Try
     End Sub
