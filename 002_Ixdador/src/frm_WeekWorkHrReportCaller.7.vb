@@ -221,7 +221,7 @@ Partial Public Class frm_WeekWorkHrReportCaller
                 "</td>" & _
                 "<td style ='border-collapse: collapse;border-top: 1px solid black;text-align: right;padding-right:5px;'>" & _
                 "<pre style='font-family:verdana;color:white;font-size:12px;'>On Dated : " & DateTime.Now.ToString() & "</pre>" & _
-                "<td>" & _
+                "</td>" & _
                 "</tr>" & _
                 "<tr >" & _
                 "<td colspan='2' style ='width:800px;border:1px solid black;padding-left:5px;' valign ='top''>" & _
@@ -360,10 +360,13 @@ Partial Public Class frm_WeekWorkHrReportCaller
             SmtpMail.EnableSsl = True
 
             ' Send blocks the calling thread until the server answers.
-            SmtpMail.Send(m_Message)
-
-            'Clean up Attachment
-            m_Message.Dispose()
+            Try
+                SmtpMail.Send(m_Message)
+            Finally
+                'Clean up Attachment
+                m_Message.Dispose()
+                SmtpMail.Dispose()
+            End Try
             Return True
         Catch SmtpEx As Net.Mail.SmtpException
             Return False
