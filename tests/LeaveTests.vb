@@ -173,6 +173,22 @@ Public Class LeaveTests
         Assert.Equal(13.0, CDbl(LeaveEntryRow(1).Rows(0)("balance")))
     End Sub
 
+    ' A leave year from July: a January leave lowers the balance of the year it falls in, not the year before.
+    <Fact>
+    Public Sub Leave_entry_lowers_the_balance_of_its_own_leave_year_only()
+        Dim strCon As String = LeaveDatabase(True)
+        Dim dtStart As New Date(If(Date.Today.Month >= 7, Date.Today.Year, Date.Today.Year - 1), 7, 1)
+        ApplyGroup(dtStart.AddYears(-1))
+        ApplyGroup(dtStart)
+        Dim dtLeave As New Date(dtStart.Year + 1, 1, 5)
+        While dtLeave.DayOfWeek <> DayOfWeek.Monday
+            dtLeave = dtLeave.AddDays(1)
+        End While
+        Assert.Equal({"Save", "Save"}, SaveEntry("LEAVE", dtLeave, dtLeave, "CL").ToArray())
+        Dim dtLeaveRows As DataTable = Query(strCon, "select balance from emp_leave where employee_id=1 and leave_id=20 order by for_year")
+        Assert.Equal({CObj(10.0), 9.0}, dtLeaveRows.Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
+    End Sub
+
     <Fact>
     Public Sub Leave_entry_refuses_more_days_than_the_balance_an_overlap_and_a_weekly_off()
         Dim strCon As String = LeaveDatabase(True)
