@@ -440,7 +440,10 @@ Public Class StudentTests
         frm.DDLSTRUCKOFF.Text = "YES"
         frm.txtRemarks.Text = "Fee due"
         frm.txtFEmail.Text = "ravi@example.com"
+        frm.ddlGQualifiction.Text = "MA"
         Assert.Equal({"Update: Do you want to update the record?", strSaved}, Click(frm.btn_Save).ToArray())
+        ' The guardian's qualification is his own, not the father's (none given).
+        Assert.Equal(19, CInt(Query(strCon, "select g_qualification from parent_detail where student_id=" & intStudent).Rows(0)(0)))
         dt = Query(strCon, "select s.struck_off, s.struck_remarks, s.class_id, p.f_email from student_master s left join parent_detail p on p.student_id=s.student_id where s.student_id=" & intStudent)
         Assert.Equal("Y", dt.Rows(0)("struck_off"))
         Assert.Equal("Fee due", dt.Rows(0)("struck_remarks"))
