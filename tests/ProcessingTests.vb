@@ -141,6 +141,22 @@ Public Class ProcessingTests
         Assert.Equal({#3/6/2024 9:58:00 AM#, #3/6/2024 6:35:00 PM#}, dt.AsEnumerable().Select(Function(r) CDate(r(0))).ToArray())
     End Sub
 
+    ' A punch in the last minute of the day is listed, so Save (which clears the whole day) writes it back.
+    <Fact>
+    Public Sub Employee_wise_punch_keeps_a_punch_of_the_last_minute_of_the_day()
+        Dim strCon As String = PunchDatabase()
+        Punch(strCon, 1, "2024-03-06 09:58")
+        Punch(strCon, 1, "2024-03-06 23:59:30")
+        Dim frm As New frmPunch_Correction(1, "Asha", "MODIFY", #3/6/2024#, #3/6/2024#, "101", 1, 0, "PUNCH_CORRECTION", "SQL")
+        frm.Show()
+        Application.DoEvents()
+        Assert.Equal(#3/6/2024 11:59:30 PM#, CDate(frm.dgv_Attendance.Item("out_time", 0).Value))
+        Assert.Contains("Record Save", WithDialogs(Sub() frm.btn_Save.PerformClick()))
+
+        Dim dt As DataTable = Rows(strCon, "select Att_PunchRecDate from Tran_DeviceAttRec where Emp_id=1 order by Att_PunchRecDate")
+        Assert.Equal({#3/6/2024 9:58:00 AM#, #3/6/2024 11:59:30 PM#}, dt.AsEnumerable().Select(Function(r) CDate(r(0))).ToArray())
+    End Sub
+
     ' F10 removes the chosen pair (not the last one shown), and Save leaves its punches out.
     <Fact>
     Public Sub Employee_wise_punch_F10_removes_the_chosen_punch_for_good()
