@@ -113,10 +113,9 @@ Partial Public Class DalCommonMaster
             emp_code = drow(1).ToString
             leave_name = drow(2).ToString
 
-            ' The cell text must be at least ten characters long. A shorter value throws here,
-            ' outside any Try, and ends the whole import.
-            leave_from = drow(3).ToString.Substring(0, 10)
-            leave_till = drow(4).ToString.Substring(0, 10)
+            ' Only the first ten characters are kept; a shorter value is kept whole.
+            leave_from = Microsoft.VisualBasic.Left(drow(3).ToString, 10)
+            leave_till = Microsoft.VisualBasic.Left(drow(4).ToString, 10)
 
             leave_status = drow(5).ToString
             approver_name = drow(6).ToString
