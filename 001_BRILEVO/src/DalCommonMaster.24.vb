@@ -260,10 +260,12 @@ Partial Public Class DalCommonMaster
 
                         sqlCmd.Parameters.Clear()
 
-                        ' Lowers the balance for the same employee, group and leave as the entry.
+                        ' Lowers the balance for the same employee, group and leave as the entry, in the
+                        ' leave year (for_year to a year later) that holds the leave's start.
                         ' For example, 10 - 3 = 7 for a three-day full-day row, and 10 - 0.5 = 9.5
                         ' for a half day.
-                        leave_entry_sql = "UPDATE EMP_LEAVE SET balance = balance - " & taken & "  WHERE EMPLOYEE_ID = " & emp_id & "  AND  LEAVE_GROUP = " & lvGrpId & " AND LEAVE_ID = " & leaveId & " "
+                        leave_entry_sql = "UPDATE EMP_LEAVE SET balance = balance - " & taken & "  WHERE EMPLOYEE_ID = " & emp_id & "  AND  LEAVE_GROUP = " & lvGrpId & " AND LEAVE_ID = " & leaveId & " AND FOR_YEAR <= @dt_Leave_From AND DATEADD(year, 1, FOR_YEAR) > @dt_Leave_From"
+                        sqlCmd.Parameters.Add("@dt_Leave_From", SqlDbType.DateTime, 8).Value = dbl_FrmDt.Date
                         sqlCmd.CommandText = leave_entry_sql
                         sqlCmd.ExecuteNonQuery()
                         sqlCmd.Parameters.Clear()
@@ -293,7 +295,9 @@ Partial Public Class DalCommonMaster
                         acessCmd.ExecuteNonQuery()
                         acessCmd.Parameters.Clear()
 
-                        leave_entry_sql = "UPDATE EMP_LEAVE SET balance = balance - " & taken & "  WHERE EMPLOYEE_ID = " & emp_id & "  AND  LEAVE_GROUP = " & lvGrpId & " AND LEAVE_ID = " & leaveId & " "
+                        leave_entry_sql = "UPDATE EMP_LEAVE SET balance = balance - " & taken & "  WHERE EMPLOYEE_ID = " & emp_id & "  AND  LEAVE_GROUP = " & lvGrpId & " AND LEAVE_ID = " & leaveId & " AND FOR_YEAR <= ? AND DATEADD('yyyy', 1, FOR_YEAR) > ?"
+                        acessCmd.Parameters.Add("@dt_Leave_From", OleDb.OleDbType.Date, 8).Value = dbl_FrmDt.Date
+                        acessCmd.Parameters.Add("@dt_Leave_From2", OleDb.OleDbType.Date, 8).Value = dbl_FrmDt.Date
                         acessCmd.CommandText = leave_entry_sql
                         acessCmd.ExecuteNonQuery()
                         acessCmd.Parameters.Clear()
