@@ -531,20 +531,24 @@ Partial Public Class DalCommonMaster : Inherits DALBase
                 ' arrQuery.
                 AccessCommand = Nothing
 
-                ' Subtracts the amount taken from the matching emp_leave row. For example, a
-                ' balance of 12 and taken of 1.5 leave 10.5. If no row matches all three keys, the
+                ' Subtracts the amount taken from the matching emp_leave row of the leave year
+                ' (for_year to a year later) that holds leave_from. For example, a
+                ' balance of 12 and taken of 1.5 leave 10.5. If no row matches, the
                 ' update changes nothing and raises no error. Nothing in this statement stops the
                 ' balance from going below zero.
                 SQL = "update emp_leave set balance=(balance-?) where employee_id=? and leave_id=?" _
-                    & " and leave_group=?"
+                    & " and leave_group=? and for_year<=? and dateadd('yyyy',1,for_year)>?"
 
-                ' The ? markers bind in call order: taken, employee_id, leave_id, leave_group.
+                ' The ? markers bind in call order: taken, employee_id, leave_id, leave_group,
+                ' then leave_from twice.
                 ' This is not the column order of the insert above.
                 InitializeCommand(strDbtype)
                 AddParameter("@taken", OleDb.OleDbType.Decimal, 10, Master.Tables("Master_info").Rows(0)("taken"))
                 AddParameter("@employee_id", OleDb.OleDbType.Integer, 32, Master.Tables("Master_info").Rows(0)("employee_id"))
                 AddParameter("@leave_id", OleDb.OleDbType.Integer, 32, Master.Tables("Master_info").Rows(0)("leave_id"))
                 AddParameter("@leave_group", OleDb.OleDbType.Integer, 32, Master.Tables("Master_info").Rows(0)("leave_group"))
+                AddParameter("@leave_from", OleDb.OleDbType.Date, 16, Master.Tables("Master_info").Rows(0)("leave_from"))
+                AddParameter("@leave_from2", OleDb.OleDbType.Date, 16, Master.Tables("Master_info").Rows(0)("leave_from"))
                 ' The update is queued second. Both commands sit in arrQuery, and this branch
                 ' executes neither of them.
                 arrQuery.Add(AccessCommand)
