@@ -312,13 +312,15 @@ Partial Public Class DalCommonMaster
                 Me.AddParameter("@id", OleDbType.Integer, 32, Master.Tables("Master_info").Rows(0).Item("id"))
                 arrQuery.Add(Me.AccessCommand)
                 AccessCommand = Nothing
-                SQL = "update emp_leave set balance=((balance + ?) - ?) where employee_id=? and leave_id=?"
+                SQL = "update emp_leave set balance=((balance + ?) - ?) where employee_id=? and leave_id=? and for_year<=? and dateadd('yyyy',1,for_year)>?"
                 InitializeCommand(strDbtype)
 
                 Me.AddParameter("@pre_taken", OleDbType.Decimal, 10, Master.Tables("Master_info").Rows(0).Item("pre_taken"))
                 Me.AddParameter("@taken", OleDbType.Decimal, 10, Master.Tables("Master_info").Rows(0).Item("taken"))
                 Me.AddParameter("@employee_id", OleDbType.Integer, 32, Master.Tables("Master_info").Rows(0).Item("employee_id"))
                 Me.AddParameter("@leave_id", OleDbType.Integer, 32, Master.Tables("Master_info").Rows(0).Item("leave_id"))
+                Me.AddParameter("@leave_from", OleDbType.Date, 16, Master.Tables("Master_info").Rows(0).Item("leave_from"))
+                Me.AddParameter("@leave_from2", OleDbType.Date, 16, Master.Tables("Master_info").Rows(0).Item("leave_from"))
                 arrQuery.Add(Me.AccessCommand)
 
             ElseIf Me.strMasterTag.ToUpper = "UPDATE_EMP_LEAVE" Then
