@@ -274,6 +274,21 @@ Public Class BackupUtilityTests
         End Using
         Assert.Equal({"2", "1007", 10, 4321}, Rows("select Device_Id,Enroll_No,Finger_No,Password from Mst_DevBackup").Rows.Cast(Of DataRow).Single().ItemArray)
     End Sub
+
+    ' An S-B7C terminal is read through H_Bio (Backup_Hseries): its card, password and template rows.
+    <Fact>
+    Public Sub Backup_takes_the_card_password_and_template_of_an_S_B7C_terminal()
+        AddTerminalRow(1, 5005, "Standard", "S-B7C")
+        AddTerminal(5005, {"users.txt", "1007" & vbTab & "Asha" & vbTab & "0" & vbTab & "4321" & vbTab & "1007"}, {"templates.txt", "1007" & vbTab & "1" & vbTab & "0" & vbTab & "A1B2C3"})
+        Using frm As New frmBackUpFingre("SQL")
+            frm.Show()
+            Application.DoEvents()
+            CType(frm.dgvDev.DataSource, DataTable).Rows(0)("chk") = 1
+            ClosingMessageBoxes(AddressOf frm.cmdBackUp.PerformClick)
+            Assert.Equal("Backup Successfully taken", frm.lblStatus.Text)
+        End Using
+        Assert.Equal({"0:0", "10:4321", "11:1007"}, Rows("select Finger_No,Password from Mst_DevBackup where Device_Id='1' and Enroll_No='1007' order by Finger_No").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1)).ToArray())
+    End Sub
 End Class
 
 ''' <summary>Backup and Utility: a face terminal's faces, loaded as frmBackUpFingre loads them, reach tbl_FaceBackup.</summary>
