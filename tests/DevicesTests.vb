@@ -367,6 +367,31 @@ Public Class RestoreUtilityTests
         End Using
         Assert.StartsWith("1007" & vbTab & vbTab & "0" & vbTab & vbTab & "1007", File.ReadAllLines(TerminalFile(5006, "users.txt"))(1))
     End Sub
+
+    ' An S-B7C terminal is written through H_Bio (Restore_Hseries): each user keeps its own
+    ' privilege, password and card.
+    <Fact>
+    Public Sub The_backup_goes_onto_an_S_B7C_terminal_with_each_user_s_privilege_password_and_card()
+        AddTerminalRow(1, 5005)
+        AddTerminalRow(2, 5006, "Standard", "S-B7C")
+        AddTerminal(5006, {"users.txt"})
+        Exec("insert into Mst_DevBackup (Device_Id,Enroll_No,Finger_No,Privilige,Password,comp_id) values ('1','1007',10,1,4321,1)",
+             "insert into Mst_DevBackup (Device_Id,Enroll_No,Finger_No,Privilige,Password,comp_id) values ('1','1007',11,1,1007,1)",
+             "insert into Mst_DevBackup (Device_Id,Enroll_No,Finger_No,Privilige,Password,comp_id) values ('1','2002',11,0,2002,1)")
+        Using frm As New frm_BackupRestorePunch("SQL")
+            frm.Show()
+            frm.btnLoadData.PerformClick()
+            ClickCell(frm.dgv_Device, "chk", 0)
+            For Each row As DataRow In CType(frm.dgv_Employee.DataSource, DataTable).Rows
+                row("chk") = 1
+            Next
+            CType(frm.dgv_ToDevice.DataSource, DataTable).Rows(0)("chk") = 1
+            Assert.Empty(ClosingMessageBoxes(AddressOf frm.btn_Save.PerformClick))
+            Assert.Equal("Finish Working", frm.lblStatus.Text)
+        End Using
+        Assert.Equal({"1007" & vbTab & "Asha Rao" & vbTab & "1" & vbTab & "4321" & vbTab & "1007", "2002" & vbTab & "NA" & vbTab & "0" & vbTab & vbTab & "2002"},
+                     File.ReadAllLines(TerminalFile(5006, "users.txt")).Skip(1).Select(Function(l) String.Join(vbTab, l.Split(ChrW(9)).Take(5))).ToArray())
+    End Sub
 End Class
 
 ''' <summary>Punch Download (frmAutoDown) and Import AGL Log (frmImportTxtNew) keep each punch once.</summary>
