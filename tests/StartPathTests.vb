@@ -401,6 +401,43 @@ Public Class StartPathTests
         End Try
     End Sub
 
+    ''' <summary>A restore answered No leaves the program on its own database, not on master.</summary>
+    <Fact>
+    Public Sub A_restore_answered_No_leaves_the_program_on_its_own_database()
+        Dim strCon As String = fixture.NewDatabase()
+        Dim strDatabase As String = New SqlConnectionStringBuilder(strCon).InitialCatalog
+        Dim strFolder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(strFolder)
+        File.WriteAllText(Path.Combine(strFolder, "CalvitraInstituteAtt.bak"), "")
+        Dim strPrevDatabaseNm As String = m_Variable.G_strDatabaseNm, strPrevConString As String = m_Variable.G_ConString
+        Try
+            UseServer(ServerOf(strCon), "Server", 3)
+            m_Variable.G_strDatabaseNm = strDatabase
+            Using objTime As New Time(), watch As New Dialogs(objTime)
+                GetType(Time).GetField("strDbtype", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(objTime, "SQL")
+                watch.OnForm = Function(frm)
+                                   If TypeOf DialogOf(frm) Is FolderBrowserDialog Then
+                                       PickFolder(frm, strFolder)
+                                   ElseIf frm.Text = "Please Confirm" Then
+                                       Press(frm, "No")
+                                   Else
+                                       Return False
+                                   End If
+                                   Return True
+                               End Function
+                objTime.RestoreUtility.PerformClick()
+                Assert.Equal("Canceled by User", watch.Captions.Last())
+            End Using
+            Assert.Equal(strDatabase, m_Variable.G_strDatabaseNm)
+            Assert.Contains("Initial Catalog=" & strDatabase & ";", m_Variable.G_ConString)
+        Finally
+            Directory.Delete(strFolder, True)
+            m_Variable.intGlobalAppType = 2
+            m_Variable.G_strDatabaseNm = strPrevDatabaseNm
+            m_Variable.G_ConString = strPrevConString
+        End Try
+    End Sub
+
     ''' <summary>
     ''' The trial's registry values and licence file (the test's own) and the company_rules licence
     ''' row, joined, to compare before and after.
