@@ -454,6 +454,7 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
             ModGeneral.ShowErrorMessage(ex)
         End Try
     End Sub
+    Private strFieldNmSchool As String = String.Empty
     Private Sub dgv_school_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_school.CellEnter
         Try
 
@@ -461,6 +462,7 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
             ' run the filter.
             If blnLoad Then Exit Sub
             strFieldNm = dgv_school.Columns(e.ColumnIndex).Name
+            strFieldNmSchool = strFieldNm
             Lbl_SearchSchool.Text = "Search " & dgv_school.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ModGeneral.ShowErrorMessage(ex)
@@ -509,8 +511,8 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
     Private Sub txt_SearchSchool_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_SearchSchool.TextChanged
         Try
             ' Searches the column last entered in the school grid, which CellEnter stores in
-            ' strFieldNm.
-            ModGeneral.Search_Master_TextChanged(Dt_School, dgv_school, strFieldNm, txt_SearchSchool, Dt_SearchSchool)
+            ' strFieldNmSchool.
+            ModGeneral.Search_Master_TextChanged(Dt_School, dgv_school, strFieldNmSchool, txt_SearchSchool, Dt_SearchSchool)
         Catch ex As Exception
             ModGeneral.ShowErrorMessage(ex)
         End Try
