@@ -3,6 +3,9 @@ Imports System.Text
 Partial Public Class frm_BatchReportcaller
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>The column last entered in each grid, which that grid's search box filters on.</summary>
+    Private strFieldNmSchool, strFieldNmBranch, strFieldNmClass, strFieldNmStudent As String
+
     Private Sub HeaderCheckBox_MouseClick(sender As Object, e As MouseEventArgs)
         HeaderCheckBoxClick(CType(sender, CheckBox))
     End Sub
@@ -198,9 +201,10 @@ Partial Public Class frm_BatchReportcaller
         Try
             ' Skipped during load, while the grids are being filled and their events fire.
             If blnLoad Then Exit Sub
-            ' strFieldNm is shared by every grid. Each search box therefore searches the column
-            ' last entered in whichever grid had focus.
+            ' strFieldNm is shared by every grid, so each grid also keeps its own column for
+            ' its search box.
             strFieldNm = dgv_school.Columns(e.ColumnIndex).Name
+            strFieldNmSchool = strFieldNm
             Lbl_SearchSchool.Text = "Search " & dgv_school.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -250,7 +254,7 @@ Partial Public Class frm_BatchReportcaller
 
     Private Sub txt_SearchSchool_TextChanged(sender As Object, e As EventArgs) Handles txt_SearchSchool.TextChanged
         Try
-            Search_Master_TextChanged(Dt_School, dgv_school, strFieldNm, txt_SearchSchool, Dt_SearchSchool)
+            Search_Master_TextChanged(Dt_School, dgv_school, strFieldNmSchool, txt_SearchSchool, Dt_SearchSchool)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -262,7 +266,7 @@ Partial Public Class frm_BatchReportcaller
 
     Private Sub txt_SearchBranch_TextChanged(sender As Object, e As EventArgs) Handles txt_SearchBranch.TextChanged
         Try
-            Search_Master_TextChanged(dt_Branch, dgv_Branch, strFieldNm, txt_SearchBranch, Dt_Searchbranch)
+            Search_Master_TextChanged(dt_Branch, dgv_Branch, strFieldNmBranch, txt_SearchBranch, Dt_Searchbranch)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -272,6 +276,7 @@ Partial Public Class frm_BatchReportcaller
         Try
             If blnLoad Then Exit Sub
             strFieldNm = dgv_Branch.Columns(e.ColumnIndex).Name
+            strFieldNmBranch = strFieldNm
             Lbl_SearchBranch.Text = "Search " & dgv_Branch.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -316,7 +321,7 @@ Partial Public Class frm_BatchReportcaller
 
     Private Sub txt_Searchclass_TextChanged(sender As Object, e As EventArgs) Handles txt_Searchclass.TextChanged
         Try
-            Search_Master_TextChanged(Dt_class, dgv_Class, strFieldNm, txt_Searchclass, Dt_Searchclass)
+            Search_Master_TextChanged(Dt_class, dgv_Class, strFieldNmClass, txt_Searchclass, Dt_Searchclass)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -326,6 +331,7 @@ Partial Public Class frm_BatchReportcaller
         Try
             If blnLoad Then Exit Sub
             strFieldNm = dgv_Class.Columns(e.ColumnIndex).Name
+            strFieldNmClass = strFieldNm
             Lbl_Searchclass.Text = "Search " & dgv_Class.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -430,7 +436,7 @@ Partial Public Class frm_BatchReportcaller
 
     Private Sub txt_SearchStudent_TextChanged(sender As Object, e As EventArgs) Handles txt_SearchStudent.TextChanged
         Try
-            Search_Master_TextChanged(Dt_student, dgv_Student, strFieldNm, txt_SearchStudent, Dt_SearchStudent)
+            Search_Master_TextChanged(Dt_student, dgv_Student, strFieldNmStudent, txt_SearchStudent, Dt_SearchStudent)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -440,6 +446,7 @@ Partial Public Class frm_BatchReportcaller
         Try
             If blnLoad Then Exit Sub
             strFieldNm = dgv_Student.Columns(e.ColumnIndex).Name
+            strFieldNmStudent = strFieldNm
             Lbl_SearchStudent.Text = "Search " & dgv_Student.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
