@@ -10,6 +10,8 @@ Public Class frm_ReportcallerStudentInfo
     Dim strCall As String
     Dim Filter As String
     Dim strFieldNm As String
+    ' The column last entered in each grid, which that grid's search box filters on.
+    Dim strFieldNmSchool, strFieldNmBranch, strFieldNmClass, strFieldNmStudent As String
 
     Dim blnLoad As Boolean
     Dim blnAllChecked As Boolean
@@ -652,9 +654,10 @@ Public Class frm_ReportcallerStudentInfo
     Private Sub dgv_school_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_school.CellEnter
         Try
             If blnLoad = True Then Exit Sub
-            ' strFieldNm is shared by all four grids. It holds the column last entered in any of
-            ' them, and every search box searches on it.
+            ' strFieldNm is shared by all four grids, so each grid also keeps its own column for
+            ' its search box.
             strFieldNm = dgv_school.Columns(e.ColumnIndex).Name
+            strFieldNmSchool = strFieldNm
             Lbl_SearchSchool.Text = "Search " & dgv_school.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -708,7 +711,7 @@ Public Class frm_ReportcallerStudentInfo
 
     Private Sub txt_SearchSchool_TextChanged(sender As Object, e As EventArgs) Handles txt_SearchSchool.TextChanged
         Try
-            Search_Master_TextChanged(Dt_School, dgv_school, strFieldNm, txt_SearchSchool, Dt_SearchSchool)
+            Search_Master_TextChanged(Dt_School, dgv_school, strFieldNmSchool, txt_SearchSchool, Dt_SearchSchool)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -720,7 +723,7 @@ Public Class frm_ReportcallerStudentInfo
 
     Private Sub txt_SearchBranch_TextChanged(sender As Object, e As EventArgs) Handles txt_SearchBranch.TextChanged
         Try
-            Search_Master_TextChanged(dt_Branch, dgv_Branch, strFieldNm, txt_SearchBranch, Dt_Searchbranch)
+            Search_Master_TextChanged(dt_Branch, dgv_Branch, strFieldNmBranch, txt_SearchBranch, Dt_Searchbranch)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -730,6 +733,7 @@ Public Class frm_ReportcallerStudentInfo
         Try
             If blnLoad = True Then Exit Sub
             strFieldNm = dgv_Branch.Columns(e.ColumnIndex).Name
+            strFieldNmBranch = strFieldNm
             Lbl_SearchBranch.Text = "Search " & dgv_Branch.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -779,7 +783,7 @@ Public Class frm_ReportcallerStudentInfo
 
     Private Sub txt_Searchclass_TextChanged(sender As Object, e As EventArgs) Handles txt_Searchclass.TextChanged
         Try
-            Search_Master_TextChanged(Dt_class, dgv_Class, strFieldNm, txt_Searchclass, Dt_Searchclass)
+            Search_Master_TextChanged(Dt_class, dgv_Class, strFieldNmClass, txt_Searchclass, Dt_Searchclass)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -789,6 +793,7 @@ Public Class frm_ReportcallerStudentInfo
         Try
             If blnLoad = True Then Exit Sub
             strFieldNm = dgv_Class.Columns(e.ColumnIndex).Name
+            strFieldNmClass = strFieldNm
             Lbl_Searchclass.Text = "Search " & dgv_Class.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -889,7 +894,7 @@ Public Class frm_ReportcallerStudentInfo
 
     Private Sub txt_SearchStudent_TextChanged(sender As Object, e As EventArgs) Handles txt_SearchStudent.TextChanged
         Try
-            Search_Master_TextChanged(Dt_student, dgv_Student, strFieldNm, txt_SearchStudent, Dt_SearchStudent)
+            Search_Master_TextChanged(Dt_student, dgv_Student, strFieldNmStudent, txt_SearchStudent, Dt_SearchStudent)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -900,6 +905,7 @@ Public Class frm_ReportcallerStudentInfo
         Try
             If blnLoad = True Then Exit Sub
             strFieldNm = dgv_Student.Columns(e.ColumnIndex).Name
+            strFieldNmStudent = strFieldNm
             Lbl_SearchStudent.Text = "Search " & dgv_Student.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
