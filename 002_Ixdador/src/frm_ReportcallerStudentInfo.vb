@@ -1058,8 +1058,9 @@ Public Class frm_ReportcallerStudentInfo
             Parameter2 = "Student Information Report"
             ' The report viewer receives today's date for both dates, the session id in Parameter1
             ' and the bracketed field list in strFld.
-            Dim frm As New frmReportsViewer(Caller, strEmpID.ToString(), Now.Date, Now.Date, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, strFld, "", "", Nothing, "", strDbType)
-            frm.ShowDialog()
+            Using frm As New frmReportsViewer(Caller, strEmpID.ToString(), Now.Date, Now.Date, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, strFld, "", "", Nothing, "", strDbType)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
