@@ -448,7 +448,9 @@ Public Class frm_ReportcallerStudentInfo
         If ctl.Name = Me.Name Then
             ' The form has no border style, so a 1-pixel border is drawn by hand. Width-1 and
             ' Height-1 keep the right and bottom edges inside the client area.
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
