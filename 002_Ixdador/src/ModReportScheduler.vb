@@ -105,11 +105,12 @@ Module ModReportScheduler
                 For Each strFile As String In lstFiles
                     objMail.Attachments.Add(New Attachment(strFile))
                 Next
-                Dim objClient As New SmtpClient(dtSetup.Rows(0)("smtp_server").ToString.Trim, CInt(dtSetup.Rows(0)("smtp_port")))
-                objClient.UseDefaultCredentials = False
-                objClient.Credentials = New Net.NetworkCredential(dtSetup.Rows(0)("username").ToString.Trim, dtSetup.Rows(0)("password").ToString.Trim)
-                objClient.EnableSsl = True
-                objClient.Send(objMail)
+                Using objClient As New SmtpClient(dtSetup.Rows(0)("smtp_server").ToString.Trim, CInt(dtSetup.Rows(0)("smtp_port")))
+                    objClient.UseDefaultCredentials = False
+                    objClient.Credentials = New Net.NetworkCredential(dtSetup.Rows(0)("username").ToString.Trim, dtSetup.Rows(0)("password").ToString.Trim)
+                    objClient.EnableSsl = True
+                    objClient.Send(objMail)
+                End Using
             End Using
             Return True
         Catch ex As Exception
