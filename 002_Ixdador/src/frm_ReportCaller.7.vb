@@ -10,13 +10,17 @@ Partial Public Class frm_ReportCaller
 
 #Region "Default Data Grid Handlers"
 
+    ' The column last entered in each of these grids, which that grid's search box filters on.
+    Private strFieldNmDesig, strFieldNmGrade, strFieldNmShiftGroup, strFieldNmShift, strFieldNmEmp As String
+
     Private Sub dgv_Department_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_Department.CellEnter
         Try
             ' blnLoad skips this while the grids are being filled, so loading does not change the
             ' search field or label.
             If blnLoad Then Exit Sub
             ' strFieldNm is one field shared by every grid on the form, so entering a cell in any
-            ' grid changes the column that every search box filters on.
+            ' grid changes the column that the company, branch and department search boxes filter
+            ' on; the other grids keep their own column apart.
             strFieldNm = dgv_Department.Columns(e.ColumnIndex).Name
             Lbl_SearchDept.Text = "Search " & dgv_Department.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
@@ -36,7 +40,7 @@ Partial Public Class frm_ReportCaller
 
     Private Sub txt_SearchDesig_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_SearchDesig.TextChanged
         Try
-            Search_Master_TextChanged(Dt_Designation, dgv_Designation, strFieldNm, txt_SearchDesig, Dt_SearchDesignation)
+            Search_Master_TextChanged(Dt_Designation, dgv_Designation, strFieldNmDesig, txt_SearchDesig, Dt_SearchDesignation)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -46,6 +50,7 @@ Partial Public Class frm_ReportCaller
         Try
             If blnLoad Then Exit Sub
             strFieldNm = dgv_Designation.Columns(e.ColumnIndex).Name
+            strFieldNmDesig = strFieldNm
             Lbl_SearchDesig.Text = "Search " & dgv_Designation.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -62,7 +67,7 @@ Partial Public Class frm_ReportCaller
 
     Private Sub txt_SearchGrade_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_SearchGrade.TextChanged
         Try
-            Search_Master_TextChanged(Dt_Grade, dgv_Grade, strFieldNm, txt_SearchGrade, Dt_SearchGrade)
+            Search_Master_TextChanged(Dt_Grade, dgv_Grade, strFieldNmGrade, txt_SearchGrade, Dt_SearchGrade)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -72,6 +77,7 @@ Partial Public Class frm_ReportCaller
         Try
             If blnLoad Then Exit Sub
             strFieldNm = dgv_Grade.Columns(e.ColumnIndex).Name
+            strFieldNmGrade = strFieldNm
             Lbl_SearchGrade.Text = "Search " & dgv_Grade.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -88,7 +94,7 @@ Partial Public Class frm_ReportCaller
 
     Private Sub txt_SearchShiftGroup_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_SearchShiftGroup.TextChanged
         Try
-            Search_Master_TextChanged(Dt_ShiftGroup, dgv_ShiftGroup, strFieldNm, txt_SearchShiftGroup, Dt_SearchShiftGroup)
+            Search_Master_TextChanged(Dt_ShiftGroup, dgv_ShiftGroup, strFieldNmShiftGroup, txt_SearchShiftGroup, Dt_SearchShiftGroup)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -98,6 +104,7 @@ Partial Public Class frm_ReportCaller
         Try
             If blnLoad Then Exit Sub
             strFieldNm = dgv_ShiftGroup.Columns(e.ColumnIndex).Name
+            strFieldNmShiftGroup = strFieldNm
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -113,7 +120,7 @@ Partial Public Class frm_ReportCaller
 
     Private Sub txt_SearchShift_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_SearchShift.TextChanged
         Try
-            Search_Master_TextChanged(Dt_ShiftMst, dgv_Shift, strFieldNm, txt_SearchShift, Dt_SearchShiftMst)
+            Search_Master_TextChanged(Dt_ShiftMst, dgv_Shift, strFieldNmShift, txt_SearchShift, Dt_SearchShiftMst)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -123,6 +130,7 @@ Partial Public Class frm_ReportCaller
         Try
             If blnLoad Then Exit Sub
             strFieldNm = dgv_Shift.Columns(e.ColumnIndex).Name
+            strFieldNmShift = strFieldNm
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -142,7 +150,7 @@ Partial Public Class frm_ReportCaller
             If dgv_EmpList.RowCount > 0 AndAlso dgv_EmpList.CurrentCell.ColumnIndex = 0 Then Exit Sub
             ' Dt_EmpList is passed as both the source table and the search table, while the other
             ' grids use a separate Dt_Search table.
-            Search_Master_TextChanged(Dt_EmpList, dgv_EmpList, strFieldNm, Me.txt_Search, Dt_EmpList)
+            Search_Master_TextChanged(Dt_EmpList, dgv_EmpList, strFieldNmEmp, Me.txt_Search, Dt_EmpList)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -152,6 +160,7 @@ Partial Public Class frm_ReportCaller
         Try
             If blnLoad Then Exit Sub
             strFieldNm = dgv_EmpList.Columns(e.ColumnIndex).Name
+            strFieldNmEmp = strFieldNm
             lbl_Search.Text = "Search " & dgv_EmpList.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
