@@ -271,6 +271,33 @@ Public Class Reports2Tests
     End Sub
 
     <Fact>
+    Public Sub Graph_report_refreshed_counts_only_todays_students_on_leave_or_on_duty()
+        Dim strCon As String = ReportDatabase()
+        ' Kiran's leave and Lata's day on duty were in February, not today.
+        Run(strCon, "insert into emp_common_master (id,name,tag_type,disp_name) values (20,'Casual Leave','LEAVETYPE','CL')",
+            "insert into Student_Attendance (Att_month,stu_id,Card_Number,work_id,day_status) values ('2024-02-28',1,'201',20,'Full Day')",
+            "insert into Student_Attendance (Att_month,stu_id,Card_Number,work_id,day_status) values ('2024-02-28',2,'202',1006,'Full Day')")
+        Dim values As New List(Of String)
+        Dim captions As List(Of String)
+        Using objTime As Time = MainWindow()
+            captions = WithDialogs(Sub() objTime.GraphReport.PerformClick(),
+                Sub(frmNew)
+                    Dim frmGraph As frmGraphViewer = TryCast(frmNew, frmGraphViewer)
+                    If frmGraph Is Nothing Then Return
+                    frmGraph.btn_Refresh.PerformClick()
+                    For intRow As Integer = 3 To 4
+                        frmGraph.ChartShow2.Row = intRow
+                        frmGraph.ChartShow2.Column = 1
+                        values.Add(frmGraph.ChartShow2.RowLabel & " " & frmGraph.ChartShow2.Data)
+                    Next
+                    frmGraph.btn_Exit.PerformClick()
+                End Sub)
+        End Using
+        Assert.Empty(captions)
+        Assert.Equal({"Leave 0", "On Duty 0"}, values.ToArray())
+    End Sub
+
+    <Fact>
     Public Sub Late_arrival_memo_writes_each_late_day_and_its_minutes_into_the_template()
         ReportDatabase()
         Dim frm As New frm_ReportCallerMemo("MEMO", "Memo Report", 0, "SQL")
