@@ -185,11 +185,9 @@ Partial Public Class frm_BackupRestorePunch
                                                         "Location : " & strDevLocation & " ," & _
                                                         "with IP Address :" & strIpAddress & " is not connected"
                                         lblStatus.Refresh()
-                                        ' The grid row is picked by the same index as the
-                                        ' Dt_ToDevice row, so dgv_ToDevice must show its rows in
-                                        ' the same order as Dt_ToDevice for the red mark to land
-                                        ' on the right device.
-                                        dgv_ToDevice.Rows(count).DefaultCellStyle.BackColor = Color.Red
+                                        ' The red mark goes on the grid row bound to this
+                                        ' Dt_ToDevice row, wherever the grid shows it.
+                                        SetToDeviceRowColor(tmpDtDevice.Rows(count), Color.Red)
                                         dgv_ToDevice.Refresh()
                                     ElseIf connect = blnConnect Then
                                         If rdRestore.Checked = True Then
@@ -244,7 +242,7 @@ Partial Public Class frm_BackupRestorePunch
                                                      "Location : " & strDevLocation & " ," & _
                                                      "with IP Address :" & strIpAddress & " is not connected"
                                     lblStatus.Refresh()
-                                    dgv_ToDevice.Rows(count).DefaultCellStyle.BackColor = Color.Red
+                                    SetToDeviceRowColor(tmpDtDevice.Rows(count), Color.Red)
                                     dgv_ToDevice.Refresh()
                                 ElseIf connect = blnConnect Then
                                     If rdRestore.Checked = True Then
@@ -330,7 +328,7 @@ Partial Public Class frm_BackupRestorePunch
                                                         "Location : " & strDevLocation & " ," & _
                                                         "with IP Address :" & strIpAddress & " is not connected"
                                         lblStatus.Refresh()
-                                        dgv_ToDevice.Rows(count).DefaultCellStyle.BackColor = Color.Red
+                                        SetToDeviceRowColor(tmpDtDevice.Rows(count), Color.Red)
                                         dgv_ToDevice.Refresh()
                                     ElseIf connect = blnConnect Then
                                         If rdRestore.Checked = True Then
