@@ -241,6 +241,15 @@ Public Class DeviceAdminTests
         End Using
         Assert.Equal({"1007" & vbTab & "Asha Rao" & vbTab & "0" & vbTab & vbTab & "1007" & vbTab & "1"}, File.ReadAllLines(TerminalFile(5005, "users.txt")).Skip(1).ToArray())
     End Sub
+
+    ' No terminal answers at 5005.
+    <Fact>
+    Public Sub Backup_Save_on_a_terminal_that_does_not_answer_warns()
+        Using frm As New frmEmpUpDown("1", "NETWORK", "127.0.0.1", 5005, 0, 0, 0, "ONLINE", "Standard", "S-B300", "BACKUP", "", "SQL")
+            frm.Show()
+            Assert.Equal({"Require"}, ClosingMessageBoxes(AddressOf frm.btnOperation.PerformClick).ToArray())
+        End Using
+    End Sub
 End Class
 
 ''' <summary>Backup and Utility: frmBackUpFingre on several ticked terminals.</summary>
