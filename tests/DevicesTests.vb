@@ -250,6 +250,18 @@ Public Class DeviceAdminTests
             Assert.Equal({"Require"}, ClosingMessageBoxes(AddressOf frm.btnOperation.PerformClick).ToArray())
         End Using
     End Sub
+
+    ' The backup is in Mst_DevBackup, but no terminal answers at 5005.
+    <Fact>
+    Public Sub Restore_on_a_terminal_that_does_not_answer_is_not_reported_as_done()
+        Exec("insert into Mst_DevBackup (Device_Id,Enroll_No,Finger_No,Privilige,Password,comp_id) values ('1','1007',11,0,1007,1)",
+             "insert into Mst_DevBackup (Device_Id,Enroll_No,Finger_No,Privilige,Password,comp_id) values ('1','2002',11,0,2002,1)")
+        Using frm As New frmEmpUpDown("1", "NETWORK", "127.0.0.1", 5005, 0, 0, 0, "ONLINE", "Standard", "S-B300", "RESTORE", "", "SQL")
+            frm.Show()
+            frm.chk_All.Checked = True
+            Assert.Equal({"Confirm", "Restore"}, AnsweringYes(AddressOf frm.btnOperation.PerformClick).ToArray())
+        End Using
+    End Sub
 End Class
 
 ''' <summary>Backup and Utility: frmBackUpFingre on several ticked terminals.</summary>
