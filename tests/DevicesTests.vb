@@ -413,6 +413,27 @@ Public Class RestoreUtilityTests
         Assert.Equal({"1007" & vbTab & "Asha Rao" & vbTab & "1" & vbTab & "4321" & vbTab & "1007", "2002" & vbTab & "NA" & vbTab & "0" & vbTab & vbTab & "2002"},
                      File.ReadAllLines(TerminalFile(5006, "users.txt")).Skip(1).Select(Function(l) String.Join(vbTab, l.Split(ChrW(9)).Take(5))).ToArray())
     End Sub
+
+    ' The restore list is searched down to terminal 3, which does not answer: its row, the only one shown, turns red.
+    <Fact>
+    Public Sub A_terminal_that_does_not_answer_is_marked_in_the_searched_restore_list()
+        AddTerminalRow(1, 5005)
+        AddTerminalRow(2, 5006)
+        AddTerminalRow(3, 5007)
+        Exec("insert into Mst_DevBackup (Device_Id,Enroll_No,Finger_No,Privilige,Password,comp_id) values ('1','1007',11,0,1007,1)")
+        Using frm As New frm_BackupRestorePunch("SQL")
+            frm.Show()
+            frm.btnLoadData.PerformClick()
+            ClickCell(frm.dgv_Device, "chk", 0)
+            CType(frm.dgv_Employee.DataSource, DataTable).Rows(0)("chk") = 1
+            frm.dgv_ToDevice.CurrentCell = frm.dgv_ToDevice("Dev_Code", 0)
+            frm.txt_restoredev.Text = "3"
+            Assert.Equal({"3"}, frm.dgv_ToDevice.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Dev_Code").Value)).ToArray())
+            CType(frm.dgv_ToDevice.DataSource, DataTable).Rows(1)("chk") = 1
+            Assert.Empty(ClosingMessageBoxes(AddressOf frm.btn_Save.PerformClick))
+            Assert.Equal(Color.Red, frm.dgv_ToDevice.Rows(0).DefaultCellStyle.BackColor)
+        End Using
+    End Sub
 End Class
 
 ''' <summary>Punch Download (frmAutoDown) and Import AGL Log (frmImportTxtNew) keep each punch once.</summary>
