@@ -428,9 +428,9 @@ Public Class UserControl_Attendance
             If intEmp_category_Id = 0 And ddl_EmpGroup.Text.ToUpper = "ALL" Then
                 strFilterEmpCategory = ""
             Else
-                ' Groups are filtered by name, not id. Apostrophes become spaces, matching the
-                ' lookup in Get_Master_Id.
-                strFilterEmpCategory = " and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", " ") & "'"
+                ' Groups are filtered by name, not id. Apostrophes are doubled so the name matches
+                ' as typed.
+                strFilterEmpCategory = " and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "'"
             End If
             ' A base condition that is always present, so each optional filter can start with "
             ' and ".
