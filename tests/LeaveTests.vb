@@ -189,6 +189,25 @@ Public Class LeaveTests
         Assert.Equal({CObj(10.0), 9.0}, dtLeaveRows.Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
     End Sub
 
+    ' Delete gives the deleted entry's days back once: a second Delete, on the grid it left empty, gives nothing.
+    <Fact>
+    Public Sub Leave_entry_delete_gives_the_days_back_once()
+        Dim strCon As String = LeaveDatabase(True)
+        ApplyGroup(dtYear)
+        Assert.Equal({"Save", "Save"}, SaveEntry("LEAVE", Monday(1), Monday(1).AddDays(1), "CL").ToArray())
+        Dim frm As New frmLevEntry("MODIFY", "Employee Leave Assignment", 1, LeaveEntryRow(1), "LEAVE", Date.Now, Date.Now, "", 0, "SQL")
+        Dialogs.Open(frm)
+        frm.ddl_month.SelectedValue = "All"
+        frm.dgv_LeaveTaken.CurrentCell = frm.dgv_LeaveTaken("leave_type", 0)
+        Dim delete As Action = Sub() frm.GetType().GetMethod("DeleteToolStripMenuItem_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.DeleteToolStripMenuItem, EventArgs.Empty})
+        Dialogs.Answer(delete)
+        Assert.Equal(0, Query(strCon, "select * from emp_leave_entry").Rows.Count)
+        Assert.Equal(10.0, Query(strCon, "select balance from emp_leave where employee_id=1 and leave_id=20").Rows(0)(0))
+        Assert.Empty(Dialogs.Answer(delete))
+        Assert.Equal(10.0, Query(strCon, "select balance from emp_leave where employee_id=1 and leave_id=20").Rows(0)(0))
+        frm.Dispose()
+    End Sub
+
     <Fact>
     Public Sub Leave_entry_refuses_more_days_than_the_balance_an_overlap_and_a_weekly_off()
         Dim strCon As String = LeaveDatabase(True)
