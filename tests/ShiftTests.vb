@@ -343,4 +343,32 @@ Public Class ShiftTests
         Assert.Equal(0, frm.dgv_EmployeeDetails.RowCount)
         frm.Close()
     End Sub
+
+    ' Delete takes off the roster the ticked employees the search shows, not those it hides.
+    <Fact>
+    Public Sub Shift_scheduler_delete_takes_off_only_the_employees_the_search_shows()
+        Dim rows As New List(Of String)(strShiftRows)
+        rows.Add(strShiftRows.Last().Replace("(7,'E7','Asha'", "(8,'E8','Ravi'").Replace("'1007')", "'1008')"))
+        rows.Add("insert into roster_master (id,name,category_id,shift_grp_id,pattern_type,start_date,end_date,first_weekly_off,second_weekly_off,on_days,days_status) values (1,'R1',1,30,'Daily','" &
+                 Date.Today.ToString("yyyy-MM-dd") & "','" & Date.Today.AddDays(6).ToString("yyyy-MM-dd") & "','Sunday','None','','Full Day')")
+        For intDay As Integer = 0 To 6
+            rows.Add("insert into roster_tra (shift_id,roster_id,month_date,day_status,work_status) values (1,1,'" & Date.Today.AddDays(intDay).ToString("yyyy-MM-dd") & "',0,'Full Day')")
+        Next
+        Dim strCon As String = Database(rows.ToArray())
+        Dim frm = Shown(New frm_RosterAssign("SQL"))
+        frm.btnNew.PerformClick()
+        Assert.Equal(2, frm.dgv_EmployeeDetails.RowCount)
+        frm.dgv_EmployeeDetails.Item(0, 0).Value = True
+        frm.dgv_EmployeeDetails.Item(0, 1).Value = True
+        Assert.Equal({"Save", "Save"}, Click(frm.btn_Save).ToArray())
+        Assert.Equal(2, frm.dgv_EmployeeDetails.RowCount)
+
+        frm.dgv_EmployeeDetails.CurrentCell = frm.dgv_EmployeeDetails("employee_code", 0)
+        frm.txtSearch.Text = "E8"
+        Assert.Equal(1, frm.dgv_EmployeeDetails.RowCount)
+        Assert.Equal(2, Click(frm.btnDelete).Count)
+        Assert.Equal(7, Query(strCon, "select * from emp_shift_schedule where employee_id=7").Rows.Count)
+        Assert.Equal(0, Query(strCon, "select * from emp_shift_schedule where employee_id=8").Rows.Count)
+        frm.Close()
+    End Sub
 End Class
