@@ -178,6 +178,36 @@ Public Class StudentTests
         Assert.Equal(0, Query(strCon, "select * from class_master where class_name='Diploma Two'").Rows.Count)
     End Sub
 
+    ' Modify keeps a year's id, so its sections stay under it and take the class's new name; years
+    ' added to a class that had none get free ids, not those of the classes made after it.
+    <Fact>
+    Public Sub Class_master_modify_keeps_its_years_sections_and_gives_added_years_free_ids()
+        Dim strCon As String = StudentDatabase()
+        For Each strClass As String In {"Diploma", "Certificate", "Other"}
+            Dim frmNew = Shown(New frm_ClassMaster("NEW", Nothing, "Class Master", 0, Nothing, "", "SQL"))
+            frmNew.txt_classname.Text = strClass
+            frmNew.txt_displayname.Text = strClass.Substring(0, 3).ToUpper
+            If strClass = "Diploma" Then frmNew.txt_year.Text = "2"
+            Click(frmNew.btn_Save)
+        Next
+        Dim intDiploma As Integer = CInt(Query(strCon, "select id from class_master where class_name='Diploma' and parent_id<1").Rows(0)(0))
+        Dim intYear1 As Integer = CInt(Query(strCon, "select id from class_master where parent_id=" & intDiploma & " and disp_name='DIP-Year1'").Rows(0)(0))
+        Query(strCon, "exec sp_AddClassMaster 900,'Diploma','DIP-Year1','A',30,0,'Yearly',12,0,0,1," & intYear1)
+
+        Dim frm = Shown(New frm_ClassMaster("MODIFY", Nothing, "CLASS_MST", intDiploma, Row(List(strCon, "CLASS_MST"), "id=" & intDiploma), "", "SQL"))
+        frm.txt_classname.Text = "Diploma Course"
+        Assert.Equal({"Update: Do you want to update the record?", "Update: Record updated successfully."}, Click(frm.btn_Save).ToArray())
+        Assert.Equal({CObj(intYear1), "Diploma Course"}, Query(strCon, "select parent_id, class_name from class_master where id=900").Rows(0).ItemArray)
+        Assert.Equal(1, Query(strCon, "select * from class_master where id=" & intYear1 & " and parent_id=" & intDiploma).Rows.Count)
+
+        Dim intCertificate As Integer = CInt(Query(strCon, "select id from class_master where class_name='Certificate'").Rows(0)(0))
+        frm = Shown(New frm_ClassMaster("MODIFY", Nothing, "CLASS_MST", intCertificate, Row(List(strCon, "CLASS_MST"), "id=" & intCertificate), "", "SQL"))
+        frm.txt_year.Text = "2"
+        Assert.Equal({"Update: Do you want to update the record?", "Update: Record updated successfully."}, Click(frm.btn_Save).ToArray())
+        Assert.Equal(2, Query(strCon, "select * from class_master where parent_id=" & intCertificate).Rows.Count)
+        Assert.Equal(1, Query(strCon, "select * from class_master where class_name='Other' and parent_id=0").Rows.Count)
+    End Sub
+
     <Fact>
     Public Sub Class_master_assigns_sections_and_refuses_to_delete_a_class_students_are_in()
         Dim strCon As String = StudentDatabase()
