@@ -309,6 +309,21 @@ Public Class StudentTests
         Application.DoEvents()
     End Sub
 
+    ' The dates are compared as days: an end the day before the start is refused whatever time of
+    ' day the pickers hold.
+    <Fact>
+    Public Sub Batch_master_refuses_an_end_the_day_before_its_start()
+        Dim strCon As String = StudentDatabase()
+        Dim frm = Shown(New frm_BatchMaster("NEW", "Batch Master", 0, New DataTable, "SQL"))
+        frm.txt_BatchCode.Text = "B1"
+        frm.txt_BatchName.Text = "Morning"
+        frm.dtpFrom.Value = #1/10/2027 9:00:00 AM#
+        frm.dtpend_date.Value = #1/9/2027 10:00:00 AM#
+        Assert.Equal({"Invalid date selection: Please check...End Date should be greater than start Date"}, Click(frm.btn_Save).ToArray())
+        Assert.Equal(0, Query(strCon, "select * from batch_master").Rows.Count)
+        frm.Close()
+    End Sub
+
     <Fact>
     Public Sub Batch_master_saves_a_batch_and_its_subjects_by_weekday_and_shows_them_on_its_calendar()
         Dim strCon As String = StudentDatabase()
