@@ -101,6 +101,21 @@ Public Class EmployeeMasterTests
         End Using
     End Sub
 
+    ' A department whose name holds an apostrophe lists its own employees.
+    <Fact>
+    Public Sub List_filters_by_a_department_named_with_an_apostrophe()
+        Dim strCon As String = MasterDatabase(fixture)
+        LeaveTests.Exec(strCon, EmployeeSql(1, "Asha", 1, "1900-01-01"), EmployeeSql(2, "Ravi", 1, "1900-01-01"),
+                        "update employees set department_id=10 where employee_id=2", "update emp_common_master set name='Director''s Office' where id=10")
+        Using frm As New Form()
+            Dim uc As New UserControlMain("EMPMST", "Employee Master")
+            frm.Controls.Add(uc)
+            Dialogs.Open(frm)
+            uc.ddl_Department.SelectedValue = "Director's Office"
+            Assert.Equal({"Ravi Rao"}, uc.DgvMain.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("Employee Name").Value.ToString).ToArray())
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Every_field_saved_by_New_reads_back_in_Modify_and_an_update_keeps_the_others()
         Dim strCon As String = MasterDatabase(fixture)
