@@ -348,10 +348,8 @@ Partial Public Class StudentUserControlMain
         Dim foundRows() As DataRow
         Try
             If ddl_Location.Text.Length > 0 Then
-                ' Apostrophes are replaced with spaces so the text cannot break the quoted Select
-                ' expression. A name containing one is therefore searched with a space in its
-                ' place.
-                foundRows = Dt_Master_1.Select("name='" + ddl_Location.Text.Trim.Replace("'", " ") + "'")
+                ' Apostrophes are doubled so the text cannot break the quoted Select expression.
+                foundRows = Dt_Master_1.Select("name='" + ddl_Location.Text.Trim.Replace("'", "''") + "'")
                 If foundRows.Length > 0 Then
                     ' If several rows share a name, the first match wins.
                     intBranchId = CInt(foundRows(0)("id"))
@@ -361,7 +359,7 @@ Partial Public Class StudentUserControlMain
             End If
 
             If ddl_Session.Text.Length > 0 Then
-                foundRows = Dt_Session.Select("session_name='" + ddl_Session.Text.Trim.Replace("'", " ") + "'")
+                foundRows = Dt_Session.Select("session_name='" + ddl_Session.Text.Trim.Replace("'", "''") + "'")
                 If foundRows.Length > 0 Then
                     intSessionId = CInt(foundRows(0)("id"))
                 Else
@@ -369,7 +367,7 @@ Partial Public Class StudentUserControlMain
                 End If
             End If
             If ddl_School.Text.Length > 0 Then
-                foundRows = Dt_School.Select("school_nm='" + ddl_School.Text.Trim.Replace("'", " ") + "'")
+                foundRows = Dt_School.Select("school_nm='" + ddl_School.Text.Trim.Replace("'", "''") + "'")
                 If foundRows.Length > 0 Then
                     intSchool_Id = CInt(foundRows(0)("id"))
                 Else
@@ -378,7 +376,7 @@ Partial Public Class StudentUserControlMain
             End If
 
             If ddl_StudentGroup.Text.Length > 0 Then
-                foundRows = Dt_StudentGroup.Select("name='" + ddl_StudentGroup.Text.Trim.Replace("'", " ") + "'")
+                foundRows = Dt_StudentGroup.Select("name='" + ddl_StudentGroup.Text.Trim.Replace("'", "''") + "'")
                 If foundRows.Length > 0 Then
                     intStuGrpId = CInt(foundRows(0)("id"))
                 Else
@@ -386,7 +384,7 @@ Partial Public Class StudentUserControlMain
                 End If
             End If
             If ddl_Class.Text.Length > 0 Then
-                foundRows = Dt_Class.Select("class_name='" + ddl_Class.Text.Trim.Replace("'", " ") + "'")
+                foundRows = Dt_Class.Select("class_name='" + ddl_Class.Text.Trim.Replace("'", "''") + "'")
                 If foundRows.Length > 0 Then
                     intClassId = CInt(foundRows(0)("id"))
                 Else
@@ -394,7 +392,7 @@ Partial Public Class StudentUserControlMain
                 End If
             End If
             If ddl_Section.Text.Length > 0 Then
-                foundRows = Dt_Section.Select("name='" + ddl_Section.Text.Trim.Replace("'", " ") + "'")
+                foundRows = Dt_Section.Select("name='" + ddl_Section.Text.Trim.Replace("'", "''") + "'")
                 If foundRows.Length > 0 Then
                     intSectionId = CInt(foundRows(0)("id"))
                 Else
