@@ -67,9 +67,9 @@ Public Class frm_AssignSub
         Try
             ' With empty text intsub_Id keeps its earlier value, which is 0 on a new form.
             If ddl_sub.Text.Length > 0 Then
-                ' Quotes become spaces so the text cannot end the filter's string literal; the
+                ' Quotes are doubled so the text cannot end the filter's string literal; the
                 ' first matching row supplies the ID, and no match gives 0.
-                Dim Dr As DataRow() = Dt_Sub.Select("sub_name='" & ddl_sub.Text.Trim().Replace("'", " ") & "'")
+                Dim Dr As DataRow() = Dt_Sub.Select("sub_name='" & ddl_sub.Text.Trim().Replace("'", "''") & "'")
                 If Dr.Length > 0 Then
                     intsub_Id = CInt(Dr(0)("id"))
                 Else
