@@ -310,7 +310,7 @@ Partial Public Class frmStudentMaster
             ' strddlState picks which person's state list to rebuild. Any value other than
             ' FCOUNTRY, MCOUNTRY or GCOUNTRY leaves all three lists unchanged.
             If strddlState = "FCOUNTRY" Then
-                drArray = Dt_CountryStateCity.Select("name='" & ddlFCountry.Text.Trim & "' and tag_type='COUNTRY'")
+                drArray = Dt_CountryStateCity.Select("name='" & ddlFCountry.Text.Trim.Replace("'", "''") & "' and tag_type='COUNTRY'")
                 ' When the country name is not found, the state list and intFCountry are left as
                 ' they were.
                 If drArray.Length > 0 Then
@@ -334,7 +334,7 @@ Partial Public Class frmStudentMaster
                 End If
             End If
             If strddlState = "MCOUNTRY" Then
-                drArray = Dt_CountryStateCity.Select("name='" & ddlMcountry.Text.Trim & "' and tag_type='COUNTRY'")
+                drArray = Dt_CountryStateCity.Select("name='" & ddlMcountry.Text.Trim.Replace("'", "''") & "' and tag_type='COUNTRY'")
                 If drArray.Length > 0 Then
                     intMCountry = Val(drArray(0).Item("id"))
                     Dt_CountryStateCity.DefaultView.RowFilter = "tag_type = 'STATE' and parent_id=" + intMCountry.ToString() + "  "
@@ -353,7 +353,7 @@ Partial Public Class frmStudentMaster
             End If
 
             If strddlState = "GCOUNTRY" Then
-                drArray = Dt_CountryStateCity.Select("name='" & ddlGCountry.Text.Trim & "' and tag_type='COUNTRY'")
+                drArray = Dt_CountryStateCity.Select("name='" & ddlGCountry.Text.Trim.Replace("'", "''") & "' and tag_type='COUNTRY'")
                 If drArray.Length > 0 Then
                     intGCountry = Val(drArray(0).Item("id"))
                     Dt_CountryStateCity.DefaultView.RowFilter = "tag_type = 'STATE' and parent_id=" + intGCountry.ToString() + "  "
@@ -392,7 +392,7 @@ Partial Public Class frmStudentMaster
                 ' The state is matched by name and parent_id, not by tag_type, so this relies on
                 ' intFCountry still holding the id set when the father's state list was loaded.
                 ' Refill the state list before the city list whenever the country changes.
-                drArray = Dt_CountryStateCity.Select("name='" & ddlFstate.Text.Trim & "' and parent_id=" + intFCountry.ToString() + "")
+                drArray = Dt_CountryStateCity.Select("name='" & ddlFstate.Text.Trim.Replace("'", "''") & "' and parent_id=" + intFCountry.ToString() + "")
                 If drArray.Length > 0 Then
 
                     intFstate = Val(drArray(0).Item("id"))
@@ -418,7 +418,7 @@ Partial Public Class frmStudentMaster
                     Exit Sub
                 End If
 
-                drArray = Dt_CountryStateCity.Select("name='" & DDlMstate.Text.Trim & "' and parent_id=" + intMCountry.ToString() + "")
+                drArray = Dt_CountryStateCity.Select("name='" & DDlMstate.Text.Trim.Replace("'", "''") & "' and parent_id=" + intMCountry.ToString() + "")
                 If drArray.Length > 0 Then
 
                     intMstate = Val(drArray(0).Item("id"))
@@ -441,7 +441,7 @@ Partial Public Class frmStudentMaster
                 If ddlGCountry.Text.Trim.Length <= 0 Then
                     Exit Sub
                 End If
-                drArray = Dt_CountryStateCity.Select("name='" & ddlGstate.Text.Trim & "' and parent_id=" + intGCountry.ToString() + "")
+                drArray = Dt_CountryStateCity.Select("name='" & ddlGstate.Text.Trim.Replace("'", "''") & "' and parent_id=" + intGCountry.ToString() + "")
                 If drArray.Length > 0 Then
                     intGstate = Val(drArray(0).Item("id"))
                     Dt_CountryStateCity.DefaultView.RowFilter = "tag_type = 'CITY' and parent_id=" + intGstate.ToString() + ""
