@@ -637,7 +637,7 @@ Partial Class frmStudentMaster
         Me.txtGEmail.DisabledBackColor = System.Drawing.Color.White
         Me.txtGEmail.DisabledForeColor = System.Drawing.Color.Black
         Me.txtGEmail.EnterFocusColor = System.Drawing.Color.Empty
-        Me.txtGEmail.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.AlphabeticWithSpace_BothCase
+        Me.txtGEmail.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.ADDRESS
         Me.txtGEmail.IsValidated = False
         Me.txtGEmail.LeaveFocusColor = System.Drawing.Color.Empty
         CType(Me.txtGEmail, System.Windows.Forms.Control).Location = New System.Drawing.Point(342, 127)
@@ -921,7 +921,7 @@ Partial Class frmStudentMaster
         Me.txtGaddress.DisabledBackColor = System.Drawing.Color.White
         Me.txtGaddress.DisabledForeColor = System.Drawing.Color.Black
         Me.txtGaddress.EnterFocusColor = System.Drawing.Color.Empty
-        Me.txtGaddress.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.AlphabeticWithSpace_BothCase
+        Me.txtGaddress.InputType = CustomTextBox.CustomTextBox.KTB_INPUTTYPES_SETTINGS.ADDRESS
         Me.txtGaddress.IsValidated = False
         Me.txtGaddress.LeaveFocusColor = System.Drawing.Color.Empty
         CType(Me.txtGaddress, System.Windows.Forms.Control).Location = New System.Drawing.Point(94, 99)
