@@ -631,7 +631,7 @@ Public Class frmAssignBatchSubjetcs
     Private Sub Invalidate(ByVal sender As System.Object, ByVal e As System.EventArgs)
         MyBase.Invalidate()
     End Sub
-    Public Declare Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal Msg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Int32
+    Public Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal Msg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Int32
     Public Declare Function ReleaseCapture Lib "user32.dll" () As Boolean
     Public Const WM_NCLBUTTONDOWN As Integer = &HA1
     Public Const HT_CAPTION As Integer = &H2
