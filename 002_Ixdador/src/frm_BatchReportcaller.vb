@@ -36,7 +36,7 @@ Partial Public Class frm_BatchReportcaller
     ''' Win32 SendMessage. It is used with WM_NCLBUTTONDOWN so that a mouse press on a control moves
     ''' the window, as if the title bar had been pressed.
     ''' </summary>
-    Declare Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As System.IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    Declare Auto Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As System.IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     ''' <summary>
     ''' A control that was pressed keeps mouse capture. Capture must be released before the caption
     ''' message is sent, or the control goes on receiving the mouse input and the window does not
