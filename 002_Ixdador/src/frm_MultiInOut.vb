@@ -76,7 +76,7 @@ Partial Public Class frm_MultiInOut
     ''' dragged from there.
     ''' </summary>
     Public Const HT_CAPTION As Integer = &H2
-    Declare Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    Declare Auto Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     ''' <summary>
     ''' Mouse capture has to be released before the caption message is sent, or the move would not
     ''' begin while the control still holds the mouse.
