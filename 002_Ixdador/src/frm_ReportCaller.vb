@@ -147,7 +147,7 @@ Partial Public Class frm_ReportCaller
     Private strDbType As String
 
     'Form Control-Drag
-    Public Declare Function SendMessage Lib "user32.dll" _
+    Public Declare Auto Function SendMessage Lib "user32.dll" _
     Alias "SendMessage" (ByVal hWnd As IntPtr, _
     ByVal Msg As Integer, ByVal wParam As Integer, _
     ByVal lParam As Integer) As Integer
