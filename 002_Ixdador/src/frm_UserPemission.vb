@@ -16,7 +16,7 @@ Public Class frm_UserPemission
     ''' </summary>
     Public Const WM_NCLBUTTONDOWN As Int32 = &HA1
     Public Const HT_CAPTION As Int32 = &H2
-    Declare Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal Msg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Int32
+    Declare Auto Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal Msg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Int32
     Declare Function ReleaseCapture Lib "user32.dll" Alias "ReleaseCapture" () As Boolean
 #End Region
 
