@@ -283,10 +283,9 @@ Partial Public Class UserControlMain
         Try
             Dim dr_Filter As DataRow() = Nothing
             If ddl_Location.Text.Length > 0 Then
-                ' Quotes become spaces so the text cannot end the Select string literal early. A
-                ' stored name with an apostrophe then never matches. For example, "St. Mary's" is
-                ' searched as "St. Mary s" and the id resolves to 0.
-                dr_Filter = Dt_Master_1.Select("name='" + ddl_Location.Text.Trim.Replace("'", " ") + "'")
+                ' Quotes are doubled so the text cannot end the Select string literal early. For
+                ' example, "St. Mary's" is searched as 'St. Mary''s'.
+                dr_Filter = Dt_Master_1.Select("name='" + ddl_Location.Text.Trim.Replace("'", "''") + "'")
                 If dr_Filter.Length > 0 Then
                     ' When several rows share a name, the first one returned wins.
                     intMaster_Filter1_Id = dr_Filter(0).Item("id")
@@ -295,7 +294,7 @@ Partial Public Class UserControlMain
                 End If
             End If
             If ddl_Department.Text.Length > 0 Then
-                dr_Filter = Dt_Master_2.Select("name='" + ddl_Department.Text.Trim.Replace("'", " ") + "'")
+                dr_Filter = Dt_Master_2.Select("name='" + ddl_Department.Text.Trim.Replace("'", "''") + "'")
                 If dr_Filter.Length > 0 Then
                     intMaster_Filter2_Id = dr_Filter(0).Item("id")
                 Else
@@ -307,7 +306,7 @@ Partial Public Class UserControlMain
             If strFrmTag.ToUpper = "EMPMST" Or strFrmTag.ToUpper = "LEAVE_ENTRY" Or strFrmTag.ToUpper = "ONDUTY_ENTRY" Then
                 If ddl_Company.Text.Length > 0 Then
                     ' The company lookup matches on school_nm, not on name like the other lookups.
-                    dr_Filter = Dt_Comapny.Select("school_nm='" + ddl_Company.Text.Trim.Replace("'", " ") + "'")
+                    dr_Filter = Dt_Comapny.Select("school_nm='" + ddl_Company.Text.Trim.Replace("'", "''") + "'")
                     If dr_Filter.Length > 0 Then
                         intCompany_Id = dr_Filter(0).Item("id")
                     Else
@@ -317,7 +316,7 @@ Partial Public Class UserControlMain
             End If
 
             If ddl_EmpGroup.Text.Length > 0 Then
-                dr_Filter = Dt_EmpGroup.Select("name='" + ddl_EmpGroup.Text.Trim.Replace("'", " ") + "'")
+                dr_Filter = Dt_EmpGroup.Select("name='" + ddl_EmpGroup.Text.Trim.Replace("'", "''") + "'")
                 If dr_Filter.Length > 0 Then
                     intEmp_category_Id = dr_Filter(0).Item("id")
                 Else
@@ -328,7 +327,7 @@ Partial Public Class UserControlMain
             If strFrmTag.ToUpper = "LEAVE_ENTRY" Then
                 ' Unlike the other filters, this has no length check. For LEAVE_ENTRY both the
                 ' leave group id and the applicable date are reassigned on every call.
-                dr_Filter = Dt_LeaveGroup.Select("group_name='" + ddl_LeaveGroup.Text.Trim.Replace("'", " ") + "'")
+                dr_Filter = Dt_LeaveGroup.Select("group_name='" + ddl_LeaveGroup.Text.Trim.Replace("'", "''") + "'")
                 If dr_Filter.Length > 0 Then
                     int_LeaveGroup = dr_Filter(0).Item("id")
                     ' start_month goes straight into a Date. A DBNull there throws and is caught
