@@ -557,7 +557,7 @@ Public Class UserControl_Attendance
         Try
             Dim dtrow() As DataRow
             If ddl_Branch.Text.Length > 0 Then
-                dtrow = Dt_Branch.Select("name='" & ddl_Branch.Text.Trim.Replace("'", " ") & "'")
+                dtrow = Dt_Branch.Select("name='" & ddl_Branch.Text.Trim.Replace("'", "''") & "'")
                 If dtrow.Length > 0 Then
                     ' The lookup is by display name, and the first match wins when names repeat.
                     ' An unknown name gives 0. Empty combo text leaves the previous id unchanged.
@@ -568,7 +568,7 @@ Public Class UserControl_Attendance
             End If
 
             If ddl_Department.Text.Length > 0 Then
-                dtrow = Dt_Department.Select("name='" & ddl_Department.Text.Trim.Replace("'", " ") & "'")
+                dtrow = Dt_Department.Select("name='" & ddl_Department.Text.Trim.Replace("'", "''") & "'")
                 If dtrow.Length > 0 Then
                     intMaster_Filter2_Id = dtrow(0).Item("id")
                 Else
@@ -577,7 +577,7 @@ Public Class UserControl_Attendance
                 End If
             End If
             If ddl_Company.Text.Length > 0 Then
-                dtrow = Dt_Comapny.Select("school_nm='" & ddl_Company.Text.Trim.Replace("'", " ") & "'")
+                dtrow = Dt_Comapny.Select("school_nm='" & ddl_Company.Text.Trim.Replace("'", "''") & "'")
                 If dtrow.Length > 0 Then
                     intCompany_Id = dtrow(0).Item("id")
 
@@ -586,7 +586,7 @@ Public Class UserControl_Attendance
                 End If
             End If
             If ddl_EmpGroup.Text.Length > 0 Then
-                dtrow = Dt_EmpGroup.Select("name='" & ddl_EmpGroup.Text.Trim.Replace("'", " ") & "'")
+                dtrow = Dt_EmpGroup.Select("name='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "'")
                 If dtrow.Length > 0 Then
                     intEmp_category_Id = dtrow(0).Item("id")
 
@@ -681,9 +681,9 @@ Public Class UserControl_Attendance
                         ' Convert to String lets Like prefix-match numeric and date columns too.
                         ' Typing 12 matches 12, 120 and 1234. Which id conditions are appended
                         ' depends on which of the four ids are nonzero.
-                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and department_id=" & intMaster_Filter2_Id.ToString & " and comp_id=" & intCompany_Id.ToString & " and Category='" & ddl_EmpGroup.Text.Trim & "' "
+                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and department_id=" & intMaster_Filter2_Id.ToString & " and comp_id=" & intCompany_Id.ToString & " and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "' "
                     ElseIf intMaster_Filter1_Id <> 0 And intMaster_Filter2_Id = 0 And intCompany_Id <> 0 And intEmp_category_Id <> 0 Then
-                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and branch_id=" & intMaster_Filter1_Id.ToString & " and comp_id=" & intCompany_Id.ToString & "   and Category='" & ddl_EmpGroup.Text.Trim & "' "
+                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and branch_id=" & intMaster_Filter1_Id.ToString & " and comp_id=" & intCompany_Id.ToString & "   and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "' "
                     ElseIf intMaster_Filter1_Id = 0 And intMaster_Filter2_Id = 0 And intCompany_Id = 0 And intEmp_category_Id = 0 Then
                         Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'"
                     ElseIf intMaster_Filter1_Id = 0 And intMaster_Filter2_Id = 0 And intEmp_category_Id = 0 And intCompany_Id <> 0 Then
@@ -693,9 +693,9 @@ Public Class UserControl_Attendance
                     ElseIf intMaster_Filter1_Id = 0 And intMaster_Filter2_Id <> 0 And intCompany_Id = 0 And intEmp_category_Id = 0 Then
                         Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and department_id=" & intMaster_Filter2_Id.ToString & ""
                     ElseIf intMaster_Filter1_Id = 0 And intMaster_Filter2_Id = 0 And intCompany_Id = 0 And intEmp_category_Id <> 0 Then
-                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and Category='" & ddl_EmpGroup.Text.Trim & "'"
+                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "'"
                     Else
-                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and branch_id=" & intMaster_Filter1_Id.ToString & " and department_id=" & intMaster_Filter2_Id.ToString & " and comp_id=" & intCompany_Id.ToString & "   and Category='" & ddl_EmpGroup.Text.Trim & "'"
+                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and branch_id=" & intMaster_Filter1_Id.ToString & " and department_id=" & intMaster_Filter2_Id.ToString & " and comp_id=" & intCompany_Id.ToString & "   and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "'"
                     End If
 
                     Dt_Record = Dt_FilterEmployee.DefaultView.ToTable.Copy
@@ -1126,7 +1126,7 @@ Public Class UserControl_Attendance
                 If dtp_From.Value.Year = 1900 Or dtp_To.Value.Year = 1900 Then
                     Exit Sub
                 End If
-                dtrow = Dt_EmpGroup.Select("name='" & ddl_EmpGroup.Text.Trim.Replace("'", " ") & "'")
+                dtrow = Dt_EmpGroup.Select("name='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "'")
                 If dtrow.Length > 0 Then
                     If dtrow(0).Item("id") > 0 Then
                         intdate = dtrow(0).Item("att_start_date")
