@@ -96,18 +96,18 @@ Partial Public Class UserControl_EmailSms
                             ' Each extra condition starts with "and" so it can follow the Like
                             ' clause. Class and status are tested by id but matched by the
                             ' dropdown text.
-                            w_Strwhere = "and [class name]='" & ddl_class.Text.Trim.Replace("'", " ") & "'"
+                            w_Strwhere = "and [class name]='" & ddl_class.Text.Trim.Replace("'", "''") & "'"
                         End If
                         If intStatus_Id <> 0 Then
-                            w_Strwhere = w_Strwhere & " and status='" & ddl_StuStatus.Text.Trim.Replace("'", " ") & "'"
+                            w_Strwhere = w_Strwhere & " and status='" & ddl_StuStatus.Text.Trim.Replace("'", "''") & "'"
                         End If
                     Else
                         If intdept_Id <> 0 Then
-                            w_Strwhere = "and department='" & ddl_dept.Text.Trim.Replace("'", " ") & "'"
+                            w_Strwhere = "and department='" & ddl_dept.Text.Trim.Replace("'", "''") & "'"
                         End If
                     End If
                     If intBranch_Id <> 0 Then
-                        w_Strwhere = w_Strwhere & "and branch='" & ddl_branch.Text.Trim.Replace("'", " ") & "'"
+                        w_Strwhere = w_Strwhere & "and branch='" & ddl_branch.Text.Trim.Replace("'", "''") & "'"
                     End If
 
                     If ddl_SelectUser.Text = "Student" Then
@@ -223,7 +223,7 @@ Partial Public Class UserControl_EmailSms
             If intBranch_Id = 0 And ddl_branch.Text.ToUpper = "ALL" Then
                 strFilterCode = ""
             Else
-                Dim dr_fill As DataRow() = Dt_Branch.Select("name='" & ddl_branch.Text.Trim.Replace("'", " ") & "'")
+                Dim dr_fill As DataRow() = Dt_Branch.Select("name='" & ddl_branch.Text.Trim.Replace("'", "''") & "'")
                 If dr_fill.Length > 0 Then
                     strFilterCode = "and branch_id=" & dr_fill(0)("id")
                 Else
@@ -234,7 +234,7 @@ Partial Public Class UserControl_EmailSms
             If intClass_Id = 0 And ddl_class.Text.ToUpper = "ALL" Then
                 strFilterDeptCode = ""
             Else
-                Dim dr_fill As DataRow() = Dt_Class.Select("[Class Name]='" & ddl_class.Text.Trim.Replace("'", " ") & "'")
+                Dim dr_fill As DataRow() = Dt_Class.Select("[Class Name]='" & ddl_class.Text.Trim.Replace("'", "''") & "'")
                 If dr_fill.Length > 0 Then
                     strFilterDeptCode = "and class_id=" & dr_fill(0)("id")
                 Else
