@@ -496,6 +496,22 @@ Public Class StudentTests
         Assert.Equal(3, CInt(dt.Rows(0)("class_id")))
     End Sub
 
+    ' A college named with an apostrophe is the one the student is saved under.
+    <Fact>
+    Public Sub Student_master_saves_a_student_under_a_college_named_with_an_apostrophe()
+        Dim strCon As String = StudentDatabase()
+        Query(strCon, "insert into school_master (id, code, school_nm) values (2, 'SM', 'St. Mary''s')")
+        Dim frm = NewStudent("301", "7001", "Asha")
+        Assert.Empty(Answering(DialogResult.OK, Sub()
+                                                    frm.ddl_School.Text = "St. Mary's"
+                                                    frm.ddl_Class.Text = "I B"
+                                                End Sub))
+        Assert.Equal({"Save: Do you want to save the record?", strSaved}, Click(frm.btn_Save).ToArray())
+        Dim dt As DataTable = Query(strCon, "select school_id, branch_id, class_id from student_master where admin_no='301'")
+        Assert.Equal(2, CInt(dt.Rows(0)("school_id")))
+        Assert.Equal(3, CInt(dt.Rows(0)("class_id")))
+    End Sub
+
     <Fact>
     Public Sub Student_photo_chosen_in_Modify_is_kept_in_tbl_image_and_shown_in_View()
         Dim strCon As String = StudentDatabase()
