@@ -573,6 +573,29 @@ Public Class StudentTests
             m_Variable.intValid_Stu = intLicence
         End Try
     End Sub
+    ' The list's class filter finds a class named with an apostrophe.
+    <Fact>
+    Public Sub Student_list_filters_on_a_class_named_with_an_apostrophe()
+        Dim strCon As String = StudentDatabase()
+        Query(strCon, "insert into class_master (id, class_name, disp_name, section_name, parent_id) values (90, 'Children''s', 'CH', '', 0)")
+        Query(strCon, "insert into session_master_tra (session_id, class_id) values (1, 90)")
+        For Each strRow As String In {"90,'900','9000','Asha',90", "91,'901','9001','Meena',1"}
+            Query(strCon, "insert into student_master (student_id, admin_no, Card_no, stu_Fname, class_id, struck_off, session_id, school_id, branch_id, stu_group_id, left_date, Is_delete) " &
+                          "values (" & strRow & ", 'N', 1, 1, 1, 1, '1900-01-01', 'N')")
+        Next
+        Using host As New Form
+            Dim ctl As New StudentUserControlMain("STUDENTMST", "Student Master")
+            host.Controls.Add(ctl)
+            host.Show()
+            Application.DoEvents()
+            Assert.Equal(2, ctl.DgvMain.RowCount)
+            ctl.ddl_Class.Text = "Children's"
+            Application.DoEvents()
+            Assert.Equal("Children's", ctl.ddl_Class.Text)
+            Assert.Equal(1, ctl.DgvMain.RowCount)
+            Assert.Equal("Asha ", ctl.DgvMain("Student Name", 0).Value)
+        End Using
+    End Sub
     <Fact>
     Public Sub Import_student_adds_the_good_rows_and_lists_the_others_with_their_reasons()
         Dim strCon As String = StudentDatabase()
