@@ -635,4 +635,28 @@ Public Class StudentTests
             IO.File.Delete(strFile)
         End Try
     End Sub
+
+    ' The template Download writes, filled in, is taken by Import.
+    <Fact>
+    Public Sub Import_student_takes_the_template_it_downloads()
+        Dim strCon As String = StudentDatabase()
+        Dim strFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "template-" & Guid.NewGuid().ToString("N") & ".csv")
+        Dim intAppType As Integer = m_Variable.intGlobalAppType
+        m_Variable.intGlobalAppType = 2
+        Try
+            Dim frm = Shown(New frm_ImportStudent("SQL"))
+            frm.txtPath.Text = strFile
+            frm.btnOperation.Text = "Download"
+            Assert.Equal({"Information: Template has been downloaded"}, Click(frm.btnOperation).ToArray())
+            IO.File.AppendAllText(strFile, Environment.NewLine & "Demo,01/04/2026 - 31/03/2027,I,A,,201,6001,11,Ravi,Kumar,Delhi,Male,2018-05-02,2026-04-01,Mohan,,,Lata,,,,")
+            frm.csvToDatatable(strFile, ",")
+            frm.btnOperation.Text = "&Import"
+            Assert.Equal({"Import Completed: Total:1 record imported successfully"}, Click(frm.btnOperation).ToArray())
+            Assert.Equal("6001", Query(strCon, "select Card_no from student_master where admin_no='201'").Rows(0)(0))
+            frm.Close()
+        Finally
+            m_Variable.intGlobalAppType = intAppType
+            IO.File.Delete(strFile)
+        End Try
+    End Sub
 End Class
