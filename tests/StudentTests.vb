@@ -420,6 +420,41 @@ Public Class StudentTests
         Assert.Equal({"1-1", "1-2"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "-" & r(1)).ToArray())
     End Sub
 
+    ' View Subjects' calendar menu: Assign Subject gives a free date its subject, Modify Assign changes
+    ' a date's subject (the subject is picked in frm_AssignSub).
+    <Fact>
+    Public Sub View_subjects_calendar_assigns_and_changes_a_dates_subject()
+        Dim strCon As String = StudentDatabase()
+        Query(strCon, "exec sp_AddSubject 1,'English','ENG','Language','',0")
+        Query(strCon, "exec sp_AddSubject 2,'Mathematics','MATH','Language','',0")
+        Query(strCon, "exec sp_insert_Assignbatchsub 1,1,'12/14/2026',1,'12/1/2026',1")
+        Dim frmAssign = New frmAssignBatchSubjetcs("MODIFY", "View Subjects", 1, New DataTable, "SQL")
+        frmAssign.intBatchId = 1
+        frmAssign.dtStartDate = #12/14/2026#
+        frmAssign.dtEndDate = #12/15/2026#
+        Dim dgv As DataGridView = Shown(frmAssign).dgv_daySub
+        Dim Pick = Function(ByVal strDay As String, ByVal item As ToolStripMenuItem) As List(Of String)
+                       dgv.ClearSelection()
+                       Dim cell As DataGridViewCell = (From r As DataGridViewRow In dgv.Rows, c As DataGridViewCell In r.Cells Where CStr(c.Value) Like strDay & "*" AndAlso Not CStr(c.Value) Like strDay & "#*" Select c).First()
+                       cell.Selected = True
+                       Using tmr As New Timer With {.Interval = 50}
+                           AddHandler tmr.Tick, Sub()
+                                                    For Each frmSub As frm_AssignSub In Application.OpenForms.OfType(Of frm_AssignSub)().Where(Function(f) f.Visible).ToList()
+                                                        frmSub.ddl_sub.SelectedIndex = 1
+                                                        frmSub.btn_Save.PerformClick()
+                                                    Next
+                                                End Sub
+                           tmr.Start()
+                           Return Answering(DialogResult.Yes, AddressOf item.PerformClick)
+                       End Using
+                   End Function
+        Assert.Equal({strSaved}, Pick("15", frmAssign.AssignSubToolStripMenuItem).ToArray())
+        Assert.Equal({"Update: Record updated successfully."}, Pick("14", frmAssign.ModifyAssignToolStripMenuItem).ToArray())
+        Dim dt As DataTable = Query(strCon, "select batch_date, sub_id from assign_batch_subject where batch_id=1 order by batch_date")
+        Assert.Equal({"14-2", "15-2"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CDate(r(0)).Day & "-" & r(1)).ToArray())
+        frmAssign.Close()
+    End Sub
+
     ' A click on another day's Subject cell keeps the day grid's Select column in view, so that day's
     ' box is ticked by a click on it.
     <Fact>
