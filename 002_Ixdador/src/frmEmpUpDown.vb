@@ -1450,12 +1450,12 @@ continuefor:
                     End If
                     ' Single quotes become spaces, so the typed text cannot end the quoted literal
                     ' in the filter expression.
-                    Ds_Permission.Tables(0).DefaultView.RowFilter = " Convert([" + strFieldNm + "],'System.String') Like '" + Replace(txt_Search.Text.Trim, "'", " ") + "%'  "
+                    Ds_Permission.Tables(0).DefaultView.RowFilter = " Convert([" + strFieldNm + "],'System.String') Like '" + Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") + "%'  "
                 Else
                     If dsEnrolls.Tables(0).Rows.Count <= 0 Then
                         Exit Sub
                     End If
-                    dsEnrolls.Tables(0).DefaultView.RowFilter = " Convert([" + strFieldNm + "],'System.String') Like '" + Replace(txt_Search.Text.Trim, "'", " ") + "%'  "
+                    dsEnrolls.Tables(0).DefaultView.RowFilter = " Convert([" + strFieldNm + "],'System.String') Like '" + Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") + "%'  "
                 End If
 
             Else
