@@ -106,7 +106,9 @@ Public Class frm_SchoolMaster
                     If Imagedata.Length > 0 Then
                         Using mstream As New System.IO.MemoryStream(Imagedata, 0, Imagedata.Length)
                             mstream.Write(Imagedata, 0, Imagedata.Length)
-                            Me.pic_SchoolLogo.Image = Image.FromStream(mstream, True)
+                            Using img As Image = Image.FromStream(mstream, True)
+                                Me.pic_SchoolLogo.Image = New Bitmap(img)
+                            End Using
                         End Using
                     End If
                 End If
