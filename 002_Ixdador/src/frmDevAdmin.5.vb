@@ -239,7 +239,7 @@ Partial Public Class frmDevAdmin
         GC.Collect()
     End Sub
     Private Sub Invalidate(ByVal sender As Object, ByVal e As EventArgs)
-        Invalidate(sender, e)
+        MyBase.Invalidate()
     End Sub
     Private Sub lbl_Header_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_Header.MouseDown
         ' make the form almost work like a title bar when it is moved using the control
