@@ -8,6 +8,8 @@ Public Class Frm_ReportCallerStudent
     Dim strCall As String
     Dim Filter As String
     Dim strFieldNm As String
+    ' The column last entered in each grid, which that grid's search box filters on.
+    Dim strFieldNmSchool, strFieldNmBranch, strFieldNmClass, strFieldNmStudent As String
     ''' <summary>
     ''' True while the form is loading or binding. Grid and checkbox handlers exit early while it is
     ''' set.
@@ -803,9 +805,10 @@ Public Class Frm_ReportCallerStudent
             If blnLoad Then
                 Exit Sub
             End If
-            ' strFieldNm is shared by all four grids. Each search box searches the column last
-            ' entered in whichever grid was used most recently.
+            ' strFieldNm is shared by all four grids, so each grid also keeps its own column for
+            ' its search box.
             strFieldNm = dgv_school.Columns(e.ColumnIndex).Name
+            strFieldNmSchool = strFieldNm
             Lbl_SearchSchool.Text = "Search " & dgv_school.Columns.Item(e.ColumnIndex).HeaderText
 
 
@@ -865,7 +868,7 @@ Public Class Frm_ReportCallerStudent
         Try
             ' The bound table and its separate copy are passed together to
             ' Search_Master_TextChanged.
-            Search_Master_TextChanged(Dt_School, dgv_school, strFieldNm, txt_SearchSchool, Dt_SearchSchool)
+            Search_Master_TextChanged(Dt_School, dgv_school, strFieldNmSchool, txt_SearchSchool, Dt_SearchSchool)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -881,7 +884,7 @@ Public Class Frm_ReportCallerStudent
 
     Private Sub txt_SearchBranch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_SearchBranch.TextChanged
         Try
-            Search_Master_TextChanged(dt_Branch, dgv_Branch, strFieldNm, txt_SearchBranch, Dt_Searchbranch)
+            Search_Master_TextChanged(dt_Branch, dgv_Branch, strFieldNmBranch, txt_SearchBranch, Dt_Searchbranch)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -897,6 +900,7 @@ Public Class Frm_ReportCallerStudent
                 Exit Sub
             End If
             strFieldNm = dgv_Branch.Columns(e.ColumnIndex).Name
+            strFieldNmBranch = strFieldNm
             Lbl_SearchBranch.Text = "Search " & dgv_Branch.Columns.Item(e.ColumnIndex).HeaderText
 
 
@@ -949,7 +953,7 @@ Public Class Frm_ReportCallerStudent
 
     Private Sub txt_Searchclass_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_Searchclass.TextChanged
         Try
-            Search_Master_TextChanged(Dt_class, dgv_Class, strFieldNm, txt_Searchclass, Dt_Searchclass)
+            Search_Master_TextChanged(Dt_class, dgv_Class, strFieldNmClass, txt_Searchclass, Dt_Searchclass)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -961,6 +965,7 @@ Public Class Frm_ReportCallerStudent
                 Exit Sub
             End If
             strFieldNm = dgv_Class.Columns(e.ColumnIndex).Name
+            strFieldNmClass = strFieldNm
             Lbl_Searchclass.Text = "Search " & dgv_Class.Columns.Item(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -1071,7 +1076,7 @@ Public Class Frm_ReportCallerStudent
 
     Private Sub txt_SearchStudent_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_SearchStudent.TextChanged
         Try
-            Search_Master_TextChanged(Dt_student, dgv_Student, strFieldNm, txt_SearchStudent, Dt_SearchStudent)
+            Search_Master_TextChanged(Dt_student, dgv_Student, strFieldNmStudent, txt_SearchStudent, Dt_SearchStudent)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -1083,6 +1088,7 @@ Public Class Frm_ReportCallerStudent
                 Exit Sub
             End If
             strFieldNm = dgv_Student.Columns(e.ColumnIndex).Name
+            strFieldNmStudent = strFieldNm
             Lbl_SearchStudent.Text = "Search " & dgv_Student.Columns.Item(e.ColumnIndex).HeaderText
 
         Catch ex As Exception
