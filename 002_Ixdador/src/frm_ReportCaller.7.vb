@@ -11,17 +11,17 @@ Partial Public Class frm_ReportCaller
 #Region "Default Data Grid Handlers"
 
     ' The column last entered in each of these grids, which that grid's search box filters on.
-    Private strFieldNmDesig, strFieldNmGrade, strFieldNmShiftGroup, strFieldNmShift, strFieldNmEmp As String
+    Private strFieldNmDept, strFieldNmDesig, strFieldNmGrade, strFieldNmShiftGroup, strFieldNmShift, strFieldNmEmp As String
 
     Private Sub dgv_Department_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_Department.CellEnter
         Try
             ' blnLoad skips this while the grids are being filled, so loading does not change the
             ' search field or label.
             If blnLoad Then Exit Sub
-            ' strFieldNm is one field shared by every grid on the form, so entering a cell in any
-            ' grid changes the column that the company, branch and department search boxes filter
-            ' on; the other grids keep their own column apart.
+            ' strFieldNm is one field shared by every grid on the form, so each grid also keeps
+            ' its own column for its search box.
             strFieldNm = dgv_Department.Columns(e.ColumnIndex).Name
+            strFieldNmDept = strFieldNm
             Lbl_SearchDept.Text = "Search " & dgv_Department.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
