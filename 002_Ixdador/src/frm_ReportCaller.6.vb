@@ -399,11 +399,14 @@ Partial Public Class frm_ReportCaller
         txt_Search.Text = String.Empty
     End Sub
 
+    ' The column last entered in the company and branch grids, which its search box filters on.
+    Private strFieldNmComp, strFieldNmBranch As String
+
     Private Sub txt_SearchComp_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_SearchComp.TextChanged
         Try
-            ' strFieldNm is shared by all grids and holds the column of whichever grid last raised
-            ' CellEnter. It names the field that Search_Master_TextChanged searches in.
-            Search_Master_TextChanged(Dt_Company, dgv_Company, strFieldNm, txt_SearchComp, Dt_SearchCompany)
+            ' strFieldNmComp holds the column last entered in the company grid. It names the field
+            ' that Search_Master_TextChanged searches in.
+            Search_Master_TextChanged(Dt_Company, dgv_Company, strFieldNmComp, txt_SearchComp, Dt_SearchCompany)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -414,6 +417,7 @@ Partial Public Class frm_ReportCaller
             ' Entering a cell picks the column that later typing searches on, and the label shows
             ' its header. This is skipped during loading.
             strFieldNm = dgv_Company.Columns(e.ColumnIndex).Name
+            strFieldNmComp = strFieldNm
             Lbl_SearchComp.Text = "Search " & dgv_Company.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -432,7 +436,7 @@ Partial Public Class frm_ReportCaller
 
     Private Sub txt_SearchBranch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_SearchBranch.TextChanged
         Try
-            Search_Master_TextChanged(Dt_Branch, dgv_Branch, strFieldNm, txt_SearchBranch, Dt_SearchBranch)
+            Search_Master_TextChanged(Dt_Branch, dgv_Branch, strFieldNmBranch, txt_SearchBranch, Dt_SearchBranch)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
@@ -441,6 +445,7 @@ Partial Public Class frm_ReportCaller
         Try
             If blnLoad = True Then Exit Sub
             strFieldNm = dgv_Branch.Columns(e.ColumnIndex).Name
+            strFieldNmBranch = strFieldNm
             Lbl_SearchBranch.Text = "Search " & dgv_Branch.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -456,9 +461,8 @@ Partial Public Class frm_ReportCaller
     End Sub
     Private Sub txt_SearchDept_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_SearchDept.TextChanged
         Try
-            ' Uses the same shared strFieldNm as the company and branch searches, so the column
-            ' searched is the one last entered in any grid.
-            Search_Master_TextChanged(Dt_Department, dgv_Department, strFieldNm, txt_SearchDept, Dt_SearchDepartment)
+            ' strFieldNmDept holds the column last entered in the department grid.
+            Search_Master_TextChanged(Dt_Department, dgv_Department, strFieldNmDept, txt_SearchDept, Dt_SearchDepartment)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
