@@ -15,6 +15,8 @@ Public Class frm_DeviceListCaller
     Dim strCall As String
     Dim Filter As String
     Dim strFieldNm As String
+    ' The column last entered in each grid, which that grid's search box filters on.
+    Dim strFieldNmBranch, strFieldNmDevice As String
     Dim blnLoad As Boolean
     Private blnAllChecked As Boolean
     Private blnCheckAll As Boolean
@@ -455,9 +457,10 @@ Public Class frm_DeviceListCaller
                 ' vbCr splits the sub-header and the date into two lines of the same parameter.
                 Parameter3 = strSubHeader + vbCr + " On Dated  : " + dtp_From.Text.Trim
             End If
-            Dim obfrmReportsViewer As New frmReportsViewer(Caller, strAttendXml, dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2,
+            Using obfrmReportsViewer As New frmReportsViewer(Caller, strAttendXml, dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2,
                                                                Parameter3, Parameter4, Parameter5, Nothing, strFilterBy, strDbType)
-            obfrmReportsViewer.ShowDialog()
+                obfrmReportsViewer.ShowDialog()
+            End Using
 
 
         Catch ex As Exception
@@ -471,6 +474,7 @@ Public Class frm_DeviceListCaller
             ' Cell events raised while the grid is being bound are ignored.
             If Me.blnLoad = True Then Exit Sub
             strFieldNm = Me.dgv_Branch.Columns(e.ColumnIndex).Name
+            strFieldNmBranch = strFieldNm
             Me.Lbl_SearchBranch.Text = "Search " & Me.dgv_Branch.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -525,6 +529,7 @@ Public Class frm_DeviceListCaller
         Try
             If blnLoad = True Then Exit Sub
             strFieldNm = Me.dgv_Device.Columns(e.ColumnIndex).Name
+            strFieldNmDevice = strFieldNm
             Me.lbl_Search.Text = "Search " & Me.dgv_Device.Columns(e.ColumnIndex).HeaderText
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -571,7 +576,7 @@ Public Class frm_DeviceListCaller
 
     Private Sub txt_SearchBranch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_SearchBranch.TextChanged
         Try
-            ModGeneral.Search_Master_TextChanged(dt_Branch, Me.dgv_Branch, strFieldNm, txt_SearchBranch, Dt_SearchBranch)
+            ModGeneral.Search_Master_TextChanged(dt_Branch, Me.dgv_Branch, strFieldNmBranch, txt_SearchBranch, Dt_SearchBranch)
 
         Catch ex As Exception
             ShowErrorMessage(ex)
@@ -582,7 +587,7 @@ Public Class frm_DeviceListCaller
     Private Sub txt_DeviceSearch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_DeviceSearch.TextChanged
         Try
 
-            ModGeneral.Search_Master_TextChanged(Me.Dt_Device, Me.dgv_Device, strFieldNm, txt_DeviceSearch, Dt_SearchDevice)
+            ModGeneral.Search_Master_TextChanged(Me.Dt_Device, Me.dgv_Device, strFieldNmDevice, txt_DeviceSearch, Dt_SearchDevice)
         Catch ex As Exception
             ShowErrorMessage(ex)
         End Try
