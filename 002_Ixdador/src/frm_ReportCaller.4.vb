@@ -272,17 +272,20 @@ Partial Public Class frm_ReportCaller
                     Else
                         frm = New frmReportsViewer(Caller, strEmpID, dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter3, strKind, ddl_PunchFrom.Text.Trim, strDevID, Nothing, Parameter1, strDbType)
                     End If
-                    frm.ShowDialog()
+                    Using frm
+                        frm.ShowDialog()
+                    End Using
                 Case 4 'salary slip
                     str_Header = String.Empty
                     ' The salary slip always ignores the chosen grouping.
                     Parameter1 = "A"
                     str_Header = "Salary Slip "
                     Parameter2 = str_Header & vbCr & "For the Month of  : " & dtp_From.Value.ToString("MMMM/yyyy")
-                    Dim frm As New frmReportsViewer(Caller, strEmpID.ToString(), dtp_From.Value.Date, _
+                    Using frm As New frmReportsViewer(Caller, strEmpID.ToString(), dtp_From.Value.Date, _
                                                     dtp_Till.Value.Date, ParameterCompNm, ParameterCompAddress, _
                                                      Parameter1, Parameter2, "", "", "", Dt_CompImage, "", strDbType)
-                    frm.ShowDialog()
+                        frm.ShowDialog()
+                    End Using
                 Case 5 'Salary 
                     str_Header = String.Empty
                     ' With no radio button checked, Parameter2 keeps its previous value and the
@@ -301,15 +304,17 @@ Partial Public Class frm_ReportCaller
                         str_Header = "Employee vs Salary Paid Detail "
                     End If
                     Parameter3 = str_Header & vbCr & "For the Month of  : " & dtp_From.Value.ToString("MMMM/yyyy")
-                    Dim frm As New frmReportsViewer(Caller, strEmpID.ToString(), dtp_From.Value.Date, dtp_Till.Value.Date, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, Parameter3, "", "", Nothing, "", strDbType)
-                    frm.ShowDialog()
+                    Using frm As New frmReportsViewer(Caller, strEmpID.ToString(), dtp_From.Value.Date, dtp_Till.Value.Date, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, Parameter3, "", "", Nothing, "", strDbType)
+                        frm.ShowDialog()
+                    End Using
 
                 Case 6 'Monthly attendance
                     If Validation() Then Exit Sub
                     Parameter2 = Checked_ReportKind(strSubHeader)
                     Parameter3 = Report_Period(strSubHeader)
-                    Dim frm As New frmReportsViewer(Caller, strEmpID, dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, Parameter3, "", "", Nothing, "", strDbType)
-                    frm.ShowDialog()
+                    Using frm As New frmReportsViewer(Caller, strEmpID, dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, Parameter3, "", "", Nothing, "", strDbType)
+                        frm.ShowDialog()
+                    End Using
                 Case 7 ' employee infor
                     ' With only Employee Code selected, no field would be left once it is removed
                     ' below.
@@ -337,8 +342,9 @@ Partial Public Class frm_ReportCaller
                         End If
 
                         Parameter2 = "Employee Information Report"
-                        Dim frm As New frmReportsViewer(Caller, strEmpID.ToString(), dtp_From.Value.Date, dtp_Till.Value.Date, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, strFld, "", "", Nothing, "", strDbType)
-                        frm.ShowDialog()
+                        Using frm As New frmReportsViewer(Caller, strEmpID.ToString(), dtp_From.Value.Date, dtp_Till.Value.Date, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, strFld, "", "", Nothing, "", strDbType)
+                            frm.ShowDialog()
+                        End Using
                     End If
 
                 Case 8 'Leave reports
@@ -353,8 +359,9 @@ Partial Public Class frm_ReportCaller
                         strCond = Parameter2
                     End If
                     ' Only approved leave ("A") is reported.
-                    Dim frm As New frmReportsViewer(Caller, strEmpID, dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, Parameter3, strLeaveId, strCond, Nothing, "A", strDbType)
-                    frm.ShowDialog()
+                    Using frm As New frmReportsViewer(Caller, strEmpID, dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, Parameter3, strLeaveId, strCond, Nothing, "A", strDbType)
+                        frm.ShowDialog()
+                    End Using
                 Case 9 ' Attendance On Duty
                     If RadioButton1.Checked = True Then
                         Parameter2 = "YEARLYMATRIX"
@@ -390,8 +397,9 @@ Partial Public Class frm_ReportCaller
                         dt_Endval = Custom_Date(dt_Startval, "M", "F")
                     End If
                     ' The on-duty report gets an empty company address.
-                    Dim frm As New frmReportsViewer(Caller, strEmpID.ToString(), dt_Startval, dt_Endval, ParameterCompNm, "", Parameter1, Parameter2, Parameter3, "", "", Nothing, "", strDbType)
-                    frm.ShowDialog()
+                    Using frm As New frmReportsViewer(Caller, strEmpID.ToString(), dt_Startval, dt_Endval, ParameterCompNm, "", Parameter1, Parameter2, Parameter3, "", "", Nothing, "", strDbType)
+                        frm.ShowDialog()
+                    End Using
                 Case 10 '----Shift Scheduler-----
                     Dim str_ShiftHeader As String = String.Empty
                     If RadioButton1.Checked = True Then
@@ -416,8 +424,9 @@ Partial Public Class frm_ReportCaller
                         dt_Endval = Custom_Date(dt_Startval, "M", "F")
                         Parameter3 = str_ShiftHeader + Chr(13) + Chr(13) + "For the Month of  : " & dtp_From.Value.ToString("MMMM/yyyy")
                     End If
-                    Dim frm As New frmReportsViewer(Caller, strEmpID.ToString(), dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, Parameter3, "", "", Nothing, "", strDbType)
-                    frm.ShowDialog()
+                    Using frm As New frmReportsViewer(Caller, strEmpID.ToString(), dt_Startval, dt_Endval, ParameterCompNm, ParameterCompAddress, Parameter1, Parameter2, Parameter3, "", "", Nothing, "", strDbType)
+                        frm.ShowDialog()
+                    End Using
             End Select
 
         Catch ex As Exception
