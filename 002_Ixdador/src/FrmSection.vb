@@ -24,7 +24,7 @@ Public Class FrmSection
     Dim intCountRow As Integer
     Public Const WM_NCLBUTTONDOWN As Integer = &HA1
     Public Const HT_CAPTION As Integer = &H2
-    Declare Function SendMessage Lib "user32.dll" _
+    Declare Auto Function SendMessage Lib "user32.dll" _
     (ByVal hWnd As IntPtr, ByVal Msg As Integer, _
     ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Declare Function ReleaseCapture Lib "user32.dll" Alias "ReleaseCapture" () As Boolean
