@@ -86,7 +86,7 @@ Public Class Frm_ReportCallerStudent
 
         'code for Allowing window to be draged by click on label on mouse move
         Declare Function ReleaseCapture Lib "user32.dll" () As Boolean
-        Declare Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+        Declare Auto Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
 
 #End Region
 
