@@ -8,7 +8,7 @@ Public Class frmAppSettings
     Dim Arr As New ArrayList()
     Dim strDatabaseType As String
     Public Event MyEvent(ByVal strValue As Object)
-    Public Declare Function SendMessage Lib "user32.dll" Alias _
+    Public Declare Auto Function SendMessage Lib "user32.dll" Alias _
    "SendMessage" (ByVal hWnd As IntPtr, ByVal Msg As Integer, _
    ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Public Declare Function ReleaseCapture Lib "user32.dll" () As Boolean
