@@ -381,7 +381,7 @@ Public Class frmController
     End Sub
 
     ' These modules enable this form to be dragged any where within the screen
-    Declare Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As System.IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    Declare Auto Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As System.IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Declare Function ReleaseCapture Lib "user32.dll" Alias "ReleaseCapture" () As Boolean
     Public Const WM_NCLBUTTONDOWN = &HA1
     Public Const HT_CAPTION = &H2
