@@ -1374,8 +1374,10 @@ continuefor:
         ' drawn inside the form.
         If c.Name = Me.Name Then
             ' Draw a border around the form
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), _
-             New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, _
+                 New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         System.GC.Collect()
     End Sub
