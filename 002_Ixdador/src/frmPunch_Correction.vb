@@ -1135,7 +1135,9 @@ Public Class frmPunch_Correction
         Try
             Dim ctl As Control = DirectCast(sender, Control)
             If ctl.Name = Me.Name Then
-                e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+                Using borderPen As New Pen(Color.Blue)
+                    e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+                End Using
             End If
             GC.Collect()
         Catch ex As Exception
