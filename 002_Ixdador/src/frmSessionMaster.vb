@@ -6,7 +6,7 @@ Imports System.Data.OleDb
 Public Class frmSessionMaster
     ''Declaration for form moving
     Public Declare Function ReleaseCapture Lib "user32.dll" () As Boolean
-    Public Declare Function SendMessage Lib "user32.dll" Alias "SendMessage" _
+    Public Declare Auto Function SendMessage Lib "user32.dll" Alias "SendMessage" _
    (ByVal hWnd As IntPtr, _
     ByVal Msg As Integer, _
     ByVal wParam As Integer, _
