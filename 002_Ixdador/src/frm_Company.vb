@@ -21,7 +21,7 @@ Public Class frm_Company
     Dim OpenFileDialog1 As New OpenFileDialog
     Private strDatabaseType As String
 
-    Public Declare Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    Public Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
 
     Public Declare Function ReleaseCapture Lib "user32.dll" () As Boolean
 
