@@ -803,7 +803,7 @@ Public Class frm_LeaveGroup
     ''' </summary>
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim frm As Control = CType(sender, Control)
-        If frm.Name = Me.Name Then e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+        If frm.Name = Me.Name Then e.Graphics.DrawRectangle(Pens.Blue, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
         GC.Collect()
     End Sub
     Private Sub Invalidate(ByVal sender As Object, ByVal e As System.EventArgs)
