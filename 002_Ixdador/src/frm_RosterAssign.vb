@@ -888,8 +888,10 @@ Public Class frm_RosterAssign
         If ctrl.Name = Me.Name Then
             ' Width-1 and Height-1 keep the right and bottom edges inside the form. For example, a
             ' 706 by 476 form gets a rectangle from (0,0) to (705,475).
-            e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle _
-             (0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Color.Blue)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle _
+                 (0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
         GC.Collect()
     End Sub
@@ -903,7 +905,7 @@ Public Class frm_RosterAssign
     ''' <summary>
     ''' DECLARATION OF FOMR DRAG FUNCTION
     ''' </summary>
-    Public Declare Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    Public Declare Auto Function SendMessage Lib "user32.dll" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Public Declare Function ReleaseCapture Lib "user32.dll" Alias "ReleaseCapture" () As Boolean
     Public Const WM_NCLBUTTONDOWN As Integer = &HA1
     Public Const HT_CAPTION As Integer = &H2
