@@ -26,7 +26,7 @@ Public Class frm_SubjectMaster
     Public Const WM_NCLBUTTONDOWN As Int32 = &HA1
     Public Const HT_CAPTION As Int32 = &H2
 
-    Declare Function SendMessage Lib "user32.dll" _
+    Declare Auto Function SendMessage Lib "user32.dll" _
    Alias "SendMessage" (ByVal hWnd As IntPtr,
                         ByVal Msg As Int32,
                         ByVal wParam As Int32,
