@@ -152,7 +152,9 @@ Public Class frm_UserPemission
     ''' The form has no border of its own, so a one-pixel blue frame is drawn inside its edges.
     ''' </summary>
     Private Sub BorderPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
-        e.Graphics.DrawRectangle(New Pen(Color.Blue), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+        Using borderPen As New Pen(Color.Blue)
+            e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+        End Using
     End Sub
 
     Private Sub pnl_Header_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnl_Header.MouseDown, lbl_Header.MouseDown
