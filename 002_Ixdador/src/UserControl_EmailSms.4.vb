@@ -164,9 +164,9 @@ Partial Public Class UserControl_EmailSms
         Try
             Dim dr() As DataRow
             If ddlSession.Text.Length > 0 Then
-                ' Quotes are replaced by spaces so the Select expression stays well formed; a name
-                ' that holds an apostrophe then matches no row and the id is set to 0.
-                dr = Dt_Session.Select("session_name='" & ddlSession.Text.Trim.Replace("'", " ") & "'")
+                ' Quotes are doubled so the Select expression stays well formed and a name with an
+                ' apostrophe still matches its row.
+                dr = Dt_Session.Select("session_name='" & ddlSession.Text.Trim.Replace("'", "''") & "'")
                 If dr.Length > 0 Then
                     intSession_Id = CInt(dr(0)("id"))
                 Else
@@ -177,7 +177,7 @@ Partial Public Class UserControl_EmailSms
             ' department and status ids keep whatever values they held before.
             If strFrmTag.ToUpper <> "ATT_LOG" Then
                 If ddl_branch.Text.Length > 0 Then
-                    dr = Dt_Branch.Select("name='" & ddl_branch.Text.Trim.Replace("'", " ") & "'")
+                    dr = Dt_Branch.Select("name='" & ddl_branch.Text.Trim.Replace("'", "''") & "'")
                     If dr.Length > 0 Then
                         intBranch_Id = CInt(dr(0)("id"))
                     Else
@@ -187,7 +187,7 @@ Partial Public Class UserControl_EmailSms
                 If ddl_SelectUser.Text.Length > 0 Then
                     ' This lookup has no Else, so when the user text matches no row, intuser_Id
                     ' keeps its earlier value instead of returning to 0.
-                    dr = dt_user.Select("User='" & ddl_SelectUser.Text.Trim.Replace("'", " ") & "'")
+                    dr = dt_user.Select("User='" & ddl_SelectUser.Text.Trim.Replace("'", "''") & "'")
                     If dr.Length > 0 Then
                         intuser_Id = CInt(dr(0)("id"))
                     End If
@@ -196,7 +196,7 @@ Partial Public Class UserControl_EmailSms
                 ' Template and status are not resolved in SMS_EMAIL_LOG_DET mode.
                 If strFrmTag.ToUpper <> "SMS_EMAIL_LOG_DET" Then
                     If ddl_template.Text.Length > 0 Then
-                        dr = Dt_template.Select("name='" & ddl_template.Text.Trim.Replace("'", " ") & "'")
+                        dr = Dt_template.Select("name='" & ddl_template.Text.Trim.Replace("'", "''") & "'")
                         If dr.Length > 0 Then
                             inttemplate = CInt(dr(0)("id"))
                         Else
@@ -209,7 +209,7 @@ Partial Public Class UserControl_EmailSms
                 ' the hidden combo's id is left as it was.
                 If ddl_class.Visible = True Then
                     If ddl_class.Text.Length > 0 Then
-                        dr = Dt_Class.Select("[class name]='" & ddl_class.Text.Trim.Replace("'", " ") & "'")
+                        dr = Dt_Class.Select("[class name]='" & ddl_class.Text.Trim.Replace("'", "''") & "'")
                         If dr.Length > 0 Then
                             intClass_Id = CInt(dr(0)("id"))
                         Else
@@ -219,7 +219,7 @@ Partial Public Class UserControl_EmailSms
                 End If
                 If ddl_dept.Visible = True Then
                     If ddl_dept.Text.Length > 0 Then
-                        dr = Dt_dept.Select("name='" & ddl_dept.Text.Trim.Replace("'", " ") & "'")
+                        dr = Dt_dept.Select("name='" & ddl_dept.Text.Trim.Replace("'", "''") & "'")
                         If dr.Length > 0 Then
                             intdept_Id = CInt(dr(0)("id"))
                         Else
@@ -229,7 +229,7 @@ Partial Public Class UserControl_EmailSms
                 End If
                 If strFrmTag.ToUpper <> "SMS_EMAIL_LOG_DET" Then
                     If ddl_StuStatus.Text.Length > 0 Then
-                        dr = Dt_status.Select("status='" & ddl_StuStatus.Text.Trim.Replace("'", " ") & "'")
+                        dr = Dt_status.Select("status='" & ddl_StuStatus.Text.Trim.Replace("'", "''") & "'")
                         If dr.Length > 0 Then
                             intStatus_Id = CInt(dr(0)("id"))
                         Else
@@ -239,7 +239,7 @@ Partial Public Class UserControl_EmailSms
                     ' The template's Template_tag becomes strWorkStatus, which the student row
                     ' filter compares with the WorkStatus column.
                     If ddl_template.Text.Length > 0 Then
-                        dr = Dt_template.Select("name='" & ddl_template.Text.Trim.Replace("'", " ") & "'")
+                        dr = Dt_template.Select("name='" & ddl_template.Text.Trim.Replace("'", "''") & "'")
                         If dr.Length > 0 Then
                             strWorkStatus = CStr(dr(0)("Template_tag"))
                         Else
@@ -271,7 +271,7 @@ Partial Public Class UserControl_EmailSms
                 If intBranch_Id = 0 And ddl_branch.Text.ToUpper = "ALL" Then
                     strbranch = ""
                 Else
-                    strbranch = " and branch='" & ddl_branch.Text.Trim.Replace("'", " ") & "'"
+                    strbranch = " and branch='" & ddl_branch.Text.Trim.Replace("'", "''") & "'"
                 End If
                 ' When the department combo is hidden strDepartment is never assigned, and VB
                 ' concatenates a Nothing string as "", so no department condition is added.
@@ -279,7 +279,7 @@ Partial Public Class UserControl_EmailSms
                     If intdept_Id = 0 And ddl_dept.Text.ToUpper = "ALL" Then
                         strDepartment = ""
                     Else
-                        strDepartment = " and department='" & ddl_dept.Text.Trim.Replace("'", " ") & "'"
+                        strDepartment = " and department='" & ddl_dept.Text.Trim.Replace("'", "''") & "'"
                     End If
                 End If
                 strSelectUser = " and id=" & intuser_Id.ToString & ""
@@ -287,13 +287,13 @@ Partial Public Class UserControl_EmailSms
                     If intClass_Id = 0 And ddl_class.Text.ToUpper = "ALL" Then
                         strclass = ""
                     Else
-                        strclass = " and [class name]='" & ddl_class.Text.Trim.Replace("'", " ") & "'"
+                        strclass = " and [class name]='" & ddl_class.Text.Trim.Replace("'", "''") & "'"
                     End If
                 End If
                 If intStatus_Id = 0 And ddl_StuStatus.Text.ToUpper = "ALL" Then
                     strStudentStatus = ""
                 Else
-                    strStudentStatus = " and status='" & ddl_StuStatus.Text.Trim.Replace("'", " ") & "'"
+                    strStudentStatus = " and status='" & ddl_StuStatus.Text.Trim.Replace("'", "''") & "'"
                 End If
                 If intuser_Id = 0 Then                                                                              'Filter grid for Student
                     ' Student rows must have id>0 and a WorkStatus equal to the selected
