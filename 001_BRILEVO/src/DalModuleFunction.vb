@@ -18,7 +18,7 @@ Public Module DalModuleFunction
 
 #Region " Helpers "
     ''' <summary>Brackets a table name for Jet SQL, doubling any "]" inside it.</summary>
-    Private Function Q(ByVal strName As String) As String
+    Private Function QuoteName(ByVal strName As String) As String
         Using builder As New OleDbCommandBuilder() With {.QuotePrefix = "[", .QuoteSuffix = "]"}
             Return builder.QuoteIdentifier(strName)
         End Using
@@ -26,7 +26,7 @@ Public Module DalModuleFunction
 
     ''' <summary>The employees listed in the static table strEmpTable, aliased e, as a join that further joins wrap.</summary>
     Private Function EmpIn(ByVal strEmpTable As String) As String
-        Return "(employees e inner join " & Q(strEmpTable) & " x on e.employee_id = x.emp_id)"
+        Return "(employees e inner join " & QuoteName(strEmpTable) & " x on e.employee_id = x.emp_id)"
     End Function
 
     Private Function NewCommand(ByVal con As OleDbConnection, ByVal strSql As String, ByVal values() As Object) As OleDbCommand
@@ -129,8 +129,8 @@ Public Module DalModuleFunction
 
     ''' <summary>Copies every row of dt into TableName after strQry (when given), in one transaction; -1 when it failed and was rolled back.</summary>
     Public Function Insert_Table_Tran(ByVal conStr As String, ByVal dt As DataTable, ByVal TableName As String, ByVal strQry As String, ByVal strDbType As String) As Integer
-        Dim cols = dt.Columns.Cast(Of DataColumn)().Select(Function(c) Q(c.ColumnName))
-        Dim strInsert = "insert into " & Q(TableName) & " (" & String.Join(",", cols) & ") values (" & String.Join(",", cols.Select(Function(c) "?")) & ")"
+        Dim cols = dt.Columns.Cast(Of DataColumn)().Select(Function(c) QuoteName(c.ColumnName))
+        Dim strInsert = "insert into " & QuoteName(TableName) & " (" & String.Join(",", cols) & ") values (" & String.Join(",", cols.Select(Function(c) "?")) & ")"
         Dim statements = dt.Rows.Cast(Of DataRow)().Select(Function(r) {CObj(strInsert)}.Concat(r.ItemArray).ToArray()).ToList()
         If strQry <> "" Then statements.Insert(0, {strQry})
         Try
@@ -147,7 +147,7 @@ Public Module DalModuleFunction
         Using con As New OleDbConnection(conStr)
             con.Open()
             For Each r As DataRow In con.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, {Nothing, Nothing, Nothing, "TABLE"}).Rows
-                If r("TABLE_NAME").ToString.StartsWith("Emp_Selected_Random", StringComparison.OrdinalIgnoreCase) Then names.Add("drop table " & Q(r("TABLE_NAME").ToString))
+                If r("TABLE_NAME").ToString.StartsWith("Emp_Selected_Random", StringComparison.OrdinalIgnoreCase) Then names.Add("drop table " & QuoteName(r("TABLE_NAME").ToString))
             Next
         End Using
         Return Insert_Multiple_Tran(conStr, names.ToArray(), "ACCESS")
@@ -243,7 +243,7 @@ Public Module DalModuleFunction
 
     ''' <summary>Adds the punches held in strTableName to Tran_DeviceAttRec, leaving out those already there.</summary>
     Public Function InsertAttendance(ByVal conStr As String, ByVal strTableName As String, ByVal strDbType As String) As Boolean
-        Exec(conStr, "insert into Tran_DeviceAttRec select t.* from " & Q(strTableName) & " t where not exists (select 1 from Tran_DeviceAttRec a where a.Card_Number=t.Card_Number and a.Punch_RawDate=t.Punch_RawDate and a.Dev_Id=t.Dev_Id)")
+        Exec(conStr, "insert into Tran_DeviceAttRec select t.* from " & QuoteName(strTableName) & " t where not exists (select 1 from Tran_DeviceAttRec a where a.Card_Number=t.Card_Number and a.Punch_RawDate=t.Punch_RawDate and a.Dev_Id=t.Dev_Id)")
         Return True
     End Function
 #End Region
@@ -268,7 +268,7 @@ Public Module DalModuleFunction
 
     ''' <summary>Processes every day of the range for the listed employees, then returns their days as Attendance_info.</summary>
     Public Function Attendance_Process_All(ByVal conStr As String, ByVal strEmpId As String, ByVal dt_Start As Date, ByVal dt_End As Date, ByVal blnProc As Boolean, ByVal strDbType As String) As DataSet
-        For Each r As DataRow In GetDs(conStr, "Emp", "select emp_id from " & Q(strEmpId)).Tables(0).Rows
+        For Each r As DataRow In GetDs(conStr, "Emp", "select emp_id from " & QuoteName(strEmpId)).Tables(0).Rows
             Dim d = dt_Start.Date
             While d <= dt_End.Date
                 Attendance_Process_ByTransaction(conStr, CInt(r("emp_id")), d)
@@ -282,12 +282,12 @@ Public Module DalModuleFunction
     Public Function Insert_All_AttendanceMaster_Process(ByVal conStr As String, ByVal dt_Start As Date, ByVal strEmpId As String, ByVal strDbType As String) As DataSet
         Dim dtMonth As New Date(dt_Start.Year, dt_Start.Month, 1)
         ExecTran(conStr,
-            {"delete from emp_working_tra where month_date=? and employee_id in (select emp_id from " & Q(strEmpId) & ")", dtMonth},
+            {"delete from emp_working_tra where month_date=? and employee_id in (select emp_id from " & QuoteName(strEmpId) & ")", dtMonth},
             {"insert into emp_working_tra (month_date,employee_id,tot_absent,tot_present,tot_leave,tot_holiday,tot_att_days,tot_weeklyoff,tot_ot,tot_minute,total_od) " &
              "select ?, f.Emp_id, sum(iif(f.work_id=1004,1,0)), sum(iif(f.work_id=1005,1,0)), sum(iif(f.day_status='L',1,0)), sum(iif(f.day_status='H',1,0)), count(*), sum(iif(f.day_status like 'WO%',1,0)), sum(f.ot_minute), sum(f.Tot_Min), sum(iif(f.work_id=1006,1,0)) " &
-             "from FinalDay_Attendance f where f.Att_month>=? and f.Att_month<? and f.Emp_id in (select emp_id from " & Q(strEmpId) & ") group by f.Emp_id",
+             "from FinalDay_Attendance f where f.Att_month>=? and f.Att_month<? and f.Emp_id in (select emp_id from " & QuoteName(strEmpId) & ") group by f.Emp_id",
              dtMonth, dtMonth, dtMonth.AddMonths(1)})
-        Return GetDs(conStr, "Attendance_info", "select w.* from emp_working_tra w inner join " & Q(strEmpId) & " x on w.employee_id=x.emp_id where w.month_date=?", dtMonth)
+        Return GetDs(conStr, "Attendance_info", "select w.* from emp_working_tra w inner join " & QuoteName(strEmpId) & " x on w.employee_id=x.emp_id where w.month_date=?", dtMonth)
     End Function
 #End Region
 
@@ -373,9 +373,9 @@ Public Module DalModuleFunction
     ''' <summary>Gives the listed employees the roster and its shift days.</summary>
     Public Function RosterAssignment_Data(ByVal conStr As String, ByVal iRosterID As Integer, ByVal strEmpID As String, ByVal strDbType As String) As DataSet
         ExecTran(conStr,
-            {"update employees set shift_roasterid=? where employee_id in (select emp_id from " & Q(strEmpID) & ")", iRosterID},
-            {"delete from emp_shift_schedule where roster_id=? and employee_id in (select emp_id from " & Q(strEmpID) & ")", iRosterID},
-            {"insert into emp_shift_schedule (month_date,employee_id,roster_id,shift_id,curr_shift_id,pre_shift_id) select r.month_date, x.emp_id, r.roster_id, r.shift_id, r.shift_id, 0 from roster_tra r, " & Q(strEmpID) & " x where r.roster_id=?", iRosterID})
+            {"update employees set shift_roasterid=? where employee_id in (select emp_id from " & QuoteName(strEmpID) & ")", iRosterID},
+            {"delete from emp_shift_schedule where roster_id=? and employee_id in (select emp_id from " & QuoteName(strEmpID) & ")", iRosterID},
+            {"insert into emp_shift_schedule (month_date,employee_id,roster_id,shift_id,curr_shift_id,pre_shift_id) select r.month_date, x.emp_id, r.roster_id, r.shift_id, r.shift_id, 0 from roster_tra r, " & QuoteName(strEmpID) & " x where r.roster_id=?", iRosterID})
         Return New DataSet
     End Function
 
