@@ -162,12 +162,12 @@ Partial Public Class frm_EmployeeMaster
     End Sub
 
     ''' <summary>
-    ''' Countries, or the states or cities under intParent.
+    ''' Countries, or the states or cities under objParentId.
     ''' </summary>
-    Private Sub Fill_CSC(ByVal ddl As CustomComboBox, ByVal strTag As String, ByVal intParent As Object)
+    Private Sub Fill_CSC(ByVal ddl As CustomComboBox, ByVal strTag As String, ByVal objParentId As Object)
         If Dt_CSC Is Nothing Then Exit Sub
         Dim strFilter As String = "tag_type='" & strTag & "'"
-        If strTag <> "COUNTRY" Then strFilter = strFilter & " and parent_id=" & Val(intParent.ToString)
+        If strTag <> "COUNTRY" Then strFilter = strFilter & " and parent_id=" & Val(objParentId.ToString)
         ddl.SelectedIndex = -1
         ddl.LoadingType = CustomComboBox.CaricamentoCombo.DataTable
         ddl.SourceDataString = New String() {"name", "id"}
