@@ -97,7 +97,7 @@ Public Class frm_ImportStudent
                 Dim fdlg As New OpenFileDialog
                 fdlg.Title = "Open File Dialog"
                 fdlg.InitialDirectory = "C:\"
-                fdlg.Filter = "Galvavel Excel files (*.csv)|*.csv"
+                fdlg.Filter = "Microsoft Excel files (*.csv)|*.csv"
                 fdlg.FilterIndex = 2
                 fdlg.RestoreDirectory = True
                 If fdlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
