@@ -246,7 +246,7 @@ Partial Public Class frmDevAdmin
         'ReleaseCapture API function
         ReleaseCapture()
         ' send a WM_NCLBUTTONDOWN event to the title bar
-        Call SendMessage(Me.Handle, WM_NCLBUTTONDOWN, 2, 0)
+        Call SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
     End Sub
 #Region " Clear User Picture "
     Public Function MakeXMLCommandHeader(ByVal request As String) As String

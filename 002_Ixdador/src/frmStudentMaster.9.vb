@@ -27,7 +27,7 @@ Partial Public Class frmStudentMaster
         ReleaseCapture()
         ' Wparam 2 is HTCAPTION, so Windows treats the press as a title-bar click and drags the
         ' form; releasing capture first lets the system take the mouse.
-        SendMessage(MyBase.Handle, WM_NCLBUTTONDOWN, 2, 0)
+        SendMessage(MyBase.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
 
     End Sub
 

@@ -259,7 +259,7 @@ Partial Public Class frm_BackupRestorePunch
             ' The header panel holds mouse capture after the press. Capture is released first so
             ' Windows can take over the move.
             ReleaseCapture()
-            Call SendMessage(Me.Handle, WM_NCLBUTTONDOWN, 2, 0)
+            Call SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
         Else
             Exit Sub
         End If

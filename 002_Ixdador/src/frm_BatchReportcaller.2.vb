@@ -397,7 +397,7 @@ Partial Public Class frm_BatchReportcaller
         ' WM_NCLBUTTONDOWN with 2 (HTCAPTION) makes Windows drag the form as if its title bar were
         ' grabbed. Dragging is ignored while blnWizardOn is True.
         ReleaseCapture()
-        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, 2, 0)
+        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
     End Sub
 
 

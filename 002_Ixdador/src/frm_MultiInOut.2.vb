@@ -120,7 +120,7 @@ ByVal e As System.Windows.Forms.MouseEventArgs)
         ReleaseCapture()
         ' The value 2 is HTCAPTION, so after the panel's mouse capture is released, Windows treats
         ' this press as a press on a title bar and drags the borderless form.
-        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, 2, 0)
+        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
         Return
     End Sub
 

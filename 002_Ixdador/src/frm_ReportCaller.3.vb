@@ -97,7 +97,7 @@ Partial Public Class frm_ReportCaller
         ' is the Win32 caption code, which makes Windows drag the form as if its title bar were
         ' pressed.
         ReleaseCapture()
-        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, 2, 0)
+        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
     End Sub
     Private Sub frm_ReportCaller_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try

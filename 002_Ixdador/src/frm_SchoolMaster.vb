@@ -503,7 +503,7 @@ Public Class frm_SchoolMaster
         ' Mouse capture must be released first, or the panel keeps the mouse and the move message
         ' has no effect.
         ReleaseCapture()
-        SendMessage(Me.Handle, &HA1, &H2, 0)
+        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
     End Sub
 
 

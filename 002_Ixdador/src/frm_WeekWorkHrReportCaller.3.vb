@@ -38,7 +38,7 @@ Partial Public Class frm_WeekWorkHrReportCaller
         ' makes Windows treat the press as a click on the title bar. This lets the user drag the
         ' form by the header panel.
         ReleaseCapture()
-        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, 2, 0)
+        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
     End Sub
     Private Sub frm_WeekWorkHrReportCaller_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
