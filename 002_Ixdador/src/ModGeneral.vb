@@ -70,7 +70,7 @@ Module ModGeneral
     ''' Returns False for an empty field: the message is shown, set on the error provider and the
     ''' field gets the focus. A filled field clears its error and returns True.
     ''' </summary>
-    Public Function IsInvalidField(ByVal ctrlField As Control, ByVal ep As ErrorProvider, ByVal strMessage As String, ByVal strCaption As String) As Boolean
+    Public Function IsFieldFilled(ByVal ctrlField As Control, ByVal ep As ErrorProvider, ByVal strMessage As String, ByVal strCaption As String) As Boolean
         If ctrlField.Text.Trim.Length = 0 Then
             ep.SetError(ctrlField, strMessage)
             MessageBox.Show(strMessage, strCaption, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -72,12 +72,12 @@ Public Class frmController
     Function CheckControl() As Boolean
         ' To check the controls before saving the data
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        If IsInvalidField(txtCode, ep, "Device Code is Required", "Require!") = False Then
-        ElseIf IsInvalidField(txtName, ep, "Device Name is Required !", "Require!") = False Then
-        ElseIf IsInvalidField(txtSortNm, ep, "Device Short Name is Required !", "Require!") = False Then
-        ElseIf IsInvalidField(ddl_branch, ep, "Device Location is Required!", "Require!") = False Then
-        ElseIf IsInvalidField(txtIp, ep, "Device IP Address is Required!", "Require!") = False Then
-        ElseIf IsInvalidField(txtPortNum, ep, "Port Number is Required!", "Require!") = False Then
+        If IsFieldFilled(txtCode, ep, "Device Code is Required", "Require!") = False Then
+        ElseIf IsFieldFilled(txtName, ep, "Device Name is Required !", "Require!") = False Then
+        ElseIf IsFieldFilled(txtSortNm, ep, "Device Short Name is Required !", "Require!") = False Then
+        ElseIf IsFieldFilled(ddl_branch, ep, "Device Location is Required!", "Require!") = False Then
+        ElseIf IsFieldFilled(txtIp, ep, "Device IP Address is Required!", "Require!") = False Then
+        ElseIf IsFieldFilled(txtPortNum, ep, "Port Number is Required!", "Require!") = False Then
 
         ElseIf IsAlreadyExistDeviceName(txtName.Text.Trim, intMaxDevId) = True Then
             ' The name and code are checked for duplicates only after every required field passes.

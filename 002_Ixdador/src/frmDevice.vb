@@ -17,23 +17,23 @@ Public Class frmDevice
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
 
-        If Not IsInvalidField(txtCode, ep, "Device Code is Required", "Require!") Then Exit Function 'code is required
-        If Not IsInvalidField(txtName, ep, "Device Name is Required !", "Require!") Then Exit Function ' name is required
-        If Not IsInvalidField(txtSortNm, ep, "Device Short Name is Required !", "Require!") Then Exit Function ' short name is required
-        If Not IsInvalidField(cboDirection, ep, "Device Direction is Required!", "Require!") Then Exit Function
-        If Not IsInvalidField(cboConnectionType, ep, "Connection Type is Required !", "Require!") Then Exit Function
-        If Not IsInvalidField(cboCategory, ep, "Device category is Required!", "Require!") Then Exit Function
-        If Not IsInvalidField(cbo_product, ep, "Model is Required !", "Require!") Then Exit Function
-        If Not IsInvalidField(ddl_branch, ep, "Device Location is Required!", "Require!") Then Exit Function
+        If Not IsFieldFilled(txtCode, ep, "Device Code is Required", "Require!") Then Exit Function 'code is required
+        If Not IsFieldFilled(txtName, ep, "Device Name is Required !", "Require!") Then Exit Function ' name is required
+        If Not IsFieldFilled(txtSortNm, ep, "Device Short Name is Required !", "Require!") Then Exit Function ' short name is required
+        If Not IsFieldFilled(cboDirection, ep, "Device Direction is Required!", "Require!") Then Exit Function
+        If Not IsFieldFilled(cboConnectionType, ep, "Connection Type is Required !", "Require!") Then Exit Function
+        If Not IsFieldFilled(cboCategory, ep, "Device category is Required!", "Require!") Then Exit Function
+        If Not IsFieldFilled(cbo_product, ep, "Model is Required !", "Require!") Then Exit Function
+        If Not IsFieldFilled(ddl_branch, ep, "Device Location is Required!", "Require!") Then Exit Function
 
         ' Connection fields are required only for NETWORK or COMM PORT. USB needs none of them.
         If cboConnectionType.Text.Trim.ToUpper = "NETWORK" Then
-            If Not IsInvalidField(txtIp, ep, "Device IP Address is Required!", "Require!") Then Exit Function
-            If Not IsInvalidField(txtPortNum, ep, "Port Number is Required!", "Require!") Then Exit Function
-            If Not IsInvalidField(txtPass, ep, "Password is Required!", "Require!") Then Exit Function
+            If Not IsFieldFilled(txtIp, ep, "Device IP Address is Required!", "Require!") Then Exit Function
+            If Not IsFieldFilled(txtPortNum, ep, "Port Number is Required!", "Require!") Then Exit Function
+            If Not IsFieldFilled(txtPass, ep, "Password is Required!", "Require!") Then Exit Function
         ElseIf cboConnectionType.Text.Trim.ToUpper = "COMM PORT" Then
-            If Not IsInvalidField(txtComPort, ep, "COMM Port Number is Required!", "Require!") Then Exit Function
-            If Not IsInvalidField(cboBaud, ep, "Baud Rate is Required!", "Require!") Then Exit Function
+            If Not IsFieldFilled(txtComPort, ep, "COMM Port Number is Required!", "Require!") Then Exit Function
+            If Not IsFieldFilled(cboBaud, ep, "Baud Rate is Required!", "Require!") Then Exit Function
         End If
 
         ' A numeric device code is required for every category except CLOUD and CLOUD CAMERA.
@@ -50,12 +50,12 @@ Public Class frmDevice
 
         ' Unique No is required for Cloud, and the model handler enables that box only for Cloud.
         If cboCategory.Text.Trim.ToUpper = "CLOUD" Then
-            If Not IsInvalidField(txtUniqueNo, ep, "Unique No is required for category Cloud", "Require!") Then Exit Function
+            If Not IsFieldFilled(txtUniqueNo, ep, "Unique No is required for category Cloud", "Require!") Then Exit Function
 
         End If
 
         If cboCategory.Text.Trim.ToUpper = "FACE" Then
-            If Not IsInvalidField(txt_ServerIP, ep, "Server IP Address is Required!", "Require!") Then Exit Function
+            If Not IsFieldFilled(txt_ServerIP, ep, "Server IP Address is Required!", "Require!") Then Exit Function
 
         End If
 

@@ -104,7 +104,7 @@ Public Class frmGroup_Assignment
     ''' <summary>True when the group has a name no other shift group has and at least one shift.</summary>
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        If Not IsInvalidField(txt_Name, ep, "Please Enter Group Name !", "Group Name is Required") Then Return False
+        If Not IsFieldFilled(txt_Name, ep, "Please Enter Group Name !", "Group Name is Required") Then Return False
         Using objMaster As New TORMENEXCommonMaster(G_ConString, "SHIFTGROUP", strDatabaseType, 1)
             If objMaster.IsAlreadyMasterName(txt_Name.Text.Trim, intMasterId, 0, strDatabaseType) Then
                 MessageBox.Show("Please Check Group Name !", "Group Name Already Exist", MessageBoxButtons.OK, MessageBoxIcon.Error)

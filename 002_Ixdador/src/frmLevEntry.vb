@@ -348,10 +348,10 @@ Public Class frmLevEntry
 
             'Check first the control one by one upto the last
             'If false then show the error message with relative textbox and exit from the sub by making the focus on that particular control
-            If IsInvalidField(ddl_Duration, ep, "Duration is Required !", "Require!") = False Then Exit Function
-            If IsInvalidField(ddl_ApprovedBy, ep, "Approved by is Required!", "Require!") = False Then Exit Function
+            If IsFieldFilled(ddl_Duration, ep, "Duration is Required !", "Require!") = False Then Exit Function
+            If IsFieldFilled(ddl_ApprovedBy, ep, "Approved by is Required!", "Require!") = False Then Exit Function
             If strFormEntry.ToUpper = "LEAVE" Then
-                If IsInvalidField(ddl_LeaveType, ep, "Leave Type is Required !", "Require!") = False Then Exit Function
+                If IsFieldFilled(ddl_LeaveType, ep, "Leave Type is Required !", "Require!") = False Then Exit Function
             End If
             If dtpFrom.Value.Date > dtpTo.Value.Date Then
                 MessageBox.Show("Sorry... Invalid date selection", "Verify date", MessageBoxButtons.OK, MessageBoxIcon.Error)

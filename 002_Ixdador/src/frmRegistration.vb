@@ -31,23 +31,23 @@ Public Class frmRegistration
     Function CheckControl() As Boolean
         Try
             ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-            If IsInvalidField(txtKey, ep, "Please enter product key !", "Product key required") = False Then Exit Function
-            If IsInvalidField(txtOrg, ep, "Please enter organisation name !", "Organisation name is Required") = False Then Exit Function
+            If IsFieldFilled(txtKey, ep, "Please enter product key !", "Product key required") = False Then Exit Function
+            If IsFieldFilled(txtOrg, ep, "Please enter organisation name !", "Organisation name is Required") = False Then Exit Function
             ' The button caption is the mode flag. Address, country, state, city and pin are
             ' required only when activating. Deactivation needs just the key, organisation and
             ' contact details.
             If btnAct.Text = "&Activate" Then
-                If IsInvalidField(txtOrgEmail, ep, "Please enter organisation e-mail !", "Organisation e-mail is Required") = False Then Exit Function
-                If IsInvalidField(txtOrgPhone, ep, "Please enter organisation phone !", "Organisation phone is Required") = False Then Exit Function
-                If IsInvalidField(txtOrgAdd1, ep, "Please enter organisation address !", "Organisation address is Required") = False Then Exit Function
-                If IsInvalidField(cboOrgCountry, ep, "Please enter country name !", "Country name is Required") = False Then Exit Function
-                If IsInvalidField(cboOrgState, ep, "Please enter state name !", "State name is Required") = False Then Exit Function
-                If IsInvalidField(cboOrgCity, ep, "Please enter city name !", "City name is Required") = False Then Exit Function
-                If IsInvalidField(txtOrgPin, ep, "Please enter pincode !", "Pincode is Required") = False Then Exit Function
+                If IsFieldFilled(txtOrgEmail, ep, "Please enter organisation e-mail !", "Organisation e-mail is Required") = False Then Exit Function
+                If IsFieldFilled(txtOrgPhone, ep, "Please enter organisation phone !", "Organisation phone is Required") = False Then Exit Function
+                If IsFieldFilled(txtOrgAdd1, ep, "Please enter organisation address !", "Organisation address is Required") = False Then Exit Function
+                If IsFieldFilled(cboOrgCountry, ep, "Please enter country name !", "Country name is Required") = False Then Exit Function
+                If IsFieldFilled(cboOrgState, ep, "Please enter state name !", "State name is Required") = False Then Exit Function
+                If IsFieldFilled(cboOrgCity, ep, "Please enter city name !", "City name is Required") = False Then Exit Function
+                If IsFieldFilled(txtOrgPin, ep, "Please enter pincode !", "Pincode is Required") = False Then Exit Function
             End If
-            If IsInvalidField(txtContPerson, ep, "Please enter contact person name !", "Contact person name is Required") = False Then Exit Function
-            If IsInvalidField(txtContEmail, ep, "Please enter contact person e-mail !", "Contact person e-mail is Required") = False Then Exit Function
-            If IsInvalidField(txtContMobile, ep, "Please enter contact person mobile !", "Contact person mobile is Required") = False Then Exit Function
+            If IsFieldFilled(txtContPerson, ep, "Please enter contact person name !", "Contact person name is Required") = False Then Exit Function
+            If IsFieldFilled(txtContEmail, ep, "Please enter contact person e-mail !", "Contact person e-mail is Required") = False Then Exit Function
+            If IsFieldFilled(txtContMobile, ep, "Please enter contact person mobile !", "Contact person mobile is Required") = False Then Exit Function
             Return True
         Catch ex As Exception
             ShowErrorMessage(ex)

@@ -209,7 +209,7 @@ Public Class frmRoster_Master
     ''' </summary>
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        If Not IsInvalidField(txt_Name, ep, "Please Enter Roster Name !", "Roster Name is Required") Then Return False
+        If Not IsFieldFilled(txt_Name, ep, "Please Enter Roster Name !", "Roster Name is Required") Then Return False
         Using objMaster As New TORMENEXCommonMaster(G_ConString, "ROSTERMASTER", strDatabaseType, 1)
             If objMaster.IsAlreadyMasterName(txt_Name.Text.Trim, intMasterId, 0, strDatabaseType) Then
                 Return Refuse("Please Check Roster Name !", "Roster Name Already Exist", txt_Name)

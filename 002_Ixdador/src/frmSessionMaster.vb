@@ -156,17 +156,17 @@ Public Class frmSessionMaster
             'Error provider Settings
             ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
             If dtp_SessionStart.Text = "" Then
-                If IsInvalidField(dtp_SessionStart, ep, "Session Start Can't be Blank", "Require!") = False Then Exit Function
+                If IsFieldFilled(dtp_SessionStart, ep, "Session Start Can't be Blank", "Require!") = False Then Exit Function
             End If
 
             If dtp_SessionEnd.Text = "" Then
-                If IsInvalidField(dtp_SessionEnd, ep, "Session end Can't be Blank", "Require!") = False Then Exit Function
+                If IsFieldFilled(dtp_SessionEnd, ep, "Session end Can't be Blank", "Require!") = False Then Exit Function
             End If
             If txt_Session_name.Text = "" Then
-                If IsInvalidField(txt_Session_name, ep, "Session name Can't be Blank", "Require!") = False Then Exit Function
+                If IsFieldFilled(txt_Session_name, ep, "Session name Can't be Blank", "Require!") = False Then Exit Function
             End If
             If txt_duartion.Text = "" Then
-                If IsInvalidField(txt_duartion, ep, "Duration Can't be Blank", "Require!") = False Then Exit Function
+                If IsFieldFilled(txt_duartion, ep, "Duration Can't be Blank", "Require!") = False Then Exit Function
             End If
 
             ' For NEW this is the next id from LoadMaxSessionID. Otherwise it is the id being

@@ -146,7 +146,7 @@ Public Class frmShift_Master
 #Region "Breaks"
     Private Sub btn_AddBreak_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_AddBreak.Click
         Try
-            If Not IsInvalidField(txt_BreakName, ep, "Please Enter Break Name !", "Break Name is Required") Then Exit Sub
+            If Not IsFieldFilled(txt_BreakName, ep, "Please Enter Break Name !", "Break Name is Required") Then Exit Sub
             Dim strError As String = BreakError(dtp_BreakStart.Value, dtp_BreakEnd.Value)
             If strError.Length > 0 Then
                 MessageBox.Show(strError, "Invalid Break", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -176,8 +176,8 @@ Public Class frmShift_Master
     ''' </summary>
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        If Not IsInvalidField(txt_Name, ep, "Please Enter Shift Name !", "Shift Name is Required") Then Return False
-        If Not IsInvalidField(txt_DispName, ep, "Please Enter Display Name !", "Display Name is Required") Then Return False
+        If Not IsFieldFilled(txt_Name, ep, "Please Enter Shift Name !", "Shift Name is Required") Then Return False
+        If Not IsFieldFilled(txt_DispName, ep, "Please Enter Display Name !", "Display Name is Required") Then Return False
         Using objMaster As New TORMENEXCommonMaster(G_ConString, "SHIFTMASTER", strDatabaseType, 1)
             If objMaster.IsAlreadyMasterName(txt_Name.Text.Trim, intMasterId, 0, strDatabaseType) Then
                 Return Refuse("Please Check Shift Name !", "Shift Name Already Exist", txt_Name)

@@ -257,34 +257,34 @@ Partial Public Class frmStudentMaster
             ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
 
 
-            If IsInvalidField(ddl_School, ep, "Please Select " + lblSchoolName.Text + " !", lblSchoolName.Text + " is Required") = False Then
+            If IsFieldFilled(ddl_School, ep, "Please Select " + lblSchoolName.Text + " !", lblSchoolName.Text + " is Required") = False Then
                 Exit Function
             End If
-            If IsInvalidField(ddl_Branch, ep, "Please select Branch !", "Branch is Required") = False Then
+            If IsFieldFilled(ddl_Branch, ep, "Please select Branch !", "Branch is Required") = False Then
                 Exit Function
             End If
-            If IsInvalidField(txt_Admission, ep, "Please Enter Admission number !", "Admission number  is Required") = False Then
+            If IsFieldFilled(txt_Admission, ep, "Please Enter Admission number !", "Admission number  is Required") = False Then
                 Exit Function
             End If
-            If IsInvalidField(ddl_Class, ep, "Please Select Class !", "Class is Required") = False Then
-                Exit Function
-            End If
-
-            If IsInvalidField(txt_RollNo, ep, "Please Enter Roll No. !", "Roll No. is Required") = False Then
-                Exit Function
-            End If
-            If IsInvalidField(txt_att_card, ep, "Please Enter Student card !", "Card Number is Required") = False Then
+            If IsFieldFilled(ddl_Class, ep, "Please Select Class !", "Class is Required") = False Then
                 Exit Function
             End If
 
-            If IsInvalidField(txt_stuFName, ep, "Please Enter  First Name !", "Student Name is Required") = False Then
+            If IsFieldFilled(txt_RollNo, ep, "Please Enter Roll No. !", "Roll No. is Required") = False Then
+                Exit Function
+            End If
+            If IsFieldFilled(txt_att_card, ep, "Please Enter Student card !", "Card Number is Required") = False Then
                 Exit Function
             End If
 
-            If IsInvalidField(txt_Fathers, ep, "Please Enter Father Name !", "Father Name is Required") = False Then
+            If IsFieldFilled(txt_stuFName, ep, "Please Enter  First Name !", "Student Name is Required") = False Then
                 Exit Function
             End If
-            If IsInvalidField(txt_mother, ep, "Please Enter Mother Name !", "Mother Name is Required") = False Then
+
+            If IsFieldFilled(txt_Fathers, ep, "Please Enter Father Name !", "Father Name is Required") = False Then
+                Exit Function
+            End If
+            If IsFieldFilled(txt_mother, ep, "Please Enter Mother Name !", "Mother Name is Required") = False Then
                 Exit Function
             End If
 

@@ -197,14 +197,14 @@ Public Shared Function ReleaseCapture() As Boolean
 
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        ' When IsInvalidField returns False the function jumps to EXIT_PATH and returns the
+        ' When IsFieldFilled returns False the function jumps to EXIT_PATH and returns the
         ' default False, so saving stops.
-        If Not IsInvalidField(txt_BatchCode, ep, "Please Select Batch Code!", "Batch Can't be blank") Then
+        If Not IsFieldFilled(txt_BatchCode, ep, "Please Select Batch Code!", "Batch Can't be blank") Then
             GoTo EXIT_PATH
         Else
             txt_BatchCode.Focus()
         End If
-        If Not IsInvalidField(txt_BatchName, ep, "Please Enter Batch Name !", "Batch Name Can't be Blank") Then
+        If Not IsFieldFilled(txt_BatchName, ep, "Please Enter Batch Name !", "Batch Name Can't be Blank") Then
             GoTo EXIT_PATH
         Else
             txt_BatchName.Focus()

@@ -362,7 +362,7 @@ Public Class frm_BranchMaster
     ''' </summary>
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        If Not IsInvalidField(txt_Branch, ep, "Please Enter Branch Name !", "Branch Name Can't be Blank") Then
+        If Not IsFieldFilled(txt_Branch, ep, "Please Enter Branch Name !", "Branch Name Can't be Blank") Then
             Exit Function
         End If
         If txt_email.Text.Trim.Length > 0 Then

@@ -182,7 +182,7 @@ Public Class frm_CategoryMaster
     ''' </summary>
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        If Not IsInvalidField(txt_Name, ep, "Please Enter Group Name !", "Group Name is Required") Then Return False
+        If Not IsFieldFilled(txt_Name, ep, "Please Enter Group Name !", "Group Name is Required") Then Return False
         Using objCommon As New TORMENEXCommonMaster(G_ConString, "CATEGORY", strDatabaseType, 1)
             If objCommon.IsAlreadyMasterName(txt_Name.Text.Trim, intMasterId, 0, strDatabaseType) Then
                 MessageBox.Show("Please Check Group Name, Already Exist !", "Duplicate Group Name   ", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -211,18 +211,18 @@ Public Class frm_ClassMaster
             Dim b As String
             ep.BlinkStyle = System.Windows.Forms.ErrorBlinkStyle.AlwaysBlink
             If txt_classname.Text = "" Then
-                If Not IsInvalidField(txt_classname, ep, "Class Name Can't be Blank", "Require!") Then
+                If Not IsFieldFilled(txt_classname, ep, "Class Name Can't be Blank", "Require!") Then
                     Return Nothing
                 End If
             End If
             If txt_displayname.Text = "" Then
-                If Not IsInvalidField(txt_displayname, ep, "Display Name Can't be Blank", "Require!") Then
+                If Not IsFieldFilled(txt_displayname, ep, "Display Name Can't be Blank", "Require!") Then
                     Return Nothing
                 End If
             End If
 
             If txt_seniorityNo.Text = "" Then
-                If Not IsInvalidField(txt_seniorityNo, ep, "Seniority Can't be Blank", "Require!") Then
+                If Not IsFieldFilled(txt_seniorityNo, ep, "Seniority Can't be Blank", "Require!") Then
                     Return Nothing
                 End If
             End If
@@ -235,7 +235,7 @@ Public Class frm_ClassMaster
             End If
             ' Zero periods counts as blank. b holds the period word used in the message.
             If txt_year.Text = "" Or txt_year.Text = "0" Then
-                If Not IsInvalidField(txt_year, ep, "Total " & b & " Can't be Blank", "Require!") Then
+                If Not IsFieldFilled(txt_year, ep, "Total " & b & " Can't be Blank", "Require!") Then
                     Return Nothing
                 End If
             End If

@@ -145,16 +145,16 @@ Public Class frm_CommonMaster
 
     ''' <summary>
     ''' Returns True only when every check passes. Each early exit, including the empty first branch
-    ''' and a duplicate name, returns the default False. A False result from IsInvalidField rejects
+    ''' and a duplicate name, returns the default False. A False result from IsFieldFilled rejects
     ''' the field.
     ''' </summary>
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
 
-        If Not IsInvalidField(txt_Name, ep, "Please Enter Name !", "Name is Required") Then
+        If Not IsFieldFilled(txt_Name, ep, "Please Enter Name !", "Name is Required") Then
         Else
             If Me.strTagType.ToUpper = "LEAVETYPE" Then
-                If Not IsInvalidField(txt_DispName, ep, "Please Enter Display Name", "Display Name is Required") Then
+                If Not IsFieldFilled(txt_DispName, ep, "Please Enter Display Name", "Display Name is Required") Then
                     Return False
                 ElseIf IsAlreadyExistCommonDispName(txt_DispName.Text.Trim, intMaxMstId.ToString) Then
                     MessageBox.Show("Please Check Display Name !", "Display Name Already Exist   ", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -35,11 +35,11 @@ Public Class frm_Company
     ''' </summary>
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        If IsInvalidField(txt_CompName, ep, "Company Name is Required !", "Require!") = False Then Exit Function
-        If IsInvalidField(txt_CompCode, ep, "Company Code is Required !", "Require!") = False Then Exit Function
-        If IsInvalidField(txt_Address1, ep, "Address is Required!", "Require!") = False Then Exit Function
-        If IsInvalidField(txt_Phone, ep, "Phone No is Required !", "Require!") = False Then Exit Function
-        If IsInvalidField(txt_Email, ep, "Email Id is Required !", "Require!") = False Then Exit Function
+        If IsFieldFilled(txt_CompName, ep, "Company Name is Required !", "Require!") = False Then Exit Function
+        If IsFieldFilled(txt_CompCode, ep, "Company Code is Required !", "Require!") = False Then Exit Function
+        If IsFieldFilled(txt_Address1, ep, "Address is Required!", "Require!") = False Then Exit Function
+        If IsFieldFilled(txt_Phone, ep, "Phone No is Required !", "Require!") = False Then Exit Function
+        If IsFieldFilled(txt_Email, ep, "Email Id is Required !", "Require!") = False Then Exit Function
         If txt_Email.Text.Trim.Length > 0 Then
             If ValidateEmail(txt_Email, "") = False Then Exit Function
         End If

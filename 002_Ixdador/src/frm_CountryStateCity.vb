@@ -149,8 +149,8 @@ Public Class frm_CountryStateCity
     ''' </summary>
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        If ddl_Parent.Visible AndAlso Not IsInvalidField(ddl_Parent, ep, "Please Select " & lbl_Parent.Text & " !", lbl_Parent.Text & " is Required") Then Return False
-        If Not IsInvalidField(txt_Name, ep, "Please Enter Name !", "Name is Required") Then Return False
+        If ddl_Parent.Visible AndAlso Not IsFieldFilled(ddl_Parent, ep, "Please Select " & lbl_Parent.Text & " !", lbl_Parent.Text & " is Required") Then Return False
+        If Not IsFieldFilled(txt_Name, ep, "Please Enter Name !", "Name is Required") Then Return False
         Using objCommon As New TORMENEXCommonMaster(G_ConString, strTagType, strDatabaseType, 1)
             If objCommon.IsAlreadyMasterName(txt_Name.Text.Trim, intMasterId, Get_ParentId(), strDatabaseType) Then
                 MessageBox.Show("Please Check Name !", "Name Already Exist   ", MessageBoxButtons.OK, MessageBoxIcon.Error)

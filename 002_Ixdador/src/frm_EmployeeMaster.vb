@@ -318,16 +318,16 @@ Partial Public Class frm_EmployeeMaster
     Friend Function CheckControl() As Boolean
         Try
             ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-            If IsInvalidField(ddl_Company, ep, "Please select Company !", "Company is Required") = False Then Exit Function
-            If IsInvalidField(ddl_Branch, ep, "Please select Branch !", "Branch is Required") = False Then Exit Function
-            If IsInvalidField(txt_EmpId, ep, "Please enter Employee Code !", "Employee Code is Required") = False Then Exit Function
-            If IsInvalidField(txt_CardNo, ep, "Please enter Employee Card No !", "Card No is Required") = False Then Exit Function
-            If IsInvalidField(txt_EmpFName, ep, "Please enter First Name !", "First Name is Required") = False Then Exit Function
-            If IsInvalidField(ddl_Designation, ep, "Please select Designation !", "Designation is Required") = False Then Exit Function
-            If IsInvalidField(ddl_Department, ep, "Please select Department !", "Department is Required") = False Then Exit Function
-            If IsInvalidField(ddl_Grade, ep, "Please select Grade !", "Grade is Required") = False Then Exit Function
-            If IsInvalidField(ddl_Gender, ep, "Please select Gender !", "Gender is Required") = False Then Exit Function
-            If IsInvalidField(ddl_EmpGroup, ep, "Please select Employee Group !", "Employee Group is Required") = False Then Exit Function
+            If IsFieldFilled(ddl_Company, ep, "Please select Company !", "Company is Required") = False Then Exit Function
+            If IsFieldFilled(ddl_Branch, ep, "Please select Branch !", "Branch is Required") = False Then Exit Function
+            If IsFieldFilled(txt_EmpId, ep, "Please enter Employee Code !", "Employee Code is Required") = False Then Exit Function
+            If IsFieldFilled(txt_CardNo, ep, "Please enter Employee Card No !", "Card No is Required") = False Then Exit Function
+            If IsFieldFilled(txt_EmpFName, ep, "Please enter First Name !", "First Name is Required") = False Then Exit Function
+            If IsFieldFilled(ddl_Designation, ep, "Please select Designation !", "Designation is Required") = False Then Exit Function
+            If IsFieldFilled(ddl_Department, ep, "Please select Department !", "Department is Required") = False Then Exit Function
+            If IsFieldFilled(ddl_Grade, ep, "Please select Grade !", "Grade is Required") = False Then Exit Function
+            If IsFieldFilled(ddl_Gender, ep, "Please select Gender !", "Gender is Required") = False Then Exit Function
+            If IsFieldFilled(ddl_EmpGroup, ep, "Please select Employee Group !", "Employee Group is Required") = False Then Exit Function
             If txt_Email.Text.Trim.Length > 0 Then
                 If ValidateEmail(txt_Email, "") = False Then Exit Function
             End If
@@ -577,7 +577,7 @@ Partial Public Class frm_EmployeeMaster
                 Save_LeaveOpening()
                 Exit Sub
             End If
-            If IsInvalidField(ddl_LeaveGroup, ep, "Please select Leave Group !", "Leave Group is Required") = False Then Exit Sub
+            If IsFieldFilled(ddl_LeaveGroup, ep, "Please select Leave Group !", "Leave Group is Required") = False Then Exit Sub
             Dim dtStart As New Date(dtp_ForYear.Value.Year, dtp_ForYear.Value.Month, 1)
             Using objMaster As New TORMENEXCommonMaster(G_ConString, "LEAVEGROUP", strDatabaseType, intGlobalUserID)
                 objMaster.DML_Punch(intMaxEmpId.ToString, dtStart, dtStart.AddYears(1).AddDays(-1), strDatabaseType, Get_Id(ddl_LeaveGroup))
@@ -919,7 +919,7 @@ Partial Public Class frm_EmployeeMaster
     ''' </summary>
     Private Sub btn_Roster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Roster.Click
         Try
-            If IsInvalidField(ddl_ShiftRoster, ep, "Please select Shift Roster !", "Shift Roster is Required") = False Then Exit Sub
+            If IsFieldFilled(ddl_ShiftRoster, ep, "Please select Shift Roster !", "Shift Roster is Required") = False Then Exit Sub
             If MessageBox.Show(ConfirmationMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
             Dim dtEmp As New DataTable
             dtEmp.Columns.Add("employee_id", GetType(Integer))

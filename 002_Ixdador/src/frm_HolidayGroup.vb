@@ -94,7 +94,7 @@ Public Class frm_HolidayGroup
     ''' <summary>The group name is required and new among the groups, and the group observes a holiday of the year.</summary>
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        If Not IsInvalidField(txt_GroupName, ep, "Please Enter Group Name !", "Group Name is Required") Then Return False
+        If Not IsFieldFilled(txt_GroupName, ep, "Please Enter Group Name !", "Group Name is Required") Then Return False
         Using objCommon As New TORMENEXCommonMaster(G_ConString, "HOLIDAYGROUP", strDatabaseType, 1)
             If objCommon.IsAlreadyMasterName(txt_GroupName.Text.Trim, intMasterId, 0, strDatabaseType) Then
                 MessageBox.Show("Please Check Group Name, Already Exist !", "Duplicate Group Name   ", MessageBoxButtons.OK, MessageBoxIcon.Error)

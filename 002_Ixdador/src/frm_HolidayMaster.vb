@@ -84,8 +84,8 @@ Public Class frm_HolidayMaster
     ''' </summary>
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        If Not IsInvalidField(txt_Name, ep, "Please Enter Holiday Name !", "Holiday Name is Required") Then Return False
-        If Not IsInvalidField(ddl_Category, ep, "Please Select Category !", "Category is Required") Then Return False
+        If Not IsFieldFilled(txt_Name, ep, "Please Enter Holiday Name !", "Holiday Name is Required") Then Return False
+        If Not IsFieldFilled(ddl_Category, ep, "Please Select Category !", "Category is Required") Then Return False
         Using objCommon As New TORMENEXCommonMaster(G_ConString, "HOLIDAYMST", strDatabaseType, 1)
             If objCommon.IsAlreadyMasterName(txt_Name.Text.Trim, intMasterId, 0, strDatabaseType, dtp_Date.Value.Date) Then
                 MessageBox.Show("Please Check Holiday, Already Exist on this Date !", "Duplicate Holiday   ", MessageBoxButtons.OK, MessageBoxIcon.Error)

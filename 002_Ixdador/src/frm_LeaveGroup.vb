@@ -322,7 +322,7 @@ Public Class frm_LeaveGroup
     ''' </summary>
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        If IsInvalidField(txt_LeaveGroup, ep, "Please Enter Leave Group Name !", "Leave Group Name is Required") = False Then Exit Function
+        If IsFieldFilled(txt_LeaveGroup, ep, "Please Enter Leave Group Name !", "Leave Group Name is Required") = False Then Exit Function
 
         Dt_LeaveList.AcceptChanges()
         i = Dt_LeaveList.Compute("sum(chk)", "")

@@ -248,11 +248,11 @@ Public Class frm_SchoolMaster
     ''' </summary>
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        If IsInvalidField(Me.txt_code, ep, "Code is Required !", "Require!") = False Then Exit Function
-        If IsInvalidField(Me.txt_name, ep, "Name is Required !", "Require!") = False Then Exit Function
-        If IsInvalidField(Me.txt_address1, ep, "Address is Required!", "Require!") = False Then Exit Function
-        If IsInvalidField(Me.txt_PhoneNo, ep, "Phone No is Required !", "Require!") = False Then Exit Function
-        If IsInvalidField(Me.txt_email, ep, "Email Id is Required !", "Require!") = False Then Exit Function
+        If IsFieldFilled(Me.txt_code, ep, "Code is Required !", "Require!") = False Then Exit Function
+        If IsFieldFilled(Me.txt_name, ep, "Name is Required !", "Require!") = False Then Exit Function
+        If IsFieldFilled(Me.txt_address1, ep, "Address is Required!", "Require!") = False Then Exit Function
+        If IsFieldFilled(Me.txt_PhoneNo, ep, "Phone No is Required !", "Require!") = False Then Exit Function
+        If IsFieldFilled(Me.txt_email, ep, "Email Id is Required !", "Require!") = False Then Exit Function
         ' The format check runs only on non-empty text, after the required check above.
         If Me.txt_email.Text.Trim.Length > 0 Then
             If ValidateEmail(Me.txt_email, "") = False Then Exit Function

@@ -338,7 +338,7 @@ Public Class frm_StudentGroupMaster
         Try
             ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
 
-            If IsInvalidField(txt_CategoryName, ep, "Please Enter Group Name !", "Group Name is Required") = False Then
+            If IsFieldFilled(txt_CategoryName, ep, "Please Enter Group Name !", "Group Name is Required") = False Then
                 Return False
             End If
             If IsAlreadyExistCommonMaster(txt_CategoryName.Text.Trim, intCate_ID.ToString) Then

@@ -124,8 +124,8 @@ Public Class frm_SubjectMaster
     ''' </summary>
     Public Function CheckControl() As Boolean
         ep.BlinkStyle = ErrorBlinkStyle.AlwaysBlink
-        If IsInvalidField(txt_name, ep, "Please Enter Name !", "Name is Required") = False Then Exit Function
-        If IsInvalidField(txt_disp_name, ep, "Please Enter Display Name", "Display Name is Required") = False Then Exit Function
+        If IsFieldFilled(txt_name, ep, "Please Enter Name !", "Name is Required") = False Then Exit Function
+        If IsFieldFilled(txt_disp_name, ep, "Please Enter Display Name", "Display Name is Required") = False Then Exit Function
 
         If IsAlreadyExistCommonDispName(txt_disp_name.Text.Trim, intSubjectID.ToString) = True Then
             MessageBox.Show("Please Check Display Name !", "Display Name Already Exist   ", MessageBoxButtons.OK, MessageBoxIcon.Error)
