@@ -31,7 +31,7 @@ Namespace Engine
         Public Identity As ColInfo
         Public ReadOnly Property SqlName As String
             Get
-                Return If(IsTemp, "temp.", "") & Translator.Q(Name)
+                Return If(IsTemp, "temp.", "") & Translator.QuoteName(Name)
             End Get
         End Property
     End Class
@@ -274,7 +274,7 @@ Namespace Engine
             Dim rows = Query("SELECT name, type FROM " & schema & ".sqlite_master WHERE type IN ('table','view') AND name = @n COLLATE NOCASE", New Dictionary(Of String, Object) From {{"@n", name}})
             If rows.Count = 0 Then Return Nothing
             ti = New TableInfo With {.Name = CStr(rows(0)(0)), .IsTemp = isTemp, .IsView = CStr(rows(0)(1)) = "view"}
-            For Each r In Query("PRAGMA " & schema & ".table_info(" & Translator.Q(ti.Name) & ")")
+            For Each r In Query("PRAGMA " & schema & ".table_info(" & Translator.QuoteName(ti.Name) & ")")
                 ti.Columns.Add(New ColInfo With {.Name = CStr(r(1)), .Type = TType.Parse(CStr(If(Conv.IsNull(r(2)), "", r(2)))), .NotNull = Convert.ToInt64(r(3)) <> 0, .DefaultSql = If(Conv.IsNull(r(4)), Nothing, CStr(r(4)))})
             Next
             Dim idRows = Query("SELECT col FROM " & If(isTemp, "temp.__tsql_tmpidentity", "main.__tsql_identity") & " WHERE tbl = @n", New Dictionary(Of String, Object) From {{"@n", ti.Name}})
@@ -360,10 +360,10 @@ Namespace Engine
         Friend Sub RefreshSystemTables(names As IEnumerable(Of String))
             For Each n In names
                 If Not systemCreated.Contains(n) Then
-                    Exec("CREATE TEMP TABLE IF NOT EXISTS " & Translator.Q(n) & " (" & SystemDefs(n).Replace("nvarchar", "nvarchar").Replace(")", ") COLLATE TSQL").Replace("char(2)", "char(2) COLLATE TSQL") & ")")
+                    Exec("CREATE TEMP TABLE IF NOT EXISTS " & Translator.QuoteName(n) & " (" & SystemDefs(n).Replace("nvarchar", "nvarchar").Replace(")", ") COLLATE TSQL").Replace("char(2)", "char(2) COLLATE TSQL") & ")")
                     systemCreated.Add(n)
                 End If
-                Dim t = "temp." & Translator.Q(n)
+                Dim t = "temp." & Translator.QuoteName(n)
                 Exec("DELETE FROM " & t)
                 Const objs = "SELECT name, CASE type WHEN 'table' THEN 'U' ELSE 'V' END AS t FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE '\_\_tsql%' ESCAPE '\' AND name NOT LIKE 'sqlite%' UNION ALL SELECT name, type FROM main.__tsql_objects WHERE type = 'P'"
                 Const now = "'1900-01-01 00:00:00.000'"
@@ -622,7 +622,7 @@ Namespace Engine
                 If c.IsIdentity AndAlso Not keepIdentity Then Continue For
                 cols.Add(c) : idx.Add(i)
             Next
-            Dim sql = "INSERT INTO " & ti.SqlName & " (" & String.Join(",", cols.Select(Function(c) Translator.Q(c.Name))) & ") VALUES (" & String.Join(",", Enumerable.Range(0, cols.Count).Select(Function(k) "@v" & k)) & ")"
+            Dim sql = "INSERT INTO " & ti.SqlName & " (" & String.Join(",", cols.Select(Function(c) Translator.QuoteName(c.Name))) & ") VALUES (" & String.Join(",", Enumerable.Range(0, cols.Count).Select(Function(k) "@v" & k)) & ")"
             If cols.Count = 0 Then sql = "INSERT INTO " & ti.SqlName & " DEFAULT VALUES"
             Dim n = 0
             InSavepoint(Sub()
@@ -802,7 +802,7 @@ Namespace Engine
                 Case TypeOf s Is CreateIndexStmt
                     Dim ci = DirectCast(s, CreateIndexStmt)
                     Dim ti = TargetTable(ci.Table)
-                    Exec("CREATE " & If(ci.Unique, "UNIQUE ", "") & "INDEX " & If(ti.IsTemp, "temp.", "") & Translator.Q(ti.Name & "__" & ci.Name) & " ON " & Translator.Q(ti.Name) & " (" & String.Join(",", ci.Columns.Select(AddressOf Translator.Q)) & ")")
+                    Exec("CREATE " & If(ci.Unique, "UNIQUE ", "") & "INDEX " & If(ti.IsTemp, "temp.", "") & Translator.QuoteName(ti.Name & "__" & ci.Name) & " ON " & Translator.QuoteName(ti.Name) & " (" & String.Join(",", ci.Columns.Select(AddressOf Translator.QuoteName)) & ")")
                     lastError = 0
                 Case TypeOf s Is CreateViewStmt : ExecCreateView(DirectCast(s, CreateViewStmt)) : lastError = 0
                 Case TypeOf s Is CreateProcStmt : ExecCreateProc(DirectCast(s, CreateProcStmt)) : lastError = 0
@@ -1076,7 +1076,7 @@ Namespace Engine
             Dim n = 0
             InSavepoint(Sub()
                             CreateTable(target.Name, specs, New List(Of TableConstraint), isTemp)
-                            n = Exec("INSERT INTO " & If(isTemp, "temp.", "") & Translator.Q(target.Name) & " (" & String.Join(",", specs.Select(Function(c) Translator.Q(c.Name))) & ") " & qo.Sql, tr.Params)
+                            n = Exec("INSERT INTO " & If(isTemp, "temp.", "") & Translator.QuoteName(target.Name) & " (" & String.Join(",", specs.Select(Function(c) Translator.QuoteName(c.Name))) & ") " & qo.Sql, tr.Params)
                         End Sub)
             If isTemp Then Top.TempTables.Add(target.Name)
             AddRowCount(n)
@@ -1103,7 +1103,7 @@ Namespace Engine
                     Throw New TsqlError(544, "Cannot insert explicit value for identity column in table '" & ti.Name & "' when IDENTITY_INSERT is set to OFF.", False)
                 End If
             End If
-            Dim head = "INSERT INTO " & ti.SqlName & " (" & String.Join(",", cols.Select(Function(c) Translator.Q(c.Name))) & ") "
+            Dim head = "INSERT INTO " & ti.SqlName & " (" & String.Join(",", cols.Select(Function(c) Translator.QuoteName(c.Name))) & ") "
             Dim n = 0
             If s.DefaultValues Then
                 n = Exec("INSERT INTO " & ti.SqlName & " DEFAULT VALUES")
@@ -1173,7 +1173,7 @@ Namespace Engine
                 Next
             End If
             If ti.Identity IsNot Nothing AndAlso n > 0 Then
-                LastIdentity = Query("SELECT " & Translator.Q(ti.Identity.Name) & " FROM " & ti.SqlName & " WHERE rowid = last_insert_rowid()")(0)(0)
+                LastIdentity = Query("SELECT " & Translator.QuoteName(ti.Identity.Name) & " FROM " & ti.SqlName & " WHERE rowid = last_insert_rowid()")(0)(0)
             End If
             AddRowCount(n)
         End Sub
@@ -1201,9 +1201,9 @@ Namespace Engine
                 Dim sets = SetList(u, ti, tr, sc)
                 Dim where = If(u.Where Is Nothing, "", " WHERE " & tr.Expr(u.Where, sc).Sql)
                 If u.Top IsNot Nothing Then
-                    where = " WHERE rowid IN (SELECT rowid FROM " & ti.SqlName & " AS " & Translator.Q(aliasName) & where & " LIMIT " & tr.Expr(u.Top, Nothing).Sql & ")"
+                    where = " WHERE rowid IN (SELECT rowid FROM " & ti.SqlName & " AS " & Translator.QuoteName(aliasName) & where & " LIMIT " & tr.Expr(u.Top, Nothing).Sql & ")"
                 End If
-                sql = "UPDATE " & ti.SqlName & " AS " & Translator.Q(aliasName) & " SET " & String.Join(", ", sets.Select(Function(x) Translator.Q(x.Item1) & " = " & x.Item2)) & where
+                sql = "UPDATE " & ti.SqlName & " AS " & Translator.QuoteName(aliasName) & " SET " & String.Join(", ", sets.Select(Function(x) Translator.QuoteName(x.Item1) & " = " & x.Item2)) & where
             Else
                 Dim fromSql = String.Join(", ", u.From.Select(Function(f) tr.Source(f, sc)))
                 Dim tsrc = TargetSource(u.Target, sc)
@@ -1215,16 +1215,16 @@ Namespace Engine
                     inner.Sources.Add(New SourceInfo With {.Alias_ = aliasName, .Columns = ti.Columns, .TableName = ti.Name})
                     inner.Sources.AddRange(sc.Sources)
                     sc = inner
-                    fromSql = ti.SqlName & " AS " & Translator.Q(aliasName) & ", " & fromSql
+                    fromSql = ti.SqlName & " AS " & Translator.QuoteName(aliasName) & ", " & fromSql
                     tsrc = sc.Sources(0)
                 End If
                 If tsrc.TableName Is Nothing Then Throw New TsqlError(4405, "View or function '" & tsrc.Alias_ & "' is not updatable.")
                 ti = TableOf(tsrc.TableName, tsrc.TableName.StartsWith("#") OrElse tsrc.TableName.StartsWith("__tv_"))
                 Dim sets = SetList(u, ti, tr, sc)
-                Dim inner2 = "SELECT " & Translator.Q(tsrc.Alias_) & ".rowid AS __rid" & String.Concat(sets.Select(Function(x, k) ", " & x.Item2 & " AS __v" & k)) &
+                Dim inner2 = "SELECT " & Translator.QuoteName(tsrc.Alias_) & ".rowid AS __rid" & String.Concat(sets.Select(Function(x, k) ", " & x.Item2 & " AS __v" & k)) &
                     " FROM " & fromSql & If(u.Where Is Nothing, "", " WHERE " & tr.Expr(u.Where, sc).Sql) &
                     If(u.Top Is Nothing, "", " LIMIT " & tr.Expr(u.Top, Nothing).Sql)
-                sql = "UPDATE " & ti.SqlName & " AS __u SET " & String.Join(", ", sets.Select(Function(x, k) Translator.Q(x.Item1) & " = __s.__v" & k)) &
+                sql = "UPDATE " & ti.SqlName & " AS __u SET " & String.Join(", ", sets.Select(Function(x, k) Translator.QuoteName(x.Item1) & " = __s.__v" & k)) &
                     " FROM (" & inner2 & ") AS __s WHERE __u.rowid = __s.__rid"
             End If
             If tr.SystemTables.Count > 0 Then RefreshSystemTables(tr.SystemTables)
@@ -1261,9 +1261,9 @@ Namespace Engine
                 sc.Sources.Add(New SourceInfo With {.Alias_ = aliasName, .Columns = ti.Columns, .TableName = ti.Name})
                 Dim where = If(d.Where Is Nothing, "", " WHERE " & tr.Expr(d.Where, sc).Sql)
                 If d.Top IsNot Nothing Then
-                    where = " WHERE rowid IN (SELECT rowid FROM " & ti.SqlName & " AS " & Translator.Q(aliasName) & where & " LIMIT " & tr.Expr(d.Top, Nothing).Sql & ")"
+                    where = " WHERE rowid IN (SELECT rowid FROM " & ti.SqlName & " AS " & Translator.QuoteName(aliasName) & where & " LIMIT " & tr.Expr(d.Top, Nothing).Sql & ")"
                 End If
-                sql = "DELETE FROM " & ti.SqlName & " AS " & Translator.Q(aliasName) & where
+                sql = "DELETE FROM " & ti.SqlName & " AS " & Translator.QuoteName(aliasName) & where
             Else
                 Dim fromSql = String.Join(", ", d.From.Select(Function(f) tr.Source(f, sc)))
                 Dim tsrc = TargetSource(d.Target, sc)
@@ -1273,12 +1273,12 @@ Namespace Engine
                     inner.Sources.Add(New SourceInfo With {.Alias_ = d.Target.Name, .Columns = ti.Columns, .TableName = ti.Name})
                     inner.Sources.AddRange(sc.Sources)
                     sc = inner
-                    fromSql = ti.SqlName & " AS " & Translator.Q(d.Target.Name) & ", " & fromSql
+                    fromSql = ti.SqlName & " AS " & Translator.QuoteName(d.Target.Name) & ", " & fromSql
                     tsrc = sc.Sources(0)
                 End If
                 If tsrc.TableName Is Nothing Then Throw New TsqlError(4405, "View or function '" & tsrc.Alias_ & "' is not updatable.")
                 ti = TableOf(tsrc.TableName, tsrc.TableName.StartsWith("#") OrElse tsrc.TableName.StartsWith("__tv_"))
-                sql = "DELETE FROM " & ti.SqlName & " WHERE rowid IN (SELECT " & Translator.Q(tsrc.Alias_) & ".rowid FROM " & fromSql &
+                sql = "DELETE FROM " & ti.SqlName & " WHERE rowid IN (SELECT " & Translator.QuoteName(tsrc.Alias_) & ".rowid FROM " & fromSql &
                     If(d.Where Is Nothing, "", " WHERE " & tr.Expr(d.Where, sc).Sql) & If(d.Top Is Nothing, "", " LIMIT " & tr.Expr(d.Top, Nothing).Sql) & ")"
             End If
             If tr.SystemTables.Count > 0 Then RefreshSystemTables(tr.SystemTables)
@@ -1383,7 +1383,7 @@ Namespace Engine
         Private Sub RollbackTran(name As String)
             If tranCount = 0 Then Throw New TsqlError(3903, "The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.", False)
             If name IsNot Nothing AndAlso savepoints.Contains(name, StringComparer.OrdinalIgnoreCase) Then
-                Exec("ROLLBACK TO " & Translator.Q(name))
+                Exec("ROLLBACK TO " & Translator.QuoteName(name))
                 Return
             End If
             Exec("ROLLBACK")
@@ -1395,7 +1395,7 @@ Namespace Engine
 
         Private Sub SaveTran(name As String)
             If tranCount = 0 Then Throw New TsqlError(628, "Cannot issue SAVE TRANSACTION when there is no active transaction.", False)
-            Exec("SAVEPOINT " & Translator.Q(name))
+            Exec("SAVEPOINT " & Translator.QuoteName(name))
             savepoints.Add(name)
         End Sub
 
@@ -1500,7 +1500,7 @@ Namespace Engine
 
         Private Sub DropFrameTables(f As Frame)
             For Each t In f.TempTables
-                Exec("DROP TABLE IF EXISTS temp." & Translator.Q(t))
+                Exec("DROP TABLE IF EXISTS temp." & Translator.QuoteName(t))
                 Exec("DELETE FROM temp.__tsql_tmpidentity WHERE tbl = @n", New Dictionary(Of String, Object) From {{"@n", t}})
             Next
             If f.TempTables.Count > 0 Then tables.Clear()
@@ -1615,14 +1615,14 @@ Namespace Engine
                 If c.IdentitySeed.HasValue AndAlso identity Is Nothing Then identity = c
             Next
             Dim pk = cols.Where(Function(c) c.PrimaryKey).Select(Function(c) c.Name).ToList()
-            If pk.Count > 0 Then parts.Add("PRIMARY KEY (" & String.Join(",", pk.Select(AddressOf Translator.Q)) & ")")
+            If pk.Count > 0 Then parts.Add("PRIMARY KEY (" & String.Join(",", pk.Select(AddressOf Translator.QuoteName)) & ")")
             For Each c In cols.Where(Function(x) x.Unique)
-                parts.Add("UNIQUE (" & Translator.Q(c.Name) & ")")
+                parts.Add("UNIQUE (" & Translator.QuoteName(c.Name) & ")")
             Next
             For Each k In constraints
-                parts.Add(If(k.Kind = "PRIMARY", "PRIMARY KEY", "UNIQUE") & " (" & String.Join(",", k.Columns.Select(AddressOf Translator.Q)) & ")")
+                parts.Add(If(k.Kind = "PRIMARY", "PRIMARY KEY", "UNIQUE") & " (" & String.Join(",", k.Columns.Select(AddressOf Translator.QuoteName)) & ")")
             Next
-            Exec("CREATE " & If(isTemp, "TEMP ", "") & "TABLE " & Translator.Q(name) & " (" & String.Join(", ", parts) & ")")
+            Exec("CREATE " & If(isTemp, "TEMP ", "") & "TABLE " & Translator.QuoteName(name) & " (" & String.Join(", ", parts) & ")")
             If identity IsNot Nothing Then AddIdentity(name, identity.Name, identity.IdentitySeed.Value, identity.IdentityIncr, isTemp)
             SchemaChanged(isTemp)
         End Sub
@@ -1630,15 +1630,15 @@ Namespace Engine
         Private Sub AddIdentity(table As String, col As String, seed As Long, incr As Long, isTemp As Boolean)
             Dim idt = If(isTemp, "__tsql_tmpidentity", "__tsql_identity")
             Exec("INSERT OR REPLACE INTO " & If(isTemp, "temp.", "main.") & idt & " VALUES (@t, @c, @s, @i, NULL)", New Dictionary(Of String, Object) From {{"@t", table}, {"@c", col}, {"@s", seed}, {"@i", incr}})
-            Dim qc = Translator.Q(col), qt = Translator.Q(table), lt = Translator.Lit(table)
-            Exec("CREATE " & If(isTemp, "TEMP ", "") & "TRIGGER " & Translator.Q("__ident_" & table) & " AFTER INSERT ON " & qt & " FOR EACH ROW BEGIN " &
+            Dim qc = Translator.QuoteName(col), qt = Translator.QuoteName(table), lt = Translator.Lit(table)
+            Exec("CREATE " & If(isTemp, "TEMP ", "") & "TRIGGER " & Translator.QuoteName("__ident_" & table) & " AFTER INSERT ON " & qt & " FOR EACH ROW BEGIN " &
                  "UPDATE " & idt & " SET cur = CASE WHEN NEW." & qc & " IS NULL THEN CASE WHEN cur IS NULL THEN seed ELSE cur + incr END " &
                  "WHEN cur IS NULL OR (incr > 0 AND NEW." & qc & " > cur) OR (incr < 0 AND NEW." & qc & " < cur) THEN NEW." & qc & " ELSE cur END WHERE tbl = " & lt & "; " &
                  "UPDATE " & qt & " SET " & qc & " = (SELECT cur FROM " & idt & " WHERE tbl = " & lt & ") WHERE rowid = NEW.rowid AND NEW." & qc & " IS NULL; END")
         End Sub
 
         Private Function ColumnSql(c As ColumnDef) As String
-            Dim sb As New StringBuilder(Translator.Q(c.Name) & " " & c.Type.Decl())
+            Dim sb As New StringBuilder(Translator.QuoteName(c.Name) & " " & c.Type.Decl())
             If c.NotNull AndAlso Not c.IdentitySeed.HasValue Then sb.Append(" NOT NULL")
             If c.DefaultValue IsNot Nothing Then
                 Dim d = DefaultSql(c.DefaultValue, c.Type)
@@ -1687,13 +1687,13 @@ Namespace Engine
                     Next
                 Case "DROPCOLUMN"
                     For Each n In a.Names
-                        Exec("ALTER TABLE " & ti.SqlName & " DROP COLUMN " & Translator.Q(n))
+                        Exec("ALTER TABLE " & ti.SqlName & " DROP COLUMN " & Translator.QuoteName(n))
                     Next
                 Case "ALTERCOLUMN", "ADDDEFAULT"
                     RebuildTable(ti, a)
                 Case "ADDCONSTRAINT"
                     If a.Constraint.Kind = "UNIQUE" OrElse a.Constraint.Kind = "PRIMARY" Then
-                        Exec("CREATE UNIQUE INDEX " & If(ti.IsTemp, "temp.", "") & Translator.Q(ti.Name & "__" & If(a.Constraint.Name, "pk")) & " ON " & Translator.Q(ti.Name) & " (" & String.Join(",", a.Constraint.Columns.Select(AddressOf Translator.Q)) & ")")
+                        Exec("CREATE UNIQUE INDEX " & If(ti.IsTemp, "temp.", "") & Translator.QuoteName(ti.Name & "__" & If(a.Constraint.Name, "pk")) & " ON " & Translator.QuoteName(ti.Name) & " (" & String.Join(",", a.Constraint.Columns.Select(AddressOf Translator.QuoteName)) & ")")
                     End If
             End Select
             SchemaChanged(ti.IsTemp)
@@ -1718,20 +1718,20 @@ Namespace Engine
                         cd.Type = a.Columns(0).Type : cd.NotNull = a.Columns(0).NotNull
                     End If
                 End If
-                Dim s = Translator.Q(cd.Name) & " " & cd.Type.Decl() & If(cd.NotNull AndAlso Not c.IsIdentity, " NOT NULL", "") & If(dflt IsNot Nothing, " DEFAULT " & dflt, "") & If(cd.Type.IsString, " COLLATE TSQL", "")
+                Dim s = Translator.QuoteName(cd.Name) & " " & cd.Type.Decl() & If(cd.NotNull AndAlso Not c.IsIdentity, " NOT NULL", "") & If(dflt IsNot Nothing, " DEFAULT " & dflt, "") & If(cd.Type.IsString, " COLLATE TSQL", "")
                 defs.Add(s)
             Next
-            Dim pkCols = Query("SELECT name FROM pragma_table_info(@n" & If(ti.IsTemp, ", 'temp'", "") & ") WHERE pk > 0 ORDER BY pk", New Dictionary(Of String, Object) From {{"@n", ti.Name}}).Select(Function(r) Translator.Q(CStr(r(0)))).ToList()
+            Dim pkCols = Query("SELECT name FROM pragma_table_info(@n" & If(ti.IsTemp, ", 'temp'", "") & ") WHERE pk > 0 ORDER BY pk", New Dictionary(Of String, Object) From {{"@n", ti.Name}}).Select(Function(r) Translator.QuoteName(CStr(r(0)))).ToList()
             If pkCols.Count > 0 Then defs.Add("PRIMARY KEY (" & String.Join(",", pkCols) & ")")
             Dim tmp = "__rebuild_" & ti.Name
-            Dim colList = String.Join(",", ti.Columns.Select(Function(c) Translator.Q(c.Name)))
+            Dim colList = String.Join(",", ti.Columns.Select(Function(c) Translator.QuoteName(c.Name)))
             Dim idRow = Query("SELECT col, seed, incr, cur FROM " & If(ti.IsTemp, "temp.__tsql_tmpidentity", "main.__tsql_identity") & " WHERE tbl = @n", New Dictionary(Of String, Object) From {{"@n", ti.Name}})
             InSavepoint(Sub()
-                            Exec("CREATE " & If(ti.IsTemp, "TEMP ", "") & "TABLE " & Translator.Q(tmp) & " (" & String.Join(", ", defs) & ")")
-                            Dim tc = If(ti.IsTemp, "temp.", "") & Translator.Q(tmp)
+                            Exec("CREATE " & If(ti.IsTemp, "TEMP ", "") & "TABLE " & Translator.QuoteName(tmp) & " (" & String.Join(", ", defs) & ")")
+                            Dim tc = If(ti.IsTemp, "temp.", "") & Translator.QuoteName(tmp)
                             Exec("INSERT INTO " & tc & " (" & colList & ") SELECT " & colList & " FROM " & ti.SqlName)
                             Exec("DROP TABLE " & ti.SqlName)
-                            Exec("ALTER TABLE " & tc & " RENAME TO " & Translator.Q(ti.Name))
+                            Exec("ALTER TABLE " & tc & " RENAME TO " & Translator.QuoteName(ti.Name))
                             If idRow.Count > 0 Then
                                 AddIdentity(ti.Name, CStr(idRow(0)(0)), CLng(idRow(0)(1)), CLng(idRow(0)(2)), ti.IsTemp)
                                 Exec("UPDATE " & If(ti.IsTemp, "temp.__tsql_tmpidentity", "main.__tsql_identity") & " SET cur = @c WHERE tbl = @n", New Dictionary(Of String, Object) From {{"@c", idRow(0)(3)}, {"@n", ti.Name}})
@@ -1757,8 +1757,8 @@ Namespace Engine
                 If Not names.Add(c.Name) Then Throw New TsqlError(4506, "Column names in each view or function must be unique. Column name '" & c.Name & "' in view or function '" & n & "' is specified more than once.")
             Next
             InSavepoint(Sub()
-                            If existing IsNot Nothing Then Exec("DROP VIEW " & Translator.Q(existing.Name))
-                            Exec("CREATE VIEW " & Translator.Q(n) & " AS " & qo.Sql)
+                            If existing IsNot Nothing Then Exec("DROP VIEW " & Translator.QuoteName(existing.Name))
+                            Exec("CREATE VIEW " & Translator.QuoteName(n) & " AS " & qo.Sql)
                             Exec("INSERT OR REPLACE INTO main.__tsql_objects VALUES (@n, 'V', @d)", New Dictionary(Of String, Object) From {{"@n", n}, {"@d", If(s.IsAlter, "CREATE" & s.Text.Substring(5), s.Text)}})
                         End Sub)
             SchemaChanged(False)
@@ -1810,7 +1810,7 @@ Namespace Engine
                         Srv.DropDatabase(n)
                     Case "INDEX"
                         Dim tbl = If(o.Parts.Count >= 2, o.Parts(o.Parts.Count - 2), "")
-                        Exec("DROP INDEX IF EXISTS " & If(tbl.StartsWith("#"), "temp.", "") & Translator.Q(tbl & "__" & n))
+                        Exec("DROP INDEX IF EXISTS " & If(tbl.StartsWith("#"), "temp.", "") & Translator.QuoteName(tbl & "__" & n))
                     Case Else
                         Throw New TsqlError(102, "Incorrect syntax near '" & d.Kind & "'.")
                 End Select

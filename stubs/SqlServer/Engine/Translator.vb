@@ -59,7 +59,7 @@ Namespace Engine
             Return name
         End Function
 
-        Public Shared Function Q(name As String) As String
+        Public Shared Function QuoteName(name As String) As String
             ' Grave accents, not double quotes: SQLite reads a double-quoted name that is no column
             ' as a text literal, where SQL Server says "Invalid column name".
             Return "`" & name.Replace("`", "``") & "`"
@@ -228,14 +228,14 @@ Namespace Engine
                         Dim col = src.Columns(ci)
                         If String.Equals(col.Name, name, StringComparison.OrdinalIgnoreCase) Then
                             If src.IsRowScope Then Return New TExpr(Param(src.RowValues(ci)), col.Type)
-                            Return New TExpr(Q(src.Alias_) & "." & Q(col.Name), col.Type)
+                            Return New TExpr(QuoteName(src.Alias_) & "." & QuoteName(col.Name), col.Type)
                         End If
                     Next
                 Next
                 s = s.Parent
             End While
-            If qual IsNot Nothing Then Return New TExpr(Q(qual) & "." & Q(name), TType.Unknown)
-            Return New TExpr(Q(name), TType.Unknown)
+            If qual IsNot Nothing Then Return New TExpr(QuoteName(qual) & "." & QuoteName(name), TType.Unknown)
+            Return New TExpr(QuoteName(name), TType.Unknown)
         End Function
 
         Private Function Binary(b As BinaryExpr, sc As Scope) As TExpr
@@ -601,7 +601,7 @@ Namespace Engine
                 ElseIf outCols IsNot Nothing AndAlso col IsNot Nothing AndAlso col.Parts.Count = 1 AndAlso outCols.Any(Function(c) String.Equals(c.Name, col.Name, StringComparison.OrdinalIgnoreCase)) AndAlso Not ResolvesInScope(col, sc) Then
                     ' an output column alias
                     Dim oc = outCols.First(Function(c) String.Equals(c.Name, col.Name, StringComparison.OrdinalIgnoreCase))
-                    sql = Q(oc.Name) & If(oc.Type.IsString, " COLLATE TSQL", "")
+                    sql = QuoteName(oc.Name) & If(oc.Type.IsString, " COLLATE TSQL", "")
                 Else
                     sql = CollateStr(Expr(o.Expr, sc))
                 End If
@@ -699,8 +699,8 @@ Namespace Engine
                         If it.StarQualifier <> "" AndAlso Not String.Equals(src.Alias_, it.StarQualifier, StringComparison.OrdinalIgnoreCase) Then Continue For
                         any = True
                         For Each col In src.Columns
-                            Dim x = Q(src.Alias_) & "." & Q(col.Name)
-                            items.Add(If(top, "+" & x, x) & " AS " & Q(col.Name))
+                            Dim x = QuoteName(src.Alias_) & "." & QuoteName(col.Name)
+                            items.Add(If(top, "+" & x, x) & " AS " & QuoteName(col.Name))
                             res.Columns.Add(New ColInfo With {.Name = col.Name, .Type = col.Type, .IsIdentity = col.IsIdentity AndAlso src.TableName IsNot Nothing, .NotNull = col.NotNull})
                         Next
                     Next
@@ -721,7 +721,7 @@ Namespace Engine
                     isIdent = col IsNot Nothing AndAlso col.IsIdentity
                 End If
                 Dim outName = If(name, "")
-                items.Add(If(top, "+(" & te.Sql & ")", te.Sql) & " AS " & Q(If(outName = "", "__c" & items.Count, outName)))
+                items.Add(If(top, "+(" & te.Sql & ")", te.Sql) & " AS " & QuoteName(If(outName = "", "__c" & items.Count, outName)))
                 res.Columns.Add(New ColInfo With {.Name = outName, .Type = te.Type, .IsIdentity = isIdent})
             Next
             Dim sb As New StringBuilder("SELECT ")
@@ -751,7 +751,7 @@ Namespace Engine
                     Dim info = ses.ResolveSource(ns.Name, Me)
                     Dim si As New SourceInfo With {.Alias_ = If(ns.Alias_, info.Alias_), .Columns = info.Columns, .TableName = info.TableName}
                     sc.Sources.Add(si)
-                    Return info.Sql & " AS " & Q(si.Alias_)
+                    Return info.Sql & " AS " & QuoteName(si.Alias_)
                 Case TypeOf ts Is DerivedSource
                     Dim ds = DirectCast(ts, DerivedSource)
                     Dim qo = Query(ds.Query, sc.Parent)
@@ -760,7 +760,7 @@ Namespace Engine
                         si.Columns.Add(New ColInfo With {.Name = c.Name, .Type = c.Type})
                     Next
                     sc.Sources.Add(si)
-                    Return "(" & qo.Sql & ") AS " & Q(si.Alias_)
+                    Return "(" & qo.Sql & ") AS " & QuoteName(si.Alias_)
                 Case TypeOf ts Is JoinSource
                     Dim j = DirectCast(ts, JoinSource)
                     Dim l = Source(j.Left, sc)
@@ -781,16 +781,16 @@ Namespace Engine
                         Dim col = cols.FirstOrDefault(Function(c) String.Equals(c.Name, uc, StringComparison.OrdinalIgnoreCase))
                         If col Is Nothing Then Throw New TsqlError(207, "Invalid column name '" & uc & "'.")
                         valType = TType.Higher(valType, col.Type)
-                        Dim sel = String.Join(", ", others.Select(Function(o) Q(o.Name))) & If(others.Count > 0, ", ", "") &
-                            Lit(uc) & " AS " & Q(u.NameColumn) & ", " & Q(col.Name) & " AS " & Q(u.ValueColumn)
-                        parts.Add("SELECT " & sel & " FROM " & srcSql & " WHERE " & Q(col.Name) & " IS NOT NULL")
+                        Dim sel = String.Join(", ", others.Select(Function(o) QuoteName(o.Name))) & If(others.Count > 0, ", ", "") &
+                            Lit(uc) & " AS " & QuoteName(u.NameColumn) & ", " & QuoteName(col.Name) & " AS " & QuoteName(u.ValueColumn)
+                        parts.Add("SELECT " & sel & " FROM " & srcSql & " WHERE " & QuoteName(col.Name) & " IS NOT NULL")
                     Next
                     Dim si As New SourceInfo With {.Alias_ = If(u.Alias_, "__unpvt")}
                     For Each o In others : si.Columns.Add(New ColInfo With {.Name = o.Name, .Type = o.Type}) : Next
                     si.Columns.Add(New ColInfo With {.Name = u.NameColumn, .Type = TType.SysName})
                     si.Columns.Add(New ColInfo With {.Name = u.ValueColumn, .Type = valType})
                     sc.Sources.Add(si)
-                    Return "(" & String.Join(" UNION ALL ", parts) & ") AS " & Q(si.Alias_)
+                    Return "(" & String.Join(" UNION ALL ", parts) & ") AS " & QuoteName(si.Alias_)
             End Select
             Throw New TsqlError(102, "Unsupported table source.")
         End Function
