@@ -39,19 +39,19 @@ Namespace Engine
             Return DBNull.Value
         End Function
 
-        Private Shared Function T(decl As Object) As TType
+        Private Shared Function DeclaredType(decl As Object) As TType
             If Conv.IsNull(decl) Then Return TType.Unknown
             Return TypeCache.GetOrAdd(CStr(decl), Function(k) TType.Parse(k))
         End Function
 
-        Private Shared Function S(v As Object) As String
+        Private Shared Function AsText(v As Object) As String
             If TypeOf v Is String Then Return CStr(v)
             If TypeOf v Is Double Then Return Conv.ToClr(v, TType.NVarChar)
             If TypeOf v Is Byte() Then Return Encoding.Default.GetString(DirectCast(v, Byte()))
             Return Convert.ToString(v, Inv)
         End Function
 
-        Private Shared Function I(v As Object) As Long
+        Private Shared Function AsLong(v As Object) As Long
             If TypeOf v Is Long Then Return CLng(v)
             Return CLng(Conv.ToType(v, TType.BigInt, TType.Unknown))
         End Function
@@ -60,12 +60,12 @@ Namespace Engine
             ' a(0) is the name; NULL in any argument gives NULL unless stated otherwise
             Select Case name
                 Case "conv"         ' conv(targetDecl, value, srcDecl, style)
-                    Dim style = If(a.Length > 4 AndAlso Not Conv.IsNull(a(4)), CInt(I(a(4))), -1)
-                    Return Conv.ToType(a(2), T(a(1)), T(a(3)), style)
+                    Dim style = If(a.Length > 4 AndAlso Not Conv.IsNull(a(4)), CInt(AsLong(a(4))), -1)
+                    Return Conv.ToType(a(2), DeclaredType(a(1)), DeclaredType(a(3)), style)
                 Case "try_conv"
                     Try
-                        Dim style = If(a.Length > 4 AndAlso Not Conv.IsNull(a(4)), CInt(I(a(4))), -1)
-                        Return Conv.ToType(a(2), T(a(1)), T(a(3)), style)
+                        Dim style = If(a.Length > 4 AndAlso Not Conv.IsNull(a(4)), CInt(AsLong(a(4))), -1)
+                        Return Conv.ToType(a(2), DeclaredType(a(1)), DeclaredType(a(3)), style)
                     Catch ex As TsqlError
                         Return DBNull.Value
                     End Try
@@ -107,23 +107,23 @@ Namespace Engine
                         Case Else : Return DatePart(CStr(a(1)), d).ToString(Inv)
                     End Select
                 Case "len"
-                    Return CLng(S(a(1)).TrimEnd(" "c).Length)
+                    Return CLng(AsText(a(1)).TrimEnd(" "c).Length)
                 Case "datalength"
                     If TypeOf a(1) Is Byte() Then Return CLng(DirectCast(a(1), Byte()).Length)
-                    Return CLng(S(a(1)).Length * If(a.Length > 2 AndAlso CStr(a(2)).StartsWith("n"), 2, 1))
+                    Return CLng(AsText(a(1)).Length * If(a.Length > 2 AndAlso CStr(a(2)).StartsWith("n"), 2, 1))
                 Case "replace"
-                    Dim find = S(a(2))
-                    If find = "" Then Return S(a(1))
+                    Dim find = AsText(a(2))
+                    If find = "" Then Return AsText(a(1))
                     If Conv.IsNull(a(3)) Then Return DBNull.Value
-                    Return ReplaceCI(S(a(1)), find, S(a(3)))
+                    Return ReplaceCI(AsText(a(1)), find, AsText(a(3)))
                 Case "charindex"    ' charindex(find, text [, start])
-                    Dim find = S(a(1)), text = S(a(2))
-                    Dim start = If(a.Length > 3, Math.Max(1, CInt(I(a(3)))), 1)
+                    Dim find = AsText(a(1)), text = AsText(a(2))
+                    Dim start = If(a.Length > 3, Math.Max(1, CInt(AsLong(a(3)))), 1)
                     If find = "" OrElse start > text.Length Then Return 0L
                     Return CLng(text.IndexOf(find, start - 1, StringComparison.OrdinalIgnoreCase) + 1)
                 Case "substring"
-                    Dim text = S(a(1))
-                    Dim st = I(a(2)), ln = I(a(3))
+                    Dim text = AsText(a(1))
+                    Dim st = AsLong(a(2)), ln = AsLong(a(3))
                     If ln < 0 Then Throw New TsqlError(537, "Invalid length parameter passed to the LEFT or SUBSTRING function.")
                     Dim e = st + ln     ' exclusive end, 1-based
                     Dim from = Math.Max(1, st)
@@ -131,33 +131,33 @@ Namespace Engine
                     If upto <= from Then Return ""
                     Return text.Substring(CInt(from - 1), CInt(upto - from))
                 Case "left"
-                    Dim text = S(a(1)), n = I(a(2))
+                    Dim text = AsText(a(1)), n = AsLong(a(2))
                     If n < 0 Then Throw New TsqlError(537, "Invalid length parameter passed to the left function.")
                     Return If(n >= text.Length, text, text.Substring(0, CInt(n)))
                 Case "right"
-                    Dim text = S(a(1)), n = I(a(2))
+                    Dim text = AsText(a(1)), n = AsLong(a(2))
                     If n < 0 Then Throw New TsqlError(537, "Invalid length parameter passed to the right function.")
                     Return If(n >= text.Length, text, text.Substring(text.Length - CInt(n)))
-                Case "upper" : Return S(a(1)).ToUpperInvariant()
-                Case "lower" : Return S(a(1)).ToLowerInvariant()
-                Case "ltrim" : Return S(a(1)).TrimStart(" "c)
-                Case "rtrim" : Return S(a(1)).TrimEnd(" "c)
-                Case "trim" : Return S(a(1)).Trim(" "c)
-                Case "space" : Return New String(" "c, CInt(Math.Max(0, I(a(1)))))
+                Case "upper" : Return AsText(a(1)).ToUpperInvariant()
+                Case "lower" : Return AsText(a(1)).ToLowerInvariant()
+                Case "ltrim" : Return AsText(a(1)).TrimStart(" "c)
+                Case "rtrim" : Return AsText(a(1)).TrimEnd(" "c)
+                Case "trim" : Return AsText(a(1)).Trim(" "c)
+                Case "space" : Return New String(" "c, CInt(Math.Max(0, AsLong(a(1)))))
                 Case "replicate"
-                    Dim n = I(a(2))
+                    Dim n = AsLong(a(2))
                     If n < 0 Then Return DBNull.Value
-                    Return String.Concat(Enumerable.Repeat(S(a(1)), CInt(n)))
-                Case "reverse" : Return StrReverse(S(a(1)))
-                Case "char" : Return ChrW(CInt(I(a(1)))).ToString()
+                    Return String.Concat(Enumerable.Repeat(AsText(a(1)), CInt(n)))
+                Case "reverse" : Return StrReverse(AsText(a(1)))
+                Case "char" : Return ChrW(CInt(AsLong(a(1)))).ToString()
                 Case "ascii", "unicode"
-                    Dim text = S(a(1))
+                    Dim text = AsText(a(1))
                     If text = "" Then Return DBNull.Value
                     Return CLng(AscW(text(0)))
                 Case "stuff"        ' stuff(text, start, length, insert)
-                    Dim text = S(a(1)), st = CInt(I(a(2))), ln = CInt(I(a(3)))
+                    Dim text = AsText(a(1)), st = CInt(AsLong(a(2))), ln = CInt(AsLong(a(3)))
                     If st < 1 OrElse st > text.Length + 1 Then Return DBNull.Value
-                    Return text.Substring(0, st - 1) & S(a(4)) & text.Substring(Math.Min(text.Length, st - 1 + ln))
+                    Return text.Substring(0, st - 1) & AsText(a(4)) & text.Substring(Math.Min(text.Length, st - 1 + ln))
                 Case "isnumeric"
                     Dim dv As Double
                     If Not TypeOf a(1) Is String Then Return 1L
@@ -167,8 +167,8 @@ Namespace Engine
                     If Not TypeOf a(1) Is String Then Return 0L
                     Return If(Conv.TryParseDate(CStr(a(1)), 0, Conv.DateFormat, d) AndAlso CStr(a(1)).Trim() <> "", 1L, 0L)
                 Case "round"        ' round(x, n [, truncate])
-                    Dim n = CInt(I(a(2)))
-                    Dim trunc = a.Length > 3 AndAlso I(a(3)) <> 0
+                    Dim n = CInt(AsLong(a(2)))
+                    Dim trunc = a.Length > 3 AndAlso AsLong(a(3)) <> 0
                     If TypeOf a(1) Is Long AndAlso n >= 0 Then Return a(1)
                     Dim dv = Convert.ToDecimal(Num(a(1)))
                     Dim f = CDec(Math.Pow(10, Math.Abs(n)))
@@ -191,8 +191,8 @@ Namespace Engine
                 Case "power" : Return Math.Pow(Convert.ToDouble(Num(a(1))), Convert.ToDouble(Num(a(2))))
                 Case "sqrt" : Return Math.Sqrt(Convert.ToDouble(Num(a(1))))
                 Case "str"          ' str(x [, length [, decimals]])
-                    Dim ln = If(a.Length > 2, CInt(I(a(2))), 10)
-                    Dim dec = If(a.Length > 3, CInt(I(a(3))), 0)
+                    Dim ln = If(a.Length > 2, CInt(AsLong(a(2))), 10)
+                    Dim dec = If(a.Length > 3, CInt(AsLong(a(3))), 0)
                     Dim text = Convert.ToDouble(Num(a(1))).ToString("F" & dec, Inv)
                     If text.Length > ln Then Return New String("*"c, ln)
                     Return text.PadLeft(ln)
@@ -202,7 +202,7 @@ Namespace Engine
                     If TypeOf x Is Long AndAlso TypeOf y Is Long Then Return CLng(x) \ CLng(y)
                     Return Convert.ToDouble(x) / Convert.ToDouble(y)
                 Case "like"         ' like(text, pattern): T-SQL patterns with [...] classes
-                    Return If(LikeMatch(S(a(1)), S(a(2))), 1L, 0L)
+                    Return If(LikeMatch(AsText(a(1)), AsText(a(2))), 1L, 0L)
             End Select
             Throw New TsqlError(195, "'" & name & "' is not a recognized built-in function name.")
         End Function
