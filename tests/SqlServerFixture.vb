@@ -79,7 +79,7 @@ Public Class SqlServerFixture
     Private Function ScriptFiles() As String()
         Dim strDir As String = Path.Combine(strBaseDir, "Database")
         If Not Directory.Exists(strDir) Then
-            strDir = Path.GetFullPath(Path.Combine(strBaseDir, "..", "..", "..", "..", "002_Ixdador", "src", "bin", "Debug", "net48", "Database"))
+            strDir = Path.GetFullPath(Path.Combine(strBaseDir, "..", "..", "..", "..", "Ixdador", "src", "bin", "Debug", "net48", "Database"))
         End If
         Dim files As String() = Directory.GetFiles(strDir, "*.sql", SearchOption.AllDirectories)
         Array.Sort(files, StringComparer.Ordinal)
