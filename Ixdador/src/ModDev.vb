@@ -626,7 +626,7 @@ Module ModDev
             Exit Function
         End If
         blnCancel = False
-        Dim strError As Boolean = True
+        Dim blnError As Boolean = True
         Cursor.Current = Cursors.WaitCursor
         Dim deviceid As Integer
         Dim nMC_No As Integer
@@ -705,7 +705,7 @@ Module ModDev
         End If
 
         Cursor.Current = Cursors.Default
-        strError = False
+        blnError = False
         Application.DoEvents()
 
         AxSBXPC.EnableDevice(m_nDeviceIndex, -1)
