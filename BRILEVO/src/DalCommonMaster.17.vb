@@ -74,16 +74,16 @@ Partial Public Class DalCommonMaster : Inherits DALBase
 
             ElseIf strMasterTag.ToUpper = "LEAVE_ENTRY_GROUP" Then
                 'Start Date: first day of the applicable month
-                Dim strFromDate As Date = New Date(Dt_Applicable_Month.Year, Dt_Applicable_Month.Month, 1)
+                Dim dtFromDate As Date = New Date(Dt_Applicable_Month.Year, Dt_Applicable_Month.Month, 1)
                 'End Date: one day before the same date of the next year
-                Dim strToDate As Date
+                Dim dtToDate As Date
                 ' This covers twelve months. A start on the first of March ends on the last day of
                 ' February the next year, the 28th or the 29th depending on leap year.
-                strToDate = strFromDate.AddYears(1).AddDays(-1)
+                dtToDate = dtFromDate.AddYears(1).AddDays(-1)
                 SQL = "sp_Leave_Detail_Sum"
                 InitializeCommand(strDbType)
-                AddParameter(":strdtStart", OracleDbType.Date, 16, strFromDate, ParameterDirection.Input)
-                AddParameter(":strdtEnd", OracleDbType.Date, 16, strToDate, ParameterDirection.Input)
+                AddParameter(":strdtStart", OracleDbType.Date, 16, dtFromDate, ParameterDirection.Input)
+                AddParameter(":strdtEnd", OracleDbType.Date, 16, dtToDate, ParameterDirection.Input)
                 AddParameter(":intCurrent_User", OracleDbType.Int32, 32, intCurrent_User, ParameterDirection.Input)
                 AddParameter(":Master_id", OracleDbType.Int32, 32, Master_Id, ParameterDirection.Input)
                 ' The procedure returns its rows through this ref cursor output.
