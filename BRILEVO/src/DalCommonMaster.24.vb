@@ -26,8 +26,8 @@ Partial Public Class DalCommonMaster
         Dim da_SQL As SqlDataAdapter
 
         Dim ID As Integer
-        Dim dbl_FrmDt As Date
-        Dim dbl_Tilldt As Date
+        Dim dt_FrmDt As Date
+        Dim dt_Tilldt As Date
         Dim dt_data As New DataTable
 
         Dim dtfmts(2) As String
@@ -95,8 +95,8 @@ Partial Public Class DalCommonMaster
             emp_id = 0
             lvGrpId = 0
             leaveId = 0
-            dbl_FrmDt = Nothing
-            dbl_Tilldt = Nothing
+            dt_FrmDt = Nothing
+            dt_Tilldt = Nothing
             Dim duration As String = Nothing
             taken = 0
             Dim is_approved As String = Nothing
@@ -126,8 +126,8 @@ Partial Public Class DalCommonMaster
 
             ' The TryParseExact result is not checked. An unparsed date is left as Date.MinValue
             ' and the row carries on with it.
-            Date.TryParseExact(leave_from, dtfmts, CultureInfo.InvariantCulture, DateTimeStyles.None, dbl_FrmDt)
-            Date.TryParseExact(leave_till, dtfmts, CultureInfo.InvariantCulture, DateTimeStyles.None, dbl_Tilldt)
+            Date.TryParseExact(leave_from, dtfmts, CultureInfo.InvariantCulture, DateTimeStyles.None, dt_FrmDt)
+            Date.TryParseExact(leave_till, dtfmts, CultureInfo.InvariantCulture, DateTimeStyles.None, dt_Tilldt)
 
             ' The duration is stored exactly as typed. Only the comparisons below are upper-cased.
             duration = leave_status
@@ -137,7 +137,7 @@ Partial Public Class DalCommonMaster
             ' included. Any other status leaves taken at 0, so the entry is still inserted but the
             ' balance does not change.
             If leave_status.ToUpper = "FULL DAY" Then
-                taken = (dbl_Tilldt.Date - dbl_FrmDt.Date).Days + 1
+                taken = (dt_Tilldt.Date - dt_FrmDt.Date).Days + 1
             ElseIf leave_status.ToUpper = "HALF DAY" Then
                 taken = 0.5
             ElseIf leave_status.ToUpper = "QTR DAY" Then
@@ -244,8 +244,8 @@ Partial Public Class DalCommonMaster
                         sqlCmd.Parameters.Add("@i_Employee_Id", SqlDbType.Int, 4).Value = emp_id
                         sqlCmd.Parameters.Add("@i_Leave_Group", SqlDbType.Int, 4).Value = lvGrpId
                         sqlCmd.Parameters.Add("@i_Leave_Id", SqlDbType.Int, 4).Value = leaveId
-                        sqlCmd.Parameters.Add("@dt_Leave_From", SqlDbType.DateTime, 8).Value = dbl_FrmDt.Date
-                        sqlCmd.Parameters.Add("@dt_Leave_Till", SqlDbType.DateTime, 8).Value = dbl_Tilldt.Date
+                        sqlCmd.Parameters.Add("@dt_Leave_From", SqlDbType.DateTime, 8).Value = dt_FrmDt.Date
+                        sqlCmd.Parameters.Add("@dt_Leave_Till", SqlDbType.DateTime, 8).Value = dt_Tilldt.Date
                         sqlCmd.Parameters.Add("@s_Leave_Status", SqlDbType.NVarChar, 40).Value = duration
                         sqlCmd.Parameters.Add("@i_Taken", SqlDbType.Decimal, 9).Value = taken
                         ' IIf evaluates both arms and returns Object. Here both arms are plain
@@ -265,7 +265,7 @@ Partial Public Class DalCommonMaster
                         ' For example, 10 - 3 = 7 for a three-day full-day row, and 10 - 0.5 = 9.5
                         ' for a half day.
                         leave_entry_sql = "UPDATE EMP_LEAVE SET balance = balance - " & taken & "  WHERE EMPLOYEE_ID = " & emp_id & "  AND  LEAVE_GROUP = " & lvGrpId & " AND LEAVE_ID = " & leaveId & " AND FOR_YEAR <= @dt_Leave_From AND DATEADD(year, 1, FOR_YEAR) > @dt_Leave_From"
-                        sqlCmd.Parameters.Add("@dt_Leave_From", SqlDbType.DateTime, 8).Value = dbl_FrmDt.Date
+                        sqlCmd.Parameters.Add("@dt_Leave_From", SqlDbType.DateTime, 8).Value = dt_FrmDt.Date
                         sqlCmd.CommandText = leave_entry_sql
                         sqlCmd.ExecuteNonQuery()
                         sqlCmd.Parameters.Clear()
@@ -281,8 +281,8 @@ Partial Public Class DalCommonMaster
                         acessCmd.Parameters.Add("@i_Employee_Id", OleDb.OleDbType.Numeric, 4).Value = emp_id
                         acessCmd.Parameters.Add("@i_Leave_Group", OleDb.OleDbType.Numeric, 4).Value = lvGrpId
                         acessCmd.Parameters.Add("@i_Leave_Id", OleDb.OleDbType.Numeric, 4).Value = leaveId
-                        acessCmd.Parameters.Add("@dt_Leave_From", OleDb.OleDbType.Date, 8).Value = dbl_FrmDt.Date
-                        acessCmd.Parameters.Add("@dt_Leave_Till", OleDb.OleDbType.Date, 8).Value = dbl_Tilldt.Date
+                        acessCmd.Parameters.Add("@dt_Leave_From", OleDb.OleDbType.Date, 8).Value = dt_FrmDt.Date
+                        acessCmd.Parameters.Add("@dt_Leave_Till", OleDb.OleDbType.Date, 8).Value = dt_Tilldt.Date
                         acessCmd.Parameters.Add("@s_Leave_Status", OleDb.OleDbType.VarChar, 40).Value = duration
                         acessCmd.Parameters.Add("@i_Taken", OleDb.OleDbType.Decimal, 9).Value = taken
                         acessCmd.Parameters.Add("@s_Is_Approved", OleDb.OleDbType.VarChar, 6).Value = IIf(is_approved Is Nothing, DBNull.Value, is_approved)
@@ -296,8 +296,8 @@ Partial Public Class DalCommonMaster
                         acessCmd.Parameters.Clear()
 
                         leave_entry_sql = "UPDATE EMP_LEAVE SET balance = balance - " & taken & "  WHERE EMPLOYEE_ID = " & emp_id & "  AND  LEAVE_GROUP = " & lvGrpId & " AND LEAVE_ID = " & leaveId & " AND FOR_YEAR <= ? AND DATEADD('yyyy', 1, FOR_YEAR) > ?"
-                        acessCmd.Parameters.Add("@dt_Leave_From", OleDb.OleDbType.Date, 8).Value = dbl_FrmDt.Date
-                        acessCmd.Parameters.Add("@dt_Leave_From2", OleDb.OleDbType.Date, 8).Value = dbl_FrmDt.Date
+                        acessCmd.Parameters.Add("@dt_Leave_From", OleDb.OleDbType.Date, 8).Value = dt_FrmDt.Date
+                        acessCmd.Parameters.Add("@dt_Leave_From2", OleDb.OleDbType.Date, 8).Value = dt_FrmDt.Date
                         acessCmd.CommandText = leave_entry_sql
                         acessCmd.ExecuteNonQuery()
                         acessCmd.Parameters.Clear()
