@@ -25,7 +25,7 @@ Partial Public Class DalCommonMaster
             Dim int_Leavegrp As Integer
             Dim int_LeaveId As Integer
             Dim int_ApprovedById As Integer
-            Dim int_BalLeave As Decimal
+            Dim dec_BalLeave As Decimal
             Dim dtm_FromDate As Date
             Dim dtm_ToDate As Date
             Dim dt_CheckEmp As New DataTable
@@ -162,7 +162,7 @@ Partial Public Class DalCommonMaster
                 strtag_approver = ""
                 int_ApprovedById = -1
                 bolNeg_yesorno = ""
-                int_BalLeave = Nothing
+                dec_BalLeave = Nothing
                 ' The parse results are not checked. An unparsable date stays at Date.MinValue,
                 ' and the checks below compare and count with that value.
                 DateTime.TryParseExact(strFromDate, strFromate, System.Globalization.DateTimeFormatInfo.InvariantInfo, Globalization.DateTimeStyles.None, dtm_FromDate)
@@ -229,7 +229,7 @@ Partial Public Class DalCommonMaster
                             int_Leavegrp = dt_CheckEmp.Rows(0).Item(1)
                             ' An OD row skips the assignment lookup and uses leave group 0 with
                             ' leave ID 1006. No balance or NEGATIVE_ALWD is read, so
-                            ' bolNeg_yesorno stays "" and int_BalLeave stays 0.
+                            ' bolNeg_yesorno stays "" and dec_BalLeave stays 0.
                             If strEmpLeaveCode.ToUpper = "OD" Then
                                 int_Leavegrp = 0
                                 int_LeaveId = 1006 'for OD the default leave id is 1006
@@ -244,7 +244,7 @@ Partial Public Class DalCommonMaster
                                 ' Only the first matching assignment row is used.
                                 If dt_CheckEmp.Rows.Count > 0 Then
                                     int_LeaveId = dt_CheckEmp.Rows(0).Item(0)
-                                    int_BalLeave = dt_CheckEmp.Rows(0).Item(1)
+                                    dec_BalLeave = dt_CheckEmp.Rows(0).Item(1)
                                 End If
                                 ' int_LeaveId is reset to 0 for every row. It stays 0 when no
                                 ' assignment matched, which is reported against column 2.
@@ -341,7 +341,7 @@ Partial Public Class DalCommonMaster
                                 accessAdapter.Fill(dt_CheckEmp)
                                 If dt_CheckEmp.Rows.Count > 0 Then
                                     int_LeaveId = dt_CheckEmp.Rows(0).Item(0)
-                                    int_BalLeave = dt_CheckEmp.Rows(0).Item(1)
+                                    dec_BalLeave = dt_CheckEmp.Rows(0).Item(1)
                                 End If
                                 If int_LeaveId > 0 Then
                                     accesscomm.Parameters.Clear()
@@ -429,7 +429,7 @@ Partial Public Class DalCommonMaster
                 ' already failed. i_recCount is passed as the prospective ID. After a False
                 ' result, the message and column read back are recorded with the same
                 ' de-duplication.
-                If func_ValidationsForEmpLeaveEntryImport(i_recCount, int_EmpId, int_Leavegrp, int_LeaveId, dtm_FromDate, dtm_ToDate, strLeaveDur, dDays, strApprover, int_ApprovedById, str_LastError, pstrDatabaseType.ToUpper, strErrorInCol, bolNeg_yesorno, int_BalLeave) = False Then
+                If func_ValidationsForEmpLeaveEntryImport(i_recCount, int_EmpId, int_Leavegrp, int_LeaveId, dtm_FromDate, dtm_ToDate, strLeaveDur, dDays, strApprover, int_ApprovedById, str_LastError, pstrDatabaseType.ToUpper, strErrorInCol, bolNeg_yesorno, dec_BalLeave) = False Then
                     blnAllOK = False
                     pErrorMessage = str_LastError
                     If dt_IncorrectRecords.Rows(i_pickOnce).Item("Errors").ToString = "" Then
