@@ -67,14 +67,14 @@ Friend Class CommonFun
         Dim patternStr As String = "id=\""([0-9]+)\"""
         mcs = Regex.Matches(resultStr, patternStr)
         Dim listEmployee As New List(Of String)
-        Dim strLen As Integer
+        Dim intLen As Integer
         Dim employeeID As String
 
         For Each ma As Match In mcs
-            strLen = ma.Value.Length
+            intLen = ma.Value.Length
             ' Drops the four characters of id=" and the closing quote. id="1024" has length 9, so
             ' Substring(4, 4) gives 1024.
-            employeeID = ma.Value.Substring(4, strLen - 5)
+            employeeID = ma.Value.Substring(4, intLen - 5)
             listEmployee.Add(employeeID)
         Next
 
