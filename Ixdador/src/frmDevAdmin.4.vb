@@ -141,7 +141,7 @@ Partial Public Class frmDevAdmin
     End Function
 
     Private Sub btnUpdateDevTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdateDevTime.Click
-        Dim intEnable As Boolean = True
+        Dim blnEnable As Boolean = True
         Try
             ' The status test ignores case, but the brand tests below compare exact text. A brand
             ' of "standard" or "CLOUD" therefore matches none of them. strDevStatus must not be
@@ -162,7 +162,7 @@ Partial Public Class frmDevAdmin
                         blnDevConStat = False
                         frmSbxpc.Dispose()
                         Exit Sub
-                    ElseIf blnCheck = intEnable Then
+                    ElseIf blnCheck = blnEnable Then
                         ' Clearing the tab pages leaves only the clock page visible for the
                         ' result.
                         tcDevice.TabPages.Clear()
@@ -197,7 +197,7 @@ Partial Public Class frmDevAdmin
                             blnDevConStat = False
                             frmSbxpc.Dispose()
                             Exit Sub
-                        ElseIf blnCheck = intEnable Then
+                        ElseIf blnCheck = blnEnable Then
                             tcDevice.TabPages.Clear()
                             tcDevice.TabPages.Add(tpDevTime)
                             If Set_Time(frmSbxpc.AxSBXPC) Then
@@ -229,7 +229,7 @@ Partial Public Class frmDevAdmin
                         If blnCheck = False Then
                             blnDevConStat = False
                             Exit Sub
-                        ElseIf blnCheck = intEnable Then
+                        ElseIf blnCheck = blnEnable Then
                             blnDevConStat = True
                             axCZKEM1.Disconnect()
                         Else
@@ -262,7 +262,7 @@ Partial Public Class frmDevAdmin
 #Region "Set & Get Device Company Name 1,2,3"
 
     Private Sub btnSetCompany_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetCompany.Click
-        Dim intEnable As Boolean = True
+        Dim blnEnable As Boolean = True
         Try
             If strDevStatus.ToUpper = "ONLINE" Then
                 If strBrand = "Standard" Or strBrand = "Picture" Or strBrand = "Face and Finger" Then
@@ -274,7 +274,7 @@ Partial Public Class frmDevAdmin
                         blnDevConStat = False
                         frmSbxpc.Dispose()
                         Exit Sub
-                    ElseIf blnCheck = intEnable Then
+                    ElseIf blnCheck = blnEnable Then
                         tcDevice.TabPages.Clear()
                         tcDevice.TabPages.Add(tpCompNm)
                         ' The input group is shown for a write and hidden for a read-only request,
@@ -308,7 +308,7 @@ Partial Public Class frmDevAdmin
                             blnDevConStat = False
                             frmSbxpc.Dispose()
                             Exit Sub
-                        ElseIf blnCheck = intEnable Then
+                        ElseIf blnCheck = blnEnable Then
                             tcDevice.TabPages.Clear()
                             tcDevice.TabPages.Add(tpCompNm)
                             grpBxCompNm.Visible = True
@@ -336,7 +336,7 @@ Partial Public Class frmDevAdmin
                         If blnCheck = False Then
                             blnDevConStat = False
                             Exit Sub
-                        ElseIf blnCheck = intEnable Then
+                        ElseIf blnCheck = blnEnable Then
                             blnDevConStat = True
                             axCZKEM1.Disconnect()
                         Else
@@ -364,7 +364,7 @@ Partial Public Class frmDevAdmin
     End Sub
 
     Private Sub btnGetCompany_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetCompany.Click
-        Dim intEnable As Boolean = True
+        Dim blnEnable As Boolean = True
         Try
             If strDevStatus.ToUpper = "ONLINE" Then
                 If strBrand = "Standard" Or strBrand = "Picture" Or strBrand = "Face and Finger" Then
@@ -376,7 +376,7 @@ Partial Public Class frmDevAdmin
                         blnDevConStat = False
                         frmSbxpc.Dispose()
                         Exit Sub
-                    ElseIf blnCheck = intEnable Then
+                    ElseIf blnCheck = blnEnable Then
                         tcDevice.TabPages.Clear()
                         tcDevice.TabPages.Add(tpCompNm)
                         ' Reading does not touch txtComp. The input group is hidden so the page
@@ -405,7 +405,7 @@ Partial Public Class frmDevAdmin
                             blnDevConStat = False
                             frmSbxpc.Dispose()
                             Exit Sub
-                        ElseIf blnCheck = intEnable Then
+                        ElseIf blnCheck = blnEnable Then
                             tcDevice.TabPages.Clear()
                             tcDevice.TabPages.Add(tpCompNm)
                             grpBxCompNm.Visible = False
@@ -429,7 +429,7 @@ Partial Public Class frmDevAdmin
                         If blnCheck = False Then
                             blnDevConStat = False
                             Exit Sub
-                        ElseIf blnCheck = intEnable Then
+                        ElseIf blnCheck = blnEnable Then
                             blnDevConStat = True
                             axCZKEM1.Disconnect()
                         Else
