@@ -79,7 +79,7 @@ Partial Public Class frm_BackupRestorePunch
         Dim intEMachineNumber As Integer
         Dim intFingerNumber As Integer
         Dim intPrivilege As Integer
-        Dim blnEnable As Integer
+        Dim intEnable As Integer
         Dim bErrorFlag As Boolean
         Dim result As MsgBoxResult
         Dim intGetResult As Integer
@@ -145,7 +145,7 @@ Partial Public Class frm_BackupRestorePunch
         dtEnroll = dsEnrolls.Tables(0)
         gGetState = True
 
-        Do While frmSDK.AxSBXPC.GetAllUserID(mMachineNumber, intEnroll_No, intEMachineNumber, intFingerNumber, intPrivilege, blnEnable) = True
+        Do While frmSDK.AxSBXPC.GetAllUserID(mMachineNumber, intEnroll_No, intEMachineNumber, intFingerNumber, intPrivilege, intEnable) = True
             bErrorFlag = True
             ' Records with finger number 50 or higher are skipped and never stored in dtEnroll.
             If intFingerNumber >= 50 Then Continue Do
