@@ -48,7 +48,7 @@ Public Class frm_Espalier_DailyInOut
     Private intBranchID As Integer
     Private strBuildEmp As New StringBuilder
     Private strBranchID As New StringBuilder
-    Private intTeamplateId As New StringBuilder
+    Private strTeamplateId As New StringBuilder
     Private strDeptID As New StringBuilder
     Private strEmpGroupID As New StringBuilder
     Private strDesigId As New StringBuilder
