@@ -26,7 +26,7 @@ Partial Public Class frm_MultiInOut
     Dim Dt_SearchShiftMst As New DataTable
     Dim strBuildEmp As New StringBuilder
     Dim strBranchID As New StringBuilder
-    Dim intTeamplateId As New StringBuilder
+    Dim strTeamplateId As New StringBuilder
     Dim strDeptID As New StringBuilder
     Dim strEmpGroupID As New StringBuilder
     Dim strDesigId As New StringBuilder
@@ -332,11 +332,11 @@ Partial Public Class frm_MultiInOut
             dt_Startval = dtp_From.Value.Date
             dt_Endval = dtp_Till.Value.Date
 
-            Dim strEndDate As DateTime
+            Dim dt_EndDate As DateTime
             ' The limit is one month minus a day. A start on the 31st of January clamps to 28
             ' February, so the limit becomes the 27th.
-            strEndDate = DateAdd(DateInterval.Month, 1, dt_Startval).AddDays(-1)
-            If dt_Endval > strEndDate Then
+            dt_EndDate = DateAdd(DateInterval.Month, 1, dt_Startval).AddDays(-1)
+            If dt_Endval > dt_EndDate Then
                 MessageBox.Show("The Date Period can't be greater than One Month", "Invalid Period Selection", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Validation = True
                 dtp_Till.Focus()
