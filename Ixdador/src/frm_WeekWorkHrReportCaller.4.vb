@@ -255,14 +255,14 @@ Partial Public Class frm_WeekWorkHrReportCaller
             ' Stages the selected employee IDs before the report query below.
             CraeteStaticBulk_EmpTable(Dt_ReportData, strDbType)
             Dim strHrs As String = "", HrArr() As String
-            Dim strHours As Integer = 0, strMinutes As Integer = 0
+            Dim intHours As Integer = 0, intMinutes As Integer = 0
             strHrs = txt_WorkHr.Text.Trim
             ' The part after the point is read as minutes, not as a fraction. "8.30" gives 8*60+30
             ' = 510, and "8.5" gives 485. Val turns blank or non-numeric parts into 0.
             HrArr = strHrs.Split(".")
-            strHours = Val(HrArr(0))
-            If HrArr.Length > 1 Then strMinutes = Val(HrArr(1))
-            intWorkHrLimit = strHours * 60 + strMinutes
+            intHours = Val(HrArr(0))
+            If HrArr.Length > 1 Then intMinutes = Val(HrArr(1))
+            intWorkHrLimit = intHours * 60 + intMinutes
             Using TORMENEXCommonMasters As New TORMENEXCommonMaster(G_ConString, "EMP_WRK_DATA", strDbType, intGlobalUserID)
                 Dt_EmpWrkData = New DataTable
                 Dt_EmpWrkData = TORMENEXCommonMasters.Execute_StoredProcedure(strstaticTable, dtp_From.Value.Date, dtp_Till.Value.Date, intWorkHrLimit, strDbType, 0, "").Tables("Attendance_info")
