@@ -397,7 +397,7 @@ Public Class frm_StudentGroupMaster
     End Function
 #Region "Button Events"
     Public Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
-        Dim intRes As DialogResult
+        Dim dlgRes As DialogResult
         Try
             If Not CheckControl() Then
                 Disable_DataGrid()
@@ -408,8 +408,8 @@ Public Class frm_StudentGroupMaster
             ' which the second call inserts again. The results of the last two calls are not
             ' checked here. Each of them shows its own error.
             If blnNew Then
-                intRes = MessageBox.Show(ConfirmationMessage(m_Variable.MessageBoxMessage.Save), GetCaption(m_Variable.Caption.Save), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-                If intRes = Windows.Forms.DialogResult.Yes Then
+                dlgRes = MessageBox.Show(ConfirmationMessage(m_Variable.MessageBoxMessage.Save), GetCaption(m_Variable.Caption.Save), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                If dlgRes = Windows.Forms.DialogResult.Yes Then
                     ' The id is read again after the user confirms, so the group is saved under
                     ' the id current at save time, not the one shown at load.
                     intCate_ID = LoadMaxID()
@@ -425,8 +425,8 @@ Public Class frm_StudentGroupMaster
             ElseIf blnEdit Then
                 ' Wizard mode skips both the confirmation and the result message.
                 If Not m_Variable.blnWizardOn Then
-                    intRes = MessageBox.Show(ConfirmationMessage(m_Variable.MessageBoxMessage.Update), GetCaption(m_Variable.Caption.Update), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-                    If intRes = Windows.Forms.DialogResult.Yes Then
+                    dlgRes = MessageBox.Show(ConfirmationMessage(m_Variable.MessageBoxMessage.Update), GetCaption(m_Variable.Caption.Update), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                    If dlgRes = Windows.Forms.DialogResult.Yes Then
                         UpdateCategoryMaster()
                         If Not m_Variable.blnWizardOn Then
                             MessageBox.Show(ResultMessage(m_Variable.MessageBoxMessage.Update), GetCaption(m_Variable.Caption.Update), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -700,10 +700,10 @@ Public Class frm_StudentGroupMaster
         InitializeComponent()
     End Sub
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
-        Dim intRes As DialogResult
-        intRes = MessageBox.Show(ConfirmationMessage(m_Variable.MessageBoxMessage.Close), GetCaption(m_Variable.Caption.Close), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        Dim dlgRes As DialogResult
+        dlgRes = MessageBox.Show(ConfirmationMessage(m_Variable.MessageBoxMessage.Close), GetCaption(m_Variable.Caption.Close), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
-        If intRes = Windows.Forms.DialogResult.Yes Then
+        If dlgRes = Windows.Forms.DialogResult.Yes Then
             Me.Close()
         End If
     End Sub
