@@ -22,7 +22,7 @@ Public Class frmDateWisePunch
     Private strTagType As String
     Private strDev_Code As String
     Private strTableName As String
-    Private intRepType As String
+    Private strRepType As String
     Private intReportType As Integer
     Private intRow As Integer
     Private intSessionID As Integer
@@ -118,11 +118,11 @@ Public Class frmDateWisePunch
         Try
 
             If strCallType.ToUpper = "NEW" Or strCallType.ToUpper = "MODIFY" Then
-                ' intRepType is a String. A call mode other than these leaves it Nothing, and
+                ' strRepType is a String. A call mode other than these leaves it Nothing, and
                 ' CInt(Nothing) sends 0.
-                intRepType = 0
+                strRepType = 0
             ElseIf strCallType.ToUpper = "VIEW" Then
-                intRepType = 3
+                strRepType = 3
             End If
             Dim Dt_Punch As New DataTable
             If strFormType.ToUpper = "ATTENDANCE_PROCESS" Then
@@ -131,7 +131,7 @@ Public Class frmDateWisePunch
                 End Using
             End If
             Using bclass As New BCLEFM.TORMENEXCommonMaster(m_Variable.G_ConString, If(strTagType = "STUDENT", "PUNCH_DAILY_STU", "PUNCH_DAILY"), strDatabaseType, 1)
-                Dt_Punch = bclass.Execute_StoredProcedure(strStudent_Id, dt_Startval, dt_Endval, CInt(intRepType), strDatabaseType, intSessionID, "").Tables("Attendance_info")
+                Dt_Punch = bclass.Execute_StoredProcedure(strStudent_Id, dt_Startval, dt_Endval, CInt(strRepType), strDatabaseType, intSessionID, "").Tables("Attendance_info")
             End Using
             If blnNew Or blnEdit Then
                 ' Only students with total_minute = 0 are kept. ToTable then makes Dt_Attendance a
@@ -353,13 +353,13 @@ Public Class frmDateWisePunch
                 strTableName = Create_RandomTableName()
                 Dim arrsqry(2) As String
                 Dim rowDevice As DataRow()
-                Dim strLocationId As Integer
+                Dim intLocationId As Integer
                 strDev_Code = Me.cboDeviceName.SelectedItem.Col4
-                ' If no device row matches the code, strLocationId stays 0 and is written as the
+                ' If no device row matches the code, intLocationId stays 0 and is written as the
                 ' location for every row.
                 rowDevice = Dt_Device.Select("dev_code='" & strDev_Code & "'")
                 If rowDevice.Length > 0 Then
-                    strLocationId = CInt(rowDevice(0).Item("dev_location_id"))
+                    intLocationId = CInt(rowDevice(0).Item("dev_location_id"))
                 End If
                 If strFormType.ToUpper <> "PUNCH_CORRECTION" Then
 
@@ -416,7 +416,7 @@ Public Class frmDateWisePunch
                         DtTran.Rows(i).Item("dev_id") = strDev_Code
                         DtTran.Rows(i).Item("punch_rawdate") = dtp_OutTime.Value
                         DtTran.Rows(i).Item("day_status") = "Full Day"
-                        DtTran.Rows(i).Item("dev_location") = strLocationId
+                        DtTran.Rows(i).Item("dev_location") = intLocationId
                     Next
                     Using bclass As New BCLEFM.TORMENEXDevice(m_Variable.G_ConString, 0, strDatabaseType)
                         strSql = "delete from  " & strTableName & ""
