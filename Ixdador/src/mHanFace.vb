@@ -148,9 +148,9 @@ Module mHanFace
 #End Region
 
 #Region " Connect Handvon Face Device "
-    Public Function Connect_hanvon(ByVal strIpAddress As String, ByVal intPortNum As Integer, ByVal intPassword As String) As Boolean
+    Public Function Connect_hanvon(ByVal strIpAddress As String, ByVal intPortNum As Integer, ByVal strPassword As String) As Boolean
         retStr = ""
-        devInfo = GetDeviceInfo(strIpAddress, intPortNum, intPassword)
+        devInfo = GetDeviceInfo(strIpAddress, intPortNum, strPassword)
         cmdStr = "GetDeviceInfo()"
 
         myCallBack = New CallBack(AddressOf BeCalled)
@@ -172,12 +172,12 @@ Module mHanFace
     ''' Start and end values go between quotes exactly as given, so a quote inside either one
     ''' changes the command text.
     ''' </summary>
-    Public Function Download_hanvonLog(ByVal strIpAddress As String, ByVal intPortNum As Integer, ByVal intPassword As String, ByVal strStDt As String, ByVal strEndDt As String) As Boolean
+    Public Function Download_hanvonLog(ByVal strIpAddress As String, ByVal intPortNum As Integer, ByVal strPassword As String, ByVal strStDt As String, ByVal strEndDt As String) As Boolean
         Dim retStr As String = ""
         Dim retlens As IntPtr = IntPtr.Zero
 
         Dim retlen1 As UInt32 = 0
-        Dim devInfo As String = GetDeviceInfo(strIpAddress, intPortNum, intPassword)
+        Dim devInfo As String = GetDeviceInfo(strIpAddress, intPortNum, strPassword)
 
         Dim strGetRecord As String
         strGetRecord = "GetRecord(start_time= """ + strStDt + """end_time=""" + strEndDt + """)"
@@ -216,12 +216,12 @@ Module mHanFace
     ''' every reply that passes isCmdExecSuccess. Returns True once the list succeeds, even if some
     ''' employees are skipped. dbFaceTble needs Dev_Id, Card_No, Face_Data and Backup_Date columns.
     ''' </summary>
-    Public Function Backup_HanvonFace(ByVal strDeviceCode As String, ByVal strIpAddress As String, ByVal intPortNum As Integer, ByVal intPassword As String, ByVal dbFaceTble As DataTable) As Boolean
+    Public Function Backup_HanvonFace(ByVal strDeviceCode As String, ByVal strIpAddress As String, ByVal intPortNum As Integer, ByVal strPassword As String, ByVal dbFaceTble As DataTable) As Boolean
         Dim retStr As String = ""
         Dim retlen1 As IntPtr = IntPtr.Zero
         Dim retlen As UInt32 = 0
     
-        Dim devInfo As String = GetDeviceInfo(strIpAddress, intPortNum, intPassword)
+        Dim devInfo As String = GetDeviceInfo(strIpAddress, intPortNum, strPassword)
 
         Dim strCmd As String
         strCmd = "GetEmployeeID()"
@@ -278,12 +278,12 @@ Module mHanFace
     ''' isCmdExecSuccess into Dt_Emp_Failed, which is also returned. With no rows, nothing is sent
     ''' and the table comes back unchanged.
     ''' </summary>
-    Public Function Restore_HanvonFace(ByVal strDeviceCode As String, ByVal strIpAddress As String, ByVal intPortNum As Integer, ByVal intPassword As String, ByVal dbEnrollTble As DataTable, ByVal Dt_Emp_Failed As DataTable) As DataTable
+    Public Function Restore_HanvonFace(ByVal strDeviceCode As String, ByVal strIpAddress As String, ByVal intPortNum As Integer, ByVal strPassword As String, ByVal dbEnrollTble As DataTable, ByVal Dt_Emp_Failed As DataTable) As DataTable
         Dim retStr As String = ""
         Dim retlen1 As IntPtr = IntPtr.Zero
         Dim retlen As UInt32 = 0
     
-        Dim devInfo As String = GetDeviceInfo(strIpAddress, intPortNum, intPassword)
+        Dim devInfo As String = GetDeviceInfo(strIpAddress, intPortNum, strPassword)
         If (dbEnrollTble.Rows.Count <> 0) Then
             Dim strFaceName As String
             Dim strCmd As String
@@ -320,12 +320,12 @@ Module mHanFace
     ''' <summary>
     ''' Success comes from the reply text, not the native return code.
     ''' </summary>
-    Public Function DelAdmin_HanvonFace(ByVal strDeviceCode As String, ByVal strIpAddress As String, ByVal intPortNum As Integer, ByVal intPassword As String) As Boolean
+    Public Function DelAdmin_HanvonFace(ByVal strDeviceCode As String, ByVal strIpAddress As String, ByVal intPortNum As Integer, ByVal strPassword As String) As Boolean
         Dim retStr As String = ""
         Dim retlen1 As IntPtr = IntPtr.Zero
         Dim retlen As UInt32 = 0
 
-        Dim devInfo As String = GetDeviceInfo(strIpAddress, intPortNum, intPassword)
+        Dim devInfo As String = GetDeviceInfo(strIpAddress, intPortNum, strPassword)
     
         Dim cmdStr As String
         cmdStr = "InitDeviceAdmin()"
@@ -345,12 +345,12 @@ Module mHanFace
     ''' <summary>
     ''' Only the first table of DSEnrollTble is read.
     ''' </summary>
-    Public Function SetName_HanvonFace(ByVal strDeviceCode As String, ByVal strIpAddress As String, ByVal intPortNum As Integer, ByVal intPassword As String, ByVal DSEnrollTble As DataSet, ByVal Dt_Emp_Failed As DataTable) As DataTable
+    Public Function SetName_HanvonFace(ByVal strDeviceCode As String, ByVal strIpAddress As String, ByVal intPortNum As Integer, ByVal strPassword As String, ByVal DSEnrollTble As DataSet, ByVal Dt_Emp_Failed As DataTable) As DataTable
         Dim retStr As String = ""
         Dim retlen1 As IntPtr = IntPtr.Zero
         Dim retlen As UInt32 = 0
 
-        Dim devInfo As String = GetDeviceInfo(strIpAddress, intPortNum, intPassword)
+        Dim devInfo As String = GetDeviceInfo(strIpAddress, intPortNum, strPassword)
 
         If (DSEnrollTble.Tables(0).Rows.Count <> 0) Then
             Dim strFaceName As String
