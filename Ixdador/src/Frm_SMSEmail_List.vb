@@ -136,18 +136,6 @@ Public Class Frm_SMSEmail_List
         dgv_Main.CurrentCell = dgv_Main(vCurCellId, 0)
     End Sub
 
-    Private Function EscapeLikeValue(ByVal value As String) As String
-        Dim sb As New System.Text.StringBuilder()
-        For Each ch As Char In value
-            If ch = "*"c OrElse ch = "%"c OrElse ch = "["c OrElse ch = "]"c Then
-                sb.Append("[").Append(ch).Append("]")
-            Else
-                sb.Append(ch)
-            End If
-        Next
-        Return sb.ToString()
-    End Function
-
     Private Sub dgv_Main_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv_Main.CellEnter
         Try
             ' The column just entered becomes the search field, and its header labels the search

@@ -255,6 +255,21 @@ Module ModGeneral
 
     End Sub
 
+    ''' <summary>
+    ''' Puts each *, %, [ and ] of a search text in brackets, so a Like filter matches it as itself.
+    ''' </summary>
+    Public Function EscapeLikeValue(ByVal strValue As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In strValue
+            If c = "["c Or c = "]"c Or c = "*"c Or c = "%"c Then
+                sb.Append("[").Append(c).Append("]")
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString
+    End Function
+
 #End Region
 
 #Region "Dates"

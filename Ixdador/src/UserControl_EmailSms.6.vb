@@ -145,18 +145,6 @@ Partial Public Class UserControl_EmailSms
         End Try
     End Sub
 
-    Private Function EscapeLikeValue(ByVal value As String) As String
-        Dim sb As New System.Text.StringBuilder()
-        For Each c As Char In value
-            If c = "*"c OrElse c = "%"c OrElse c = "["c OrElse c = "]"c Then
-                sb.Append("[").Append(c).Append("]")
-            Else
-                sb.Append(c)
-            End If
-        Next
-        Return sb.ToString()
-    End Function
-
 #End Region
 
 #Region "Datefrom"

@@ -461,18 +461,6 @@ Partial Public Class frm_BackupRestorePunch
 
     End Sub
 
-    Private Function EscapeLikeValue(ByVal strValue As String) As String
-        Dim sb As New System.Text.StringBuilder
-        For Each c As Char In strValue
-            If c = "["c Or c = "]"c Or c = "*"c Or c = "%"c Then
-                sb.Append("[").Append(c).Append("]")
-            Else
-                sb.Append(c)
-            End If
-        Next
-        Return sb.ToString
-    End Function
-
     Private Sub SetToDeviceRowColor(ByVal dr As DataRow, ByVal clr As Color)
         For Each gr As DataGridViewRow In dgv_ToDevice.Rows
             Dim drv As DataRowView = TryCast(gr.DataBoundItem, DataRowView)
