@@ -182,7 +182,7 @@ Module ModGeneral
         End If
         Dim strFilter As String = strBase
         If txtSearch.Text.Trim.Length > 0 Then
-            strFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txtSearch.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'"
+            strFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txtSearch.Text.Trim, "'", " ")) & "%'"
             If Not String.IsNullOrEmpty(strBase) Then strFilter = "(" & strBase & ") and " & strFilter
         End If
         dtMaster.ExtendedProperties("SearchBase") = strBase

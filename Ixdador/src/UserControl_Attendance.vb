@@ -681,21 +681,21 @@ Public Class UserControl_Attendance
                         ' Convert to String lets Like prefix-match numeric and date columns too.
                         ' Typing 12 matches 12, 120 and 1234. Which id conditions are appended
                         ' depends on which of the four ids are nonzero.
-                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and department_id=" & intMaster_Filter2_Id.ToString & " and comp_id=" & intCompany_Id.ToString & " and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "' "
+                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%'  and department_id=" & intMaster_Filter2_Id.ToString & " and comp_id=" & intCompany_Id.ToString & " and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "' "
                     ElseIf intMaster_Filter1_Id <> 0 And intMaster_Filter2_Id = 0 And intCompany_Id <> 0 And intEmp_category_Id <> 0 Then
-                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and branch_id=" & intMaster_Filter1_Id.ToString & " and comp_id=" & intCompany_Id.ToString & "   and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "' "
+                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%'  and branch_id=" & intMaster_Filter1_Id.ToString & " and comp_id=" & intCompany_Id.ToString & "   and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "' "
                     ElseIf intMaster_Filter1_Id = 0 And intMaster_Filter2_Id = 0 And intCompany_Id = 0 And intEmp_category_Id = 0 Then
-                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'"
+                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%'"
                     ElseIf intMaster_Filter1_Id = 0 And intMaster_Filter2_Id = 0 And intEmp_category_Id = 0 And intCompany_Id <> 0 Then
-                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and comp_id=" & intCompany_Id.ToString & ""
+                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%'  and comp_id=" & intCompany_Id.ToString & ""
                     ElseIf intMaster_Filter1_Id <> 0 And intMaster_Filter2_Id = 0 And intCompany_Id = 0 And intEmp_category_Id = 0 Then
-                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and  branch_id=" & intMaster_Filter1_Id.ToString & ""
+                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%'  and  branch_id=" & intMaster_Filter1_Id.ToString & ""
                     ElseIf intMaster_Filter1_Id = 0 And intMaster_Filter2_Id <> 0 And intCompany_Id = 0 And intEmp_category_Id = 0 Then
-                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and department_id=" & intMaster_Filter2_Id.ToString & ""
+                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%'  and department_id=" & intMaster_Filter2_Id.ToString & ""
                     ElseIf intMaster_Filter1_Id = 0 And intMaster_Filter2_Id = 0 And intCompany_Id = 0 And intEmp_category_Id <> 0 Then
-                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "'"
+                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%'  and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "'"
                     Else
-                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  and branch_id=" & intMaster_Filter1_Id.ToString & " and department_id=" & intMaster_Filter2_Id.ToString & " and comp_id=" & intCompany_Id.ToString & "   and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "'"
+                        Dt_FilterEmployee.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%'  and branch_id=" & intMaster_Filter1_Id.ToString & " and department_id=" & intMaster_Filter2_Id.ToString & " and comp_id=" & intCompany_Id.ToString & "   and Category='" & ddl_EmpGroup.Text.Trim.Replace("'", "''") & "'"
                     End If
 
                     Dt_Record = Dt_FilterEmployee.DefaultView.ToTable.Copy
@@ -703,7 +703,7 @@ Public Class UserControl_Attendance
                     If objMasterDataSet.Tables("Attendance_info").Rows.Count <= 0 Then
                         Exit Sub
                     End If
-                    objMasterDataSet.Tables("Attendance_info").DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  "
+                    objMasterDataSet.Tables("Attendance_info").DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%'  "
                     Dt_Record = objMasterDataSet.Tables("Attendance_info").DefaultView.ToTable.Copy
                 End If
             Else

@@ -214,7 +214,7 @@ Public Class UserControl_StudentAttendanceList
         Try
             Dim strCode As String = If(Dt_List.Columns.Contains("Enrollment No"), "Enrollment No", "Employee Code")
             Dim strName As String = If(Dt_List.Columns.Contains("Student Name"), "Student Name", "Employee Name")
-            Dim strText As String = txt_Search.Text.Trim.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
+            Dim strText As String = EscapeLikeValue(txt_Search.Text.Trim.Replace("'", "''"))
             Dt_List.DefaultView.RowFilter = If(strText = "", "", "[" & strCode & "] like '" & strText & "%' or [" & strName & "] like '" & strText & "%'")
             lbl_TotalRecord.Text = dgvMain.RowCount.ToString
         Catch ex As Exception

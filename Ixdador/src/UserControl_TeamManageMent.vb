@@ -78,7 +78,7 @@ Public Class UserControl_TeamManageMent
     ''' <summary>Shows only the employees whose code or name holds the text typed.</summary>
     Private Sub txt_Search_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Search.TextChanged
         If dt_Team Is Nothing Then Exit Sub
-        Dim strText As String = txt_Search.Text.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")
+        Dim strText As String = EscapeLikeValue(txt_Search.Text.Replace("'", "''"))
         dt_Team.DefaultView.RowFilter = "Employee_Code like '%" & strText & "%' or Employee_Name like '%" & strText & "%'"
         lbl_TotalRecord.Text = dgvMain.RowCount
     End Sub

@@ -1405,7 +1405,7 @@ Public Class frmBackUpFingre
                 ' Converting to string lets numeric columns match by prefix too. Single quotes
                 ' become spaces so the text cannot close the quoted literal in the filter. For
                 ' example, typing 10 on Dev_Code keeps the codes 10, 101 and 1050.
-                Ds_Device.Tables(0).DefaultView.RowFilter = " Convert([" & strFieldNm & "],'System.String') Like '" & Microsoft.VisualBasic.Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  "
+                Ds_Device.Tables(0).DefaultView.RowFilter = " Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Microsoft.VisualBasic.Replace(txt_Search.Text.Trim, "'", " ")) & "%'  "
             Else
                 Ds_Device.Tables(0).DefaultView.RowFilter = ""
             End If

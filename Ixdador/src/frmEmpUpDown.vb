@@ -1452,12 +1452,12 @@ continuefor:
                     End If
                     ' Single quotes become spaces, so the typed text cannot end the quoted literal
                     ' in the filter expression.
-                    Ds_Permission.Tables(0).DefaultView.RowFilter = " Convert([" + strFieldNm + "],'System.String') Like '" + Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") + "%'  "
+                    Ds_Permission.Tables(0).DefaultView.RowFilter = " Convert([" + strFieldNm + "],'System.String') Like '" + EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) + "%'  "
                 Else
                     If dsEnrolls.Tables(0).Rows.Count <= 0 Then
                         Exit Sub
                     End If
-                    dsEnrolls.Tables(0).DefaultView.RowFilter = " Convert([" + strFieldNm + "],'System.String') Like '" + Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") + "%'  "
+                    dsEnrolls.Tables(0).DefaultView.RowFilter = " Convert([" + strFieldNm + "],'System.String') Like '" + EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) + "%'  "
                 End If
 
             Else

@@ -601,9 +601,9 @@ Public Class frmVideo
                     ' matches 1 and 10 to 19. Apostrophes become spaces so they cannot end the
                     ' quoted literal. The tag subset is ANDed in so a search never shows rows
                     ' outside it.
-                    Dt_Video.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%' and Sno in (" & strSno & ") "
+                    Dt_Video.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%' and Sno in (" & strSno & ") "
                 Else
-                    Dt_Video.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txt_Search.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'"
+                    Dt_Video.DefaultView.RowFilter = "Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txt_Search.Text.Trim, "'", " ")) & "%'"
                 End If
             Else
                 ' Empty search text rebuilds the module list through the selection handler, and

@@ -665,7 +665,7 @@ Public Class frm_RosterAssign
                 ' values that start with the typed text. Convert lets LIKE work on numeric and
                 ' date columns. Single quotes become spaces so the literal stays closed; for
                 ' example, "O'Neil" gives "O Neil%".
-                dt_Employees.DefaultView.RowFilter = " Convert([" & strFieldNm & "],'System.String') Like '" & Replace(txtSearch.Text.Trim, "'", " ").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]") & "%'  "
+                dt_Employees.DefaultView.RowFilter = " Convert([" & strFieldNm & "],'System.String') Like '" & EscapeLikeValue(Replace(txtSearch.Text.Trim, "'", " ")) & "%'  "
             Else
                 ' Clearing the search text puts the category filter from dgv_Type back.
                 Filter_EmployeeList()
