@@ -36,7 +36,7 @@ Module m_Variable
     Public strAppVersion As String = ""
     Public G_ConString As String
     Public G_strAppMode As String
-    Public strQueryAnalyzerPassword As String = "<query-analyzer-password>"
+    Public strQueryAnalyzerPassword As String = My.Settings.QueryAnalyzerPassword
     Public G_strDbServer As String = String.Empty
     Public G_TempVariableString As String
     Public G_Date As Date

@@ -39,6 +39,15 @@ Namespace My
                 Return CType(Me("LicServer"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("<query-analyzer-password>")> _
+        Public ReadOnly Property QueryAnalyzerPassword() As String
+            Get
+                Return CType(Me("QueryAnalyzerPassword"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
