@@ -226,10 +226,14 @@ Partial Module ModMain
             objJRO = New JRO.JetEngine
             G_ConString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & G_strDbPath & _
             "\ontime_att.mdb;Jet OLEDB:Engine Type=5;  Jet OLEDB:Database Password=" & G_strDbPassword & ";"
-            ' Jet compaction writes a compacted copy to the second path and leaves the source mdb
-            ' file unchanged.
+            ' Jet compaction writes a compacted copy, with the same database password, beside the
+            ' live mdb file, which the copy then replaces.
+            Dim strCompacted As String = G_strDbPath & "\ontime_att_compact.mdb"
+            If IO.File.Exists(strCompacted) Then IO.File.Delete(strCompacted)
             objJRO.CompactDatabase(G_ConString, _
-            "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\NewNwind.mdb;Jet OLEDB:Engine Type=5")
+            "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strCompacted & ";Jet OLEDB:Engine Type=5;Jet OLEDB:Database Password=" & G_strDbPassword & ";")
+            IO.File.Copy(strCompacted, G_strDbPath & "\ontime_att.mdb", True)
+            IO.File.Delete(strCompacted)
             MsgBox("Finished Compacting Database!")
         Catch ex As Exception
             MsgBox(ex.Message)
