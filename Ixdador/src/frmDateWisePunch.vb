@@ -342,12 +342,14 @@ Public Class frmDateWisePunch
     End Sub
 
     Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
+        Dim blnConfirmed As Boolean
         Try
             If cboDeviceName.Text.Trim = "" Then
                 MessageBox.Show("Please select device", "Device not selected", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
             End If
             If System.Windows.Forms.MessageBox.Show(ConfirmationMessage(m_Variable.MessageBoxMessage.Save), GetCaption(m_Variable.Caption.Save), System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
+                blnConfirmed = True
                 df = New MyProgress()
                 df.show_data("Please Wait ...Record Saving")
                 strTableName = Create_RandomTableName()
@@ -512,9 +514,9 @@ Public Class frmDateWisePunch
             df.Dispose()
             MsgBox(ex.Message)
         Finally
-            ' Finally closes the form on every path, including the early return for a missing
-            ' device and a No answer to the save prompt.
-            Me.Close()
+            ' The form closes once a confirmed save has run; a missing device or a No answer to
+            ' the save prompt leaves it open with its applied rows.
+            If blnConfirmed Then Me.Close()
         End Try
     End Sub
 

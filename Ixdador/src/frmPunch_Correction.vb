@@ -813,8 +813,10 @@ Public Class frmPunch_Correction
     Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
         Dim lstr(2) As String
         Dim tmp_str_Sql, vTmp_Name As String
+        Dim blnConfirmed As Boolean
         Try
             If MessageBox.Show(ConfirmationMessage(MessageBoxMessage.Save), GetCaption(Caption.Save), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                blnConfirmed = True
                 df = New MyProgress
                 df.show_data("Please Wait ...Record Saving")
 
@@ -934,12 +936,12 @@ Public Class frmPunch_Correction
                                     Using DBCreate As New BCLEFM.TORMENEXCreateDatabase(G_ConString, strDatabaseType)
                                         Try
                                             DBCreate.ExecuteQry(strSql, strDatabaseType)
+                                            MessageBox.Show("Punch Updated For Selected Employee...!", "Record Save", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                         Catch ex As Exception
                                             MessageBox.Show(ex.Message.ToString())
                                             Exit Try
                                         End Try
                                     End Using
-                                    MessageBox.Show("Punch Updated For Selected Employee...!", "Record Save", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                 ElseIf strDatabaseType.ToUpper = "ACCESS" Then
                                     ' These are the same two inserts as the SQL Server batch, with
                                     ' cdate() conversions. Dropping the staging table is the third
@@ -1060,11 +1062,11 @@ Public Class frmPunch_Correction
         Catch ex As Exception
             ShowErrorMessage(ex)
         Finally
-            ' Every path through this method ends here. That includes answering No to the
-            ' confirmation, the early Exit Sub for an empty grid, and any exception. So the window
-            ' always closes once Save has been clicked.
+            ' Every path through this method ends here, the early Exit Sub for an empty grid and
+            ' any exception too. The window closes once a confirmed save has run; answering No to
+            ' the confirmation leaves it open with its edits.
             df.Dispose()
-            Me.Close()
+            If blnConfirmed Then Me.Close()
         End Try
     End Sub
 
