@@ -50,21 +50,21 @@ Partial Public Class frmDevAdmin
                                 If strBrand.ToUpper() = "CLOUD" Then
                                     ' ClearKeeperData clears the fingerprint and card data that
                                     ' the confirmation message refers to.
-                                    bln_success = frmDeviceSdk.AxSBXPC.ClearKeeperData(intDeviceCode)
+                                    bln_success = frmDeviceSdk1.AxSBXPC.ClearKeeperData(intDeviceCode)
                                 Else
-                                    bln_success = frmDeviceSdk.AxSBXPC.ClearKeeperData(Convert.ToInt32(strDevCode))
+                                    bln_success = frmDeviceSdk1.AxSBXPC.ClearKeeperData(Convert.ToInt32(strDevCode))
                                 End If
                                 If bln_success = True Then
                                     lblMessage.Text = "Success!"
                                 Else
                                     ' GetLastError writes the SDK error code into err, and
                                     ' ErrorPrint turns it into text for the label.
-                                    frmDeviceSdk.AxSBXPC.GetLastError(err)
+                                    frmDeviceSdk1.AxSBXPC.GetLastError(err)
                                     lblMessage.Text = ErrorPrint(err)
                                     If strBrand.ToUpper() = "CLOUD" Then
-                                        frmDeviceSdk.AxSBXPC.EnableDevice(intDeviceCode, -1)
+                                        frmDeviceSdk1.AxSBXPC.EnableDevice(intDeviceCode, -1)
                                     Else
-                                        frmDeviceSdk.AxSBXPC.EnableDevice(Convert.ToInt32(strDevCode), -1)
+                                        frmDeviceSdk1.AxSBXPC.EnableDevice(Convert.ToInt32(strDevCode), -1)
                                     End If
 
                                     frmDeviceSdk1.AxSBXPC.Disconnect()
@@ -72,9 +72,9 @@ Partial Public Class frmDevAdmin
 
                                 End If
                                 If strBrand.ToUpper() = "CLOUD" Then
-                                    frmDeviceSdk.AxSBXPC.EnableDevice(intDeviceCode, -1)
+                                    frmDeviceSdk1.AxSBXPC.EnableDevice(intDeviceCode, -1)
                                 Else
-                                    frmDeviceSdk.AxSBXPC.EnableDevice(Convert.ToInt32(strDevCode), -1)
+                                    frmDeviceSdk1.AxSBXPC.EnableDevice(Convert.ToInt32(strDevCode), -1)
                                 End If
                                 frmDeviceSdk1.AxSBXPC.Disconnect()
                                 frmDeviceSdk1.Dispose()
@@ -149,19 +149,19 @@ Partial Public Class frmDevAdmin
                                 If strBrand.ToUpper() = "CLOUD" Then
                                     ' EmptyEnrollData removes the enrolled users and their
                                     ' fingerprint data from the terminal.
-                                    bln_success = frmDeviceSdk.AxSBXPC.EmptyEnrollData(intDeviceCode)
+                                    bln_success = frmDeviceSdk1.AxSBXPC.EmptyEnrollData(intDeviceCode)
                                 Else
-                                    bln_success = frmDeviceSdk.AxSBXPC.EmptyEnrollData(Convert.ToInt32(strDevCode))
+                                    bln_success = frmDeviceSdk1.AxSBXPC.EmptyEnrollData(Convert.ToInt32(strDevCode))
                                 End If
                                 If bln_success = True Then
                                     lblMessage.Text = "Success!"
                                 Else
-                                    frmDeviceSdk.AxSBXPC.GetLastError(err)
+                                    frmDeviceSdk1.AxSBXPC.GetLastError(err)
                                     lblMessage.Text = ErrorPrint(err)
                                     If strBrand.ToUpper() = "CLOUD" Then
-                                        frmDeviceSdk.AxSBXPC.EnableDevice(intDeviceCode, -1)
+                                        frmDeviceSdk1.AxSBXPC.EnableDevice(intDeviceCode, -1)
                                     Else
-                                        frmDeviceSdk.AxSBXPC.EnableDevice(Convert.ToInt32(strDevCode), -1)
+                                        frmDeviceSdk1.AxSBXPC.EnableDevice(Convert.ToInt32(strDevCode), -1)
                                     End If
 
                                     frmDeviceSdk1.AxSBXPC.Disconnect()
@@ -169,9 +169,9 @@ Partial Public Class frmDevAdmin
 
                                 End If
                                 If strBrand.ToUpper() = "CLOUD" Then
-                                    frmDeviceSdk.AxSBXPC.EnableDevice(intDeviceCode, -1)
+                                    frmDeviceSdk1.AxSBXPC.EnableDevice(intDeviceCode, -1)
                                 Else
-                                    frmDeviceSdk.AxSBXPC.EnableDevice(Convert.ToInt32(strDevCode), -1)
+                                    frmDeviceSdk1.AxSBXPC.EnableDevice(Convert.ToInt32(strDevCode), -1)
                                 End If
                                 frmDeviceSdk1.AxSBXPC.Disconnect()
                                 frmDeviceSdk1.Dispose()
