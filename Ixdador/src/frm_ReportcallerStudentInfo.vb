@@ -927,7 +927,9 @@ Public Class frm_ReportcallerStudentInfo
         Try
             If blnLoad = True Then Exit Sub
             ' A new session reloads classes and students from the database before refiltering. The
-            ' class and student checkbox states are rebuilt from the new data.
+            ' class and student checkbox states are rebuilt from the new data. The classes are
+            ' read for the session id of the session now chosen.
+            Get_ID()
             Call Fill_ClassGrid()
             Call Fill_StudentGrid()
             Call filter_List()
