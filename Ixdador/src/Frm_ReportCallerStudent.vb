@@ -1111,7 +1111,9 @@ Public Class Frm_ReportCallerStudent
                 Exit Sub
             End If
             ' Classes and students are reloaded for the new session first. The filter is then
-            ' reapplied, because the new student table comes back unfiltered.
+            ' reapplied, because the new student table comes back unfiltered. The classes are read
+            ' for the session id of the session now chosen.
+            Get_ID()
             Fill_ClassGrid()
             Fill_StudentGrid()
             filter_List()

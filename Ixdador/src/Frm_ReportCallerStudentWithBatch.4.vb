@@ -227,6 +227,7 @@ Partial Public Class Frm_ReportCallerStudentWithBatch
             ' The class grid is refilled before filter_List so the filter works on the classes of
             ' the newly selected session.
             If blnLoad Then Exit Sub
+            Get_ID()
             Fill_ClassGrid()
             filter_List()
 

@@ -475,7 +475,9 @@ Partial Public Class frm_BatchReportcaller
         Try
             If blnLoad Then Exit Sub
             ' The class and student grids are reloaded for the new session before filtering, so
-            ' the filter runs over that session's rows.
+            ' the filter runs over that session's rows. The classes are read for the session id of
+            ' the session now chosen.
+            Get_ID()
             Fill_ClassGrid()
             Fill_StudentGrid()
 
