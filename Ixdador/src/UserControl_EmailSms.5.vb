@@ -454,6 +454,7 @@ Partial Public Class UserControl_EmailSms
     End Function
 
     Public Function send_email() As Boolean
+        Dim blnAllSent As Boolean = True
         Try
             Ds_EmailConfig = New DataTable
             Using bcom As New BCLEFM.TORMENEXCommonMaster(G_ConString, "EMAIL_SETUP", strDatabaseType, 1)
@@ -474,9 +475,9 @@ Partial Public Class UserControl_EmailSms
                 myMailMessage.To.Clear()
                 myMailMessage.AlternateViews.Clear()
                 myMailMessage.To.Add(dt.Rows(i)("Email").ToString)
-                If get_emailsend_data() Then SMSEmail_Log(dt.Rows(i)("userid"), IIf(intuser_Id = 0, "STUDENT", "EMPLOYEE"), ddl_template.Text, "", "", "", dt.Rows(i)("Email").ToString, str_template, "Sent")
+                If get_emailsend_data() Then SMSEmail_Log(dt.Rows(i)("userid"), IIf(intuser_Id = 0, "STUDENT", "EMPLOYEE"), ddl_template.Text, "", "", "", dt.Rows(i)("Email").ToString, str_template, "Sent") Else blnAllSent = False
             Next
-            Return True
+            Return blnAllSent
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -548,7 +549,8 @@ Partial Public Class UserControl_EmailSms
             df = New MyProgress
             df.show_data("Please Wait ...Sending")
             ' Failures are reported here and not rethrown, so the loop in send_email goes on to
-            ' the next recipient; only a message sent gives True.
+            ' the next recipient and reports the mail not sent at its end; only a message sent
+            ' gives True.
             Client.Send(myMailMessage)
             Return True
         Catch ex As Exception

@@ -102,6 +102,7 @@ Public Class frm_SmsEmailBody
         End Try
     End Sub
     Public Function send_email_sms() As Boolean
+        Dim blnAllSent As Boolean = True
         Try
 
             For count = 0 To Dt_Record.Rows.Count - 1
@@ -121,7 +122,7 @@ Public Class frm_SmsEmailBody
                     ' A malformed address throws here. The outer Catch shows the message, the
                     ' remaining rows are skipped, and the function returns the default False.
                     myMailMessage.To.Add(Dt_Record.Rows(count).Item("Email").ToString)
-                    If get_emailsend_data() Then SMSEmail_Log(Dt_Record.Rows(count).Item("userid"), IIf(Dt_Record.Columns.Contains("Student Name"), "STUDENT", "EMPLOYEE"), strsubject, "", "", "", Dt_Record.Rows(count).Item("Email").ToString, str_template, "Sent")
+                    If get_emailsend_data() Then SMSEmail_Log(Dt_Record.Rows(count).Item("userid"), IIf(Dt_Record.Columns.Contains("Student Name"), "STUDENT", "EMPLOYEE"), strsubject, "", "", "", Dt_Record.Rows(count).Item("Email").ToString, str_template, "Sent") Else blnAllSent = False
                 Else
 
                     strMobile = Dt_Record.Rows(count).Item("Mobile No")
@@ -156,7 +157,7 @@ Public Class frm_SmsEmailBody
                     If s_SmsReturnMsg <> "" Then SMSEmail_Log(Dt_Record.Rows(count).Item("userid"), IIf(Dt_Record.Columns.Contains("Student Name"), "STUDENT", "EMPLOYEE"), strsubject, strMobile, str_template, s_SmsReturnMsg, "", "", "")
                 End If
             Next
-            Return True
+            Return blnAllSent
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -206,7 +207,8 @@ Public Class frm_SmsEmailBody
             Dim basicAuthenticationInfo As System.Net.NetworkCredential = New System.Net.NetworkCredential(strEmailUser, strEmailPwd)
             smtpClient.Host = strEmailHost
             ' An empty or non-numeric port throws here. ShowErrorMessage handles it and does not
-            ' rethrow, so the loop in send_email_sms goes on to the next row.
+            ' rethrow, so the loop in send_email_sms goes on to the next row and reports the mail
+            ' not sent at its end.
             smtpClient.Port = CInt(strEmailPort)
             smtpClient.UseDefaultCredentials = False
             smtpClient.Credentials = basicAuthenticationInfo
