@@ -121,6 +121,8 @@ Public Class frmDateWisePunch
                 ' strRepType is a String. A call mode other than these leaves it Nothing, and
                 ' CInt(Nothing) sends 0.
                 strRepType = 0
+                blnNew = strCallType.ToUpper = "NEW"
+                blnEdit = strCallType.ToUpper = "MODIFY"
             ElseIf strCallType.ToUpper = "VIEW" Then
                 strRepType = 3
             End If
