@@ -358,7 +358,17 @@ Public Class MessageTests
             Dim uc As UserControl_EmailSms = BulkScreen(frm, False)
             captions = Answering(AddressOf uc.btn_send.PerformClick)
         End Using
-        Assert.Equal({"Email", "Error", "Error", "Sent"}, captions.ToArray())
+        ' The common e-mail, to one of them, as btn_Common hands it the recipients.
+        Dim dtRecord As New DataTable
+        dtRecord.Columns.Add("Employee_id")
+        dtRecord.Columns.Add("userid")
+        dtRecord.Columns.Add("Email")
+        dtRecord.Rows.Add(1, 1, "asha@campus.test")
+        Using frmBody = Shown(New frm_SmsEmailBody("SQL", "New", "Hello", dtRecord, "", "Notice", Nothing, "Email"))
+            frmBody.rtxt_body.Text = "Hello"
+            captions.AddRange(Answering(AddressOf frmBody.btn_Send.PerformClick))
+        End Using
+        Assert.Equal({"Email", "Error", "Error", "Not Sent", "Email", "Error", "Not Sent"}, captions.ToArray())
         Assert.Equal(mailsBefore, stubs.Mails().Length)
         Assert.Equal(0, Query(strCon, "select * from tbl_SMSEmail_Log").Rows.Count)
     End Sub

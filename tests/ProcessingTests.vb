@@ -69,9 +69,9 @@ Public Class ProcessingTests
         Return strCon
     End Function
 
-    ' Runs action while a timer answers Yes to every message box and hands each other new form to onForm;
+    ' Runs action while a timer answers Yes (or dlgAnswer) to every message box and hands each other new form to onForm;
     ' returns the captions of the message boxes.
-    Private Shared Function WithDialogs(ByVal action As Action, Optional ByVal onForm As Action(Of Form) = Nothing) As List(Of String)
+    Private Shared Function WithDialogs(ByVal action As Action, Optional ByVal onForm As Action(Of Form) = Nothing, Optional ByVal dlgAnswer As DialogResult = DialogResult.Yes) As List(Of String)
         Dim captions As New List(Of String)
         Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
         Using tmr As New Timer()
@@ -80,7 +80,7 @@ Public Class ProcessingTests
                                      For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                          If frm.GetType().Name = "MessageBoxForm" Then
                                              captions.Add(frm.Text)
-                                             frm.DialogResult = DialogResult.Yes
+                                             frm.DialogResult = dlgAnswer
                                          ElseIf onForm IsNot Nothing AndAlso frm.Visible AndAlso seen.Add(frm) Then
                                              ' Posted, so that this tick ends and the timer goes on answering the form's own message boxes.
                                              Dim frmNew As Form = frm
@@ -134,6 +134,8 @@ Public Class ProcessingTests
         Assert.Equal(1, frm.dgv_Attendance.RowCount)
         Assert.Equal(0, CInt(frm.dgv_Attendance.Item("total_min", 0).Value))
         frm.dgv_Attendance.Item("out_time", 0).Value = #3/6/2024 6:35:00 PM#
+        WithDialogs(Sub() frm.btn_Save.PerformClick(), Nothing, DialogResult.No)
+        Assert.True(frm.Visible)
 
         Assert.Contains("Record Save", WithDialogs(Sub() frm.btn_Save.PerformClick()))
 
@@ -224,6 +226,24 @@ Public Class ProcessingTests
         End Using
         Dim dt As DataTable = Rows(strCon, "select Emp_id, convert(varchar(5),Att_PunchRecDate,108) as t from Tran_DeviceAttRec where tag_type='EMPLOYEE' order by Emp_id, Att_PunchRecDate")
         Assert.Equal({"1 09:30", "1 18:45", "2 09:30", "2 10:05", "2 18:45"}, dt.AsEnumerable().Select(Function(r) r(0).ToString & " " & r(1).ToString).ToArray())
+    End Sub
+
+    ' Modify lists only the employees whose processed day has no worked minutes; a No to the save prompt leaves the form open.
+    <Fact>
+    Public Sub Employee_datewise_punch_modify_leaves_out_a_worked_day_and_a_no_keeps_it_open()
+        Dim strCon As String = PunchDatabase()
+        Punch(strCon, 1, "2024-03-04 10:00")
+        Punch(strCon, 1, "2024-03-04 18:30")
+        Process(#3/4/2024#, #3/4/2024#, 1, 2)
+        Using frm As New frmDateWisePunch("MODIFY", #3/4/2024#, New System.Text.StringBuilder, 0, "PUNCH_DAILY", 0, "SQL")
+            frm.Show()
+            Application.DoEvents()
+            Assert.Equal({2}, frm.dgv_Attendance.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("emp_id").Value)).ToArray())
+            WithDialogs(Sub() frm.btn_Apply.PerformClick())
+            WithDialogs(Sub() frm.btn_Save.PerformClick(), Nothing, DialogResult.No)
+            Assert.True(frm.Visible)
+        End Using
+        Assert.Equal(2, Rows(strCon, "select * from Tran_DeviceAttRec").Rows.Count)
     End Sub
 
     <Fact>
