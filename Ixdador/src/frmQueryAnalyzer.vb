@@ -27,8 +27,9 @@ Public Class frmQueryAnalyzer
     End Sub
 
     ''' <summary>
-    ''' Runs the query typed on the program's database once the password of the QueryAnalyzerPassword setting
-    ''' (strQueryAnalyzerPassword) is typed as it is, and shows the rows it returns or the server's error.
+    ''' Runs the query typed on the program's database once the password of the setting
+    ''' QueryAnalyzerPassword (strQueryAnalyzerPassword) is typed as it is, and shows the rows it
+    ''' returns or the server's error.
     ''' </summary>
     Private Sub btn_Execute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Execute.Click
         If txt_Password.Text <> strQueryAnalyzerPassword Then
