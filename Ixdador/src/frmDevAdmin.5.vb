@@ -323,9 +323,9 @@ Partial Public Class frmDevAdmin
             End If
         End If
         If strBrand.ToUpper() = "CLOUD" Then
-            success = frmDeviceSdk.AxSBXPC.EnableDevice(intDeviceCode, 0)
+            success = frmDeviceSdk.AxSBXPC.EnableDevice(intDeviceCode, -1)
         Else
-            success = frmDeviceSdk.AxSBXPC.EnableDevice(Integer.Parse(strDevCode), 0)
+            success = frmDeviceSdk.AxSBXPC.EnableDevice(Integer.Parse(strDevCode), -1)
         End If
     End Sub
     Private Sub ClearUserPhoto()
