@@ -310,6 +310,25 @@ Public Class BackupUtilityTests
         End Using
         Assert.Equal({"0:0", "10:4321", "11:1007"}, Rows("select Finger_No,Password from Mst_DevBackup where Device_Id='1' and Enroll_No='1007' order by Finger_No").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1)).ToArray())
     End Sub
+
+    ' Terminal 2 is a face terminal, which the serial update does not connect to: after terminal 1,
+    ' it is marked red and keeps its stored serial.
+    <Fact>
+    Public Sub Update_serial_takes_the_terminal_s_serial_and_leaves_a_face_terminal_s_after_it()
+        AddTerminalRow(1, 5005)
+        AddTerminalRow(2, 5006, "Face", "S-FB5K")
+        AddTerminal(5005, {"info.txt", "SerialNumber=SN-1"})
+        Exec("update Device_info set dev_sno='FB-2' where Dev_Code='2'")
+        Using frm As New frmBackUpFingre("SQL")
+            frm.Show()
+            Application.DoEvents()
+            CType(frm.dgvDev.DataSource, DataTable).Rows(0)("chk") = 1
+            CType(frm.dgvDev.DataSource, DataTable).Rows(1)("chk") = 1
+            ClosingMessageBoxes(AddressOf frm.btn_UpdateSNO.PerformClick)
+            Assert.Equal({Color.Green, Color.Red}, frm.dgvDev.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.DefaultCellStyle.BackColor).ToArray())
+        End Using
+        Assert.Equal({"SN-1", "FB-2"}, Rows("select dev_sno from Device_info order by Dev_Code").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
+    End Sub
 End Class
 
 ''' <summary>Backup and Utility: a face terminal's faces, loaded as frmBackUpFingre loads them, reach tbl_FaceBackup.</summary>

@@ -1585,6 +1585,7 @@ Public Class frmBackUpFingre
                             Dim frmDev As New frmDeviceSdk
                             frmDev.AxSBXPC.DotNET()
 
+                            blnExit = False
                             If strBrand = "Standard" Or strBrand = "Picture" Or strBrand = "Face and Finger" Then
                                 'Connection of Device
                                 blnExit = ModDev.Connect_SecurEye(frmDev.AxSBXPC, strDevCode, strIpAddress, strCommunication, intPortNum, intPassword, intCommPort, intbaudRate, strBrand)
