@@ -335,6 +335,7 @@ Public Class frmBackUpFingre
             ShowWorking()
 
             CreateTable()
+            dbFaceEnrollTble = Nothing
 
             dbEnrollTble.Clear()
             Dim dtb As DataTable
@@ -526,7 +527,7 @@ Public Class frmBackUpFingre
 
                                         ' when device is connected
 
-                                        CreatefaceTable()
+                                        If dbFaceEnrollTble Is Nothing Then CreatefaceTable()
                                         If Backup_HanvonFace(strDevCode, strIpAddress, intPortNum, intPassword, dbFaceEnrollTble) = True Then
                                             dgvDev.Rows(i).DefaultCellStyle.BackColor = Color.Green
                                             dgvDev.Refresh()
