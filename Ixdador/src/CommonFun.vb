@@ -86,14 +86,13 @@ Friend Class CommonFun
         Dim fileName As String
         Dim pos As Integer
         Dim posSubStr As Integer
-        ' The markers are literal backslash-quote sequences, because backslash is no escape in VB
-        ' strings. Each pass cuts the text at the closing marker, so the loop ends once no
-        ' "name=\"" is left. An opening marker without a closing one makes Substring throw.
-        While (strResult.IndexOf("name=\""") <> -1)
-            posSubStr = strResult.IndexOf("name=\""") + ("name=\""").Length
+        ' Each pass cuts the text at the closing quote, so the loop ends once no name=" is left.
+        ' An opening name=" without a closing quote makes Substring throw.
+        While (strResult.IndexOf("name=""") <> -1)
+            posSubStr = strResult.IndexOf("name=""") + ("name=""").Length
             strResult = strResult.Substring(posSubStr)
 
-            pos = strResult.IndexOf("\""")
+            pos = strResult.IndexOf("""")
 
             fileName = strResult.Substring(0, pos)
             listPicName.Add(fileName)
