@@ -689,6 +689,18 @@ Public Class StudentTests
             Assert.Equal({"Import Completed: Total:1 record imported successfully"}, Click(frm.btnOperation).ToArray())
             Assert.Equal("6001", Query(strCon, "select Card_no from student_master where admin_no='201'").Rows(0)(0))
             frm.Close()
+
+            ' The import gives no shift: Modify saves the student and his parents on the default shift.
+            Dim intStudent As Integer = CInt(Query(strCon, "select student_id from student_master where admin_no='201'").Rows(0)(0))
+            Dim dtSelected As DataTable
+            Using master As New TORMENEXCommonMaster(strCon, "STUDENTMST_SELECTED", "SQL", 1)
+                dtSelected = master.GetMaster(intStudent, "SQL").Tables(0)
+            End Using
+            Dim frmStudent = Shown(New frmStudentMaster("MODIFY", dtSelected, 0, "Ravi", "SQL"))
+            frmStudent.txtFEmail.Text = "mohan@example.com"
+            Assert.Equal({"Update: Do you want to update the record?", strSaved}, Click(frmStudent.btn_Save).ToArray())
+            Assert.Equal("mohan@example.com", Query(strCon, "select f_email from parent_detail where student_id=" & intStudent).Rows(0)(0))
+            Assert.Equal(1, CInt(Query(strCon, "select shift_id from student_master where student_id=" & intStudent).Rows(0)(0)))
         Finally
             m_Variable.intGlobalAppType = intAppType
             IO.File.Delete(strFile)

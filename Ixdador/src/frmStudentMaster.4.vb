@@ -148,10 +148,8 @@ Partial Public Class frmStudentMaster
                 Call Get_Master_Id()
                 intCompId = intCompId
 
-                ' A non-empty list does not mean an item is selected. With no selection,
-                ' SelectedItem is Nothing, the exception is caught below and the function returns
-                ' False.
-                If ddl_ShiftEmp.Items.Count > 0 Then
+                ' With no shift selected the shift falls back to 1, as in UpdateStudent.
+                If ddl_ShiftEmp.SelectedItem IsNot Nothing Then
                     intShiftID = ddl_ShiftEmp.SelectedItem.Col2
                 Else
                     intShiftID = 1

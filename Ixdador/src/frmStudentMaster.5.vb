@@ -82,9 +82,9 @@ Partial Public Class frmStudentMaster
 
                 '   To get Default values
 
-                If ddl_ShiftEmp.Items.Count > 0 Then
-                    ' An empty shift list falls back to shift 1. If the list has items, an item is
-                    ' expected to be selected, because Col2 is read from it.
+                If ddl_ShiftEmp.SelectedItem IsNot Nothing Then
+                    ' With no shift selected (an empty list, or a student saved without a shift)
+                    ' the student falls back to shift 1.
                     intShiftID = ddl_ShiftEmp.SelectedItem.Col2
                 Else
                     intShiftID = 1
