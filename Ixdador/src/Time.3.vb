@@ -651,8 +651,9 @@ Partial Public Class Time
             HelpName = "EFMSchool.chm"
         End If
         ' The help file follows the same app type mapping as the database name and is passed as a
-        ' bare file name.
-        Help.ShowHelp(Me.ParentForm, HelpName, HelpNavigator.TopicId, "Introduction")
+        ' bare file name. "Introduction" is a name, not a numeric topic id, so it is looked up as an
+        ' index keyword.
+        Help.ShowHelp(Me.ParentForm, HelpName, HelpNavigator.KeywordIndex, "Introduction")
     End Sub
     Private Sub CBT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBTTool.Click
         Dim objfrm As New frmVideo
