@@ -184,9 +184,8 @@ Public Class frmDateWisePunch
             dgv_Attendance.CreateTextBox("tag_type", "tag_type", 0, True, False)
             Dim dt As Date
             For intRow = 0 To (dgv_Attendance.Rows.Count - 1)
-                ' A DBNull enter_time makes CDate throw. The catch then reports it and skips the
-                ' rest of the grid setup.
-                dt = CDate(dgv_Attendance.Item("enter_time", intRow).Value)
+                ' A row with no in time counts as midnight, so its cell stays open.
+                dt = If(IsDBNull(dgv_Attendance.Item("enter_time", intRow).Value), Date.MinValue, CDate(dgv_Attendance.Item("enter_time", intRow).Value))
                 ' VB evaluates the comparison before Or, so this is Hour Or (Minute > 0), with
                 ' True as -1. For 09:00 it is 9 Or 0 = 9, for 00:15 it is 0 Or -1 = -1, and for
                 ' 00:00 it is 0. So any in time other than midnight locks the cell.
