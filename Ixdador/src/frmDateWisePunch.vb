@@ -291,9 +291,9 @@ Public Class frmDateWisePunch
     Private Sub DateTimePic_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         Try
             ' This records the current row's in and out times as they stand when a key is pressed
-            ' in the date editor.
-            vLastInDt = IIf(IsDBNull(Me.dgv_Attendance.Item("enter_time", Me.dgv_Attendance.CurrentRow.Index).Value), "", Me.dgv_Attendance.Item("enter_time", Me.dgv_Attendance.CurrentRow.Index).Value.ToString)
-            vLastOutDt = IIf(IsDBNull(Me.dgv_Attendance.Item("out_time", Me.dgv_Attendance.CurrentRow.Index).Value), "", Me.dgv_Attendance.Item("out_time", Me.dgv_Attendance.CurrentRow.Index).Value.ToString)
+            ' in the date editor; an empty time is recorded as no date (Nothing).
+            vLastInDt = IIf(IsDBNull(Me.dgv_Attendance.Item("enter_time", Me.dgv_Attendance.CurrentRow.Index).Value), Nothing, Me.dgv_Attendance.Item("enter_time", Me.dgv_Attendance.CurrentRow.Index).Value.ToString)
+            vLastOutDt = IIf(IsDBNull(Me.dgv_Attendance.Item("out_time", Me.dgv_Attendance.CurrentRow.Index).Value), Nothing, Me.dgv_Attendance.Item("out_time", Me.dgv_Attendance.CurrentRow.Index).Value.ToString)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
