@@ -349,9 +349,27 @@ Public Class MessageTests
         End Using
     End Sub
 
+    ' The common SMS to Asha, as btn_Common hands it the recipient, the SMS API and its parts.
+    Private Shared Function CommonSms(ByVal strCon As String, ByVal strBody As String) As List(Of String)
+        Dim dtRecord As New DataTable
+        dtRecord.Columns.Add("Employee_id")
+        dtRecord.Columns.Add("userid")
+        dtRecord.Columns.Add("Mobile No")
+        dtRecord.Rows.Add(1, 1, "9800000001")
+        Dim dtTran As DataTable
+        Using master As New TORMENEXCommonMaster(strCon, "APIGRID", "SQL", 1)
+            dtTran = master.GetMaster(1, "SQL").Tables("Master_info")
+        End Using
+        Using frmBody = Shown(New frm_SmsEmailBody("SQL", "New", "", dtRecord, Query(strCon, "select api from tbl_sms_api").Rows(0)(0).ToString, "Notice SMS", dtTran, "SMS"))
+            frmBody.rtxt_body.Text = strBody
+            Return Answering(AddressOf frmBody.btn_Send.PerformClick)
+        End Using
+    End Function
+
     <Fact>
-    Public Sub Bulk_email_with_a_wrong_password_shows_the_servers_answer_and_logs_nothing()
+    Public Sub Bulk_email_with_a_wrong_password_or_sms_to_a_wrong_api_address_is_reported_not_sent_and_logs_nothing()
         Dim mailsBefore As Integer = stubs.Mails().Length
+        Dim smsBefore As Integer = stubs.Sms().Length
         Dim strCon As String = BulkDatabase("wrong")
         Dim captions As List(Of String)
         Using frm As New Form()
@@ -368,8 +386,16 @@ Public Class MessageTests
             frmBody.rtxt_body.Text = "Hello"
             captions.AddRange(Answering(AddressOf frmBody.btn_Send.PerformClick))
         End Using
-        Assert.Equal({"Email", "Error", "Error", "Not Sent", "Email", "Error", "Not Sent"}, captions.ToArray())
+        ' The SMS API's path mistyped: the gateway answers 404.
+        Exec(strCon, {"update tbl_sms_api set api='http://127.0.0.1:" & stubs.SmsPort & "/send?to=<<To>>&text=<<Message>>'"})
+        Using frm As New Form()
+            Dim uc As UserControl_EmailSms = BulkScreen(frm, True)
+            captions.AddRange(Answering(AddressOf uc.btn_send.PerformClick))
+        End Using
+        captions.AddRange(CommonSms(strCon, "Hello"))
+        Assert.Equal({"Email", "Error", "Error", "Not Sent", "Email", "Error", "Not Sent", "SMS", "Error", "Error", "Not Sent", "SMS", "Not Sent"}, captions.ToArray())
         Assert.Equal(mailsBefore, stubs.Mails().Length)
+        Assert.Equal(smsBefore, stubs.Sms().Length)
         Assert.Equal(0, Query(strCon, "select * from tbl_SMSEmail_Log").Rows.Count)
     End Sub
 

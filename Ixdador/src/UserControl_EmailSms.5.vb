@@ -384,6 +384,7 @@ Partial Public Class UserControl_EmailSms
 #Region " SEND SMS  "
 
     Public Function send_sms() As Boolean
+        Dim blnAllSent As Boolean = True
         Try
 
             Get_from_MasterInfo()
@@ -424,9 +425,9 @@ Partial Public Class UserControl_EmailSms
                 ' Only '<' characters are stripped from the finished URL. A '>' stays, so an
                 ' unfilled "<<X>>" is sent as "X>>".
                 s_SmsReturnMsg = SendMessage(strdata.Replace("<", ""))
-                If s_SmsReturnMsg IsNot Nothing Then SMSEmail_Log(dt.Rows(i)("userid"), IIf(intuser_Id = 0, "STUDENT", "EMPLOYEE"), ddl_template.Text, strMobile, strSMSTemplate, s_SmsReturnMsg, "", "", "")
+                If s_SmsReturnMsg IsNot Nothing Then SMSEmail_Log(dt.Rows(i)("userid"), IIf(intuser_Id = 0, "STUDENT", "EMPLOYEE"), ddl_template.Text, strMobile, strSMSTemplate, s_SmsReturnMsg, "", "", "") Else blnAllSent = False
             Next
-            Return True
+            Return blnAllSent
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -154,7 +154,7 @@ Public Class frm_SmsEmailBody
                     ' message. With one string argument this resolves to the HTTP overload of
                     ' SendMessage, not the user32 one.
                     s_SmsReturnMsg = SendMessage(strdata.Replace("<", ""))
-                    If s_SmsReturnMsg <> "" Then SMSEmail_Log(Dt_Record.Rows(count).Item("userid"), IIf(Dt_Record.Columns.Contains("Student Name"), "STUDENT", "EMPLOYEE"), strsubject, strMobile, str_template, s_SmsReturnMsg, "", "", "")
+                    If s_SmsReturnMsg <> "" Then SMSEmail_Log(Dt_Record.Rows(count).Item("userid"), IIf(Dt_Record.Columns.Contains("Student Name"), "STUDENT", "EMPLOYEE"), strsubject, strMobile, str_template, s_SmsReturnMsg, "", "", "") Else blnAllSent = False
                 End If
             Next
             Return blnAllSent
