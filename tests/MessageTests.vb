@@ -275,7 +275,7 @@ Public Class MessageTests
             "insert into employees (employee_id,employee_code,employee_fname,employee_lname,branch_id,department_id,left_date,email,res_mobile_no) values (1,'E1','Asha','Rao',1,1,'1900-01-01','asha@campus.test','9800000001')",
             "insert into employees (employee_id,employee_code,employee_fname,employee_lname,branch_id,department_id,left_date,email,res_mobile_no) values (2,'E2','Ravi','Sen',1,1,'1900-01-01','ravi@campus.test','9800000002')",
             "insert into tbl_TemplateConfig (id,name,short_name,Process_name,Template_tag,Process_tag,mailheader,remarks,type) values (1,'Notice','N','Attendance Details','Present','Email','Dear <<Employee Name>>, your code is <<Employee Code>>.','','EMPLOYEE')",
-            "insert into tbl_TemplateConfig (id,name,short_name,Process_name,Template_tag,Process_tag,mailheader,remarks,type) values (2,'Notice SMS','NS','Attendance Details','Present','SMS','Hello <<Employee Name>>','','EMPLOYEE')",
+            "insert into tbl_TemplateConfig (id,name,short_name,Process_name,Template_tag,Process_tag,mailheader,remarks,type) values (2,'Notice SMS','NS','Attendance Details','Present','SMS','Hello <<Employee Name>> & welcome','','EMPLOYEE')",
             "insert into EmailSetup (id,sender,mformat,host,username,password,fromAdress,smtp_server,smtp_port,is_default) values (1,'Campus','H','','mailer@campus.test','" & strPassword & "','','localhost'," & stubs.MailPort & ",'Yes')",
             "insert into tbl_sms_api (id,name,short_name,api,message,remarks) values (1,'Gateway','GW','http://127.0.0.1:" & stubs.SmsPort & "/sms?to=<<To>>&text=<<Message>>','','')",
             "insert into tbl_smsapi_tran (mst_id,field_name,field_value,is_fixed,tag) values (1,'URL','http://127.0.0.1:" & stubs.SmsPort & "/sms','Yes','URL')",
@@ -321,8 +321,8 @@ Public Class MessageTests
         Assert.Contains("Dear  Ravi Sen , your code is  E2 .", mails(1))
         Dim sms As String() = stubs.Sms().Skip(smsBefore).ToArray()
         Assert.Equal(2, sms.Length)
-        Assert.EndsWith(vbTab & "9800000001" & vbTab & "Hello  Asha Rao", sms(0))
-        Assert.EndsWith(vbTab & "9800000002" & vbTab & "Hello  Ravi Sen", sms(1))
+        Assert.EndsWith(vbTab & "9800000001" & vbTab & "Hello  Asha Rao  & welcome", sms(0))
+        Assert.EndsWith(vbTab & "9800000002" & vbTab & "Hello  Ravi Sen  & welcome", sms(1))
 
         ' The log: what the SMS/e-mail log screen and the home counts read.
         Dim dtLog As DataTable = Query(strCon, "select userId, user_type, mobileNo, SMS, SMSResponse, emailId, Email from tbl_SMSEmail_Log order by sno")
@@ -345,8 +345,12 @@ Public Class MessageTests
             Application.DoEvents()
             Assert.Equal(4, uc.DgvMain.RowCount)
             Assert.Equal("E2", uc.DgvMain("employee_code", 0).Value)
-            Assert.Equal("Hello  Ravi Sen ", uc.DgvMain("SMS", 0).Value)
+            Assert.Equal("Hello  Ravi Sen  & welcome", uc.DgvMain("SMS", 0).Value)
         End Using
+
+        ' The common SMS reaches the gateway as typed.
+        Assert.Equal({"SMS", "Sent"}, CommonSms(strCon, "Fees & dues").ToArray())
+        Assert.EndsWith(vbTab & "9800000001" & vbTab & "Fees & dues", stubs.Sms().Last())
     End Sub
 
     ' The common SMS to Asha, as btn_Common hands it the recipient, the SMS API and its parts.

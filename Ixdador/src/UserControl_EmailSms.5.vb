@@ -403,10 +403,10 @@ Partial Public Class UserControl_EmailSms
                         strReplace = Dt_SMS_tran.Rows(j)("field_value").ToString()
                         StrTag = Dt_SMS_tran.Rows(j)("tag").ToString()
                         ' Tags are compared case-insensitively. "Recipient" or "To" puts the
-                        ' mobile number into the URL, and "Message" puts in the filled template.
-                        ' Rows with any other tag change nothing.
+                        ' mobile number into the URL, and "Message" puts in the filled template,
+                        ' both URL-encoded. Rows with any other tag change nothing.
                         If StrTag.ToUpper = "Recipient".ToUpper Or StrTag.ToUpper = "To".ToUpper Then
-                            strdata = strdata.Replace(strFind, strMobile)
+                            strdata = strdata.Replace(strFind, Uri.EscapeDataString(strMobile))
                         ElseIf StrTag.ToUpper = "Message".ToUpper Then
                             For m = 0 To dt.Columns.Count - 1
                                 ' Each "<<ColumnName>>" becomes the row value padded with one
@@ -415,15 +415,15 @@ Partial Public Class UserControl_EmailSms
                                 ' a placeholder.
                                 strSMSTemplate = strSMSTemplate.Replace("<<" & dt.Columns(m).ColumnName & ">>", " " & dt.Rows(i)(m).ToString & " ")
                             Next
-                            strdata = strdata.Replace(strFind, strSMSTemplate)
+                            strdata = strdata.Replace(strFind, Uri.EscapeDataString(strSMSTemplate))
                         End If
                     Next
                 Else
                     MessageBox.Show("Please check your SMS API Configuration settings", "Incorrect SMS API Configuration", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Function
                 End If
-                ' Only '<' characters are stripped from the finished URL. A '>' stays, so an
-                ' unfilled "<<X>>" is sent as "X>>".
+                ' Only '<' characters left in the finished URL are stripped. The number and the
+                ' text are encoded by then, so an unfilled "<<X>>" in the text is sent as it is.
                 s_SmsReturnMsg = SendMessage(strdata.Replace("<", ""))
                 If s_SmsReturnMsg IsNot Nothing Then SMSEmail_Log(dt.Rows(i)("userid"), IIf(intuser_Id = 0, "STUDENT", "EMPLOYEE"), ddl_template.Text, strMobile, strSMSTemplate, s_SmsReturnMsg, "", "", "") Else blnAllSent = False
             Next

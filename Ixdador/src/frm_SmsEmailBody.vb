@@ -139,20 +139,21 @@ Public Class frm_SmsEmailBody
                             StrTag = Dt_SMS_tran.Rows(k)("tag").ToString()
 
                             ' Tag matching ignores case. Recipient or To takes the mobile number,
-                            ' Message takes the body text, and any other tag leaves the URL as it
-                            ' is. Replace changes every occurrence of field_name in the URL.
+                            ' Message takes the body text, both URL-encoded, and any other tag
+                            ' leaves the URL as it is. Replace changes every occurrence of
+                            ' field_name in the URL.
                             If StrTag.ToUpper() = "Recipient".ToUpper() Or StrTag.ToUpper() = "To".ToUpper() Then
-                                strdata = strdata.Replace(strFind, strMobile)
+                                strdata = strdata.Replace(strFind, Uri.EscapeDataString(strMobile))
 
                             ElseIf StrTag.ToUpper() = "Message".ToUpper() Then
-                                strdata = strdata.Replace(strFind, str_template)
+                                strdata = strdata.Replace(strFind, Uri.EscapeDataString(str_template))
                             End If
 
                         Next
                     End If
-                    ' Every "<" is removed from the finished URL, including any typed in the
-                    ' message. With one string argument this resolves to the HTTP overload of
-                    ' SendMessage, not the user32 one.
+                    ' Every "<" left in the finished URL is removed; one typed in the message is
+                    ' encoded by then and reaches the gateway. With one string argument this
+                    ' resolves to the HTTP overload of SendMessage, not the user32 one.
                     s_SmsReturnMsg = SendMessage(strdata.Replace("<", ""))
                     If s_SmsReturnMsg <> "" Then SMSEmail_Log(Dt_Record.Rows(count).Item("userid"), IIf(Dt_Record.Columns.Contains("Student Name"), "STUDENT", "EMPLOYEE"), strsubject, strMobile, str_template, s_SmsReturnMsg, "", "", "") Else blnAllSent = False
                 End If
