@@ -175,6 +175,12 @@ Public Class MessageTests
 
     <Fact>
     Public Sub Employee_template_is_changed_and_its_fields_are_offered()
+        ' With no template to pick, Change on the Bulk SMS/Email screen shows an error box.
+        NewDatabase()
+        Using frmBulk As New Form()
+            Dim uc As UserControl_EmailSms = BulkScreen(frmBulk, False)
+            Assert.Equal({"Error"}, Answering(AddressOf uc.btn_Change.PerformClick).ToArray())
+        End Using
         Dim strCon As String = NewDatabase(
             "insert into tbl_TemplateConfig (id,name,short_name,Process_name,Template_tag,Process_tag,mailheader,remarks,type) values (3,'Absent','abs','Attendance Details','Absent','Email','<<Employee Name>> is absent','','EMPLOYEE')",
             "insert into tbl_TemplateConfig (id,name,short_name,Process_name,Template_tag,Process_tag,mailheader,remarks,type) values (4,'Absent','abs','Attendance Details','Absent','Email','<<Student Name>> is absent','','STUDENT')")

@@ -187,20 +187,24 @@ Partial Public Class UserControl_EmailSms
         End Try
     End Sub
     Private Sub btn_Change_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Change.Click
-        Call Get_Master_Id()
-        Call Get_from_MasterInfo()
-        Dim user As String
-        Dim str_caption As String
-        ' Any selection other than "Student" opens the employee template.
-        If ddl_SelectUser.Text.Trim = "Student" Then
-            user = "STU_TEMPLATE"
-        Else
-            user = "EMP_TEMPLATE"
-        End If
-        str_caption = "Template Master Setting"
-        Dim frm_template As New frm_TemplateConfiq("Modify", str_caption, "Email/SMS Configuration Setting", inttemplate, dt_mailheader, "", "SQL", user)
-        frm_template.ShowInTaskbar = False
-        frm_template.ShowDialog()
+        Try
+            Call Get_Master_Id()
+            Call Get_from_MasterInfo()
+            Dim user As String
+            Dim str_caption As String
+            ' Any selection other than "Student" opens the employee template.
+            If ddl_SelectUser.Text.Trim = "Student" Then
+                user = "STU_TEMPLATE"
+            Else
+                user = "EMP_TEMPLATE"
+            End If
+            str_caption = "Template Master Setting"
+            Dim frm_template As New frm_TemplateConfiq("Modify", str_caption, "Email/SMS Configuration Setting", inttemplate, dt_mailheader, "", "SQL", user)
+            frm_template.ShowInTaskbar = False
+            frm_template.ShowDialog()
+        Catch ex As Exception
+            Call ShowErrorMessage(ex)
+        End Try
     End Sub
     Private Sub btn_exit_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_exit.Click
         Try
