@@ -2979,7 +2979,7 @@ Public Class TORMENEXCommonMaster : Implements IDisposable
     End Function
     Public Function Validate_Class_Master(ByVal ClassName As String, ByVal DispName As String, ByVal Seniority As Integer, ByVal Class_ID As Integer, ByVal MasterName As String, Optional ByVal strDbType As String = "SQL") As DataTable
         Try
-            Return objDALCommonMaster.Validate_Class_Master(ClassName, DispName, Seniority, Class_ID, strDbType, "SQL")
+            Return objDALCommonMaster.Validate_Class_Master(ClassName, DispName, Seniority, Class_ID, MasterName, strDbType)
         Catch ex As Exception
             Throw New System.Exception(ex.Message, ex.InnerException)
         End Try
