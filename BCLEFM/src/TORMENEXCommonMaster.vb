@@ -3022,11 +3022,11 @@ Public Class TORMENEXCommonMaster : Implements IDisposable
         Return True
     End Function
     ''' <summary>
-    ''' Mirrors the data layer's result. dt_IncorrectRecords is ByRef, so whatever the data layer
-    ''' assigns to it reaches the caller. There is no Try block, so exceptions pass through
-    ''' unwrapped.
+    ''' Mirrors the data layer's result. pErrorMessage and dt_IncorrectRecords are ByRef, so whatever
+    ''' the data layer assigns to them reaches the caller. There is no Try block, so exceptions pass
+    ''' through unwrapped.
     ''' </summary>
-    Public Function func_SaveExlDataInDB(ByVal ds_ExlData As DataSet, ByVal pstrDatabaseType As String, ByVal pErrorMessage As String, ByRef dt_IncorrectRecords As DataTable) As Boolean
+    Public Function func_SaveExlDataInDB(ByVal ds_ExlData As DataSet, ByVal pstrDatabaseType As String, ByRef pErrorMessage As String, ByRef dt_IncorrectRecords As DataTable) As Boolean
         Dim blnSuccess As Boolean
         blnSuccess = objDALCommonMaster.func_SaveExlDataInDB(ds_ExlData, pstrDatabaseType, pErrorMessage, dt_IncorrectRecords)
         If blnSuccess = False Then

@@ -12,7 +12,9 @@ Partial Public Class DalCommonMaster
     ''' <summary>
     ''' Imports each row of the first table as a leave entry. Columns 1 to 8 are employee code,
     ''' leave name, from, till, duration, approver, reason and remarks. An error in one row does not
-    ''' stop the loop.
+    ''' stop the loop: that row is not imported, its message goes into pErrorMessage and into the
+    ''' "Errors" column of its own row of dt_IncorrectRecords (one row per sheet row, as
+    ''' func_ValidateLeaveEntry leaves it), and the function returns False.
     ''' </summary>
     Public Function func_SaveExlDataInDB(ByVal ds_ExlData As DataSet, ByVal pstrDatabaseType As String, ByRef pErrorMessage As String, ByRef dt_IncorrectRecords As DataTable) As Boolean
 
@@ -22,6 +24,7 @@ Partial Public Class DalCommonMaster
         Dim orcmd As OracleCommand
 
         Dim iQurRes As Boolean = True
+        Dim blnAllOK As Boolean = True
         Dim da As OleDbDataAdapter
         Dim da_SQL As SqlDataAdapter
 
@@ -155,8 +158,8 @@ Partial Public Class DalCommonMaster
                     da_SQL.Fill(dt_data)
                     sqlCmd.Parameters.Clear()
 
-                    ' An unknown employee code makes Rows(0) throw. The catch below absorbs it and
-                    ' emp_id stays 0.
+                    ' An unknown employee code makes Rows(0) throw. The catch below marks the row
+                    ' failed, so it is not inserted.
                     emp_id = dt_data.Rows(0).Item(0)
                     lvGrpId = dt_data.Rows(0).Item(1)
 
@@ -229,7 +232,8 @@ Partial Public Class DalCommonMaster
 
 
             Catch ex As Exception
-
+                iQurRes = False
+                pErrorMessage = ex.Message
             End Try
 
             If iQurRes Then
@@ -310,8 +314,13 @@ Partial Public Class DalCommonMaster
                     ' row that fails does not use up a number.
                     ID = ID + 1
                 Catch ex As Exception
-                    Console.WriteLine(ex.Message)
+                    iQurRes = False
+                    pErrorMessage = ex.Message
                 End Try
+            End If
+            If Not iQurRes Then
+                blnAllOK = False
+                dt_IncorrectRecords.Rows(ds_ExlData.Tables(0).Rows.IndexOf(drow)).Item("Errors") = pErrorMessage
             End If
         Next
 
@@ -323,8 +332,8 @@ Partial Public Class DalCommonMaster
             OraConnection.Close()
         End If
 
-        ' Returns True once every row has been attempted.
-        Return True
+        ' Returns True once every row has been attempted and none failed.
+        Return blnAllOK
     End Function
 #End Region
 
