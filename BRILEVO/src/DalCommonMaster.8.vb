@@ -48,11 +48,9 @@ Partial Public Class DalCommonMaster
             ElseIf strMasterTag.ToUpper = "LEAVE_ENTRY" Then
                 SQL = "select max(id) as MaxID from emp_leave_entry"
             ElseIf strMasterTag.ToUpper = "CATE_RULES" Then
-                ' Uses a row count rather than a maximum, so 5 rows give 6 whether or not the ids
-                ' have gaps.
-                SQL = "select count(id) as MaxID from category_rules"
+                SQL = "select max(id) as MaxID from category_rules"
             ElseIf strMasterTag.ToUpper = "COMP_RULES" Then
-                SQL = "select count(id) as MaxID from company_rules"
+                SQL = "select max(id) as MaxID from company_rules"
 
                 'User Permission Tag Code
             ElseIf strMasterTag.ToUpper = "USERPERMISSION" Then
@@ -63,7 +61,7 @@ Partial Public Class DalCommonMaster
             ElseIf strMasterTag.ToUpper = "EMAILCONFIQ" Then
                 SQL = "select max(id) as MaxID from EmailSetup"
             ElseIf strMasterTag.ToUpper = "SCHEDULER" Then
-                SQL = "select count(id) as MaxID from scheduler_master"
+                SQL = "select max(id) as MaxID from scheduler_master"
 
             ElseIf strMasterTag.ToUpper = "DEF_SHIFTGROUP" Or strMasterTag.ToUpper = "DEF_BLOODGROUP" Or strMasterTag.ToUpper = "DEF_NATIONALITY" Or strMasterTag.ToUpper = "DEF_RELIGION" Or strMasterTag.ToUpper = "DEF_SOCIALSTATUS" Then
                 ' Substring(4) drops the "DEF_" prefix, so tag_type is compared with, for example,
@@ -93,9 +91,9 @@ Partial Public Class DalCommonMaster
                 'For Auto-increment id in [Report Group Main] Form
             ElseIf strMasterTag.ToUpper = "REPORTGROUPMAIN" Then
                 If strDbType.ToUpper = "ACCESS" Then
-                    SQL = "select distinctrow count(id) as MaxID from ReportGroupMain"
+                    SQL = "select max(id) as MaxID from ReportGroupMain"
                 Else
-                    SQL = "select count(distinct id) as MaxID from ReportGroupMain"
+                    SQL = "select max(id) as MaxID from ReportGroupMain"
                 End If
             ElseIf strMasterTag.ToUpper = "MAX_TEAM_SNO" Then
                 SQL = "select max(sno)  as MaxID from tbl_team"
