@@ -262,7 +262,7 @@ Partial Public Class DalCommonMaster
 
             SQL = "exec sp_setstatus @report_groupid,@withdate"
 
-            InitializeCommand(strDbType)
+            InitializeCommand("SQL")
             AddParameter("@report_groupid", SqlDbType.Int, 32, intReportGroupID)
             AddParameter("@withdate", SqlDbType.DateTime, 16, withdate)
 
