@@ -245,18 +245,19 @@ End Module
 Module ModSql
     ''' <summary>
     ''' On any failure this shows the message and returns Nothing. The reader is loaded in full into
-    ''' a new DataTable.
+    ''' a new DataTable; the connection, and with it the reader, is closed on every path.
     ''' </summary>
     Public Function GetDataTable(ByVal strSql As String, ByVal strConStr As String) As DataTable
         Try
 
-            Dim SqlConnection As New SqlClient.SqlConnection(strConStr)
-            Dim SqlCommand As New SqlClient.SqlCommand(strSql, SqlConnection)
-            If SqlConnection.State = ConnectionState.Closed Then SqlConnection.Open()
-            Dim SqlReader As SqlClient.SqlDataReader = SqlCommand.ExecuteReader
-            Dim dt As New DataTable
-            dt.Load(SqlReader)
-            GetDataTable = dt
+            Using SqlConnection As New SqlClient.SqlConnection(strConStr)
+                Dim SqlCommand As New SqlClient.SqlCommand(strSql, SqlConnection)
+                If SqlConnection.State = ConnectionState.Closed Then SqlConnection.Open()
+                Dim SqlReader As SqlClient.SqlDataReader = SqlCommand.ExecuteReader
+                Dim dt As New DataTable
+                dt.Load(SqlReader)
+                GetDataTable = dt
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString)
         End Try
@@ -315,7 +316,8 @@ Module ModSql
     End Function
     ''' <summary>
     ''' Returns the affected row count from ExecuteNonQuery, which is -1 for statements that touch
-    ''' no rows, such as DDL. Returns 0 when an exception is caught and shown.
+    ''' no rows, such as DDL. Returns 0 when an exception is caught and shown. The connection is
+    ''' closed on every path.
     ''' </summary>
     Public Function ExecuteSQL(ByVal strSql As String, ByVal strConStr As String) As Long
         Dim SqlConnection As New SqlClient.SqlConnection(strConStr)
@@ -331,6 +333,8 @@ Module ModSql
             SqlCommand.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString)
+        Finally
+            SqlConnection.Dispose()
         End Try
     End Function
 End Module
