@@ -35,6 +35,17 @@ Public Class DataLayerTests
         End Using
     End Sub
 
+    ' After a rule between others was deleted, the next rule id still follows the highest one.
+    <Fact>
+    Public Sub NextRuleId_FollowsTheHighestAfterADelete()
+        Using objDb As New TORMENEXCreateDatabase(strConString, "SQL")
+            objDb.ExecuteQry("insert into category_rules (id,disp_pos,applied,name) values (1,1,0,'Duplicate Check Minute'); insert into category_rules (id,disp_pos,applied,name) values (2,2,0,'Consider Last IN Punch as Missed Punch'); insert into category_rules (id,disp_pos,applied,name) values (3,3,0,'Minimum Working Period to Calculate OT (in Minute)'); delete from category_rules where id=2", "SQL")
+        End Using
+        Using objMaster As New TORMENEXCommonMaster(strConString, "CATE_RULES", "SQL", 1)
+            Assert.Equal(4, objMaster.GetMaxMasterID("SQL"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ExecText_And_BareProcedureName_BothRun()
         Using objDb As New TORMENEXCreateDatabase(strConString, "SQL")

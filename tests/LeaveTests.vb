@@ -237,6 +237,33 @@ Public Class LeaveTests
         End Using
     End Sub
 
+    ' A leave sheet as the import reads it (columns 1 to 8: code, leave, from, till, duration, approver, reason,
+    ' remarks): the row of an employee code not on the rolls is not imported, and its error is reported.
+    <Fact>
+    Public Sub Leave_import_leaves_out_and_reports_the_row_of_an_unknown_employee()
+        Dim strCon As String = LeaveDatabase(True)
+        ApplyGroup(dtYear)
+        Dim ds As New DataSet
+        Dim dtSheet As DataTable = ds.Tables.Add()
+        For intCol As Integer = 0 To 8
+            dtSheet.Columns.Add()
+        Next
+        Dim strDay As String = Monday(1).ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
+        dtSheet.Rows.Add("1", "E1", "CL", strDay, strDay, "Full Day", "Principal", "", "")
+        dtSheet.Rows.Add("2", "E9", "CL", strDay, strDay, "Full Day", "Principal", "", "")
+        Dim dtIncorrect As DataTable = dtSheet.Copy()
+        dtIncorrect.Columns.Add("Errors")
+        dtIncorrect.Columns.Add("Error In Column")
+        Dim strError As String = ""
+        Using master As New TORMENEXCommonMaster(strCon, "LEAVE_ENTRY", "SQL", 1)
+            Assert.False(master.func_SaveExlDataInDB(ds, "SQL", strError, dtIncorrect))
+        End Using
+        Assert.Equal({CObj(1), 20, Monday(1)}, Query(strCon, "select employee_id, leave_id, leave_from from emp_leave_entry").Rows.Cast(Of DataRow)().Single().ItemArray)
+        Assert.Equal(9.0, Query(strCon, "select balance from emp_leave where employee_id=1 and leave_id=20").Rows(0)(0))
+        Assert.NotEmpty(strError)
+        Assert.Equal({"", strError}, dtIncorrect.Rows.Cast(Of DataRow)().Select(Function(r) r("Errors").ToString()).ToArray())
+    End Sub
+
     ' An approver typed in that does not exist is made there, through the Leave Approver master (admin may create it).
     <Fact>
     Public Sub Leave_entry_creates_an_approver_typed_in()

@@ -103,6 +103,13 @@ Public Class ReportSchedulerTests
             master.DeleteMaster(1, Nothing, 0, "SQL")
         End Using
         Assert.Equal(0, Query(strCon, "select id from ReportGroupMain union all select report_groupid from Report_Group_Tra union all select id from ReportGroupEmpRelation").Rows.Count)
+
+        ' With group 2 left after group 1's delete, the next group takes id 3, not 2 again.
+        Query(strCon, "insert into ReportGroupMain (id,name,shortname,reportconfig_id,empconfig_id,tag_type) values (2,'Teachers','Teachers',2,2,'REPORT')")
+        Dim frm3 = Shown(New frmReportGroupSetTransaction("NEW", 0, Nothing, "SQL"))
+        frm3.txt_Name.Text = "Principals"
+        Assert.Equal({"Save", "Save"}, Answering(AddressOf frm3.btn_Save.PerformClick).ToArray())
+        Assert.Equal({2, 3}, Query(strCon, "select id from ReportGroupMain order by id").AsEnumerable().Select(Function(r) CInt(r(0))).ToArray())
     End Sub
 
     <Fact>
@@ -151,9 +158,10 @@ Public Class ReportSchedulerTests
         End Using
     End Sub
 
+    ' The SMS & Email scheduler 2 is left after scheduler 1's delete: the new one takes id 3.
     <Fact>
     Public Sub Scheduler_is_saved_once_with_its_time()
-        Dim strCon As String = NewDatabase()
+        Dim strCon As String = NewDatabase("insert into scheduler_master (id,short_name,name,type,time_) values (2,'SMS','Messages','SMSEMAIL','1900-01-01 08:00:00')")
         Using master As New TORMENEXCommonMaster(strCon, "", "SQL", 1)
             Assert.False(master.IsExistsScheduler("Report", "SQL"))
         End Using
@@ -164,6 +172,7 @@ Public Class ReportSchedulerTests
         frm.dtp_Time.Value = #1/1/2024 6:30:00 PM#
         Assert.Equal({"Save", "Save"}, Answering(AddressOf frm.btn_Save.PerformClick).ToArray())
         Assert.Equal("18:30", Query(strCon, "select convert(varchar(5),time_,108) from scheduler_master where type='Report'").Rows(0)(0))
+        Assert.Equal(3, Query(strCon, "select id from scheduler_master where type='Report'").Rows(0)(0))
         Using master As New TORMENEXCommonMaster(strCon, "", "SQL", 1)
             Assert.True(master.IsExistsScheduler("Report", "SQL"))
         End Using
@@ -201,5 +210,15 @@ Public Class ReportSchedulerTests
         ' Mailed once a day.
         Assert.Empty(Answering(Sub() ModReportScheduler.AutoReport_Mailer(dtNow.AddMinutes(1))))
         Assert.Equal(intBefore + 2, stubs.Mails().Length)
+    End Sub
+
+    ' The sent mark is set by a SQL Server procedure, whatever database type the caller names.
+    <Fact>
+    Public Sub Sent_mark_is_set_whatever_database_type_the_caller_names()
+        Dim strCon As String = NewDatabase("insert into ReportGroupEmpTra (report_groupid,fromdate,status) values (1,'" & Date.Today.ToString("yyyy-MM-dd") & "',0)")
+        Using master As New TORMENEXCommonMaster(strCon, "REPORTGROUPCONFIG", "SQL", 1)
+            master.Execute_SetStatus(1, Date.Today, "ACCESS")
+        End Using
+        Assert.Equal(1, Query(strCon, "select status from ReportGroupEmpTra").Rows(0)(0))
     End Sub
 End Class

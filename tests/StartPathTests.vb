@@ -401,6 +401,22 @@ Public Class StartPathTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' ExecuteSQL (the backup's statement runner) and GetDataTable give their connection back: on a
+    ''' pool of one connection, each next call still gets it.
+    ''' </summary>
+    <Fact>
+    Public Sub ExecuteSQL_and_GetDataTable_give_their_connection_back()
+        Dim strCon As String = New SqlConnectionStringBuilder(fixture.NewDatabase()) With {.MaxPoolSize = 1, .ConnectTimeout = 3}.ConnectionString
+        Using watch As New Dialogs()
+            For intRow As Integer = 1 To 2
+                Assert.Equal(1L, ModSql.ExecuteSQL("insert into branch_master (id,name) values (" & intRow & ",'Delhi')", strCon))
+                Assert.Equal(intRow, ModSql.GetDataTable("select * from branch_master", strCon).Rows.Count)
+            Next
+            Assert.Empty(watch.Captions)
+        End Using
+    End Sub
+
     ''' <summary>A restore answered No leaves the program on its own database, not on master.</summary>
     <Fact>
     Public Sub A_restore_answered_No_leaves_the_program_on_its_own_database()
