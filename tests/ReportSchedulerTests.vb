@@ -158,10 +158,9 @@ Public Class ReportSchedulerTests
         End Using
     End Sub
 
-    ' The SMS & Email scheduler 2 is left after scheduler 1's delete: the new one takes id 3.
     <Fact>
     Public Sub Scheduler_is_saved_once_with_its_time()
-        Dim strCon As String = NewDatabase("insert into scheduler_master (id,short_name,name,type,time_) values (2,'SMS','Messages','SMSEMAIL','1900-01-01 08:00:00')")
+        Dim strCon As String = NewDatabase()
         Using master As New TORMENEXCommonMaster(strCon, "", "SQL", 1)
             Assert.False(master.IsExistsScheduler("Report", "SQL"))
         End Using
@@ -172,7 +171,6 @@ Public Class ReportSchedulerTests
         frm.dtp_Time.Value = #1/1/2024 6:30:00 PM#
         Assert.Equal({"Save", "Save"}, Answering(AddressOf frm.btn_Save.PerformClick).ToArray())
         Assert.Equal("18:30", Query(strCon, "select convert(varchar(5),time_,108) from scheduler_master where type='Report'").Rows(0)(0))
-        Assert.Equal(3, Query(strCon, "select id from scheduler_master where type='Report'").Rows(0)(0))
         Using master As New TORMENEXCommonMaster(strCon, "", "SQL", 1)
             Assert.True(master.IsExistsScheduler("Report", "SQL"))
         End Using

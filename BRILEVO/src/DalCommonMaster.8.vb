@@ -61,7 +61,7 @@ Partial Public Class DalCommonMaster
             ElseIf strMasterTag.ToUpper = "EMAILCONFIQ" Then
                 SQL = "select max(id) as MaxID from EmailSetup"
             ElseIf strMasterTag.ToUpper = "SCHEDULER" Then
-                SQL = "select max(id) as MaxID from scheduler_master"
+                SQL = "select count(id) as MaxID from scheduler_master"
 
             ElseIf strMasterTag.ToUpper = "DEF_SHIFTGROUP" Or strMasterTag.ToUpper = "DEF_BLOODGROUP" Or strMasterTag.ToUpper = "DEF_NATIONALITY" Or strMasterTag.ToUpper = "DEF_RELIGION" Or strMasterTag.ToUpper = "DEF_SOCIALSTATUS" Then
                 ' Substring(4) drops the "DEF_" prefix, so tag_type is compared with, for example,
