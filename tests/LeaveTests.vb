@@ -153,6 +153,32 @@ Public Class LeaveTests
         Assert.Equal(2, dtLeave.Rows(1)("employee_id"))
     End Sub
 
+    ' Saving a group's month again, on a machine that writes dates day first, replaces its two rule rows.
+    <Fact>
+    Public Sub Leave_group_saved_again_replaces_its_rules_and_recalculates_its_employees()
+        Dim strCon As String = LeaveDatabase(False)
+        Dim strMarch As String = dtYear.AddMonths(2).ToString("yyyyMMdd")
+        Exec(strCon, "update employees set leave_group=1",
+             "insert into leavegroup_master (id,leave_id,group_name,total_alwd,start_month,carry_forward_alwd,max_carry_forward,negative_alwd,remarks,year_start_month) " &
+             "values (1,20,'Teaching',10,'" & strMarch & "','No',0,'No','','" & dtYear.ToString("yyyyMMdd") & "')",
+             "insert into leavegroup_master_rules (rule_id,applied,leave_group,applicable_date,leave_id,time_value,rule_name) values (1,0,1,'" & strMarch & "',0,0,'Late')",
+             "insert into leavegroup_master_rules (rule_id,applied,leave_group,applicable_date,leave_id,time_value,rule_name) values (2,0,1,'" & strMarch & "',0,0,'Late')")
+        Dim dtList As DataTable
+        Using master As New TORMENEXCommonMaster(strCon, "LEAVEGROUP", "SQL", 1)
+            dtList = master.GetMaster(0, "SQL").Tables("Master_info")
+        End Using
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Dim frm As New frm_LeaveGroup("MODIFY", "Leave Group Master", 1, dtList, "", "SQL")
+            Dialogs.Open(frm)
+            Assert.Equal({"Update", "Update", "Update"}, Dialogs.Answer(Sub() frm.btn_Save.PerformClick()).ToArray())
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal(2, Query(strCon, "select * from leavegroup_master_rules where leave_group=1").Rows.Count)
+    End Sub
+
     <Fact>
     Public Sub Leave_entry_lowers_the_balance_and_the_list_shows_it()
         Dim strCon As String = LeaveDatabase(True)

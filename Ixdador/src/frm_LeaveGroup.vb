@@ -683,9 +683,9 @@ Public Class frm_LeaveGroup
                 If strDatabaseType.ToUpper = "ACCESS" Then
                     ' Delete then insert for the same group and applicable date, so re-saving a
                     ' month replaces its two rule rows.
-                    strDeleteQuery = "delete from leavegroup_master_rules where leave_group=" & intLeave_GrpID & " and cdate(applicable_date)=cdate('" & date_Applicable & "')"
+                    strDeleteQuery = "delete from leavegroup_master_rules where leave_group=" & intLeave_GrpID & " and cdate(applicable_date)=cdate('" & date_Applicable.ToString("yyyy/MM/dd") & "')"
                 Else
-                    strDeleteQuery = "delete from leavegroup_master_rules where leave_group=" & intLeave_GrpID & " and applicable_date='" & date_Applicable & "'"
+                    strDeleteQuery = "delete from leavegroup_master_rules where leave_group=" & intLeave_GrpID & " and applicable_date='" & date_Applicable.ToString("MM/dd/yyyy") & "'"
                 End If
                 If clsDevice.BulkInsert_tran(Dt_Rule, "leavegroup_master_rules", strDeleteQuery, strDatabaseType) = True Then
                     Return True
