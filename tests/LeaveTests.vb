@@ -153,15 +153,16 @@ Public Class LeaveTests
         Assert.Equal(2, dtLeave.Rows(1)("employee_id"))
     End Sub
 
-    ' Saving a group's month again, on a machine that writes dates day first, replaces its two rule rows.
+    ' Saving a group's month again, on a machine that writes dates day first, replaces its two rule rows; the
+    ' recalculation asked for then takes the employees whose period starts on the 31st, whatever the month.
     <Fact>
     Public Sub Leave_group_saved_again_replaces_its_rules_and_recalculates_its_employees()
         Dim strCon As String = LeaveDatabase(False)
         Dim strMarch As String = dtYear.AddMonths(2).ToString("yyyyMMdd")
-        Exec(strCon, "update employees set leave_group=1",
+        Exec(strCon, "update employees set leave_group=1", "update category_master_tra set att_start_date='2020-01-31'",
              "insert into leavegroup_master (id,leave_id,group_name,total_alwd,start_month,carry_forward_alwd,max_carry_forward,negative_alwd,remarks,year_start_month) " &
              "values (1,20,'Teaching',10,'" & strMarch & "','No',0,'No','','" & dtYear.ToString("yyyyMMdd") & "')",
-             "insert into leavegroup_master_rules (rule_id,applied,leave_group,applicable_date,leave_id,time_value,rule_name) values (1,0,1,'" & strMarch & "',0,0,'Late')",
+             "insert into leavegroup_master_rules (rule_id,applied,leave_group,applicable_date,leave_id,time_value,rule_name) values (1,1,1,'" & strMarch & "',20,0,'Late')",
              "insert into leavegroup_master_rules (rule_id,applied,leave_group,applicable_date,leave_id,time_value,rule_name) values (2,0,1,'" & strMarch & "',0,0,'Late')")
         Dim dtList As DataTable
         Using master As New TORMENEXCommonMaster(strCon, "LEAVEGROUP", "SQL", 1)
@@ -177,6 +178,7 @@ Public Class LeaveTests
             Threading.Thread.CurrentThread.CurrentCulture = culture
         End Try
         Assert.Equal(2, Query(strCon, "select * from leavegroup_master_rules where leave_group=1").Rows.Count)
+        Assert.NotEmpty(Query(strCon, "select * from FinalDay_Attendance where Emp_id=1").Rows)
     End Sub
 
     <Fact>

@@ -313,6 +313,21 @@ Public Class ProcessingTests
         frm.Close()
     End Sub
 
+    ' The month picked for a group whose period starts on the 31st starts it on a shorter month's last day.
+    <Fact>
+    Public Sub Employee_attendance_process_starts_a_31st_period_on_a_shorter_months_last_day()
+        Dim strCon As String = PunchDatabase()
+        Run(strCon, "update category_master_tra set att_start_date='2024-01-31'")
+        Using host As New Form()
+            Dim panel As New UserControl_Attendance("CALCULATE_DAYS", "Attendance Process")
+            host.Controls.Add(panel)
+            host.Show()
+            Application.DoEvents()
+            Assert.Empty(WithDialogs(Sub() panel.dtp_Month.Value = #2/10/2024#))
+            Assert.Equal({#2/29/2024#, #3/28/2024#}, {panel.dtp_From.Value.Date, panel.dtp_To.Value.Date})
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Student_attendance_process_marks_the_session_by_the_group_rules()
         Dim strCon As String = PunchDatabase()

@@ -1138,9 +1138,8 @@ Public Class UserControl_Attendance
                     End If
                     ' att_start_date is used as the day of the month. For example, 21 with the
                     ' picked month gives the 21st of that month. A day beyond the month's length
-                    ' (31 in a 30-day month) makes the Date constructor throw, and the Catch below
-                    ' shows it.
-                    date_StartVal = New Date(dtp_Month.Value.Year, dtp_Month.Value.Month, intdate)
+                    ' (31 in a 30-day month) gives the month's last day.
+                    date_StartVal = New Date(dtp_Month.Value.Year, dtp_Month.Value.Month, Math.Min(intdate, Date.DaysInMonth(dtp_Month.Value.Year, dtp_Month.Value.Month)))
                     dtp_From.Value = date_StartVal
                 End If
             End If

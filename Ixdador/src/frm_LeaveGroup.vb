@@ -909,7 +909,9 @@ Public Class frm_LeaveGroup
     ''' <summary>
     ''' Recalculates attendance for every employee in this group, one batch per distinct start_day.
     ''' Each batch covers the period that contains today. Example: today is 10 Mar and start_day is
-    ''' 21, so the period is 21 Feb to 20 Mar. On 25 Mar it would be 21 Mar to 20 Apr.
+    ''' 21, so the period is 21 Feb to 20 Mar. On 25 Mar it would be 21 Mar to 20 Apr. A start_day
+    ''' past this month's end counts as its last day: on 10 Feb with 31, the period is 28 Jan to
+    ''' 27 Feb.
     ''' </summary>
     Private Sub Attendance_Process_All()
         Try
@@ -941,10 +943,10 @@ Public Class frm_LeaveGroup
             For i As Integer = 0 To Dt_process_data.Rows.Count - 1
 
                 End_Month_Day = Dt_process_data.Rows(i)(0)
-                Full_Month_day = New Date(Today_Date.Year, Today_Date.Month, End_Month_Day)
+                Full_Month_day = New Date(Today_Date.Year, Today_Date.Month, Math.Min(End_Month_Day, Date.DaysInMonth(Today_Date.Year, Today_Date.Month)))
                 ' Today's day is before the period's start day in this month, so the current
                 ' period began last month.
-                If Start_Month_Day < End_Month_Day Then
+                If Start_Month_Day < Full_Month_day.Day Then
                     Start_Date = Full_Month_day.AddMonths(-1)
                 Else
                     Start_Date = Full_Month_day
