@@ -1036,7 +1036,7 @@ Public Class frmPunch_Correction
                         strSql = "delete from finalday_attendance where emp_id=" & Me.intEmployee_id.ToString & " and  cdate(in_time) between '" & Me.dt_Startval.ToString("yyyy/MM/dd") & " 00:00:00'  and  '" & Me.dt_Endval.ToString("yyyy/MM/dd") & " 23:59:59'  "
 
                     Else
-                        strSql = "delete from finalday_attendance where emp_id=" & Me.intEmployee_id.ToString & " and  in_time between '" & Me.dt_Startval.ToString("MM/dd/yyyy") & " 00:00:00'  and  '" & Me.dt_Endval.ToString("MM/dd/yyyy") & " 23:59:59'  "
+                        strSql = "delete from finalday_attendance where emp_id=" & Me.intEmployee_id.ToString & " and  in_time between  To_Date('" & Me.dt_Startval.ToString("dd-MM-yyyy") & " 00:00:00','DD-MM-YYYY HH24:MI:SS') and To_Date('" & Me.dt_Endval.ToString("dd-MM-yyyy") & " 23:59:59','DD-MM-YYYY HH24:MI:SS')  "
 
                     End If
 
