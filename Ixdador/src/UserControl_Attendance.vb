@@ -1071,7 +1071,7 @@ Public Class UserControl_Attendance
             If strFrmTag.ToUpper = "PUNCH" Then
                 dt_From = dtp_From.Value
                 dt_To = dtp_To.Value
-                Dim comp As New frmPunch_Correction(intEmployee_Id, strSelectedEmployee, "MODIFY", dt_From.Date, dt_To.Date, strCardNo, intCompany_Id, intReportType, "ATTENDANCE_PROCESS", strDbtype)
+                Dim comp As New frmPunch_Correction(intEmployee_Id, strSelectedEmployee, "MODIFY", dt_From.Date, dt_To.Date, strCardNo, intEmp_Company_Id, intReportType, "ATTENDANCE_PROCESS", strDbtype)
                 comp.ShowInTaskbar = False
                 comp.ShowDialog()
             ElseIf strFrmTag.ToUpper = "PUNCH_DAILY" Then
