@@ -200,6 +200,23 @@ Public Class ProcessingTests
         Assert.Equal({1005, 20}, dt.AsEnumerable().Select(Function(r) CInt(r(0))).ToArray())
     End Sub
 
+    ' Changing the in time of an absent day (no in time) in its date editor shows no error.
+    <Fact>
+    Public Sub Employee_calculate_takes_an_in_time_on_an_absent_day()
+        PunchDatabase()
+        Dim frm As New frmPunch_Correction(1, "Asha", "MODIFY", #3/5/2024#, #3/5/2024#, "101", 1, 0, "ATTENDANCE_PROCESS", "SQL")
+        frm.Show()
+        Application.DoEvents()
+        Assert.True(IsDBNull(frm.dgv_Attendance.Item("enter_time", 0).Value))
+        Dim picker As DateTimePicker = Nothing
+        AddHandler frm.dgv_Attendance.EditingControlShowing, Sub(sender, e) picker = CType(e.Control, DateTimePicker)
+        frm.dgv_Attendance.CurrentCell = frm.dgv_Attendance.Item("enter_time", 0)
+        Assert.Empty(WithDialogs(Sub()
+                                     Assert.True(frm.dgv_Attendance.BeginEdit(True))
+                                     picker.Value = #3/5/2024 10:00:00 AM#
+                                 End Sub))
+    End Sub
+
     <Fact>
     Public Sub Employee_datewise_punch_applies_in_and_out_to_the_selected_employees()
         Dim strCon As String = PunchDatabase()

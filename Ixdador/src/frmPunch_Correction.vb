@@ -571,16 +571,16 @@ Public Class frmPunch_Correction
     End Sub
     ''' <summary>
     ''' Records the row's current in/out values, or att_punchrecdate in raw mode, as the values
-    ''' CellEndEdit restores when it rejects an edit.
+    ''' CellEndEdit restores when it rejects an edit; an empty value is recorded as no date (Nothing).
     ''' </summary>
     Private Sub DateTimePic_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             If strFormType.ToUpper = "RAWPUNCH" Then
-                vLastInDt = IIf(IsDBNull(Me.dgv_Attendance.Item("att_punchrecdate", Me.dgv_Attendance.CurrentRow.Index).Value) = True, "", Me.dgv_Attendance.Item("att_punchrecdate", Me.dgv_Attendance.CurrentRow.Index).Value.ToString())
+                vLastInDt = IIf(IsDBNull(Me.dgv_Attendance.Item("att_punchrecdate", Me.dgv_Attendance.CurrentRow.Index).Value) = True, Nothing, Me.dgv_Attendance.Item("att_punchrecdate", Me.dgv_Attendance.CurrentRow.Index).Value.ToString())
 
             Else
-                vLastInDt = IIf(IsDBNull(Me.dgv_Attendance.Item("enter_time", Me.dgv_Attendance.CurrentRow.Index).Value) = True, "", Me.dgv_Attendance.Item("enter_time", Me.dgv_Attendance.CurrentRow.Index).Value.ToString())
-                vLastOutDt = IIf(IsDBNull(Me.dgv_Attendance.Item("out_time", Me.dgv_Attendance.CurrentRow.Index).Value) = True, "", Me.dgv_Attendance.Item("out_time", Me.dgv_Attendance.CurrentRow.Index).Value.ToString())
+                vLastInDt = IIf(IsDBNull(Me.dgv_Attendance.Item("enter_time", Me.dgv_Attendance.CurrentRow.Index).Value) = True, Nothing, Me.dgv_Attendance.Item("enter_time", Me.dgv_Attendance.CurrentRow.Index).Value.ToString())
+                vLastOutDt = IIf(IsDBNull(Me.dgv_Attendance.Item("out_time", Me.dgv_Attendance.CurrentRow.Index).Value) = True, Nothing, Me.dgv_Attendance.Item("out_time", Me.dgv_Attendance.CurrentRow.Index).Value.ToString())
 
             End If
         Catch ex As Exception
