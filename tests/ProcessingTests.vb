@@ -143,6 +143,26 @@ Public Class ProcessingTests
         Assert.Equal({#3/6/2024 9:58:00 AM#, #3/6/2024 6:35:00 PM#}, dt.AsEnumerable().Select(Function(r) CDate(r(0))).ToArray())
     End Sub
 
+    ' Auto Correct sets a missing out time to the chosen time on the in time's own day, whatever the machine's date format.
+    <Fact>
+    Public Sub Employee_wise_punch_auto_correct_sets_the_out_time_on_the_day_of_the_in_time()
+        PunchDatabase()
+        Punch(m_Variable.G_ConString, 1, "2024-03-06 09:58")
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            Dim frm As New frmPunch_Correction(1, "Asha", "MODIFY", #3/6/2024#, #3/6/2024#, "101", 1, 0, "PUNCH_CORRECTION", "SQL")
+            frm.Show()
+            Application.DoEvents()
+            frm.dtp_AutoTime.Value = Date.Today.AddHours(18.5)
+            Assert.Empty(WithDialogs(Sub() frm.btn_AutoCorrect.PerformClick()).Where(Function(c) c <> "Please Confirm"))
+            Assert.Equal(#3/6/2024 6:30:00 PM#, CDate(frm.dgv_Attendance.Item("out_time", 0).Value))
+            Assert.Equal(512, CInt(frm.dgv_Attendance.Item("total_minute", 0).Value))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
     ' A punch in the last minute of the day is listed, so Save (which clears the whole day) writes it back.
     <Fact>
     Public Sub Employee_wise_punch_keeps_a_punch_of_the_last_minute_of_the_day()

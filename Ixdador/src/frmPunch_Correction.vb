@@ -1090,14 +1090,12 @@ Public Class frmPunch_Correction
                 vDate = ""
                 w_tot = Me.dgv_Attendance.Item("total_minute", i).Value
                 StrLastDt = Me.dgv_Attendance.Item("enter_time", i).Value
-                ' This takes characters 10 to 15 of the in time's default text. With a
-                ' 10-character dd/MM/yyyy date that slice is the separating space plus HH:mm, so
-                ' the current culture's date format decides what is read.
-                stroldTime = StrLastDt.ToString().Substring(10, 6)
+                ' The separating space plus the in time's HH:mm.
+                stroldTime = StrLastDt.ToString(" HH:mm")
                 vTmpTime = Me.dgv_Attendance.Item("out_time", i).Value
-                ' The rebuilt text is parsed with CDate, which follows the current culture, so its
-                ' day-first order has to match that culture.
-                vDate = vTmpTime.Date.ToString("dd/MM/yyyy")
+                ' The rebuilt text is parsed with CDate, which follows the current culture, so the
+                ' date is written in that culture's short form.
+                vDate = vTmpTime.Date.ToShortDateString()
                 stroldTime = vDate & " " & stroldTime
                 If vTime > CDate(stroldTime) Then
                     vDate = vDate & " " & vTime.Hour.ToString & ":" & vTime.Minute.ToString & ":00"
