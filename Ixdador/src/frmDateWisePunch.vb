@@ -395,9 +395,8 @@ Public Class frmDateWisePunch
                         End Using
                     Else
                         Using bclass As New BCLEFM.TORMENEXCommonMaster(m_Variable.G_ConString, "PUNCH_CORRECTION", strDatabaseType, 1)
-                            ' The ToString/CDate round trip keeps only the date part. CDate parses
-                            ' the text with the current culture.
-                            bclass.DML_Punch(strTableName, CDate(dt_Startval.ToString("dd/MM/yyyy")), CDate(dt_Endval.ToString("dd/MM/yyyy")), strDatabaseType, 0)
+                            ' Only the date part is handed on.
+                            bclass.DML_Punch(strTableName, dt_Startval.Date, dt_Endval.Date, strDatabaseType, 0)
                         End Using
                     End If
                     Dim DtTran As New DataTable

@@ -909,7 +909,7 @@ Public Class frmPunch_Correction
                             Using Multi As New BCLEFM.TORMENEXCommonMaster(G_ConString, "PUNCH_CORRECTION", strDatabaseType, 1)
                                 ' In this branch the staging table is prepared by DML_Punch rather
                                 ' than by SELECT INTO.
-                                Multi.DML_Punch(vTmp_Name, CDate(dt_Startval.ToString("dd/MM/yyyy")), CDate(dt_Endval.ToString("dd/MM/yyyy")), strDatabaseType, 0)
+                                Multi.DML_Punch(vTmp_Name, dt_Startval.Date, dt_Endval.Date, strDatabaseType, 0)
                             End Using
                         End If
 
