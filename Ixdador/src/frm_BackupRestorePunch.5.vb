@@ -581,9 +581,9 @@ cont:
                         StrQuery = "exec sp_GetEmployeeForRestoreByDevIDandDate '','SA'"
                         Dt_Emp = objcmd.ExecuteProcedure(StrQuery, strDatabaseType)
                     ElseIf strDatabaseType = "ACCESS" Then
-                        Dt_Emp = objcmd.GetEmployee4Restore("", "na", strDatabaseType)
+                        Dt_Emp = objcmd.GetEmployee4Restore("", "SA", strDatabaseType)
                     ElseIf strDatabaseType = "ORACLE" Then
-                        Dt_Emp = objcmd.ExecuteProcedure("sp_GetEmpForRestoreByDevID", "NA", strDatabaseType, "", "", "").Tables(0)
+                        Dt_Emp = objcmd.ExecuteProcedure("sp_GetEmpForRestoreByDevID", "SA", strDatabaseType, "", "", "").Tables(0)
                     End If
                     Fill_grid()
                 End Using
